@@ -1,0 +1,13 @@
+namespace Torrobex.Auth
+{
+    /// <summary>
+    /// Steps of the code-verification flow.
+    /// </summary>
+    internal enum AuthInputMode
+    {
+        Initialized,
+        CodeSent,
+        VerifyFailed,
+        VerifySuccess
+    }
+}

@@ -1,0 +1,7 @@
+namespace Torrobex.Auth
+{
+    internal class GoogleAuthBase
+    {
+        internal string SignInError { get; set; }
+    }
+}

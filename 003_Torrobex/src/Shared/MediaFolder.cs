@@ -1,0 +1,12 @@
+namespace Torrobex.Shared
+{
+    /// <summary>
+    /// One gallery folder and its newest item.
+    /// </summary>
+    internal class MediaFolder
+    {
+        internal string Folderpath { get; set; }
+        internal string Foldername { get; set; }
+        internal GalleryItem Latest { get; set; }
+    }
+}

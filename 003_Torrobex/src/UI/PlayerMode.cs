@@ -1,0 +1,15 @@
+using Android.Media;
+using Android.Media.Session;
+
+namespace Torrobex.UI
+{
+    /// <summary>
+    /// Full is zero and so the default mode.
+    /// </summary>
+    internal enum PlayerMode
+    {
+        Full,
+
+        Mini
+    }
+}

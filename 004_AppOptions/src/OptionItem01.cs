@@ -1,0 +1,17 @@
+using F;
+
+namespace App.Options
+{
+	public class OptionItem01 : __n5feceb66ffc86f38d952786c
+	{
+        /// <summary>
+        /// Name is read through js on every access, never cached here.
+        /// </summary>
+        public virtual string Name => js.czq();
+
+        public virtual string Description => string.Empty;
+		public OptionItem01()
+		{
+		}
+	}
+}

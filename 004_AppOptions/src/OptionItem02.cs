@@ -1,0 +1,16 @@
+using System.Drawing.Drawing2D;
+using System.Drawing.Imaging;
+
+namespace App.Options
+{
+	public class OptionItem02 : F.__n5feceb66ffc86f38d952786c
+	{
+        /// <summary>
+        /// Description is empty unless a subclass overrides this virtual property.
+        /// </summary>
+        public virtual string Name => js.ө();
+
+
+        public virtual string Description => string.Empty;
+    }
+}

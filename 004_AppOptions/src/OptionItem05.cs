@@ -1,0 +1,17 @@
+using F;
+
+namespace App.Options
+{
+	/// <summary>
+	/// Name is read through js on every access, never cached here.
+	/// </summary>
+	public class OptionItem05 : __n5feceb66ffc86f38d952786c
+	{
+        public virtual string Name => js.Ҳ();
+
+        public virtual string Description => string.Empty;
+		public OptionItem05()
+		{
+		}
+	}
+}

@@ -1,0 +1,17 @@
+using F;
+
+namespace App.Options
+{
+	public class OptionItem06 : __n5feceb66ffc86f38d952786c
+	{
+        /// <summary>
+        /// Description is empty unless a subclass overrides this virtual property.
+        /// </summary>
+        public virtual string Name => js.ұ();
+
+        public virtual string Description => string.Empty;
+		public OptionItem06()
+		{
+		}
+	}
+}

@@ -1,0 +1,17 @@
+using F;
+
+namespace App.Options
+{
+	public class OptionItem07 : __n5feceb66ffc86f38d952786c
+	{
+        /// <summary>
+        /// Name is evaluated anew on each read; nothing is stored here.
+        /// </summary>
+        public virtual string Name => js.Ұ();
+
+        public virtual string Description => string.Empty;
+		public OptionItem07()
+		{
+		}
+	}
+}

@@ -1,0 +1,20 @@
+using System.Drawing.Imaging;
+using System.Drawing.Drawing2D;
+
+using F;
+namespace App.Options
+{
+	public class OptionItem13 : __n5feceb66ffc86f38d952786c
+	{
+        /// <summary>
+        /// Description is empty unless a subclass overrides this virtual property.
+        /// </summary>
+        public virtual string Name => js.Ҝ();
+
+        public virtual string Description => string.Empty;
+
+		public OptionItem13()
+		{
+		}
+	}
+}

@@ -1,0 +1,17 @@
+using F;
+
+namespace App.Options
+{
+	public class OptionItem15 : __n5feceb66ffc86f38d952786c
+	{
+        /// <summary>
+        /// Description is empty; both members are virtual for subclasses to override.
+        /// </summary>
+        public virtual string Name => js.ф();
+
+        public virtual string Description => string.Empty;
+		public OptionItem15()
+		{
+		}
+	}
+}

@@ -1,0 +1,15 @@
+using System.Drawing.Imaging;
+
+namespace App.Options
+{
+    public class OptionItem22 : F.__n5feceb66ffc86f38d952786c
+    {
+        /// <summary>
+        /// Name is evaluated anew on each read; nothing is stored here.
+        /// </summary>
+        public virtual string Name => js.н();
+
+
+        public virtual string Description => string.Empty;
+    }
+}

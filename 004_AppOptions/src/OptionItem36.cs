@@ -1,0 +1,15 @@
+using System.Drawing.Imaging;
+
+using F;
+namespace App.Options
+{
+	public class OptionItem36 : __n5feceb66ffc86f38d952786c
+	{
+        /// <summary>
+        /// Description is empty unless a subclass overrides this virtual property.
+        /// </summary>
+        public virtual string Name => js.Я();
+
+        public virtual string Description=> string.Empty;
+    }
+}

@@ -1,0 +1,17 @@
+using System.Drawing.Imaging;
+using System.Drawing.Drawing2D;
+
+using F;
+namespace App.Options
+{
+	[F.b]
+	public class OptionItem46 : __n5feceb66ffc86f38d952786c
+	{
+        /// <summary>
+        /// Name is evaluated anew on each read; nothing is stored here.
+        /// </summary>
+        public virtual string Name => js.Ч();
+
+        public virtual string Description=> string.Empty;
+    }
+}

@@ -1,0 +1,17 @@
+using System.Drawing.Drawing2D;
+using System.Drawing.Imaging;
+
+
+namespace App.Options
+{
+	public class OptionItem50 : F.__n5feceb66ffc86f38d952786c
+	{
+        /// <summary>
+        /// Name is read through js on every access, never cached here.
+        /// </summary>
+        public virtual string Name => js.daq();
+
+
+        public virtual string Description => string.Empty;
+    }
+}

@@ -1,0 +1,459 @@
+Namespace App.RegistryScan
+Friend Class RegistryScanner
+    Inherits ScannerBase
+
+    Private Function ClassIdExists(ByVal keyPath As String) As Boolean
+
+        Try
+            If Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ScanStrings.aqe() & keyPath) Is Nothing Then
+                Return False
+            Else
+                Return True
+            End If
+        Catch oException As FatalException
+            ' FatalException must be caught before Exception, since Catch clauses are tried in
+            ' order and the general handler would otherwise swallow it.
+            Throw
+        Catch oException As Exception
+            ' Any other failure counts as a missing class ID, so an unreadable key is reported
+            ' rather than skipped.
+            ErrorLogger.__nb604409004ca68b1d8e29e49(oException)
+            'errore
+
+            Return False
+        End Try
+
+    End Function
+
+    Private Sub CheckKeyValues(ByVal keyPath As String)
+        ' Refresh repaints the label at once, so the current path shows before the lookups start.
+        xn.Text = ScanStrings.avm() & keyPath
+        xn.Refresh()
+        xZ()
+
+        Try
+            UwU = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath)
+            ' A missing key makes OpenSubKey return Nothing. The outer handler then logs the
+            ' failure and the whole key is skipped.
+            For Each valueName As String In UwU.GetValueNames()
+                Try
+                    If UwU.GetValueKind(valueName) = Microsoft.Win32.RegistryValueKind.String Then
+                        ih = UwU.GetValue(valueName, ScanStrings.ajm())
+                    End If
+                Catch oException As FatalException
+                    Throw
+                Catch ex As Exception
+                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                End Try
+                ' Uwo turns True once any non-empty string value is seen anywhere under the entry;
+                ' ScanClassesRoot clears it first and reports the entry if it stays False.
+                If ih <> ScanStrings.ajm() Then
+                    Uwo = True
+                    If KeyValueFilter.ls(ih) Then
+                        xy(ScanStrings.ajl(), keyPath, valueName, ih, ScanStrings.awk)
+                    End If
+                End If
+            Next
+        Catch oException As FatalException
+            Throw
+        Catch ex As Exception
+            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+        End Try
+
+    End Sub
+    Private Sub CheckSubKeyValues(ByVal keyPath As String)
+
+        Try
+            Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath)
+            ' The walk is depth-first with no depth limit, so every descendant is opened once.
+            For Each subKeyName As String In key.GetSubKeyNames()
+                CheckKeyValues(keyPath & ScanStrings.ajd & subKeyName)
+                CheckSubKeyValues(keyPath & ScanStrings.ajd & subKeyName)
+                xZ()
+            Next
+        Catch oException As FatalException
+            Throw
+        Catch ex As Exception
+            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+        End Try
+
+    End Sub
+
+    Private Sub CheckUserKeyEmpty(ByVal keyPath As String)
+
+        ' Uwa is overwritten for every key visited, so it reflects only the last key checked.
+        Uwa = xN(Microsoft.Win32.Registry.CurrentUser, keyPath)
+
+    End Sub
+    Private Sub CheckUserSubKeys(ByVal keyPath As String)
+
+        Try
+            Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(keyPath)
+            For Each subKeyName As String In key.GetSubKeyNames()
+                ' The test comes before each visit, so once a deeper call sets Uwa to False, every
+                ' level above leaves its loop at its next child.
+                If Not Uwa Then Exit For
+                CheckUserKeyEmpty(keyPath & ScanStrings.ajd & subKeyName)
+                CheckUserSubKeys(keyPath & ScanStrings.ajd & subKeyName)
+                xZ()
+            Next
+        Catch oException As FatalException
+            Throw
+        Catch ex As Exception
+            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+        End Try
+
+    End Sub
+
+    Private Sub CheckClassKey(ByVal keyPath As String)
+
+        xn.Text = ScanStrings.avm() & keyPath
+        xn.Refresh()
+        xZ()
+        Try
+            ' ajm() serves as both the value name and the fallback, so a missing default value
+            ' compares equal to it and counts as empty.
+            Dim defaultValue As String = ScanStrings.ajm()
+            ' If the key cannot be opened, OpenSubKey returns Nothing and the exception is logged
+            ' here. defaultValue keeps its fallback, so the suffix checks below treat it as empty.
+            Try
+                defaultValue = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath).GetValue(ScanStrings.ajm(), ScanStrings.ajm())
+            Catch ex As Exception
+                ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+            End Try
+            Try
+                ' Each suffix test is independent rather than ElseIf, so a path matching several
+                ' suffixes gets one report per match. The path is lowercased, so the suffixes must
+                ' be lowercase to match at all.
+                If keyPath.ToLower().EndsWith(ScanStrings.avn()) AndAlso defaultValue = ScanStrings.ajm() Then
+                    xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avo())
+                End If
+                If keyPath.ToLower().EndsWith(ScanStrings.avp()) AndAlso defaultValue = ScanStrings.ajm() Then
+                    xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avq)
+                End If
+                If keyPath.ToLower().EndsWith(ScanStrings.avr()) Then
+                    If defaultValue = ScanStrings.ajm() Then
+                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avs())
+                    ElseIf defaultValue.StartsWith(ScanStrings.avt()) AndAlso defaultValue.EndsWith(ScanStrings.avu()) Then
+                        If Not ClassIdExists(defaultValue) Then
+                            xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avv)
+                        End If
+                    End If
+                End If
+                If keyPath.ToLower().EndsWith(ScanStrings.avw()) Then
+                    If defaultValue = ScanStrings.ajm() Then
+                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avx())
+                    Else
+                        ' Here the whole default value is used as a ClassesRoot path.
+                        If Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(defaultValue) Is Nothing Then
+                            xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), defaultValue, ScanStrings.avy())
+                        End If
+                    End If
+                End If
+                If keyPath.ToLower().EndsWith(ScanStrings.avz()) Then
+                    If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
+                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awa())
+                    End If
+                End If
+                If keyPath.ToLower().EndsWith(ScanStrings.awb()) Then
+                    If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
+                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awc())
+                    End If
+                End If
+                If keyPath.ToLower().EndsWith(ScanStrings.awd()) Then
+                    If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
+                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awe())
+                    End If
+                End If
+                If keyPath.ToLower().EndsWith(ScanStrings.awf()) Then
+                    If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
+                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awg())
+                    End If
+                End If
+                If keyPath.ToLower().EndsWith(ScanStrings.awh()) Then
+                    ' Subkey names with the class-ID shape are checked directly. Other subkeys are
+                    ' judged by their own default value: empty is reported, a class-ID value is
+                    ' looked up, and anything else passes.
+                    For Each subKeyName As String In Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath).GetSubKeyNames()
+                        If subKeyName.StartsWith(ScanStrings.avt) AndAlso subKeyName.EndsWith(ScanStrings.avu()) Then
+                            If Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ScanStrings.aqe() & subKeyName) Is Nothing Then
+                                xy(ScanStrings.ajl(), keyPath & ScanStrings.ajd() & subKeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awi)
+                            End If
+                        Else
+                            defaultValue = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath & ScanStrings.ajd() & subKeyName).GetValue(ScanStrings.ajm(), ScanStrings.ajm())
+                            If defaultValue = ScanStrings.ajm() Then
+                                xy(ScanStrings.ajl(), keyPath & ScanStrings.ajd() & subKeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awi)
+                            Else
+                                If defaultValue.StartsWith(ScanStrings.avt) AndAlso defaultValue.EndsWith(ScanStrings.avu()) Then
+                                    If Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ScanStrings.aqe() & defaultValue) Is Nothing Then
+                                        xy(ScanStrings.ajl(), keyPath & ScanStrings.ajd() & subKeyName, ScanStrings.ajm(), defaultValue, ScanStrings.awj)
+                                    End If
+                                End If
+                            End If
+                        End If
+                    Next
+                End If
+            Catch oException As FatalException
+                Throw
+            Catch ex As Exception
+                ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+            End Try
+            UwU = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath)
+            For Each valueName As String In UwU.GetValueNames()
+                Try
+                    If UwU.GetValueKind(valueName) = Microsoft.Win32.RegistryValueKind.String Then
+                        ih = UwU.GetValue(valueName, ScanStrings.ajm())
+                    End If
+                Catch oException As FatalException
+                    Throw
+                Catch ex As Exception
+                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                End Try
+                ' Same rule for Uwb: one non-empty string value anywhere in the class subtree
+                ' keeps the entry out of the final report in ScanClassesRoot.
+                If ih <> ScanStrings.ajm() Then
+                    Uwb = True
+                    If KeyValueFilter.ls(ih) Then
+                        xy(ScanStrings.ajl(), keyPath, valueName, ih, ScanStrings.ebj)
+                    End If
+                End If
+            Next
+        Catch oException As FatalException
+            Throw
+        Catch ex As Exception
+            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+        End Try
+
+    End Sub
+
+    Private Sub CheckClassSubKeys(ByVal keyPath As String)
+
+        Try
+            Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath)
+            For Each subKeyName As String In key.GetSubKeyNames()
+                CheckClassKey(keyPath & ScanStrings.ajd() & subKeyName)
+                CheckClassSubKeys(keyPath & ScanStrings.ajd & subKeyName)
+                xZ()
+            Next
+        Catch oException As FatalException
+            Throw
+        Catch ex As Exception
+            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' ScanClassesRoot also walks the CurrentUser auo() subkeys, and ScanCurrentUser walks them
+    ''' again with other checks, so one entry can be reported by both passes.
+    ''' </summary>
+    Protected Overrides Sub StartScan()
+
+        ScanClassesRoot()
+        ScanCurrentUser()
+
+    End Sub
+
+    Public Sub ScanClassesRoot()
+
+        xn.Text = ScanStrings.auw
+        xn.Refresh()
+        xZ()
+
+        Try
+
+            For Each ig In Microsoft.Win32.Registry.ClassesRoot.GetSubKeyNames()
+                Try
+                    ' Comparison is on the lowercased name, so every excluded name from
+                    ' ScanStrings must be lowercase to take effect.
+                    If ig.ToLower() <> ScanStrings.aux() AndAlso ig.ToLower() <> ScanStrings.auy() AndAlso ig.ToLower() <> ScanStrings.auz() AndAlso ig.ToLower() <> ScanStrings.ava() AndAlso ig.ToLower() <> ScanStrings.avb() AndAlso ig.ToLower() <> ScanStrings.avc() AndAlso ig.ToLower() <> ScanStrings.avd() AndAlso ig.ToLower() <> ScanStrings.ave() Then
+                        xn.Text = ScanStrings.avf & ig
+                        xn.Refresh()
+                        xZ()
+                        If xD(Microsoft.Win32.Registry.ClassesRoot, ig) Then
+                            xy(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avg())
+                        ElseIf ig.StartsWith(ScanStrings.aqu()) Then
+                            ' UwU is a shared field that CheckKeyValues and CheckClassKey
+                            ' reassign, so it must be read here before those calls.
+                            UwU = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ig)
+
+                            ' A non-empty default value is taken as a ClassesRoot key path, and
+                            ' the entry is reported only if that key is missing. An empty one
+                            ' sends the entry to the value walk instead.
+                            If UwU.GetValue(ScanStrings.ajm(), ScanStrings.ajm()) <> ScanStrings.ajm() Then
+
+                                If (Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(UwU.GetValue(ScanStrings.ajm(), ScanStrings.ajm()))) Is Nothing Then
+                                    xy(ScanStrings.ajl(), ig, ScanStrings.ajm(), UwU.GetValue(ScanStrings.ajm(), ScanStrings.ajm()), ScanStrings.aut)
+                                End If
+                            Else
+                                Uwo = False
+                                CheckKeyValues(ig)
+                                CheckSubKeyValues(ig)
+                                If Not Uwo Then
+                                    xy(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avh())
+                                End If
+
+                            End If
+
+
+                        Else
+                            'all the others
+                            Uwb = False
+                            CheckClassKey(ig)
+                            CheckClassSubKeys(ig)
+                            If Not Uwb Then
+                                xy(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avi())
+                            End If
+                        End If
+                    End If
+
+
+                Catch oException As FatalException
+                    Throw
+                Catch ex As Exception
+                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                End Try
+            Next
+
+        Catch oException As FatalException
+            Throw
+        Catch ex As Exception
+            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+        End Try
+
+
+        xn.Text = ScanStrings.avj
+        xn.Refresh()
+        xZ()
+
+        'currentuser tree
+        Try
+            ' Names come from the auo() key but are addressed as auq() & name, so auq() must name
+            ' that same key followed by the separator for these lookups to find them.
+            For Each ig In Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auo()).GetSubKeyNames()
+                Try
+                    xn.Text = ScanStrings.avk() & ig
+                    xn.Refresh()
+                    xZ()
+
+                    If xD(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq & ig) Then
+                        xy(ScanStrings.ajn(), ScanStrings.auq() & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl)
+                    ElseIf xN(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig) Then
+                        CheckUserSubKeys(ScanStrings.auq() & ig)
+                        If Uwa Then
+                            xy(ScanStrings.ajn(), ScanStrings.auq & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl())
+                        End If
+                        ' Reset for the next entry, because CheckUserSubKeys visits nothing while
+                        ' Uwa is False.
+                        Uwa = True
+                    End If
+                Catch oException As FatalException
+                    Throw
+                Catch ex As Exception
+                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                End Try
+            Next
+
+        Catch oException As FatalException
+            Throw
+        Catch ex As Exception
+            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+        End Try
+
+    End Sub
+
+    Public Sub ScanCurrentUser()
+
+        xn.Text = ScanStrings.aun()
+        xn.Refresh()
+        xZ()
+
+        Try
+            UwU = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auo())
+            For Each ig In UwU.GetSubKeyNames()
+                Dim subKey As Microsoft.Win32.RegistryKey
+                Dim hasFirstKey As Boolean = False
+                Dim hasSecondKey As Boolean = False
+                xn.Text = ScanStrings.aup() & ig
+                xn.Refresh()
+                xZ()
+                Try
+                    ' hasFirstKey stays False when the subkey is absent or when xN returns True
+                    ' for it. In both cases its values are not read.
+                    subKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auq() & ig & ScanStrings.aur())
+                    If subKey Is Nothing Then
+                        hasFirstKey = False
+                    Else
+                        If xN(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig & ScanStrings.aur()) Then
+                            hasFirstKey = False
+                        Else
+                            hasFirstKey = True
+                            For Each valueName In subKey.GetValueNames
+                                Try
+                                    If valueName.ToLower() <> ScanStrings.aus() Then
+                                        ' A value that cannot convert to String throws here, and
+                                        ' the inner handler skips just that value.
+                                        Dim valueData As String = subKey.GetValue(valueName, ScanStrings.ajm())
+                                        If valueData = ScanStrings.ajm() Then
+                                            xy(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.aur(), valueName, ScanStrings.ajm(), ScanStrings.aut)
+                                        ElseIf (Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ScanStrings.auu() & valueData)) Is Nothing Then
+                                            xy(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.aur(), valueName, valueData, ScanStrings.aut)
+                                        End If
+                                    End If
+                                Catch oException As FatalException
+                                    Throw
+                                Catch ex As Exception
+                                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                                End Try
+                            Next
+                        End If
+                    End If
+                Catch oException As FatalException
+                    Throw
+                Catch ex As Exception
+                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                End Try
+                Try
+                    subKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auq() & ig & ScanStrings.auv())
+                    If subKey Is Nothing Then
+                        hasSecondKey = False
+                    Else
+                        If xN(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig & ScanStrings.auv()) Then
+                            hasSecondKey = False
+                        Else
+                            hasSecondKey = True
+                            For Each valueName In subKey.GetValueNames
+                                Try
+                                    ' Here the value name, not its data, is the ClassesRoot path
+                                    ' being checked.
+                                    If Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(valueName) Is Nothing Then
+                                        xy(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.auv(), valueName, ScanStrings.ajm(), ScanStrings.aut)
+                                    End If
+                                Catch oException As FatalException
+                                    Throw
+                                Catch ex As Exception
+                                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                                End Try
+                            Next
+                        End If
+                    End If
+                Catch oException As FatalException
+                    Throw
+                Catch ex As Exception
+                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                End Try
+                ' The entry itself is reported only when neither subkey had values to inspect.
+                If Not hasFirstKey AndAlso Not hasSecondKey Then
+                    xy(ScanStrings.ajn(), ScanStrings.auq() & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.aut)
+                End If
+            Next
+        Catch oException As FatalException
+            Throw
+        Catch ex As Exception
+            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+        End Try
+
+    End Sub
+
+End Class
+End Namespace
