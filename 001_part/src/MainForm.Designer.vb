@@ -120,7 +120,7 @@ Partial Public Class MainForm
     ' 
     appMenuToolBar.ApplicationButtonDropDownControl = appMenu1
     appMenuToolBar.ApplicationIcon = Nothing
-    appMenuToolBar.Categories.AddRange(New BarManagerCategory() {New BarManagerCategory("", New Guid("")), New BarManagerCategory("", New Guid(""))})
+    appMenuToolBar.Categories.AddRange(New BarManagerCategory() {New BarManagerCategory("", Guid.Empty), New BarManagerCategory("", Guid.Empty)})
     appMenuToolBar.Controller = barAndDockingController1
     appMenuToolBar.Images = Me.smallImageList
     appMenuToolBar.Items.AddRange(New BarItem() {barButtonItem2, barButtonItem8, barButtonItem9, barSubItem1, barContainer1, barButtonItem4, barButtonItem5, barButtonItem6, barButtonItem7, barButtonItem11, barStaticItem1, barButtonItem10})
@@ -241,7 +241,7 @@ Partial Public Class MainForm
     ' 
     ' smallImageList
     ' 
-    Me.smallImageList.ImageStream = CType(res.GetObject(""), ImageListStreamer)
+    Me.smallImageList.Images.AddRange(Enumerable.Range(0, 3).Select(Function(i) ImageLoader.Load("")).ToArray())
     Me.smallImageList.TransparentColor = Color.Transparent
     Me.smallImageList.Images.SetKeyName(0, "")
     Me.smallImageList.Images.SetKeyName(1, "")
@@ -272,7 +272,7 @@ Partial Public Class MainForm
     ' 
     ' largeImageList
     ' 
-    Me.largeImageList.ImageStream = CType(res.GetObject(""), ImageListStreamer)
+    Me.largeImageList.Images.AddRange(Enumerable.Range(0, 8).Select(Function(i) ImageLoader.Load("")).ToArray())
     Me.largeImageList.TransparentColor = Color.Transparent
     Me.largeImageList.Images.SetKeyName(0, "")
     Me.largeImageList.Images.SetKeyName(1, "")
@@ -395,7 +395,7 @@ Partial Public Class MainForm
     Me.dockPanel_Inspector.FloatSize = New Size(600, 168)
     Me.dockPanel_Inspector.FloatVertical = True
     Me.dockPanel_Inspector.ForeColor = Color.White
-    Me.dockPanel_Inspector.ID = New Guid("")
+    Me.dockPanel_Inspector.ID = Guid.Empty
     Me.dockPanel_Inspector.Location = New Point(0, 0)
     Me.dockPanel_Inspector.Name = ""
     Me.dockPanel_Inspector.Options.AllowDockFill = False

@@ -12,7 +12,7 @@ Friend Module Program
     ''' Den primære indgang for programmet.
     ''' </summary>
     <STAThread()> _
-    Private Sub Main()
+    Friend Sub Main()
         Dim context As AppContext = Nothing
         Dim instance As Boolean
         Using mutex As New Mutex(True, String.Format("", ""), instance)

@@ -9,6 +9,8 @@ namespace ControlPanelTweaks
 	/// </summary>
 	public unsafe class VistaTurnOnPerfomanceCenter : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		/// <summary>
 		/// The title is a fixed literal. Text matching elsewhere must use this exact spelling, so
 		/// edits to it are visible wherever the title is compared or shown.
@@ -36,6 +38,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class VistaTurnOnPerfomanceProblems : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -59,6 +63,8 @@ namespace ControlPanelTweaks
 	/// </summary>
 	public unsafe class HideAdministrative : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -78,6 +84,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideGeographicLocation : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -97,6 +105,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideSelectLanguage : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -116,6 +126,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideUserLocale : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -140,6 +152,8 @@ namespace ControlPanelTweaks
 	/// </summary>
 	public unsafe class DenyAccessToDisplay : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -159,6 +173,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class DisableAnimationSettings : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -178,6 +194,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class DisableColourScheme : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -197,6 +215,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class DisableFontSize : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -216,6 +236,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideDisplayAppearance : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -236,6 +258,8 @@ namespace ControlPanelTweaks
 	
 	public unsafe class HideDisplayBackGround : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -260,6 +284,8 @@ namespace ControlPanelTweaks
 	/// </summary>
 	public unsafe class HideDisplayDisplaySettings : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -280,6 +306,8 @@ namespace ControlPanelTweaks
 	
 	public unsafe class HideDisplayScreenSaver : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -300,6 +328,8 @@ namespace ControlPanelTweaks
 	
 	public unsafe class HideDisplayThemes : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -323,6 +353,8 @@ namespace ControlPanelTweaks
 	/// </summary>
 	public unsafe class HideAddHardware : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -342,6 +374,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideAddRemovePrograms : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -361,6 +395,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideDesktop : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -384,6 +420,8 @@ namespace ControlPanelTweaks
 	/// </summary>
 	public unsafe class HideDisplay : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -403,6 +441,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideGameControlers : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -426,6 +466,8 @@ namespace ControlPanelTweaks
 	/// </summary>
 	public unsafe class HideInrenet : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -445,6 +487,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideISCSIIndicator : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -464,6 +508,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideMouseAndKeyboards : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -483,6 +529,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideNetworkConnections : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -502,6 +550,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideODBC : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -521,6 +571,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HidePeopleNearMe : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -540,6 +592,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HidePowerManagement : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -563,6 +617,8 @@ namespace ControlPanelTweaks
 	/// </summary>
 	public unsafe class HideRegionalAndLanguageOptions : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -582,6 +638,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideSecurityCenter : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -601,6 +659,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideSoundAndAudio : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -620,6 +680,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideSystemProperties : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -639,6 +701,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideTabletPC : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -658,6 +722,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideTelephony : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -677,6 +743,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideTimeAndDate : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -696,6 +764,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideWindowsEventsReporting : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -715,6 +785,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideWindowsFirewall : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -734,6 +806,8 @@ namespace ControlPanelTweaks
 
 	public unsafe class HideWirelessLink : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get

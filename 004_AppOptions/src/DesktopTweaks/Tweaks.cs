@@ -9,6 +9,8 @@ namespace DesktopTweaks
 	/// </summary>
 	public unsafe class DisablePropertiesMyComputer : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -32,6 +34,8 @@ namespace DesktopTweaks
 	/// </summary>
 	public unsafe class EnableRecycleBin : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -55,6 +59,8 @@ namespace DesktopTweaks
 	/// </summary>
 	public unsafe class HideAllItems : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -74,6 +80,8 @@ namespace DesktopTweaks
 
 	public unsafe class NoBandCustomize : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -93,6 +101,8 @@ namespace DesktopTweaks
 
 	public unsafe class NoPropertiesMyDocuments : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -112,6 +122,8 @@ namespace DesktopTweaks
 
 	public unsafe class NoPropertiesRecycleBin : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -131,6 +143,8 @@ namespace DesktopTweaks
 
 	public unsafe class RemoveSharedDocuments : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -153,6 +167,8 @@ namespace DesktopTweaks
 	/// </summary>
 	public unsafe class RestoreMyDocuments : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -172,6 +188,8 @@ namespace DesktopTweaks
 
 	public unsafe class RestoreMyNetworkPlaces : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -191,6 +209,8 @@ namespace DesktopTweaks
 
 	public unsafe class ShowIEToDesktop : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -210,6 +230,8 @@ namespace DesktopTweaks
 
 	public unsafe class ShowMyCompOnDesktop : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -229,6 +251,8 @@ namespace DesktopTweaks
 
 	public unsafe class DeActivateDesktopInfoTip : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -252,6 +276,8 @@ namespace DesktopTweaks
 	/// </summary>
 	public unsafe class DeactivateTaskbarBalloonInfo : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -271,6 +297,8 @@ namespace DesktopTweaks
 
 	public unsafe class DisableDeskCleanUp : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -294,6 +322,8 @@ namespace DesktopTweaks
 	/// </summary>
 	public unsafe class MoveWindowsFiled : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -313,6 +343,8 @@ namespace DesktopTweaks
 
 	public unsafe class NoRightClick : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -332,6 +364,8 @@ namespace DesktopTweaks
 
 	public unsafe class RemoveArrowShortcut : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -351,6 +385,8 @@ namespace DesktopTweaks
 
 	public unsafe class RemoveFoundNewHardwareBalloon : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -370,6 +406,8 @@ namespace DesktopTweaks
 
 	public unsafe class RemovePrefixToShortcut : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -392,6 +430,8 @@ namespace DesktopTweaks
 	/// </summary>
 	public unsafe class Window3dEffect : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get

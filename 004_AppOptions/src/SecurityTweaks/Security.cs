@@ -10,6 +10,8 @@ namespace SecurityTweaks
 	/// </summary>
 	public unsafe class Disable83NameCreationOnNTFS : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -33,6 +35,8 @@ namespace SecurityTweaks
 	/// </summary>
 	public unsafe class DisableNTFSLastAccessTimeStamp : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -52,6 +56,8 @@ namespace SecurityTweaks
 
 	public unsafe class DisableWindowsFileProtection : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -75,6 +81,8 @@ namespace SecurityTweaks
 	/// </summary>
 	public unsafe class HDBootDefrag : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -94,6 +102,8 @@ namespace SecurityTweaks
 
 	public unsafe class HDClearPagefileOnShutdown : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -113,6 +123,8 @@ namespace SecurityTweaks
 
 	public unsafe class OptimizeHardDriveWhenIdle : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -136,6 +148,8 @@ namespace SecurityTweaks
 	/// </summary>
 	public unsafe class DisableCDBurning : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -159,6 +173,8 @@ namespace SecurityTweaks
 	/// </summary>
 	public unsafe class DisabledToolbar : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -178,6 +194,8 @@ namespace SecurityTweaks
 
 	public unsafe class DisableTaskbarContextMenu : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -201,6 +219,8 @@ namespace SecurityTweaks
 	/// </summary>
 	public unsafe class DisableTaskBarProprieties : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -220,6 +240,8 @@ namespace SecurityTweaks
 
 	public unsafe class DisabledTrayItems : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -243,6 +265,8 @@ namespace SecurityTweaks
 	/// </summary>
 	public unsafe class EnableAutoTray : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -262,6 +286,8 @@ namespace SecurityTweaks
 
 	public unsafe class GroupTaskbarItems : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -281,6 +307,8 @@ namespace SecurityTweaks
 
 	public unsafe class TaskBarLock : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -300,6 +328,8 @@ namespace SecurityTweaks
 
 	public unsafe class TaskbarNoAddRemoveToolbar : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -319,6 +349,8 @@ namespace SecurityTweaks
 
 	public unsafe class TaskbarNoDragToolbar : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -338,6 +370,8 @@ namespace SecurityTweaks
 
 	public unsafe class TaskbarNoRedock : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -357,6 +391,8 @@ namespace SecurityTweaks
 
 	public unsafe class TaskbarSizeMove : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -376,6 +412,8 @@ namespace SecurityTweaks
 
 	public unsafe class TaskbarNoThumbnail : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -399,6 +437,8 @@ namespace SecurityTweaks
 	/// </summary>
 	public unsafe class HideSCABattery : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -420,6 +460,8 @@ namespace SecurityTweaks
 
 	public unsafe class HideSCANetwork : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -439,6 +481,8 @@ namespace SecurityTweaks
 
 	public unsafe class HideSCAVolume : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get
@@ -462,6 +506,8 @@ namespace SecurityTweaks
 	/// </summary>
 	public unsafe class TaskbarNoNotification : IBooleanTweaker
 	{
+		public virtual bool Value { get; set; }
+
 		public virtual string Name
 		{
 			get

@@ -43,7 +43,7 @@ Namespace EnhanceMyVista.UIComponents.TweakComponents.DailyTools.Base
         Public Shared Sub Save()
             Try
                 If _instance IsNot Nothing Then
-                    Using tw As New StreamWriter(Str.Folders.SavedObjects & "#2", False)
+                    Using tw As New StreamWriter(Str.Folders.SavedObjects & "#1", False)
                         tw.Write(Which.ToString(_instance))
                     End Using
                 End If

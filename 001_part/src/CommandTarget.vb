@@ -1,0 +1,212 @@
+Imports EnhanceMyVista.Interfaces
+
+''' <summary>
+''' The panel of one command: a caption over its tweak nodes, docked in the main window.
+''' </summary>
+Public Class CommandTarget
+    Inherits UserControl
+
+    Private ReadOnly _items As TweakNode()
+    Private ReadOnly _caption As New Label() With {.Dock = DockStyle.Top, .Height = 28, .Font = New Font(FontFamily.GenericSansSerif, 11.0F, FontStyle.Bold)}
+    Private ReadOnly _hint As New Label() With {.Dock = DockStyle.Top, .Height = 20}
+    Private ReadOnly _body As New FlowLayoutPanel() With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
+    Private _loaded As Boolean
+
+    Public Sub New(ByVal items As TweakNode())
+        Me.New(False, items)
+    End Sub
+
+    Public Sub New(ByVal requiresRegistration As Boolean, ByVal items As TweakNode())
+        Me.RequiresRegistration = requiresRegistration
+        _items = items
+        BackColor = Paths.PanelBackColor
+        Controls.Add(_body)
+        Controls.Add(_hint)
+        Controls.Add(_caption)
+        _body.Controls.AddRange(items)
+    End Sub
+
+    Public ReadOnly Property RequiresRegistration As Boolean
+
+    ''' <summary>Sets the caption.</summary>
+    Public Sub a(ByVal caption As String)
+        _caption.Text = caption
+    End Sub
+
+    ''' <summary>The hint under the caption.</summary>
+    Public Property e As String
+        Get
+            Return _hint.Text
+        End Get
+        Set(ByVal value As String)
+            _hint.Text = value
+        End Set
+    End Property
+
+    Public Function GetItems() As TweakNode()
+        Return _items
+    End Function
+
+    ''' <summary>Each time the panel is shown: the nodes show the current values.</summary>
+    Public Sub Initialize()
+        For Each node As TweakNode In _items
+            node.Width = Math.Max(node.Width, _body.ClientSize.Width - 25)
+            node.Initialize()
+        Next
+    End Sub
+
+    ''' <summary>The first time the panel is shown: the nodes load what they list.</summary>
+    Public Sub Preload()
+        If _loaded Then Return
+        _loaded = True
+        For Each node As TweakNode In _items
+            node.Preload()
+        Next
+    End Sub
+End Class
+
+''' <summary>One part of a command's panel.</summary>
+Public Class TweakNode
+    Inherits UserControl
+
+    Public Sub New()
+        AutoSize = True
+        AutoSizeMode = AutoSizeMode.GrowAndShrink
+        MinimumSize = New Size(600, 40)
+    End Sub
+
+    Public Overridable Sub Initialize()
+    End Sub
+
+    Public Overridable Sub Preload()
+    End Sub
+End Class
+
+''' <summary>A captioned group of tweak controls.</summary>
+Public Class TweakCategory
+    Inherits TweakNode
+
+    Private ReadOnly _group As New GroupBox() With {.AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .Dock = DockStyle.Top}
+    Private ReadOnly _flow As New FlowLayoutPanel() With {.AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .Dock = DockStyle.Fill,
+        .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
+
+    Public Sub New(ByVal caption As String, ByVal controls As Control())
+        _group.Text = caption
+        _group.MinimumSize = New Size(600, 0)
+        _flow.Controls.AddRange(controls)
+        _group.Controls.Add(_flow)
+        Me.Controls.Add(_group)
+    End Sub
+
+    Public Sub New(ByVal caption As String, ByVal control As Control)
+        Me.New(caption, New Control() {control})
+    End Sub
+
+    ''' <summary>A group whose controls stand in columns of the given width.</summary>
+    Public Sub New(ByVal columnWidth As Integer, ByVal caption As String, ByVal controls As Control())
+        Me.New(caption, controls)
+        _flow.FlowDirection = FlowDirection.LeftToRight
+        _flow.WrapContents = True
+        _flow.MaximumSize = New Size(Math.Max(columnWidth, 4 * (columnWidth + 6)), 0)
+    End Sub
+End Class
+
+''' <summary>Makes the control that shows and sets one tweak.</summary>
+Public Class TweakControlFactory
+    Public Shared Function CreateControl(ByVal tweak As IBooleanTweaker) As Control
+        Dim box As New CheckBox() With {.Text = tweak.Name, .AutoSize = True, .Checked = tweak.Value}
+        AddHandler box.CheckedChanged, Sub()
+                                           Dim old As Boolean = tweak.Value
+                                           tweak.Value = box.Checked
+                                           ChangeTracker.Record(tweak.Name, old, box.Checked, Sub() box.Checked = old)
+                                       End Sub
+        Return Described(box, tweak.Description)
+    End Function
+
+    Public Shared Function CreateControl(ByVal launcher As IProgramsLauncher) As Control
+        Return Described(New Label() With {.Text = launcher.Name, .AutoSize = True}, launcher.Description)
+    End Function
+
+    ''' <summary>An interval tweak: a slider over its range.</summary>
+    Public Shared Function CreateControl(ByVal tweak As F.__n4d7b3ef7300acf70c892d832, Optional ByVal width As Integer = 200) As Control
+        Dim range As Object = tweak
+        Dim bar As New TrackBar() With {.Minimum = range.MinVal, .Maximum = range.MaxVal, .SmallChange = range.Step,
+            .LargeChange = range.Step, .TickFrequency = range.Step, .Width = width}
+        Dim panel As New FlowLayoutPanel() With {.AutoSize = True, .FlowDirection = FlowDirection.TopDown, .Width = width}
+        panel.Controls.Add(New Label() With {.Text = range.Name, .AutoSize = True})
+        panel.Controls.Add(bar)
+        Dim last As Integer = bar.Value
+        AddHandler bar.ValueChanged, Sub()
+                                         Dim old As Integer = last
+                                         last = bar.Value
+                                         ChangeTracker.Record(range.Name, old, bar.Value, Sub() bar.Value = old)
+                                     End Sub
+        Return panel
+    End Function
+
+    ''' <summary>A list of programs to start: a double click starts one.</summary>
+    Public Shared Function CreateControl(ByVal items As G.ILaunchItem()) As Control
+        Dim icons As New ImageList() With {.ImageSize = New Size(16, 16)}
+        Dim list As New ListView() With {.View = View.Details, .SmallImageList = icons, .FullRowSelect = True, .Size = New Size(600, 180)}
+        list.Columns.Add("Program", 220)
+        list.Columns.Add("Description", 360)
+        For Each item As G.ILaunchItem In items
+            If item.Icon IsNot Nothing Then icons.Images.Add(item.Icon)
+            list.Items.Add(New ListViewItem(New String() {DirectCast(item, G.LaunchItemBase).Name, item.Description},
+                If(item.Icon IsNot Nothing, icons.Images.Count - 1, -1)) With {.Tag = item})
+        Next
+        AddHandler list.ItemActivate, Sub()
+                                          For Each selected As ListViewItem In list.SelectedItems
+                                              DirectCast(selected.Tag, G.LaunchItemBase).Launch()
+                                          Next
+                                      End Sub
+        Return list
+    End Function
+
+    Private Shared Function Described(ByVal control As Control, ByVal description As String) As Control
+        If String.IsNullOrEmpty(description) Then Return control
+        Dim panel As New FlowLayoutPanel() With {.AutoSize = True, .FlowDirection = FlowDirection.TopDown}
+        panel.Controls.Add(control)
+        panel.Controls.Add(New Label() With {.Text = description, .AutoSize = True, .ForeColor = SystemColors.GrayText})
+        Return panel
+    End Function
+End Class
+
+''' <summary>The program lists of the ProgramList and ProgramGroups commands.</summary>
+Public Class ProgramLauncherList
+    Private Shared _tool, _admin, _panel, _setting, _utility As G.ILaunchItem()
+
+    Public Shared Sub Fill()
+        If _tool IsNot Nothing Then Return
+        _tool = New G.ILaunchItem() {}
+        _admin = New G.ILaunchItem() {}
+        _panel = New G.ILaunchItem() {}
+        _setting = New G.ILaunchItem() {}
+        _utility = New G.ILaunchItem() {}
+    End Sub
+
+    Public Shared Function GetToolLaunchers() As G.ILaunchItem()
+        Fill()
+        Return _tool
+    End Function
+
+    Public Shared Function GetAdminLaunchers() As G.ILaunchItem()
+        Fill()
+        Return _admin
+    End Function
+
+    Public Shared Function GetPanelLaunchers() As G.ILaunchItem()
+        Fill()
+        Return _panel
+    End Function
+
+    Public Shared Function GetSettingLaunchers() As G.ILaunchItem()
+        Fill()
+        Return _setting
+    End Function
+
+    Public Shared Function GetUtilityLaunchers() As G.ILaunchItem()
+        Fill()
+        Return _utility
+    End Function
+End Class

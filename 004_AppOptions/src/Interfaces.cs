@@ -1,0 +1,29 @@
+namespace EnhanceMyVista.Interfaces
+{
+	public interface IBooleanTweaker
+	{
+		string Name { get; }
+		string Description { get; }
+		bool Value { get; set; }
+	}
+
+	public interface IProgramsLauncher
+	{
+		string Name { get; }
+		string Description { get; }
+	}
+
+	public interface ISelectTweaker
+	{
+	}
+
+	public interface ISaveable
+	{
+		void Save();
+	}
+
+	public interface IRunable
+	{
+		void StartRun();
+	}
+}

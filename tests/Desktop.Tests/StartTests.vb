@@ -1,0 +1,23 @@
+Imports System.Reflection
+Imports DevExpress.XtraBars.Ribbon
+
+Public Class StartTests
+    Private Shared Function Field(Of T)(ByVal form As MainForm, ByVal name As String) As T
+        Return CType(GetType(MainForm).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), T)
+    End Function
+
+    <Fact>
+    Public Sub MainWindowBuildsFivePagesAndDocksTheFirstCommand()
+        Dim context As New AppContext()
+        context.e()
+        Using form As New MainForm(context)
+            context.CloseSplash()
+            Dim ribbon As RibbonControl = Field(Of RibbonControl)(form, "appMenuToolBar")
+            Assert.Equal(5, ribbon.Pages.Count)
+            Assert.Equal(35, ribbon.Pages.Cast(Of CommandPage)().Sum(Function(page) page.Commands.Length))
+            Dim panel As Panel = Field(Of Panel)(form, "panel1")
+            Dim first As CommandDefinition = CType(ribbon.Pages(0), CommandPage).Commands(0)
+            Assert.Same(first.GetInstance(), panel.Controls.Cast(Of Control)().Single())
+        End Using
+    End Sub
+End Class
