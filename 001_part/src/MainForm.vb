@@ -123,11 +123,11 @@ Public Class MainForm
 
   Private Sub LoadInspector()
     Try
-      Dim panelWidth As Integer = SettingsStore.GetInt("", 930)
-      Dim panelHeight As Integer = SettingsStore.GetInt("", 170)
+      Dim panelWidth As Integer = SettingsStore.GetInt(NameOf(dockPanel_Inspector) & NameOf(Width), 930)
+      Dim panelHeight As Integer = SettingsStore.GetInt(NameOf(dockPanel_Inspector) & NameOf(Height), 170)
       dockPanel_Inspector.Size = New Size(panelWidth, panelHeight)
 
-      Dim isVisible As Integer = SettingsStore.GetInt("", 0)
+      Dim isVisible As Integer = SettingsStore.GetInt(NameOf(dockPanel_Inspector), 0)
 
       If isVisible = 0 Then
         dockPanel_Inspector.Visibility = DockVisibility.Visible
@@ -174,8 +174,8 @@ Public Class MainForm
         Return
       End If
 
-      _showExitReminder = SettingsStore.GetBool("")
-      SettingsStore.SetValue("", "")
+      _showExitReminder = SettingsStore.GetBool(NameOf(_showExitReminder))
+      SettingsStore.SetValue(NameOf(_showExitReminder), Boolean.TrueString)
 
       ThreadPool.QueueUserWorkItem(AddressOf RunStartupWork)
       Activate()
@@ -307,31 +307,31 @@ Public Class MainForm
 
   Private Sub SaveWindowSettings()
     If WindowState = FormWindowState.Normal Then
-      SettingsStore.SetValue("", Location.X.ToString())
-      SettingsStore.SetValue("", Location.Y.ToString())
-      SettingsStore.SetValue("", Width.ToString())
-      SettingsStore.SetValue("", Height.ToString())
+      SettingsStore.SetValue(NameOf(Left), Location.X.ToString())
+      SettingsStore.SetValue(NameOf(Top), Location.Y.ToString())
+      SettingsStore.SetValue(NameOf(Width), Width.ToString())
+      SettingsStore.SetValue(NameOf(Height), Height.ToString())
     End If
 
     If WindowState <> FormWindowState.Minimized Then
-      SettingsStore.SetValue("", CInt(WindowState).ToString())
+      SettingsStore.SetValue(NameOf(WindowState), CInt(WindowState).ToString())
     End If
 
-    SettingsStore.SetValue("", CInt(dockPanel_Inspector.Visibility).ToString())
-    SettingsStore.SetValue("", dockPanel_Inspector.Size.Width.ToString())
-    SettingsStore.SetValue("", dockPanel_Inspector.Size.Height.ToString())
+    SettingsStore.SetValue(NameOf(dockPanel_Inspector), CInt(dockPanel_Inspector.Visibility).ToString())
+    SettingsStore.SetValue(NameOf(dockPanel_Inspector) & NameOf(Width), dockPanel_Inspector.Size.Width.ToString())
+    SettingsStore.SetValue(NameOf(dockPanel_Inspector) & NameOf(Height), dockPanel_Inspector.Size.Height.ToString())
     SettingsStore.Save()
   End Sub
 
   Private Sub LoadWindowSettings()
     Try
       ' Restore the last saved state.
-      WindowState = CType(SettingsStore.GetInt("", 0), FormWindowState)
+      WindowState = CType(SettingsStore.GetInt(NameOf(WindowState), 0), FormWindowState)
 
       If WindowState = FormWindowState.Normal Then
-        Width = SettingsStore.GetInt("", 938)
-        Height = SettingsStore.GetInt("", 663)
-        Location = New Point(SettingsStore.GetInt("", 50), SettingsStore.GetInt("", 50))
+        Width = SettingsStore.GetInt(NameOf(Width), 938)
+        Height = SettingsStore.GetInt(NameOf(Height), 663)
+        Location = New Point(SettingsStore.GetInt(NameOf(Left), 50), SettingsStore.GetInt(NameOf(Top), 50))
       End If
 
     Catch ex As Exception

@@ -1,0 +1,54 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>Builds the main window as the program does, and reaches its parts.</summary>
+Public MustInherit Class DesktopTest
+    Implements IDisposable
+
+    Protected ReadOnly Answers As New Queue(Of DialogResult)
+    Protected ReadOnly Asked As New List(Of String)
+    Private ReadOnly _prompt As Func(Of String, MessageBoxButtons, MessageBoxIcon, DialogResult) = ErrorLogger.Prompt
+
+    Protected Sub New()
+        ErrorLogger.Prompt = Function(text, buttons, icon)
+                                 Asked.Add(text)
+                                 Return If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+                             End Function
+        ChangeTracker.Clear()
+    End Sub
+
+    Protected Shared Function NewMainForm() As MainForm
+        Dim context As New AppContext()
+        Dim form As New MainForm(context)
+        AppState.f = form
+        Return form
+    End Function
+
+    Protected Shared Function Field(Of T)(ByVal target As Object, ByVal name As String) As T
+        Return CType(target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target), T)
+    End Function
+
+    ''' <summary>Calls a handler of the main window, as its ribbon item or event does.</summary>
+    Protected Shared Sub Raise(ByVal form As MainForm, ByVal handler As String, Optional ByVal e As Object = Nothing)
+        GetType(MainForm).GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).
+            First(Function(m) m.Name = handler AndAlso (e Is Nothing OrElse m.GetParameters()(1).ParameterType Is e.GetType())).
+            Invoke(form, New Object() {Nothing, e})
+    End Sub
+
+    ''' <summary>Acts on the first open form of type T as soon as it shows.</summary>
+    Protected Shared Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+        Dim timer As New Timer() With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim shown As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                   If shown Is Nothing Then Return
+                                   timer.Dispose()
+                                   act(shown)
+                               End Sub
+        timer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ErrorLogger.Prompt = _prompt
+    End Sub
+End Class
