@@ -2,18 +2,8 @@ using System;
 using Android.Runtime;
 
 namespace Com.Elretia.Typeface {
-	[global::Android.Runtime.Register ("com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial", DoNotGenerateAcw=true)]
 	public sealed partial class GoogleMaterial : global::Java.Lang.Object, global::Com.Elretia.Iconics.Typeface.ITypeface {
-		[global::Android.Runtime.Register ("com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial$Icon", DoNotGenerateAcw=true)]
 		public sealed partial class Icon : global::Java.Lang.Enum, global::Com.Elretia.Iconics.Typeface.IIcon {
-			/// <summary>
-			/// Binds this wrapper to the Java enum class by its JNI name. Every getter below
-			/// resolves its static field through this one object, so the name must match the Java
-			/// class exactly, including the '$' that separates the nested Icon type. If the name is
-			/// wrong, the lookup fails at run time the first time any icon is read, not at build
-			/// time.
-			/// </summary>
-			static readonly global::Java.Interop.JniPeerMembers _members = new XAPeerMembers ("com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial$Icon", typeof (Icon));
 
 			/// <summary>
 			/// The string in Register is the Java field name for this constant. It must equal the

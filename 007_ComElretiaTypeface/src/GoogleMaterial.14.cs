@@ -6,7 +6,6 @@ namespace Com.Elretia.Typeface
 {
 	public partial class GoogleMaterial
 	{
-		[global::Android.Runtime.Register ("com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial$Icon", DoNotGenerateAcw=true)]
 		public sealed partial class Icon : global::Java.Lang.Enum, global::Com.Elretia.Iconics.Typeface.IIcon {
 			/// <summary>
 			/// The name in Register must stay identical to the Java enum constant name, because the

@@ -8,12 +8,10 @@ namespace Com.Elretia.Typeface {
 	/// <java-name>
 	/// com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial
 	/// </java-name>
-	[global::Android.Runtime.Register ("com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial", DoNotGenerateAcw=true)]
 	public sealed partial class GoogleMaterial : global::Java.Lang.Object, global::Com.Elretia.Iconics.Typeface.ITypeface {
 		/// <java-name>
 		/// com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial$Icon
 		/// </java-name>
-		[global::Android.Runtime.Register ("com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial$Icon", DoNotGenerateAcw=true)]
 		public sealed partial class Icon : global::Java.Lang.Enum, global::Com.Elretia.Iconics.Typeface.IIcon {
 			/// <java-name>
 			/// gmd_group_work

@@ -8,7 +8,7 @@ using Java.Interop;
 namespace Com.Elretia.Typeface
 {
 	[global::Android.Runtime.Register ("com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial", DoNotGenerateAcw=true)]
-	public sealed partial class GoogleMaterial : global::Java.Lang.Object, global::Com.Elretia.Iconics.Typeface.ITypeface {
+	public sealed unsafe partial class GoogleMaterial : global::Java.Lang.Object, global::Com.Elretia.Iconics.Typeface.ITypeface {
 		/// <summary>
 		/// Every field and method lookup in this class goes through this table, which finds Java
 		/// members by the class name given here. The name must match the Java class exactly, in

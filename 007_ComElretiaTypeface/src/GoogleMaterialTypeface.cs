@@ -1,9 +1,7 @@
 using Android.Runtime;
 
 namespace Com.Elretia.Typeface {
-	[global::Android.Runtime.Register ("com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial", DoNotGenerateAcw=true)]
 	public sealed partial class GoogleMaterial : global::Java.Lang.Object, global::Com.Elretia.Iconics.Typeface.ITypeface {
-		[global::Android.Runtime.Register ("com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial$Icon", DoNotGenerateAcw=true)]
 		public sealed partial class Icon : global::Java.Lang.Enum, global::Com.Elretia.Iconics.Typeface.IIcon {
 
 			/// <summary>

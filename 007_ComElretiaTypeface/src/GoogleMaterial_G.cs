@@ -3,10 +3,8 @@ using Android.Runtime;
 
 namespace Com.Elretia.Typeface {
 	// Metadata.xml XPath class reference: path="/api/package[@name='com.elretia.iconics.typeface.library.googlematerial']/class[@name='GoogleMaterial']"
-	[global::Android.Runtime.Register ("com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial", DoNotGenerateAcw=true)]
 	public sealed partial class GoogleMaterial : global::Java.Lang.Object, global::Com.Elretia.Iconics.Typeface.ITypeface {
 		// Metadata.xml XPath class reference: path="/api/package[@name='com.elretia.iconics.typeface.library.googlematerial']/class[@name='GoogleMaterial.Icon']"
-		[global::Android.Runtime.Register ("com/elretia/iconics/typeface/library/googlematerial/GoogleMaterial$Icon", DoNotGenerateAcw=true)]
 		public sealed partial class Icon : global::Java.Lang.Enum, global::Com.Elretia.Iconics.Typeface.IIcon {
 			
 			// Metadata.xml XPath field reference: path="/api/package[@name='com.elretia.iconics.typeface.library.googlematerial']/class[@name='GoogleMaterial.Icon']/field[@name='gmd_accessible_forward']"

@@ -183,24 +183,6 @@ namespace Com.Teldaro {
 			}
 		}
 
-		// Metadata.xml XPath interface reference: path="/api/package[@name='com.teldaro']/interface[@name='CountryCodePicker.CustomDialogTextProvider']"
-		[Register ("com/teldaro/CountryCodePicker$CustomDialogTextProvider", DoNotGenerateAcw=true)]
-		[global::System.Diagnostics.CodeAnalysis.SuppressMessage("Trimming", "IL2046", Justification="Unconditionally declared members must be kept so that interface consumers are not trimmed.")]
-		[global::System.Diagnostics.CodeAnalysis.SuppressMessage("Trimming", "IL2091", Justification="Interfaces do not require I/DIC preservation as they're never instantiated.")]
-		internal partial interface ICustomDialogTextProvider : IJavaObject {
-
-			/// <summary>
-			/// The picker supplies its own text as defaultValue, together with the language in use
-			/// for the dialog.
-			/// </summary>
-			string? GetCCPDialogNoResultACK (global::Com.Teldaro.CountryCodePicker.Language language, string? defaultValue);
-
-			string? GetCCPDialogSearchHintText (global::Com.Teldaro.CountryCodePicker.Language language, string? defaultValue);
-
-			string? GetCCPDialogTitle (global::Com.Teldaro.CountryCodePicker.Language language, string? defaultValue);
-
-		}
-
 		/// <summary>
 		/// Lets managed code call a Java object that implements the interface. DoNotGenerateAcw
 		/// means no Java-side wrapper is produced for this type, because the Java object already
@@ -406,19 +388,6 @@ namespace Com.Teldaro {
 				JNIEnv.DeleteLocalRef (native_p1);
 				return __rsval;
 			}
-
-		}
-
-		// Metadata.xml XPath interface reference: path="/api/package[@name='com.teldaro']/interface[@name='CountryCodePicker.DialogEventsListener']"
-		[Register ("com/teldaro/CountryCodePicker$DialogEventsListener", DoNotGenerateAcw=true)]
-		[global::System.Diagnostics.CodeAnalysis.SuppressMessage("Trimming", "IL2046", Justification="Unconditionally declared members must be kept so that interface consumers are not trimmed.")]
-		public partial interface IDialogEventsListener : IJavaObject {
-
-			void OnCcpDialogCancel (global::Android.Content.IDialogInterface? p0);
-
-			void OnCcpDialogDismiss (global::Android.Content.IDialogInterface? p0);
-
-			void OnCcpDialogOpen (global::Android.App.Dialog? p0);
 
 		}
 

@@ -6,7 +6,6 @@ using Java.Interop;
 namespace Com.Teldaro
 {
 	// Metadata.xml XPath class reference: path="/api/package[@name='com.teldaro']/class[@name='CountryCodePicker']"
-	[global::Android.Runtime.Register ("com/teldaro/CountryCodePicker", DoNotGenerateAcw=true)]
 	public partial class CountryCodePicker : global::Android.Widget.RelativeLayout {
 		// Metadata.xml XPath method reference: path="/api/package[@name='com.teldaro']/class[@name='CountryCodePicker']/method[@name='setOnCountryChangeListener' and count(parameter)=1 and parameter[1][@type='com.teldaro.CountryCodePicker.OnCountryChangeListener']]"
 		[global::Android.Runtime.Register ("setOnCountryChangeListener", "(Lcom/teldaro/CountryCodePicker$OnCountryChangeListener;)V", "GetSetOnCountryChangeListener_Lcom_teldaro_CountryCodePicker_OnCountryChangeListener_Handler")]
@@ -587,13 +586,8 @@ namespace Com.Teldaro
 		/// </summary>
 		static readonly JniPeerMembers _members = new XAPeerMembers ("com/teldaro/CountryCodePicker", typeof (CountryCodePicker));
 
-		public override global::Java.Interop.JniPeerMembers JniPeerMembers {
-			get { return _members; }
-		}
-
 		[global::Android.Runtime.Register ("com/teldaro/CountryCodePicker$AutoDetectionPref", DoNotGenerateAcw=true)]
 		public sealed partial class AutoDetectionPref : global::Java.Lang.Enum {
-			static readonly JniPeerMembers _members;
 
 			// Metadata.xml XPath field reference: path="/api/package[@name='com.teldaro']/class[@name='CountryCodePicker.AutoDetectionPref']/field[@name='LOCALE_NETWORK']"
 			[Register ("LOCALE_NETWORK")]

@@ -97,26 +97,6 @@ namespace Com.Teldaro {
 		static Delegate cb_setHintExampleNumberType_Lcom_teldaro_CountryCodePicker_PhoneNumberType_;
 		static Delegate cb_setNumberAutoFormattingEnabled_Z;
 		static Delegate cb_setOnCountryChangeListener_Lcom_teldaro_CountryCodePicker_OnCountryChangeListener_;
-		static Delegate cb_setPhoneNumberValidityChangeListener_Lcom_teldaro_CountryCodePicker_PhoneNumberValidityChangeListener_;
-		static Delegate cb_setShowFastScroller_Z;
-		static Delegate cb_setShowPhoneCode_Z;
-		static Delegate cb_setTextSize_I;
-		static Delegate cb_setTypeFace_Landroid_graphics_Typeface_;
-		static Delegate cb_setTypeFace_Landroid_graphics_Typeface_I;
-		static Delegate cb_showArrow_Z;
-		static Delegate cb_showCloseIcon_Z;
-		static Delegate cb_showFlag_Z;
-		static Delegate cb_showFullName_Z;
-		static Delegate cb_showNameCode_Z;
-		static Delegate cb_useFlagEmoji_Z;
-		/// <summary>
-		/// These are weak references, so the picker does not keep those listener implementors
-		/// alive.
-		/// </summary>
-		global::System.WeakReference weak_implementor_SetOnCountryChangeListener;
-		global::System.WeakReference weak_implementor_SetAutoDetectionFailureListener;
-		global::System.WeakReference weak_implementor_SetDialogEventsListener;
-		global::System.WeakReference weak_implementor_SetPhoneNumberValidityChangeListener;
 
 		/// <summary>
 		/// This hides the base class_ref. It yields the JNI class handle for

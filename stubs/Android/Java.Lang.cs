@@ -1,0 +1,72 @@
+// Stand-in for Java.Lang (java.lang peers of Mono.Android): a peer holds a handle; without a JVM it stays zero.
+using System;
+using System.Collections.Generic;
+using Android.Runtime;
+using Java.Interop;
+
+namespace Java.Lang
+{
+    public class Object : IJavaObject, IJavaPeerable, IDisposable
+    {
+        static readonly Dictionary<IntPtr, WeakReference<Object>> peers = new Dictionary<IntPtr, WeakReference<Object>>();
+
+        public Object() { }
+
+        public Object(IntPtr handle, JniHandleOwnership transfer)
+        {
+            SetHandle(handle, transfer);
+        }
+
+        public IntPtr Handle { get; private set; }
+
+        public virtual JniPeerMembers JniPeerMembers => null;
+
+        protected virtual IntPtr ThresholdClass => IntPtr.Zero;
+
+        protected virtual Type ThresholdType => GetType();
+
+        protected void SetHandle(IntPtr value, JniHandleOwnership transfer)
+        {
+            Handle = value;
+            if (value != IntPtr.Zero)
+                lock (peers)
+                    peers[value] = new WeakReference<Object>(this);
+        }
+
+        // Returns the live peer registered for a handle; no Java object can be wrapped anew here.
+        public static T GetObject<T>(IntPtr handle, JniHandleOwnership transfer) where T : class, IJavaObject
+        {
+            if (handle == IntPtr.Zero)
+                return null;
+            lock (peers)
+                return peers.TryGetValue(handle, out var peer) && peer.TryGetTarget(out var target) ? target as T : null;
+        }
+
+        public static T GetObject<T>(IntPtr jnienv, IntPtr handle, JniHandleOwnership transfer) where T : class, IJavaObject
+            => GetObject<T>(handle, transfer);
+
+        public void Dispose()
+        {
+            Dispose(true);
+            GC.SuppressFinalize(this);
+        }
+
+        protected virtual void Dispose(bool disposing)
+        {
+            if (Handle == IntPtr.Zero)
+                return;
+            lock (peers)
+                peers.Remove(Handle);
+            Handle = IntPtr.Zero;
+        }
+    }
+
+    public abstract class Enum : Object
+    {
+        protected Enum(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+    }
+
+    public interface IComparable : IJavaObject { }
+
+    public sealed class Character : Object { }
+}
