@@ -28,7 +28,7 @@ Public Class CachePanel
                 If (ix > iy) Then
                     Return factor
                 Else
-                    Return -factor
+                    Return factor * Math.Sign(ix - iy)
                 End If
 
             Catch

@@ -99,37 +99,37 @@ Partial Public Class SettingsPage
 
   End Sub
 
-  Protected Overrides Function g() As List(Of ItemNode(Of SetupItem))
+  Protected Overrides Function GetItemList() As List(Of ItemNode(Of SetupItem))
 
     Return Me.itemNodes
 
   End Function
 
-  Protected Overrides Function i() As String
+  Protected Overrides Function GetCaption() As String
 
     Return "Common Problems"
 
   End Function
 
-  Protected Overrides Function k() As DevExpress.XtraEditors.SimpleButton
+  Protected Overrides Function GetSecondaryButton() As DevExpress.XtraEditors.SimpleButton
 
     Return Me.RightButton
 
   End Function
 
-  Protected Overrides Function f() As DevExpress.XtraEditors.SimpleButton
+  Protected Overrides Function GetPrimaryButton() As DevExpress.XtraEditors.SimpleButton
 
     Return Me.LeftButton
 
   End Function
 
-  Protected Overrides Function c() As String()
+  Protected Overrides Function GetFileExtensions() As String()
 
     Return New String() {"Icons"}
 
   End Function
 
-  Protected Overrides Function h() As Boolean
+  Protected Overrides Function AllowsMultiSelect() As Boolean
 
     Return True
 
@@ -160,25 +160,25 @@ Partial Public Class SettingsPage
 
   End Sub
 
-  Protected Overrides Sub d()
+  Protected Overrides Sub ReloadData()
 
     Call Me.t()
 
   End Sub
 
-  Protected Overrides Function j() As ColoredListView
+  Protected Overrides Function GetFileList() As ColoredListView
 
     Return Me.IconsListView
 
   End Function
 
-  Protected Overrides Function e() As LauncherButton
+  Protected Overrides Function GetLauncher() As LauncherButton
 
     Return Me.IconsActionButton
 
   End Function
 
-  Protected Overrides Function b(ByVal item As SetupItem) As String
+  Protected Overrides Function GetItemName(ByVal item As SetupItem) As String
 
     Return item.b() & item.h() & item.g()
 

@@ -82,7 +82,7 @@ Friend Class RegistryScanner
     Private Sub CheckUserKeyEmpty(ByVal keyPath As String)
 
         ' Uwa is overwritten for every key visited, so it reflects only the last key checked.
-        Uwa = xN(Microsoft.Win32.Registry.CurrentUser, keyPath)
+        Uwa = KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, keyPath)
 
     End Sub
     Private Sub CheckUserSubKeys(ByVal keyPath As String)
@@ -338,7 +338,7 @@ Friend Class RegistryScanner
 
                     If xD(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq & ig) Then
                         xy(ScanStrings.ajn(), ScanStrings.auq() & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl)
-                    ElseIf xN(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig) Then
+                    ElseIf KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig) Then
                         CheckUserSubKeys(ScanStrings.auq() & ig)
                         If Uwa Then
                             xy(ScanStrings.ajn(), ScanStrings.auq & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl())
@@ -378,13 +378,13 @@ Friend Class RegistryScanner
                 xn.Refresh()
                 xZ()
                 Try
-                    ' hasFirstKey stays False when the subkey is absent or when xN returns True
+                    ' hasFirstKey stays False when the subkey is absent or when KeyHasNoValues returns True
                     ' for it. In both cases its values are not read.
                     subKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auq() & ig & ScanStrings.aur())
                     If subKey Is Nothing Then
                         hasFirstKey = False
                     Else
-                        If xN(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig & ScanStrings.aur()) Then
+                        If KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig & ScanStrings.aur()) Then
                             hasFirstKey = False
                         Else
                             hasFirstKey = True
@@ -418,7 +418,7 @@ Friend Class RegistryScanner
                     If subKey Is Nothing Then
                         hasSecondKey = False
                     Else
-                        If xN(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig & ScanStrings.auv()) Then
+                        If KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig & ScanStrings.auv()) Then
                             hasSecondKey = False
                         Else
                             hasSecondKey = True

@@ -1,0 +1,156 @@
+Namespace App.RegistryScan
+
+''' <summary>
+''' The texts of the registry scanners and their forms. Their values are not in the first commit:
+''' each is empty, and none is written here. Four stand where a blank would break a job:
+''' the key path separator is the registry's own (a blank would join two key names into one), the
+''' two grid columns of DetailsForm bear their keys' own names (the table's columns and the grid's
+''' FieldName must match), and the lost page address of BrowserForm is the blank page (New Uri
+''' refuses an empty address).
+''' </summary>
+Friend Module ScanStrings
+    ReadOnly Property AppIdPrefix As String = String.Empty
+    ReadOnly Property AppIdRoot As String = String.Empty
+    ReadOnly Property AppIdStatusPrefix As String = String.Empty
+    ReadOnly Property BadCommandText As String = String.Empty
+    ReadOnly Property BadDefaultIconText As String = String.Empty
+    ReadOnly Property BadDownloadShellExtText As String = String.Empty
+    ReadOnly Property BadFolderText As String = String.Empty
+    ReadOnly Property BadHandlerText As String = String.Empty
+    ReadOnly Property BadInprocServerText As String = String.Empty
+    ReadOnly Property BadLibraryPathText As String = String.Empty
+    ReadOnly Property BadLocalServerText As String = String.Empty
+    ReadOnly Property BadPersistentHandlerText As String = String.Empty
+    ReadOnly Property BadShellBandText As String = String.Empty
+    ReadOnly Property BadShellFolderText As String = String.Empty
+    ReadOnly Property BadSymbolicLinkText As String = String.Empty
+    ReadOnly Property BrowserName As String = String.Empty
+    ReadOnly Property BrowserTitle As String = String.Empty
+    ReadOnly Property ClsidPrefix As String = String.Empty
+    ReadOnly Property ClsidRoot As String = String.Empty
+    ReadOnly Property ClsidStatusPrefix As String = String.Empty
+    ReadOnly Property CommandSuffix As String = String.Empty
+    ReadOnly Property DefaultIconSuffix As String = String.Empty
+    ReadOnly Property DefaultValueName As String = String.Empty
+    ReadOnly Property DownloadShellExtSuffix As String = String.Empty
+    ReadOnly Property EmptyCommandText As String = String.Empty
+    ReadOnly Property EmptyDefaultIconText As String = String.Empty
+    ReadOnly Property EmptyDownloadShellExtText As String = String.Empty
+    ReadOnly Property EmptyFolderText As String = String.Empty
+    ReadOnly Property EmptyHandlerText As String = String.Empty
+    ReadOnly Property EmptyInprocServerText As String = String.Empty
+    ReadOnly Property EmptyLibraryPathText As String = String.Empty
+    ReadOnly Property EmptyLocalServerText As String = String.Empty
+    ReadOnly Property EmptyPersistentHandlerText As String = String.Empty
+    ReadOnly Property EmptyShellBandText As String = String.Empty
+    ReadOnly Property EmptyShellFolderText As String = String.Empty
+    ReadOnly Property EmptySymbolicLinkText As String = String.Empty
+    ReadOnly Property FindingGroup As String = String.Empty
+    ReadOnly Property FolderSuffix As String = String.Empty
+    ReadOnly Property FormName As String = String.Empty
+    ReadOnly Property HandlerSuffix As String = String.Empty
+    ReadOnly Property IndexingText As String = String.Empty
+    ReadOnly Property InprocServerSuffix As String = String.Empty
+    ReadOnly Property KeyPathSeparator As String = "\"
+    ReadOnly Property LibraryPathSuffix As String = String.Empty
+    ReadOnly Property LocalServerSuffix As String = String.Empty
+    ReadOnly Property PersistentHandlerSuffix As String = String.Empty
+    ReadOnly Property ProgIdPrefix As String = String.Empty
+    ReadOnly Property ProgIdRoot As String = String.Empty
+    ReadOnly Property ProgIdStatusPrefix As String = String.Empty
+    ReadOnly Property RegistryCategory As String = String.Empty
+    ReadOnly Property Rundll32Prefix As String = String.Empty
+    ReadOnly Property Rundll32Suffix As String = String.Empty
+    ReadOnly Property ShellBandSuffix As String = String.Empty
+    ReadOnly Property ShellFolderSuffix As String = String.Empty
+    ReadOnly Property SymbolicLinkSuffix As String = String.Empty
+    ReadOnly Property TrustedCommandLine As String = String.Empty
+    ReadOnly Property UrlPrefix As String = "about:blank"
+    ReadOnly Property UrlSuffix As String = String.Empty
+    ReadOnly Property ajd As String = "\"
+    ReadOnly Property ajl As String = String.Empty
+    ReadOnly Property ajm As String = String.Empty
+    ReadOnly Property ajn As String = String.Empty
+    ReadOnly Property akn As String = String.Empty
+    ReadOnly Property aqe As String = String.Empty
+    ReadOnly Property aqu As String = String.Empty
+    ReadOnly Property aqz As String = String.Empty
+    ReadOnly Property asy As String = String.Empty
+    ReadOnly Property atb As String = String.Empty
+    ReadOnly Property aun As String = String.Empty
+    ReadOnly Property auo As String = String.Empty
+    ReadOnly Property aup As String = String.Empty
+    ReadOnly Property auq As String = String.Empty
+    ReadOnly Property aur As String = String.Empty
+    ReadOnly Property aus As String = String.Empty
+    ReadOnly Property aut As String = String.Empty
+    ReadOnly Property auu As String = String.Empty
+    ReadOnly Property auv As String = String.Empty
+    ReadOnly Property auw As String = String.Empty
+    ReadOnly Property aux As String = String.Empty
+    ReadOnly Property auy As String = String.Empty
+    ReadOnly Property auz As String = String.Empty
+    ReadOnly Property ava As String = String.Empty
+    ReadOnly Property avb As String = String.Empty
+    ReadOnly Property avc As String = String.Empty
+    ReadOnly Property avd As String = String.Empty
+    ReadOnly Property ave As String = String.Empty
+    ReadOnly Property avf As String = String.Empty
+    ReadOnly Property avg As String = String.Empty
+    ReadOnly Property avh As String = String.Empty
+    ReadOnly Property avi As String = String.Empty
+    ReadOnly Property avj As String = String.Empty
+    ReadOnly Property avk As String = String.Empty
+    ReadOnly Property avl As String = String.Empty
+    ReadOnly Property avm As String = String.Empty
+    ReadOnly Property avn As String = String.Empty
+    ReadOnly Property avo As String = String.Empty
+    ReadOnly Property avp As String = String.Empty
+    ReadOnly Property avq As String = String.Empty
+    ReadOnly Property avr As String = String.Empty
+    ReadOnly Property avs As String = String.Empty
+    ReadOnly Property avt As String = String.Empty
+    ReadOnly Property avu As String = String.Empty
+    ReadOnly Property avv As String = String.Empty
+    ReadOnly Property avw As String = String.Empty
+    ReadOnly Property avx As String = String.Empty
+    ReadOnly Property avy As String = String.Empty
+    ReadOnly Property avz As String = String.Empty
+    ReadOnly Property awa As String = String.Empty
+    ReadOnly Property awb As String = String.Empty
+    ReadOnly Property awc As String = String.Empty
+    ReadOnly Property awd As String = String.Empty
+    ReadOnly Property awe As String = String.Empty
+    ReadOnly Property awf As String = String.Empty
+    ReadOnly Property awg As String = String.Empty
+    ReadOnly Property awh As String = String.Empty
+    ReadOnly Property awi As String = String.Empty
+    ReadOnly Property awj As String = String.Empty
+    ReadOnly Property awk As String = String.Empty
+    ReadOnly Property aya As String = String.Empty
+    ReadOnly Property bih As String = String.Empty
+    ReadOnly Property biq As String = String.Empty
+    ReadOnly Property bir As String = String.Empty
+    ReadOnly Property ccm As String = "ccm"
+    ReadOnly Property cll As String = String.Empty
+    ReadOnly Property cnp As String = String.Empty
+    ReadOnly Property cnq As String = String.Empty
+    ReadOnly Property cnr As String = "cnr"
+    ReadOnly Property cns As String = String.Empty
+    ReadOnly Property cnt As String = String.Empty
+    ReadOnly Property cnu As String = String.Empty
+    ReadOnly Property cnv As String = String.Empty
+    ReadOnly Property cnw As String = String.Empty
+    ReadOnly Property cnx As String = String.Empty
+    ReadOnly Property cny As String = String.Empty
+    ReadOnly Property cnz As String = String.Empty
+    ReadOnly Property coa As String = String.Empty
+    ReadOnly Property cob As String = String.Empty
+    ReadOnly Property coc As String = String.Empty
+    ReadOnly Property cod As String = String.Empty
+    ReadOnly Property coe As String = String.Empty
+    ReadOnly Property cof As String = String.Empty
+    ReadOnly Property ebj As String = String.Empty
+End Module
+
+End Namespace
