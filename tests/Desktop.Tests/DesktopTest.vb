@@ -10,6 +10,11 @@ Public MustInherit Class DesktopTest
     Protected ReadOnly Asked As New List(Of String)
     Private ReadOnly _prompt As Func(Of String, MessageBoxButtons, MessageBoxIcon, DialogResult) = ErrorLogger.Prompt
 
+    ''' <summary>The program's data folder goes to a folder of the tests' own.</summary>
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", IO.Path.Combine(IO.Path.GetTempPath(), "Desktop.Tests-" & Guid.NewGuid().ToString("N")))
+    End Sub
+
     Protected Sub New()
         ErrorLogger.Prompt = Function(text, buttons, icon)
                                  Asked.Add(text)

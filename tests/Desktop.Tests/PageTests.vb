@@ -5,6 +5,8 @@ Imports App.RegistryScan
 Imports EnhanceMyVista.UIComponents.TweakComponents.DailyTools.Base
 
 Public Class PageTests
+    Inherits DesktopTest
+
     Private Shared Function Field(Of T)(ByVal owner As Object, ByVal name As String) As T
         ' A WithEvents field is a property over a field named with an underscore.
         Dim member = owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)

@@ -2,6 +2,8 @@ Imports System.Reflection
 Imports DevExpress.XtraBars.Ribbon
 
 Public Class StartTests
+    Inherits DesktopTest
+
     Private Shared Function Field(Of T)(ByVal form As MainForm, ByVal name As String) As T
         Return CType(GetType(MainForm).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), T)
     End Function
