@@ -136,6 +136,21 @@ Public Class CommandTests
     End Sub
 
     <Fact>
+    Public Sub TheSettingsFormShowsTheStoredSettingsAndSavesWhatIsChanged()
+        SettingsStore.SetValue("Probe", "1")
+        Using form As MainForm = NewMainForm()
+            WhenShown(Of SettingsForm)(Sub(settings)
+                                           Dim grid As DataGridView = settings.Controls.OfType(Of DataGridView)().Single()
+                                           grid.Rows.Cast(Of DataGridViewRow)().Single(Function(row) CStr(row.Cells(0).Value) = "Probe").Cells(1).Value = "2"
+                                           settings.Controls.OfType(Of Button)().Single().PerformClick()
+                                       End Sub)
+            Raise(form, "ShowSettings")
+        End Using
+        SettingsStore.Reload()
+        Assert.Equal("2", SettingsStore.GetString("Probe"))
+    End Sub
+
+    <Fact>
     Public Sub WindowSettingsAndTheCatalogAreSavedAtExitAndRestored()
         Using form As MainForm = NewMainForm()
             form.Size = New Size(700, 500)
