@@ -163,6 +163,35 @@ Public Class TweakControlFactory
         Return list
     End Function
 
+    ''' <summary>An item that starts something: a button.</summary>
+    Public Shared Function CreateControl(ByVal item As G.LaunchItemBase) As Control
+        Dim button As New Button() With {.Text = item.Name, .AutoSize = True}
+        AddHandler button.Click, Sub()
+                                     Try
+                                         item.Launch()
+                                     Catch ex As Exception
+                                         ErrorLogger.b(ex)
+                                     End Try
+                                 End Sub
+        Return Described(button, item.Description)
+    End Function
+
+    ''' <summary>A select tweak: a list of its options.</summary>
+    Public Shared Function CreateControl(ByVal tweak As ISelectTweaker) As Control
+        Dim box As New ComboBox() With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 200}
+        box.Items.AddRange(tweak.Options)
+        box.SelectedIndex = tweak.Value
+        AddHandler box.SelectedIndexChanged, Sub()
+                                                 Dim old As Integer = tweak.Value
+                                                 tweak.Value = box.SelectedIndex
+                                                 ChangeTracker.Record(tweak.Name, old, box.SelectedIndex, Sub() box.SelectedIndex = old)
+                                             End Sub
+        Dim panel As New FlowLayoutPanel() With {.AutoSize = True, .FlowDirection = FlowDirection.TopDown}
+        panel.Controls.Add(New Label() With {.Text = tweak.Name, .AutoSize = True})
+        panel.Controls.Add(box)
+        Return Described(panel, tweak.Description)
+    End Function
+
     Private Shared Function Described(ByVal control As Control, ByVal description As String) As Control
         If String.IsNullOrEmpty(description) Then Return control
         Dim panel As New FlowLayoutPanel() With {.AutoSize = True, .FlowDirection = FlowDirection.TopDown}
@@ -178,11 +207,11 @@ Public Class ProgramLauncherList
 
     Public Shared Sub Fill()
         If _tool IsNot Nothing Then Return
-        _tool = New G.ILaunchItem() {}
-        _admin = New G.ILaunchItem() {}
-        _panel = New G.ILaunchItem() {}
-        _setting = New G.ILaunchItem() {}
-        _utility = New G.ILaunchItem() {}
+        _tool = Launchers.ProgramItem.GetWindowsTools()
+        _admin = Launchers.ProgramItem.GetAdminTools()
+        _panel = Launchers.ProgramItem.GetLegacyTools()
+        _setting = Launchers.ProgramItem.GetNetworkTools()
+        _utility = Launchers.ProgramItem.GetOptionalTools()
     End Sub
 
     Public Shared Function GetToolLaunchers() As G.ILaunchItem()

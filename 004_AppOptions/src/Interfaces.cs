@@ -15,6 +15,10 @@ namespace EnhanceMyVista.Interfaces
 
 	public interface ISelectTweaker
 	{
+		string Name { get; }
+		string Description { get; }
+		string[] Options { get; }
+		int Value { get; set; }
 	}
 
 	public interface ISaveable

@@ -297,6 +297,12 @@ Namespace Launchers
 #Region "Methods"
 
         ''' <summary>
+        ''' The system folder the lists look in: Windows' own. It is empty under Mono on Linux, where the
+        ''' lists find nothing; a test points it at a folder that it makes.
+        ''' </summary>
+        Friend Shared SystemFolder As String = Environment.SystemDirectory
+
+        ''' <summary>
         ''' Builds the system tool list from entries that exist on this machine, sorted by name.
         ''' Array order here has no effect on the result.
         ''' </summary>
@@ -304,10 +310,10 @@ Namespace Launchers
             Dim dir As String
             ' Environment.SystemDirectory has no trailing separator, so every file resource
             ' appended to it must begin with one.
-            dir = System.Environment.SystemDirectory
+            dir = SystemFolder
             ' The parent of the System folder. Entries built on it sit one level above the system
             ' directory.
-            Dim sysDir As String = IO.Directory.GetParent(Environment.GetFolderPath(System.Environment.SpecialFolder.System)).ToString()
+            Dim sysDir As String = If(dir = "", dir, IO.Directory.GetParent(dir).ToString())
             Dim progFilesDir As String = Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles).ToString()
             ' Each missing file yields Nothing here; FillCompatWindows removes those before
             ' sorting.
@@ -340,7 +346,7 @@ Namespace Launchers
         ''' </summary>
         Public Shared Function GetLegacyTools() As G.ILaunchItem()
             Dim dir As String
-            dir = System.Environment.SystemDirectory
+            dir = SystemFolder
             ' The first entry is looked up under Program Files rather than the system directory.
             Dim list As List(Of G.ILaunchItem) = New List(Of G.ILaunchItem)(New G.ILaunchItem() { _
                 TryCreateItem(Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles) & ResourceStrings.WmeRecoverFile, ResourceStrings.RunExternalWMErecover, ResourceStrings.EmptyText, ResourceStrings.RunExternalWMErecoverHintText, False), _
@@ -366,7 +372,7 @@ Namespace Launchers
         ''' </summary>
         Public Shared Function GetAdminTools() As G.ILaunchItem()
             Dim dir As String
-            dir = System.Environment.SystemDirectory
+            dir = SystemFolder
             Dim list As List(Of G.ILaunchItem) = New List(Of G.ILaunchItem)(New G.ILaunchItem() { _
                 TryCreateItem(dir & ResourceStrings.AdminTool01File, ResourceStrings.AdminTool01Name, ResourceStrings.EmptyText, ResourceStrings.AdminTool01Hint, False), _
                 TryCreateItem(dir & ResourceStrings.AdminTool02File, ResourceStrings.AdminTool02Name, ResourceStrings.EmptyText, ResourceStrings.AdminTool02Hint, False), _
@@ -390,7 +396,7 @@ Namespace Launchers
         ''' </summary>
         Public Shared Function GetOptionalTools() As G.ILaunchItem()
             Dim dir As String
-            dir = System.Environment.SystemDirectory
+            dir = SystemFolder
             Dim progFilesDir As String = Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles).ToString()
             Dim list As List(Of G.ILaunchItem) = New List(Of G.ILaunchItem)(New G.ILaunchItem() { _
                 TryCreateItem(progFilesDir & ResourceStrings.OptionalTool01File, ResourceStrings.OptionalTool01Name, ResourceStrings.OptionalTool01Arguments, ResourceStrings.OptionalTool01Hint, False), _
@@ -419,7 +425,7 @@ Namespace Launchers
         ''' </summary>
         Public Shared Function GetNetworkTools() As G.ILaunchItem()
             Dim dir As String
-            dir = System.Environment.SystemDirectory
+            dir = SystemFolder
             Dim progFilesDir As String = Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles).ToString()
             Dim list As List(Of G.ILaunchItem) = New List(Of G.ILaunchItem)(New G.ILaunchItem() { _
                 TryCreateItem(dir & ResourceStrings.NetworkTool01File, ResourceStrings.NetworkTool01Name, ResourceStrings.EmptyText, ResourceStrings.NetworkTool01Hint, False), _
