@@ -2,13 +2,8 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Threading
 
-' Windows Forms under Mono wants one thread at a time: the test classes run one after another.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Public Class LauncherTests
-    Public Sub New()
-        ErrorLogger.Prompt = Function(text, buttons, icon) DialogResult.OK
-    End Sub
+    Inherits DesktopTest
 
     Private Shared Function Find(Of T As Control)(ByVal root As Control) As List(Of T)
         Dim found As New List(Of T)
