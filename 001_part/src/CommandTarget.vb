@@ -86,16 +86,22 @@ End Class
 Public Class TweakCategory
     Inherits TweakNode
 
-    Private ReadOnly _group As New GroupBox() With {.AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .Dock = DockStyle.Top}
-    Private ReadOnly _flow As New FlowLayoutPanel() With {.AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .Dock = DockStyle.Fill,
+    Private ReadOnly _group As New GroupBox()
+    Private ReadOnly _flow As New FlowLayoutPanel() With {.AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .Location = New Point(6, 18),
         .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
 
     Public Sub New(ByVal caption As String, ByVal controls As Control())
         _group.Text = caption
-        _group.MinimumSize = New Size(600, 0)
         _flow.Controls.AddRange(controls)
         _group.Controls.Add(_flow)
         Me.Controls.Add(_group)
+        FitGroup()
+    End Sub
+
+    ''' <summary>The group takes the size of what it holds.</summary>
+    Private Sub FitGroup()
+        Dim content As Size = _flow.GetPreferredSize(_flow.MaximumSize)
+        _group.Size = New Size(Math.Max(600, content.Width + 12), content.Height + 26)
     End Sub
 
     Public Sub New(ByVal caption As String, ByVal control As Control)
@@ -108,6 +114,7 @@ Public Class TweakCategory
         _flow.FlowDirection = FlowDirection.LeftToRight
         _flow.WrapContents = True
         _flow.MaximumSize = New Size(Math.Max(columnWidth, 4 * (columnWidth + 6)), 0)
+        FitGroup()
     End Sub
 End Class
 
