@@ -1,9 +1,318 @@
 // Stand-in for Android.Content (android.content) of Mono.Android.
+using System;
+using System.Collections.Generic;
+using Android.OS;
 using Android.Runtime;
 
 namespace Android.Content
 {
-    public abstract class Context : Java.Lang.Object { }
+    public abstract class Context : Java.Lang.Object
+    {
+        public const string ConnectivityService = "connectivity";
+        public const string NotificationService = "notification";
+        public const string PowerService = "power";
+        public const string WifiService = "wifi";
+        public const string InputMethodService = "input_method";
+        public const string AudioService = "audio";
+        public const string ClipboardService = "clipboard";
+        public const string LocationService = "location";
+        public const string TelephonyService = "phone";
+        public const string VibratorService = "vibrator";
+        public const string WindowService = "window";
+
+        protected Context() { }
+        protected Context(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+
+        // Started activities and services, in order, for the host to act on.
+        public static List<Intent> Started { get; } = new List<Intent>();
+
+        public virtual Context ApplicationContext => Android.App.Application.Context ?? this;
+        public virtual string PackageName => "com.torrobex";
+        public virtual Android.Content.Res.Resources Resources { get; } = new Android.Content.Res.Resources();
+        public virtual ContentResolver ContentResolver { get; } = new ContentResolver();
+        public virtual Android.Content.PM.PackageManager PackageManager { get; } = new Android.Content.PM.PackageManager();
+
+        public virtual void StartActivity(Intent intent) { lock (Started) Started.Add(intent); }
+        public virtual ComponentName StartService(Intent service) { lock (Started) Started.Add(service); return new ComponentName(this, service.Component?.ClassName); }
+        public virtual ComponentName StartForegroundService(Intent service) => StartService(service);
+        public virtual bool StopService(Intent service) => true;
+        public virtual void SendBroadcast(Intent intent) { }
+        public virtual Intent RegisterReceiver(BroadcastReceiver receiver, IntentFilter filter) => null;
+        public virtual void UnregisterReceiver(BroadcastReceiver receiver) { }
+        public virtual Java.Lang.Object GetSystemService(string name) => null;
+        public virtual string GetString(int resId) => Android.Content.Res.Resources.Strings.TryGetValue(resId, out var s) ? s : string.Empty;
+        public virtual Java.IO.File CacheDir => new Java.IO.File(System.IO.Path.GetTempPath());
+        public virtual Java.IO.File FilesDir => new Java.IO.File(System.IO.Path.GetTempPath());
+        public virtual Java.IO.File GetExternalFilesDir(string type) => new Java.IO.File(System.IO.Path.Combine(System.IO.Path.GetTempPath(), type ?? string.Empty));
+
+        readonly Dictionary<string, ISharedPreferences> prefs = new Dictionary<string, ISharedPreferences>();
+        public virtual ISharedPreferences GetSharedPreferences(string name, FileCreationMode mode)
+        {
+            lock (prefs)
+            {
+                if (!prefs.TryGetValue(name, out var p))
+                    prefs[name] = p = new SharedPreferences();
+                return p;
+            }
+        }
+    }
+
+    [Flags]
+    public enum FileCreationMode { Private = 0, WorldReadable = 1, WorldWriteable = 2, Append = 0x8000, MultiProcess = 4 }
+
+    public class ContextWrapper : Context
+    {
+        public ContextWrapper() { }
+        protected ContextWrapper(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public ContextWrapper(Context context) { BaseContext = context; }
+        public Context BaseContext { get; }
+    }
 
     public interface IDialogInterface : IJavaObject { }
+
+    public class ComponentName : Java.Lang.Object
+    {
+        public ComponentName(Context context, string className) { PackageName = context?.PackageName; ClassName = className; }
+        public ComponentName(Context context, Type type) : this(context, type.FullName) { }
+        public ComponentName(string packageName, string className) { PackageName = packageName; ClassName = className; }
+        public string PackageName { get; }
+        public string ClassName { get; }
+    }
+
+    // An intent holds its action, target, flags and extras.
+    public class Intent : Java.Lang.Object
+    {
+        public const string ActionMain = "android.intent.action.MAIN";
+        public const string ActionView = "android.intent.action.VIEW";
+        public const string ActionSend = "android.intent.action.SEND";
+        public const string ActionBootCompleted = "android.intent.action.BOOT_COMPLETED";
+        public const string ActionScreenOn = "android.intent.action.SCREEN_ON";
+        public const string ActionMyPackageReplaced = "android.intent.action.MY_PACKAGE_REPLACED";
+        public const string CategoryDefault = "android.intent.category.DEFAULT";
+        public const string CategoryBrowsable = "android.intent.category.BROWSABLE";
+        public const string CategoryLauncher = "android.intent.category.LAUNCHER";
+        public const string ExtraText = "android.intent.extra.TEXT";
+        public const string ExtraStream = "android.intent.extra.STREAM";
+        public const string ExtraSubject = "android.intent.extra.SUBJECT";
+
+        readonly Dictionary<string, object> extras = new Dictionary<string, object>();
+
+        public Intent() { }
+        public Intent(string action) { Action = action; }
+        public Intent(string action, Android.Net.Uri uri) { Action = action; Data = uri; }
+        public Intent(Context packageContext, Type type) { Component = new ComponentName(packageContext, type); }
+        public Intent(Intent o) { Action = o.Action; Data = o.Data; Flags = o.Flags; Component = o.Component; foreach (var e in o.extras) extras[e.Key] = e.Value; }
+
+        public string Action { get; set; }
+        public Android.Net.Uri Data { get; set; }
+        public string Type { get; set; }
+        public ActivityFlags Flags { get; set; }
+        public ComponentName Component { get; set; }
+        public Bundle Extras { get { var b = new Bundle(); foreach (var e in extras) b.Put(e.Key, e.Value); return b; } }
+
+        public Intent SetAction(string action) { Action = action; return this; }
+        public Intent SetData(Android.Net.Uri data) { Data = data; return this; }
+        public Intent SetType(string type) { Type = type; return this; }
+        public Intent SetFlags(ActivityFlags flags) { Flags = flags; return this; }
+        public Intent AddFlags(ActivityFlags flags) { Flags |= flags; return this; }
+        public Intent SetClass(Context packageContext, Type type) { Component = new ComponentName(packageContext, type); return this; }
+
+        Intent Put(string name, object value) { extras[name] = value; return this; }
+        public Intent PutExtra(string name, string value) => Put(name, value);
+        public Intent PutExtra(string name, int value) => Put(name, value);
+        public Intent PutExtra(string name, long value) => Put(name, value);
+        public Intent PutExtra(string name, bool value) => Put(name, value);
+        public Intent PutExtra(string name, double value) => Put(name, value);
+        public Intent PutExtra(string name, string[] value) => Put(name, value);
+        public Intent PutExtra(string name, IParcelable value) => Put(name, value);
+        public Intent PutExtra(string name, Bundle value) => Put(name, value);
+        public Intent PutExtras(Bundle extras) { foreach (var k in extras.KeySet()) Put(k, extras.Get(k)); return this; }
+
+        public bool HasExtra(string name) => extras.ContainsKey(name);
+        public void RemoveExtra(string name) => extras.Remove(name);
+        T Get<T>(string name, T defaultValue) => extras.TryGetValue(name, out var v) && v is T t ? t : defaultValue;
+        public string GetStringExtra(string name) => Get<string>(name, null);
+        public int GetIntExtra(string name, int defaultValue) => Get(name, defaultValue);
+        public long GetLongExtra(string name, long defaultValue) => Get(name, defaultValue);
+        public bool GetBooleanExtra(string name, bool defaultValue) => Get(name, defaultValue);
+        public double GetDoubleExtra(string name, double defaultValue) => Get(name, defaultValue);
+        public string[] GetStringArrayExtra(string name) => Get<string[]>(name, null);
+        public Bundle GetBundleExtra(string name) => Get<Bundle>(name, null);
+        public Java.Lang.Object GetParcelableExtra(string name) => Get<Java.Lang.Object>(name, null);
+
+        public static Intent CreateChooser(Intent target, string title) => new Intent("android.intent.action.CHOOSER").PutExtra("android.intent.extra.INTENT", (IParcelable)null).Put("target", target);
+    }
+
+    [Flags]
+    public enum ActivityFlags
+    {
+        NoHistory = 0x40000000, SingleTop = 0x20000000, NewTask = 0x10000000, MultipleTask = 0x08000000,
+        ClearTop = 0x04000000, ForwardResult = 0x02000000, PreviousIsTop = 0x01000000, ExcludeFromRecents = 0x00800000,
+        BroughtToFront = 0x00400000, ResetTaskIfNeeded = 0x00200000, LaunchedFromHistory = 0x00100000,
+        ClearWhenTaskReset = 0x00080000, NewDocument = 0x00080000, NoUserAction = 0x00040000, ReorderToFront = 0x00020000,
+        NoAnimation = 0x00010000, ClearTask = 0x00008000, TaskOnHome = 0x00004000, GrantReadUriPermission = 1, GrantWriteUriPermission = 2,
+    }
+
+    public class IntentFilter : Java.Lang.Object
+    {
+        readonly List<string> actions = new List<string>();
+        public IntentFilter() { }
+        public IntentFilter(string action) { actions.Add(action); }
+        public void AddAction(string action) => actions.Add(action);
+        public bool HasAction(string action) => actions.Contains(action);
+    }
+
+    public abstract class BroadcastReceiver : Java.Lang.Object
+    {
+        protected BroadcastReceiver() { }
+        protected BroadcastReceiver(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public abstract void OnReceive(Context context, Intent intent);
+    }
+
+    [AttributeUsage(AttributeTargets.Class)]
+    public sealed class BroadcastReceiverAttribute : Attribute
+    {
+        public bool Enabled { get; set; }
+        public bool Exported { get; set; }
+        public string Name { get; set; }
+        public string Label { get; set; }
+    }
+
+    public class ContentResolver : Java.Lang.Object
+    {
+        public System.IO.Stream OpenInputStream(Android.Net.Uri uri) => System.IO.File.OpenRead(uri.Path);
+        public System.IO.Stream OpenOutputStream(Android.Net.Uri uri) => System.IO.File.Create(uri.Path);
+    }
+
+    public interface ISharedPreferences : IJavaObject
+    {
+        bool Contains(string key);
+        ISharedPreferencesEditor Edit();
+        IDictionary<string, object> All { get; }
+        bool GetBoolean(string key, bool defValue);
+        float GetFloat(string key, float defValue);
+        int GetInt(string key, int defValue);
+        long GetLong(string key, long defValue);
+        string GetString(string key, string defValue);
+        ICollection<string> GetStringSet(string key, ICollection<string> defValues);
+        void RegisterOnSharedPreferenceChangeListener(ISharedPreferencesOnSharedPreferenceChangeListener listener);
+        void UnregisterOnSharedPreferenceChangeListener(ISharedPreferencesOnSharedPreferenceChangeListener listener);
+    }
+
+    public interface ISharedPreferencesEditor : IJavaObject
+    {
+        void Apply();
+        ISharedPreferencesEditor Clear();
+        bool Commit();
+        ISharedPreferencesEditor PutBoolean(string key, bool value);
+        ISharedPreferencesEditor PutFloat(string key, float value);
+        ISharedPreferencesEditor PutInt(string key, int value);
+        ISharedPreferencesEditor PutLong(string key, long value);
+        ISharedPreferencesEditor PutString(string key, string value);
+        ISharedPreferencesEditor PutStringSet(string key, ICollection<string> values);
+        ISharedPreferencesEditor Remove(string key);
+    }
+
+    public interface ISharedPreferencesOnSharedPreferenceChangeListener : IJavaObject
+    {
+        void OnSharedPreferenceChanged(ISharedPreferences sharedPreferences, string key);
+    }
+
+    // In-memory preferences, as Context.GetSharedPreferences gives them here.
+    sealed class SharedPreferences : Java.Lang.Object, ISharedPreferences
+    {
+        readonly Dictionary<string, object> values = new Dictionary<string, object>();
+        readonly List<ISharedPreferencesOnSharedPreferenceChangeListener> listeners = new List<ISharedPreferencesOnSharedPreferenceChangeListener>();
+        public IDictionary<string, object> All => new Dictionary<string, object>(values);
+        public bool Contains(string key) => values.ContainsKey(key);
+        public ISharedPreferencesEditor Edit() => new Editor(this);
+        T Get<T>(string key, T def) => values.TryGetValue(key, out var v) && v is T t ? t : def;
+        public bool GetBoolean(string key, bool defValue) => Get(key, defValue);
+        public float GetFloat(string key, float defValue) => Get(key, defValue);
+        public int GetInt(string key, int defValue) => Get(key, defValue);
+        public long GetLong(string key, long defValue) => Get(key, defValue);
+        public string GetString(string key, string defValue) => Get(key, defValue);
+        public ICollection<string> GetStringSet(string key, ICollection<string> defValues) => Get(key, defValues);
+        public void RegisterOnSharedPreferenceChangeListener(ISharedPreferencesOnSharedPreferenceChangeListener listener) => listeners.Add(listener);
+        public void UnregisterOnSharedPreferenceChangeListener(ISharedPreferencesOnSharedPreferenceChangeListener listener) => listeners.Remove(listener);
+
+        sealed class Editor : Java.Lang.Object, ISharedPreferencesEditor
+        {
+            readonly SharedPreferences owner;
+            readonly Dictionary<string, object> changes = new Dictionary<string, object>();
+            bool clear;
+            public Editor(SharedPreferences owner) { this.owner = owner; }
+            ISharedPreferencesEditor Put(string key, object value) { changes[key] = value; return this; }
+            public void Apply() => Commit();
+            public ISharedPreferencesEditor Clear() { clear = true; return this; }
+            public bool Commit()
+            {
+                if (clear) owner.values.Clear();
+                foreach (var c in changes)
+                {
+                    if (c.Value == null) owner.values.Remove(c.Key); else owner.values[c.Key] = c.Value;
+                    foreach (var l in owner.listeners.ToArray()) l.OnSharedPreferenceChanged(owner, c.Key);
+                }
+                return true;
+            }
+            public ISharedPreferencesEditor PutBoolean(string key, bool value) => Put(key, value);
+            public ISharedPreferencesEditor PutFloat(string key, float value) => Put(key, value);
+            public ISharedPreferencesEditor PutInt(string key, int value) => Put(key, value);
+            public ISharedPreferencesEditor PutLong(string key, long value) => Put(key, value);
+            public ISharedPreferencesEditor PutString(string key, string value) => Put(key, value);
+            public ISharedPreferencesEditor PutStringSet(string key, ICollection<string> values) => Put(key, values);
+            public ISharedPreferencesEditor Remove(string key) => Put(key, null);
+        }
+    }
+}
+
+namespace Android.Content.PM
+{
+    public enum ScreenOrientation { Unspecified = -1, Landscape = 0, Portrait = 1, User = 2, Behind = 3, Sensor = 4, Nosensor = 5, FullSensor = 10 }
+
+    [Flags]
+    public enum ConfigChanges { Orientation = 0x80, KeyboardHidden = 0x20, ScreenSize = 0x400, Keyboard = 0x10, ScreenLayout = 0x100, UiMode = 0x200, SmallestScreenSize = 0x800 }
+
+    public enum LaunchMode { Multiple = 0, SingleTop = 1, SingleTask = 2, SingleInstance = 3 }
+
+    [Flags]
+    public enum ForegroundService { TypeNone = 0, TypeDataSync = 1, TypeMediaPlayback = 2, TypePhoneCall = 4, TypeLocation = 8, TypeCamera = 64, TypeMicrophone = 128 }
+
+    public enum Permission { Denied = -1, Granted = 0 }
+
+    public class PackageManager : Java.Lang.Object
+    {
+        public PackageInfo GetPackageInfo(string packageName, PackageInfoFlags flags) => new PackageInfo();
+    }
+
+    [Flags]
+    public enum PackageInfoFlags { Activities = 1 }
+
+    public class PackageInfo : Java.Lang.Object
+    {
+        public string VersionName { get; set; } = "1.0";
+        public long LongVersionCode { get; set; } = 1;
+    }
+}
+
+namespace Android.Content.Res
+{
+    public enum Orientation { Undefined = 0, Portrait = 1, Landscape = 2, Square = 3 }
+
+    public class Configuration : Java.Lang.Object
+    {
+        public Orientation Orientation { get; set; } = Orientation.Portrait;
+    }
+
+    public class Resources : Java.Lang.Object
+    {
+        // Strings by resource id, as the host loads them from the app's resources.
+        public static Dictionary<int, string> Strings { get; } = new Dictionary<int, string>();
+        // Colours by resource id, as the host loads them from the app's resources.
+        public static Dictionary<int, int> Colors { get; } = new Dictionary<int, int>();
+
+        public Configuration Configuration { get; } = new Configuration();
+        public Android.Util.DisplayMetrics DisplayMetrics { get; } = new Android.Util.DisplayMetrics();
+        public string GetString(int id) => Strings.TryGetValue(id, out var s) ? s : string.Empty;
+    }
 }

@@ -1,5 +1,86 @@
 // Stand-in for Android.OS (android.os) of Mono.Android.
+using System;
+using System.Collections.Generic;
+using Android.Runtime;
+
 namespace Android.OS
 {
     public class ParcelFileDescriptor : Java.Lang.Object { }
+
+    public interface IParcelable : IJavaObject { }
+
+    public interface IBinder : IJavaObject { }
+
+    public class Binder : Java.Lang.Object, IBinder { }
+
+    // A bundle holds its values by key.
+    public sealed class Bundle : Java.Lang.Object
+    {
+        readonly Dictionary<string, object> values = new Dictionary<string, object>();
+        public Bundle() { }
+        internal void Put(string key, object value) => values[key] = value;
+        public object Get(string key) => values.TryGetValue(key, out var v) ? v : null;
+        public ICollection<string> KeySet() => values.Keys;
+        public bool ContainsKey(string key) => values.ContainsKey(key);
+        public void PutString(string key, string value) => Put(key, value);
+        public void PutInt(string key, int value) => Put(key, value);
+        public void PutBoolean(string key, bool value) => Put(key, value);
+        public string GetString(string key) => Get(key) as string;
+        public string GetString(string key, string defaultValue) => Get(key) as string ?? defaultValue;
+        public int GetInt(string key, int defaultValue = 0) => Get(key) is int i ? i : defaultValue;
+        public bool GetBoolean(string key, bool defaultValue = false) => Get(key) is bool b ? b : defaultValue;
+    }
+
+    public enum BuildVersionCodes { Lollipop = 21, M = 23, N = 24, O = 26, P = 28, Q = 29, R = 30, S = 31, Tiramisu = 33 }
+
+    public static class Build
+    {
+        public static string Manufacturer { get; set; } = "unknown";
+        public static string Model { get; set; } = "stand-in";
+        public static class VERSION
+        {
+            public static BuildVersionCodes SdkInt { get; set; } = BuildVersionCodes.Tiramisu;
+            public static string Release { get; set; } = "13";
+        }
+    }
+
+    public class Handler : Java.Lang.Object
+    {
+        public Handler() { }
+        public Handler(Looper looper) { }
+        public bool Post(Action action) { action(); return true; }
+        public bool PostDelayed(Action action, long delayMillis) { System.Threading.Tasks.Task.Delay((int)delayMillis).ContinueWith(_ => action()); return true; }
+    }
+
+    public sealed class Looper : Java.Lang.Object
+    {
+        static readonly Looper main = new Looper();
+        public static Looper MainLooper => main;
+        public static Looper MyLooper() => main;
+    }
+
+    public sealed class PowerManager : Java.Lang.Object
+    {
+        public WakeLock NewWakeLock(WakeLockFlags levelAndFlags, string tag) => new WakeLock();
+        public bool IsIgnoringBatteryOptimizations(string packageName) => true;
+
+        public sealed class WakeLock : Java.Lang.Object
+        {
+            public bool IsHeld { get; private set; }
+            public void Acquire() => IsHeld = true;
+            public void Release() => IsHeld = false;
+        }
+    }
+
+    [Flags]
+    public enum WakeLockFlags { Partial = 1, Full = 26, ScreenBright = 10, ScreenDim = 6, AcquireCausesWakeup = 0x10000000, OnAfterRelease = 0x20000000, ProximityScreenOff = 32 }
+
+    public static class Environment
+    {
+        public static string DirectoryPictures => "Pictures";
+        public static string DirectoryDownloads => "Download";
+        public static string DirectoryMovies => "Movies";
+        public static string DirectoryMusic => "Music";
+        public static string DirectoryDocuments => "Documents";
+    }
 }

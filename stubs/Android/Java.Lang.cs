@@ -21,6 +21,8 @@ namespace Java.Lang
 
         public virtual JniPeerMembers JniPeerMembers => null;
 
+        public Class Class => new Class(GetType());
+
         protected virtual IntPtr ThresholdClass => IntPtr.Zero;
 
         protected virtual Type ThresholdType => GetType();
@@ -69,4 +71,45 @@ namespace Java.Lang
     public interface IComparable : IJavaObject { }
 
     public sealed class Character : Object { }
+
+    public interface ICharSequence : IJavaObject { }
+
+    public sealed class String : Object, ICharSequence
+    {
+        readonly string value;
+        public String(string value) { this.value = value; }
+        public override string ToString() => value;
+    }
+
+    // A Java throwable; here a managed exception.
+    public class Throwable : System.Exception, IJavaObject
+    {
+        public Throwable() { }
+        public Throwable(string message) : base(message) { }
+        public IntPtr Handle => IntPtr.Zero;
+        public void Dispose() { }
+    }
+
+    public class Thread : Object
+    {
+        public static IUncaughtExceptionHandler DefaultUncaughtExceptionHandler { get; set; }
+
+        public interface IUncaughtExceptionHandler : IJavaObject
+        {
+            void UncaughtException(Thread t, Throwable e);
+        }
+    }
+
+    public static class JavaSystem
+    {
+        public static long CurrentTimeMillis() => DateTimeOffset.UtcNow.ToUnixTimeMilliseconds();
+        public static void Exit(int status) => System.Environment.Exit(status);
+    }
+
+    public sealed class Class : Object
+    {
+        public Class(Type type) { Name = type.FullName; }
+        public string Name { get; }
+        public static Class FromType(Type type) => new Class(type);
+    }
 }

@@ -1,6 +1,5 @@
 using Acr.UserDialogs;
 using Android.App;
-using AndroidX.Core.Net;
 using Torrobex.Communication;
 using Torrobex.Concurrent;
 using Torrobex.Data;

@@ -9,7 +9,6 @@ using System;
 
 using Acr.UserDialogs;
 
-using static Torrobex.Auth.AuthViewModel;
 
 
 namespace Torrobex.Auth

@@ -1,6 +1,7 @@
 using Torrobex.Resources.Strings;
 using Torrobex.Security;
 using Torrobex.Shared;
+using Torrobex.Communication;
 using System;
 using System.Security.Claims;
 using Xamarin.Essentials;

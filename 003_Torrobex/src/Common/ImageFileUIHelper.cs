@@ -30,7 +30,6 @@ using FFImageLoading.Cache;
 using FFImageLoading.Work;
 using FFImageLoading.Config;
 using FFImageLoading.Drawables;
-using FFImageLoading.Extensions;
 using FFImageLoading.Transformations;
 
 using TheArtOfDev.Edmodo.Cropper;

@@ -6,7 +6,6 @@ using File = Java.IO.File;
 using FileStream = System.IO.FileStream;
 using Torrobex.Common;
 using Torrobex.Data;
-using Torrobex.Device;
 using Torrobex.Logs;
 using Torrobex.Resources;
 using Torrobex.Shared;

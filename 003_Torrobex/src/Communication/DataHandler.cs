@@ -6,7 +6,6 @@ using System.Linq;
 using System.Threading.Tasks;
 
 using Torrobex.Data;
-using Torrobex.Data.Db;
 using Torrobex.Json;
 using Torrobex.Logs;
 using Torrobex.Security;

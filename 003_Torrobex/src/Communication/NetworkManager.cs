@@ -14,7 +14,6 @@ using Torrobex.Json;
 using Torrobex.Resources;
 using Torrobex.Services;
 using Torrobex.Shared;
-using Torrobex.Shared.Calls;
 
 namespace Torrobex.Communication
 {

@@ -1,11 +1,8 @@
 using Torrobex.Data;
-using Torrobex.Data.Db;
 using Torrobex.Json;
 using Torrobex.Shared;
 using Torrobex.Logs;
 using Torrobex.Security;
-using Torrobex.Crypto;
-using Torrobex.DataPackages;
 using System.Reflection;
 
 namespace Torrobex.Communication

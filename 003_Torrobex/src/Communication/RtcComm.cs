@@ -4,7 +4,6 @@ using System.Reflection;
 
 using Newtonsoft.Json;
 
-using Torrobex.DirectConnection;
 
 namespace Torrobex.Communication
 {

@@ -4,7 +4,7 @@ using System.Linq;
 using System.Threading.Tasks;
 using Torrobex.Auth;
 using Torrobex.Communication;
-using Torrobex.Data.ObjectReader;
+using static Torrobex.Data.ObjectReader;
 using Torrobex.Json;
 using Torrobex.Shared;
 

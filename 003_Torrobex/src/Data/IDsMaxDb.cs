@@ -1,7 +1,4 @@
 using Torrobex;
-using Torrobex.DataBase;
-using Torrobex.Main;
-using Torrobex.Utils;
 using System;
 using System.Collections.Generic;
 using System.Threading.Tasks;

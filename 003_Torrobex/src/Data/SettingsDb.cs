@@ -2,7 +2,7 @@ using System;
 using System.Collections.Generic;
 using System.Threading.Tasks;
 using Torrobex.Shared;
-using ObjectReader;
+using static Torrobex.Data.ObjectReader;
 
 namespace Torrobex.Data {
 	/// <summary>

@@ -4,14 +4,11 @@ using Android.App;
 using Android.Content;
 using Android.Net;
 using Android.OS;
-using Android.Speech;
 
-using AndroidX.Lifecycle;
 using AndroidX.Core.Content;
 
 using FFImageLoading;
 using FFImageLoading.Transformations;
-using FFImageLoading.Helpers;
 
 using Org.Webrtc;
 

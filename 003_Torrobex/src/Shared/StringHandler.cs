@@ -1,5 +1,4 @@
 using Torrobex.Communication;
-using Torrobex.Database;
 using Torrobex.Resources.Strings;
 
 using System;

@@ -10,7 +10,7 @@ namespace Torrobex.UI {
 			}
 		}
 		
-		public class Xml {
+		public partial class Xml {
 			// aapt resource value: 2132148224
 			public const int CallPreferences = 2132148224;
 			

@@ -1,0 +1,9 @@
+// Stand-in for Android.Database (android.database) of Mono.Android.
+using Android.Runtime;
+
+namespace Android.Database
+{
+    public interface ICursor : IJavaObject
+    {
+    }
+}

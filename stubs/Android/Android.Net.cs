@@ -1,0 +1,58 @@
+// Stand-in for Android.Net (android.net) of Mono.Android.
+using System;
+
+namespace Android.Net
+{
+    // A parsed URI string.
+    public abstract class Uri : Java.Lang.Object
+    {
+        sealed class StringUri : Uri
+        {
+            public StringUri(string s) { text = s; }
+        }
+
+        string text;
+
+        public static Uri Parse(string uriString) => new StringUri(uriString);
+        public static Uri FromFile(Java.IO.File file) => new StringUri("file://" + file.AbsolutePath);
+        public static string Decode(string s) => s == null ? null : System.Uri.UnescapeDataString(s);
+        public static string Encode(string s) => s == null ? null : System.Uri.EscapeDataString(s);
+
+        System.Uri Parsed => System.Uri.TryCreate(text, UriKind.Absolute, out var u) ? u : null;
+        public string Scheme => Parsed?.Scheme;
+        public string Host => Parsed?.Host;
+        public string Path => Parsed != null ? System.Uri.UnescapeDataString(Parsed.AbsolutePath) : text;
+        public string LastPathSegment => Path?.TrimEnd('/').Split('/')[^1];
+        public string GetQueryParameter(string key)
+        {
+            var query = Parsed?.Query.TrimStart('?') ?? string.Empty;
+            foreach (var part in query.Split('&'))
+            {
+                var kv = part.Split('=', 2);
+                if (kv[0] == key) return kv.Length > 1 ? System.Uri.UnescapeDataString(kv[1]) : string.Empty;
+            }
+            return null;
+        }
+        public override string ToString() => text;
+    }
+}
+
+namespace Android.Net.Wifi
+{
+    public class WifiManager : Java.Lang.Object
+    {
+        public WifiLock CreateWifiLock(Android.Net.WifiMode lockType, string tag) => new WifiLock();
+
+        public class WifiLock : Java.Lang.Object
+        {
+            public bool IsHeld { get; private set; }
+            public void Acquire() => IsHeld = true;
+            public void Release() => IsHeld = false;
+        }
+    }
+}
+
+namespace Android.Net
+{
+    public enum WifiMode { Full = 1, ScanOnly = 2, FullHighPerf = 3, FullLowLatency = 4 }
+}

@@ -1,0 +1,7 @@
+// Stand-in for Android.Opengl (android.opengl) of Mono.Android.
+namespace Android.Opengl
+{
+    public static class EGL14
+    {
+    }
+}

@@ -1,0 +1,28 @@
+// Stand-in for Google.Android.Material (com.google.android.material) of the Material bindings.
+using System;
+using Android.Content;
+using Android.Runtime;
+
+namespace Google.Android.Material.TextField
+{
+    public class TextInputLayout : global::Android.Widget.LinearLayout
+    {
+        protected TextInputLayout(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public TextInputLayout(Context context) : base(context) { }
+    }
+
+    public class TextInputEditText : AndroidX.AppCompat.Widget.AppCompatEditText
+    {
+        protected TextInputEditText(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public TextInputEditText(Context context) : base(context) { }
+    }
+}
+
+namespace Google.Android.Material.Tabs
+{
+    public class TabLayout : global::Android.Widget.FrameLayout
+    {
+        protected TabLayout(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public TabLayout(Context context) : base(context) { }
+    }
+}

@@ -1,0 +1,17 @@
+// Stand-in for Java.IO (java.io) of Mono.Android: a File is a path on this machine.
+namespace Java.IO
+{
+    public class File : Java.Lang.Object
+    {
+        public File(string pathname) { AbsolutePath = System.IO.Path.GetFullPath(pathname); }
+        public File(File parent, string child) : this(System.IO.Path.Combine(parent.AbsolutePath, child)) { }
+        public File(string parent, string child) : this(System.IO.Path.Combine(parent, child)) { }
+        public string AbsolutePath { get; }
+        public string Path => AbsolutePath;
+        public string Name => System.IO.Path.GetFileName(AbsolutePath);
+        public bool Exists() => System.IO.File.Exists(AbsolutePath) || System.IO.Directory.Exists(AbsolutePath);
+        public bool Mkdirs() { System.IO.Directory.CreateDirectory(AbsolutePath); return true; }
+        public bool Delete() { if (System.IO.File.Exists(AbsolutePath)) { System.IO.File.Delete(AbsolutePath); return true; } return false; }
+        public override string ToString() => AbsolutePath;
+    }
+}

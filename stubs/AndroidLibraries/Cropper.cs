@@ -1,0 +1,35 @@
+// Stand-in for the image cropper (TheArtOfDev.Edmodo.Cropper): a request holds its options; starting it starts the crop activity.
+using Android.App;
+
+namespace TheArtOfDev.Edmodo.Cropper
+{
+    public static class CropImage
+    {
+        public static ActivityBuilder Activity(Android.Net.Uri uri) => new ActivityBuilder(uri);
+
+        public sealed class ActivityBuilder : Java.Lang.Object
+        {
+            internal ActivityBuilder(Android.Net.Uri uri) { Uri = uri; }
+            public Android.Net.Uri Uri { get; }
+            public int AspectRatioX { get; private set; }
+            public int AspectRatioY { get; private set; }
+            public bool FixAspectRatio { get; private set; }
+            public CropImageView.CropShape Shape { get; private set; }
+            public CropImageView.Guidelines Guidelines { get; private set; }
+            public string Title { get; private set; }
+            public ActivityBuilder SetAspectRatio(int x, int y) { AspectRatioX = x; AspectRatioY = y; return this; }
+            public ActivityBuilder SetFixAspectRatio(bool fix) { FixAspectRatio = fix; return this; }
+            public ActivityBuilder SetCropShape(CropImageView.CropShape shape) { Shape = shape; return this; }
+            public ActivityBuilder SetGuidelines(CropImageView.Guidelines guidelines) { Guidelines = guidelines; return this; }
+            public ActivityBuilder SetActivityTitle(string title) { Title = title; return this; }
+            public void Start(Activity activity) => activity.StartActivityForResult(new Android.Content.Intent("crop").SetData(Uri), 203);
+        }
+    }
+
+    public class CropImageView : Android.Widget.FrameLayout
+    {
+        CropImageView() : base(null) { }
+        public enum CropShape { Rectangle, Oval }
+        public enum Guidelines { Off, OnTouch, On }
+    }
+}

@@ -1,0 +1,178 @@
+// Stand-in for the WebRTC Android library (Org.Webrtc): no native engine here; objects hold what they are given.
+using System.Collections.Generic;
+using Android.Content;
+
+namespace Org.Webrtc
+{
+    public static class Logging
+    {
+        public enum Severity { LsVerbose, LsInfo, LsWarning, LsError, LsNone }
+        public static void EnableLogToDebugOutput(Severity severity) { }
+    }
+
+    public interface IEglBase : Android.Runtime.IJavaObject
+    {
+        IEglBaseContext EglBaseContext { get; }
+        void Release();
+    }
+
+    public interface IEglBaseContext : Android.Runtime.IJavaObject { }
+
+    public static class EglBase
+    {
+        sealed class Base : Java.Lang.Object, IEglBase, IEglBaseContext
+        {
+            public IEglBaseContext EglBaseContext => this;
+            public void Release() { }
+        }
+        public static IEglBase Create() => new Base();
+    }
+
+    public interface IVideoDecoderFactory : Android.Runtime.IJavaObject { }
+    public interface IVideoEncoderFactory : Android.Runtime.IJavaObject { }
+    public interface IVideoSink : Android.Runtime.IJavaObject { }
+
+    public class DefaultVideoDecoderFactory : Java.Lang.Object, IVideoDecoderFactory
+    {
+        public DefaultVideoDecoderFactory(IEglBaseContext eglContext) { }
+    }
+
+    public class DefaultVideoEncoderFactory : Java.Lang.Object, IVideoEncoderFactory
+    {
+        public DefaultVideoEncoderFactory(IEglBaseContext eglContext, bool enableIntelVp8Encoder, bool enableH264HighProfile) { }
+    }
+
+    public class MediaConstraints : Java.Lang.Object
+    {
+        public IList<KeyValuePair> Mandatory { get; } = new List<KeyValuePair>();
+        public IList<KeyValuePair> Optional { get; } = new List<KeyValuePair>();
+
+        public class KeyValuePair : Java.Lang.Object
+        {
+            public KeyValuePair(string key, string value) { Key = key; Value = value; }
+            public string Key { get; }
+            public string Value { get; }
+        }
+    }
+
+    public class MediaStreamTrack : Java.Lang.Object
+    {
+        public MediaStreamTrack(string id) { Id = id; }
+        public string Id { get; }
+        public bool Enabled { get; set; } = true;
+    }
+
+    public class VideoTrack : MediaStreamTrack
+    {
+        readonly List<IVideoSink> sinks = new List<IVideoSink>();
+        public VideoTrack(string id) : base(id) { }
+        public void AddSink(IVideoSink sink) => sinks.Add(sink);
+        public void RemoveSink(IVideoSink sink) => sinks.Remove(sink);
+    }
+
+    public class AudioTrack : MediaStreamTrack
+    {
+        public AudioTrack(string id) : base(id) { }
+    }
+
+    public class MediaSource : Java.Lang.Object { }
+    public class VideoSource : MediaSource { }
+    public class AudioSource : MediaSource { }
+
+    public class MediaStream : Java.Lang.Object
+    {
+        public MediaStream(string id) { Id = id; }
+        public string Id { get; }
+        public IList<VideoTrack> VideoTracks { get; } = new List<VideoTrack>();
+        public IList<AudioTrack> AudioTracks { get; } = new List<AudioTrack>();
+        public bool AddTrack(VideoTrack track) { VideoTracks.Add(track); return true; }
+        public bool AddTrack(AudioTrack track) { AudioTracks.Add(track); return true; }
+    }
+
+    public class SurfaceTextureHelper : Java.Lang.Object
+    {
+        public static SurfaceTextureHelper Create(string threadName, IEglBaseContext sharedContext) => new SurfaceTextureHelper();
+    }
+
+    public class PeerConnection : Java.Lang.Object
+    {
+        public class IceServer : Java.Lang.Object
+        {
+            public string Uri { get; private set; }
+            public string Username { get; private set; }
+            public string Password { get; private set; }
+            public static Builder InvokeBuilder(string uri) => new Builder(new IceServer { Uri = uri });
+
+            public class Builder : Java.Lang.Object
+            {
+                readonly IceServer server;
+                internal Builder(IceServer server) { this.server = server; }
+                public Builder SetUsername(string username) { server.Username = username; return this; }
+                public Builder SetPassword(string password) { server.Password = password; return this; }
+                public IceServer CreateIceServer() => server;
+            }
+        }
+    }
+
+    public class IceCandidate : Java.Lang.Object
+    {
+        public IceCandidate(string sdpMid, int sdpMLineIndex, string sdp) { SdpMid = sdpMid; SdpMLineIndex = sdpMLineIndex; Sdp = sdp; }
+        public string SdpMid { get; }
+        public int SdpMLineIndex { get; }
+        public string Sdp { get; }
+    }
+
+    public class DataChannel : Java.Lang.Object
+    {
+        public class Buffer : Java.Lang.Object
+        {
+            public Buffer(Java.Nio.ByteBuffer data, bool binary) { Data = data; Binary = binary; }
+            public Java.Nio.ByteBuffer Data { get; }
+            public bool Binary { get; }
+        }
+    }
+
+    public class SurfaceViewRenderer : Android.Views.View, IVideoSink
+    {
+        public SurfaceViewRenderer(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+        public RendererCommon.ScalingType ScalingType { get; private set; }
+        public void SetScalingType(RendererCommon.ScalingType scalingType) => ScalingType = scalingType;
+    }
+
+    public static class RendererCommon
+    {
+        public enum ScalingType { ScaleAspectFit, ScaleAspectFill, ScaleAspectBalanced }
+    }
+
+    public class PeerConnectionFactory : Java.Lang.Object
+    {
+        public static void Initialize(InitializationOptions options) { }
+        public static Builder InvokeBuilder() => new Builder();
+
+        public MediaStream CreateLocalMediaStream(string label) => new MediaStream(label);
+        public VideoSource CreateVideoSource(bool isScreencast) => new VideoSource();
+        public VideoTrack CreateVideoTrack(string id, VideoSource source) => new VideoTrack(id);
+        public AudioSource CreateAudioSource(MediaConstraints constraints) => new AudioSource();
+        public AudioTrack CreateAudioTrack(string id, AudioSource source) => new AudioTrack(id);
+
+        public class Options : Java.Lang.Object { }
+
+        public class InitializationOptions : Java.Lang.Object
+        {
+            public static Builder InvokeBuilder(Context applicationContext) => new Builder();
+
+            public class Builder : Java.Lang.Object
+            {
+                public InitializationOptions CreateInitializationOptions() => new InitializationOptions();
+            }
+        }
+
+        public class Builder : Java.Lang.Object
+        {
+            public Builder SetOptions(Options options) => this;
+            public Builder SetVideoEncoderFactory(IVideoEncoderFactory factory) => this;
+            public Builder SetVideoDecoderFactory(IVideoDecoderFactory factory) => this;
+            public PeerConnectionFactory CreatePeerConnectionFactory() => new PeerConnectionFactory();
+        }
+    }
+}

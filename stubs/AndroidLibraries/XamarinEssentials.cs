@@ -1,0 +1,142 @@
+// Stand-in for Xamarin.Essentials' Android API (the served package's netstandard build has none of it):
+// plain values that the host or a test sets, and pickers that pick nothing.
+using System;
+using System.Collections.Generic;
+using System.Threading.Tasks;
+
+namespace Xamarin.Essentials
+{
+    public static class Platform
+    {
+        public static Android.App.Application Application { get; private set; }
+        public static void Init(Android.App.Application application) { Application = application; }
+    }
+
+    public static class MainThread
+    {
+        public static void BeginInvokeOnMainThread(Action action) => action();
+    }
+
+    public static class AppInfo
+    {
+        public static string PackageName { get; set; } = "com.torrobex";
+        public static string Name { get; set; } = "Torrobex";
+        public static string VersionString { get; set; } = "1.0";
+    }
+
+    public enum DevicePlatform { Unknown, Android }
+    public enum DeviceIdiom { Unknown, Phone, Tablet, Desktop, TV, Watch }
+
+    public static class DeviceInfo
+    {
+        public static DeviceIdiom Idiom { get; set; } = DeviceIdiom.Phone;
+        public static string Platform { get; set; } = "Android";
+        public static string VersionString { get; set; } = "13";
+    }
+
+    public enum DisplayOrientation { Unknown, Portrait, Landscape }
+
+    public struct DisplayInfo
+    {
+        public DisplayInfo(double width, double height, double density, DisplayOrientation orientation)
+        {
+            Width = width; Height = height; Density = density; Orientation = orientation;
+        }
+        public double Width { get; }
+        public double Height { get; }
+        public double Density { get; }
+        public DisplayOrientation Orientation { get; }
+    }
+
+    public static class DeviceDisplay
+    {
+        public static DisplayInfo MainDisplayInfo { get; set; } = new DisplayInfo(1080, 1920, 1, DisplayOrientation.Portrait);
+    }
+
+    public static class FileSystem
+    {
+        public static string CacheDirectory { get; set; } = System.IO.Path.GetTempPath();
+    }
+
+    public enum NetworkAccess { Unknown, None, Local, ConstrainedInternet, Internet }
+    public enum ConnectionProfile { Unknown, Bluetooth, Cellular, Ethernet, WiFi }
+
+    public class ConnectivityChangedEventArgs : EventArgs
+    {
+        public ConnectivityChangedEventArgs(NetworkAccess access, IEnumerable<ConnectionProfile> connectionProfiles)
+        {
+            NetworkAccess = access; ConnectionProfiles = connectionProfiles;
+        }
+        public NetworkAccess NetworkAccess { get; }
+        public IEnumerable<ConnectionProfile> ConnectionProfiles { get; }
+    }
+
+    // The network state; setting it raises ConnectivityChanged as the platform would.
+    public static class Connectivity
+    {
+        static NetworkAccess access = NetworkAccess.Internet;
+        static IEnumerable<ConnectionProfile> profiles = new[] { ConnectionProfile.WiFi };
+        public static NetworkAccess NetworkAccess => access;
+        public static IEnumerable<ConnectionProfile> ConnectionProfiles => profiles;
+        public static event EventHandler<ConnectivityChangedEventArgs> ConnectivityChanged;
+        public static void Set(NetworkAccess networkAccess, params ConnectionProfile[] connectionProfiles)
+        {
+            access = networkAccess; profiles = connectionProfiles;
+            ConnectivityChanged?.Invoke(null, new ConnectivityChangedEventArgs(access, profiles));
+        }
+    }
+
+    public class Location
+    {
+        public Location(double latitude, double longitude) { Latitude = latitude; Longitude = longitude; }
+        public double Latitude { get; set; }
+        public double Longitude { get; set; }
+    }
+
+    public static class Geolocation
+    {
+        // The device's position, as the host or a test sets it; null when there is no fix.
+        public static Location Current { get; set; }
+        public static Task<Location> GetLastKnownLocationAsync() => Task.FromResult(Current);
+        public static Task<Location> GetLocationAsync() => Task.FromResult(Current);
+    }
+
+    public class FileBase
+    {
+        public FileBase(string fullPath) { FullPath = fullPath; FileName = System.IO.Path.GetFileName(fullPath); }
+        public string FullPath { get; }
+        public string FileName { get; set; }
+    }
+
+    public class ReadOnlyFile : FileBase
+    {
+        public ReadOnlyFile(string fullPath) : base(fullPath) { }
+    }
+
+    public class FileResult : FileBase
+    {
+        public FileResult(string fullPath) : base(fullPath) { }
+    }
+
+    public class OpenFileRequest
+    {
+        public string Title { get; set; }
+        public ReadOnlyFile File { get; set; }
+    }
+
+    public static class Launcher
+    {
+        // Opened files, in order, for the host to act on.
+        public static List<OpenFileRequest> Opened { get; } = new List<OpenFileRequest>();
+        public static Task OpenAsync(OpenFileRequest request) { Opened.Add(request); return Task.CompletedTask; }
+    }
+
+    // No camera or gallery here: nothing is captured or picked.
+    public static class MediaPicker
+    {
+        public static bool IsCaptureSupported => false;
+        public static Task<FileResult> CapturePhotoAsync() => Task.FromResult<FileResult>(null);
+        public static Task<FileResult> CaptureVideoAsync() => Task.FromResult<FileResult>(null);
+        public static Task<FileResult> PickPhotoAsync() => Task.FromResult<FileResult>(null);
+    }
+}
