@@ -20,11 +20,13 @@ namespace Torrobex.Json
         }
 
         /// <summary>
-        /// A null or empty text gives default(T).
+        /// A null, empty or unparsable text gives default(T) (ConversationHelper.GetMessage shows
+        /// such a message as "Error").
         /// </summary>
         internal static T ConvertToObject<T>(this string json)
         {
-            return string.IsNullOrEmpty(json) ? default : JsonConvert.DeserializeObject<T>(json);
+            try { return string.IsNullOrEmpty(json) ? default : JsonConvert.DeserializeObject<T>(json); }
+            catch (JsonException) { return default; }
         }
 
         /// <summary>
