@@ -61,6 +61,14 @@ namespace Android.App
         protected virtual void OnDestroy() { }
         protected virtual void OnNewIntent(Intent intent) { }
         protected virtual void OnActivityResult(int requestCode, Result resultCode, Intent data) { }
+        protected virtual void OnRestart() { }
+        protected virtual void OnSaveInstanceState(Bundle outState) { }
+        public virtual bool OnOptionsItemSelected(IMenuItem item) => false;
+        public virtual bool OnCreateOptionsMenu(IMenu menu) => true;
+        public virtual bool OnPrepareOptionsMenu(IMenu menu) => true;
+        public virtual void OnRequestPermissionsResult(int requestCode, string[] permissions, Android.Content.PM.Permission[] grantResults) { }
+        public virtual void OnConfigurationChanged(Android.Content.Res.Configuration newConfig) { }
+        public virtual bool OnKeyUp(Keycode keyCode, KeyEvent e) => false;
         public virtual void Finish() { IsFinishing = true; }
         public void SetResult(Result resultCode) { }
         public void SetResult(Result resultCode, Intent data) { }
@@ -74,6 +82,12 @@ namespace Android.App
         public View FindViewById(int id) => ContentView?.FindViewById(id);
         public T FindViewById<T>(int id) where T : View => FindViewById(id) as T;
         public ActivityManager.TaskDescription TaskDescription { get; private set; }
+        public Android.Content.PM.ScreenOrientation RequestedOrientation { get; set; }
+        public int ThemeResId { get; private set; }
+        public override void SetTheme(int resid) => ThemeResId = resid;
+        public View CurrentFocus => FindFocus(ContentView);
+        static View FindFocus(View v) => v == null ? null : v.HasFocus ? v : (v as ViewGroup)?.FindChild(FindFocus);
+        public virtual MenuInflater MenuInflater { get; } = new MenuInflater();
         public void SetTaskDescription(ActivityManager.TaskDescription taskDescription) => TaskDescription = taskDescription;
         protected virtual void OnPostCreate(Bundle savedInstanceState) { }
         public virtual void StartActivityForResult(Intent intent, int requestCode) => StartActivity(intent);
@@ -81,6 +95,22 @@ namespace Android.App
 
     public class ActivityManager : Java.Lang.Object
     {
+        // Services of the app that run, as started through Context.StartService.
+        public IList<RunningServiceInfo> GetRunningServices(int maxNum)
+        {
+            var result = new List<RunningServiceInfo>();
+            lock (Context.Started)
+                foreach (var intent in Context.Started)
+                    if (intent.Component != null) result.Add(new RunningServiceInfo { Service = intent.Component });
+            return result;
+        }
+
+        public class RunningServiceInfo : Java.Lang.Object
+        {
+            public ComponentName Service { get; set; }
+            public bool Foreground { get; set; }
+        }
+
         public class TaskDescription : Java.Lang.Object
         {
             public TaskDescription(string label, Android.Graphics.Bitmap icon, int colorPrimary) { Label = label; PrimaryColor = colorPrimary; }
@@ -98,18 +128,49 @@ namespace Android.App
         public virtual void OnDestroy() { }
         public virtual void OnLowMemory() { }
         public virtual void OnTaskRemoved(Intent rootIntent) { }
+        public Notification ForegroundNotification { get; private set; }
+        public void StartForeground(int id, Notification notification) => ForegroundNotification = notification;
+        public void StartForeground(int id, Notification notification, Android.Content.PM.ForegroundService foregroundServiceType) => ForegroundNotification = notification;
+        public void StopForeground(StopForegroundFlags flags) => ForegroundNotification = null;
         public virtual IBinder OnBind(Intent intent) => null;
         public virtual StartCommandResult OnStartCommand(Intent intent, StartCommandFlags flags, int startId) => StartCommandResult.Sticky;
         public void StopSelf() { }
     }
+
+    [Flags]
+    public enum StopForegroundFlags { Remove = 1, Detach = 2 }
 
     public enum StartCommandResult { StickyCompatibility = 0, Sticky = 1, NotSticky = 2, RedeliverIntent = 3 }
 
     [Flags]
     public enum StartCommandFlags { Redelivery = 1, Retry = 2 }
 
+    // A notification holds what its builder set.
     public class Notification : Java.Lang.Object
     {
+        public const string CATEGORY_SERVICE = "service";
+        public const int DEFAULT_LIGHTS = 4, DEFAULT_SOUND = 1, DEFAULT_VIBRATE = 2;
+        public const int PRIORITY_HIGH = 1;
+        public const int VISIBILITY_SECRET = -1;
+        public string ChannelId { get; set; }
+        public string Title { get; set; }
+        public string Text { get; set; }
+        public PendingIntent ContentIntent { get; set; }
+        public int Icon { get; set; }
+        public Android.Graphics.Bitmap LargeIcon { get; set; }
+        public bool AutoCancel { get; set; }
+        public bool OnlyAlertOnce { get; set; }
+        public string Category { get; set; }
+        public int Priority { get; set; }
+        public int Visibility { get; set; }
+        public int Defaults { get; set; }
+        public Android.Net.Uri Sound { get; set; }
+        public int Number { get; set; }
+        public long When { get; set; }
+        public int ProgressMax { get; set; }
+        public int Progress { get; set; }
+        public Java.Lang.Object Style { get; set; }
+        public List<Java.Lang.Object> Actions { get; } = new List<Java.Lang.Object>();
     }
 
     public class NotificationChannel : Java.Lang.Object
@@ -124,14 +185,29 @@ namespace Android.App
         }
         public string Id { get; }
         public NotificationImportance Importance { get; set; }
+        public string Description { get; set; }
+        public NotificationVisibility LockscreenVisibility { get; set; }
+        public bool ShowBadge { get; private set; } = true;
+        public bool Lights { get; private set; }
+        public bool Vibration { get; private set; }
+        public Android.Net.Uri Sound { get; private set; }
+        public void SetShowBadge(bool showBadge) => ShowBadge = showBadge;
+        public void EnableLights(bool lights) => Lights = lights;
+        public void EnableVibration(bool vibration) => Vibration = vibration;
+        public void SetSound(Android.Net.Uri sound, Android.Media.AudioAttributes audioAttributes) => Sound = sound;
     }
 
     public enum NotificationImportance { Unspecified = -1000, None = 0, Min = 1, Low = 2, Default = 3, High = 4, Max = 5 }
     public enum NotificationPriority { Min = -2, Low = -1, Default = 0, High = 1, Max = 2 }
     public enum NotificationVisibility { Secret = -1, Private = 0, Public = 1 }
 
+    // Holds the notification channels.
     public class NotificationManager : Java.Lang.Object
     {
+        readonly List<NotificationChannel> channels = new List<NotificationChannel>();
+        public IList<NotificationChannel> NotificationChannels => channels.ToArray();
+        public void CreateNotificationChannel(NotificationChannel channel) { channels.RemoveAll(c => c.Id == channel.Id); channels.Add(channel); }
+        public void DeleteNotificationChannel(string channelId) => channels.RemoveAll(c => c.Id == channelId);
     }
 
     public sealed class PendingIntent : Java.Lang.Object
@@ -155,6 +231,13 @@ namespace Android.App
         public Android.Content.PM.ScreenOrientation ScreenOrientation { get; set; }
         public Android.Content.PM.ConfigChanges ConfigurationChanges { get; set; }
         public Android.Content.PM.LaunchMode LaunchMode { get; set; }
+        public bool TurnScreenOn { get; set; }
+        public bool ShowWhenLocked { get; set; }
+        public bool ShowForAllUsers { get; set; }
+        public bool ExcludeFromRecents { get; set; }
+        public Type ParentActivity { get; set; }
+        public bool NoHistory { get; set; }
+        public string Name { get; set; }
     }
 
     [AttributeUsage(AttributeTargets.Class, AllowMultiple = true)]
@@ -177,5 +260,59 @@ namespace Android.App
         public bool Exported { get; set; }
         public bool Enabled { get; set; }
         public Android.Content.PM.ForegroundService ForegroundServiceType { get; set; }
+    }
+}
+
+namespace Android.App
+{
+    public class AlertDialog : Dialog
+    {
+        public class Builder : Java.Lang.Object
+        {
+            public Builder(Context context) { }
+        }
+    }
+
+    public class DatePickerDialog : AlertDialog
+    {
+        public interface IOnDateSetListener : IJavaObject { }
+    }
+
+    // Holds the alarms set, by their pending intent.
+    public class AlarmManager : Java.Lang.Object
+    {
+        public Dictionary<PendingIntent, long> Alarms { get; } = new Dictionary<PendingIntent, long>();
+        public void SetExactAndAllowWhileIdle(AlarmType type, long triggerAtMillis, PendingIntent operation) => Alarms[operation] = triggerAtMillis;
+        public void Cancel(PendingIntent operation) => Alarms.Remove(operation);
+    }
+
+    public enum AlarmType { Rtc = 1, RtcWakeup = 0, ElapsedRealtime = 3, ElapsedRealtimeWakeup = 2 }
+
+    public class KeyguardManager : Java.Lang.Object
+    {
+        public bool Locked { get; set; }
+        public bool InKeyguardRestrictedInputMode() => Locked;
+        public void RequestDismissKeyguard(Activity activity, KeyguardDismissCallback callback) => Locked = false;
+
+        public abstract class KeyguardDismissCallback : Java.Lang.Object { }
+    }
+
+    // A task stack holds its intents; its pending intent starts the last one.
+    public sealed class TaskStackBuilder : Java.Lang.Object
+    {
+        readonly List<Intent> intents = new List<Intent>();
+        public static TaskStackBuilder Create(Context context) => new TaskStackBuilder();
+        public TaskStackBuilder AddNextIntentWithParentStack(Intent nextIntent) { intents.Add(nextIntent); return this; }
+        public Intent EditIntentAt(int index) => intents[index];
+        public PendingIntent GetPendingIntent(int requestCode, int flags) => PendingIntent.GetActivity(null, requestCode, intents[intents.Count - 1], (PendingIntentFlags)flags);
+    }
+
+    [AttributeUsage(AttributeTargets.Class | AttributeTargets.Assembly, AllowMultiple = true)]
+    public sealed class MetaDataAttribute : Attribute
+    {
+        public MetaDataAttribute(string name) { Name = name; }
+        public string Name { get; }
+        public string Value { get; set; }
+        public string Resource { get; set; }
     }
 }

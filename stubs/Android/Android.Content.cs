@@ -19,6 +19,14 @@ namespace Android.Content
         public const string TelephonyService = "phone";
         public const string VibratorService = "vibrator";
         public const string WindowService = "window";
+        public const string ActivityService = "activity";
+        public const string AlarmService = "alarm";
+        public const string BluetoothService = "bluetooth";
+        public const string KeyguardService = "keyguard";
+        public const string ShortcutService = "shortcut";
+
+        public Android.Content.Res.Resources.Theme Theme { get; } = new Android.Content.Res.Resources.Theme();
+        public virtual void SetTheme(int resid) { }
 
         protected Context() { }
         protected Context(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
@@ -39,7 +47,31 @@ namespace Android.Content
         public virtual void SendBroadcast(Intent intent) { }
         public virtual Intent RegisterReceiver(BroadcastReceiver receiver, IntentFilter filter) => null;
         public virtual void UnregisterReceiver(BroadcastReceiver receiver) { }
-        public virtual Java.Lang.Object GetSystemService(string name) => null;
+        // One service object per name for the whole app, made on first use.
+        static readonly Dictionary<string, Java.Lang.Object> services = new Dictionary<string, Java.Lang.Object>();
+        public static Dictionary<string, Func<Java.Lang.Object>> ServiceFactories { get; } = new Dictionary<string, Func<Java.Lang.Object>>
+        {
+            [AudioService] = () => new Android.Media.AudioManager(),
+            [NotificationService] = () => new Android.App.NotificationManager(),
+            [PowerService] = () => new Android.OS.PowerManager(),
+            [WifiService] = () => new Android.Net.Wifi.WifiManager(),
+            [InputMethodService] = () => new Android.Views.InputMethods.InputMethodManager(),
+            [ClipboardService] = () => new ClipboardManager(),
+            [ConnectivityService] = () => new Android.Net.ConnectivityManager(),
+            [KeyguardService] = () => new Android.App.KeyguardManager(),
+            [AlarmService] = () => new Android.App.AlarmManager(),
+            [ActivityService] = () => new Android.App.ActivityManager(),
+            [VibratorService] = () => new Android.OS.DeviceVibrator(),
+        };
+        public virtual Java.Lang.Object GetSystemService(string name)
+        {
+            lock (services)
+            {
+                if (!services.TryGetValue(name, out var service) && ServiceFactories.TryGetValue(name, out var make))
+                    services[name] = service = make();
+                return service;
+            }
+        }
         public virtual string GetString(int resId) => Android.Content.Res.Resources.Strings.TryGetValue(resId, out var s) ? s : string.Empty;
         public virtual Java.IO.File CacheDir => new Java.IO.File(System.IO.Path.GetTempPath());
         public virtual Java.IO.File FilesDir => new Java.IO.File(System.IO.Path.GetTempPath());
@@ -70,6 +102,41 @@ namespace Android.Content
 
     public interface IDialogInterface : IJavaObject { }
 
+    public class ClipboardManager : Java.Lang.Object
+    {
+        public ClipData PrimaryClip { get; set; }
+    }
+
+    // A clip holds its items: text or a URI.
+    public class ClipData : Java.Lang.Object
+    {
+        readonly List<Item> items = new List<Item>();
+        public string Label { get; private set; }
+        public int ItemCount => items.Count;
+        public Item GetItemAt(int index) => items[index];
+        public void AddItem(Item item) => items.Add(item);
+        public static ClipData NewPlainText(string label, string text) { var c = new ClipData { Label = label }; c.items.Add(new Item(text)); return c; }
+        public static ClipData NewRawUri(string label, Android.Net.Uri uri) { var c = new ClipData { Label = label }; c.items.Add(new Item(uri)); return c; }
+
+        public class Item : Java.Lang.Object
+        {
+            public Item(string text) { Text = text; }
+            public Item(Android.Net.Uri uri) { Uri = uri; }
+            public string Text { get; }
+            public Android.Net.Uri Uri { get; }
+        }
+    }
+
+    // Column values for a content provider row.
+    public sealed class ContentValues : Java.Lang.Object
+    {
+        readonly Dictionary<string, object> values = new Dictionary<string, object>();
+        public void Put(string key, string value) => values[key] = value;
+        public void Put(string key, long value) => values[key] = value;
+        public void Put(string key, int value) => values[key] = value;
+        public object Get(string key) => values.TryGetValue(key, out var v) ? v : null;
+    }
+
     public class ComponentName : Java.Lang.Object
     {
         public ComponentName(Context context, string className) { PackageName = context?.PackageName; ClassName = className; }
@@ -85,6 +152,7 @@ namespace Android.Content
         public const string ActionMain = "android.intent.action.MAIN";
         public const string ActionView = "android.intent.action.VIEW";
         public const string ActionSend = "android.intent.action.SEND";
+        public const string ActionSendto = "android.intent.action.SENDTO";
         public const string ActionBootCompleted = "android.intent.action.BOOT_COMPLETED";
         public const string ActionScreenOn = "android.intent.action.SCREEN_ON";
         public const string ActionMyPackageReplaced = "android.intent.action.MY_PACKAGE_REPLACED";
@@ -116,6 +184,11 @@ namespace Android.Content
         public Intent SetFlags(ActivityFlags flags) { Flags = flags; return this; }
         public Intent AddFlags(ActivityFlags flags) { Flags |= flags; return this; }
         public Intent SetClass(Context packageContext, Type type) { Component = new ComponentName(packageContext, type); return this; }
+        public Intent SetComponent(ComponentName component) { Component = component; return this; }
+        public Intent SetDataAndType(Android.Net.Uri data, string type) { Data = data; Type = type; return this; }
+        public ClipData ClipData { get; set; }
+        // No other app is installed here, so no activity answers an implicit intent.
+        public ComponentName ResolveActivity(Android.Content.PM.PackageManager pm) => Component;
 
         Intent Put(string name, object value) { extras[name] = value; return this; }
         public Intent PutExtra(string name, string value) => Put(name, value);
@@ -178,8 +251,19 @@ namespace Android.Content
         public string Label { get; set; }
     }
 
+    // The media store rows inserted, in order; queries find no rows.
     public class ContentResolver : Java.Lang.Object
     {
+        public List<KeyValuePair<Android.Net.Uri, ContentValues>> Inserted { get; } = new List<KeyValuePair<Android.Net.Uri, ContentValues>>();
+        public Android.Net.Uri Insert(Android.Net.Uri url, ContentValues values)
+        {
+            lock (Inserted)
+            {
+                Inserted.Add(new KeyValuePair<Android.Net.Uri, ContentValues>(url, values));
+                return Android.Net.Uri.Parse(url + "/" + Inserted.Count);
+            }
+        }
+        public Android.Database.ICursor Query(Android.Net.Uri uri, string[] projection, string selection, string[] selectionArgs, string sortOrder) => null;
         public System.IO.Stream OpenInputStream(Android.Net.Uri uri) => System.IO.File.OpenRead(uri.Path);
         public System.IO.Stream OpenOutputStream(Android.Net.Uri uri) => System.IO.File.Create(uri.Path);
     }
@@ -280,13 +364,34 @@ namespace Android.Content.PM
 
     public enum Permission { Denied = -1, Granted = 0 }
 
+    // Only the app itself is installed here.
     public class PackageManager : Java.Lang.Object
     {
-        public PackageInfo GetPackageInfo(string packageName, PackageInfoFlags flags) => new PackageInfo();
+        public PackageInfo GetPackageInfo(string packageName, Android.Content.PM.PackageInfoFlags flags) => GetPackageInfo(packageName, PackageInfoFlags.Of((long)flags));
+        public PackageInfo GetPackageInfo(string packageName, PackageInfoFlags flags)
+            => packageName == Android.App.Application.Context?.PackageName ? new PackageInfo() : throw new NameNotFoundException();
+        public ResolveInfo ResolveActivity(Intent intent, Android.Content.PM.PackageInfoFlags flags) => null;
+        public ResolveInfo ResolveActivity(Intent intent, ResolveInfoFlags flags) => null;
+
+        public sealed class PackageInfoFlags : Java.Lang.Object
+        {
+            public long Value { get; private set; }
+            public static PackageInfoFlags Of(long value) => new PackageInfoFlags { Value = value };
+        }
+
+        public sealed class ResolveInfoFlags : Java.Lang.Object
+        {
+            public long Value { get; private set; }
+            public static ResolveInfoFlags Of(long value) => new ResolveInfoFlags { Value = value };
+        }
+
+        public class NameNotFoundException : Java.Lang.Exception { }
     }
 
+    public class ResolveInfo : Java.Lang.Object { }
+
     [Flags]
-    public enum PackageInfoFlags { Activities = 1 }
+    public enum PackageInfoFlags { Activities = 1, MatchDefaultOnly = 0x10000 }
 
     public class PackageInfo : Java.Lang.Object
     {
@@ -304,6 +409,12 @@ namespace Android.Content.Res
         public Orientation Orientation { get; set; } = Orientation.Portrait;
     }
 
+    public class ColorStateList : Java.Lang.Object
+    {
+        public int DefaultColor { get; private set; }
+        public static ColorStateList ValueOf(Android.Graphics.Color color) => new ColorStateList { DefaultColor = color.ToArgb() };
+    }
+
     public class Resources : Java.Lang.Object
     {
         // Strings by resource id, as the host loads them from the app's resources.
@@ -312,6 +423,17 @@ namespace Android.Content.Res
         public static Dictionary<int, int> Colors { get; } = new Dictionary<int, int>();
 
         public Configuration Configuration { get; } = new Configuration();
+
+        // Theme attributes are not resolved here.
+        public class Theme : Java.Lang.Object
+        {
+            public bool ResolveAttribute(int resid, Android.Util.TypedValue outValue, bool resolveRefs) => false;
+        }
+
+        // Dimensions by resource id, as the host loads them; resources looked up by name are not found here.
+        public static Dictionary<int, int> Dimensions { get; } = new Dictionary<int, int>();
+        public int GetDimensionPixelSize(int id) => Dimensions.TryGetValue(id, out var d) ? d : 0;
+        public int GetIdentifier(string name, string defType, string defPackage) => 0;
         public Android.Util.DisplayMetrics DisplayMetrics { get; } = new Android.Util.DisplayMetrics();
         public string GetString(int id) => Strings.TryGetValue(id, out var s) ? s : string.Empty;
     }

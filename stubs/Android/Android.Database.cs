@@ -5,5 +5,9 @@ namespace Android.Database
 {
     public interface ICursor : IJavaObject
     {
+        bool MoveToFirst();
+        int GetColumnIndex(string columnName);
+        string GetString(int columnIndex);
+        void Close();
     }
 }

@@ -1,17 +1,56 @@
-// Stand-in for Android.Graphics (android.graphics) of Mono.Android.
+// Stand-in for Android.Graphics (android.graphics) of Mono.Android: a bitmap holds its size, config and encoded bytes; no pixels are drawn.
+using System.IO;
+using System.Threading.Tasks;
+
 namespace Android.Graphics
 {
     public sealed class Bitmap : Java.Lang.Object
     {
         public enum CompressFormat { Jpeg = 0, Png = 1, Webp = 2 }
-    }
-    public class Canvas : Java.Lang.Object { }
-    public class Paint : Java.Lang.Object { }
-    public class Point : Java.Lang.Object { }
-    public class RectF : Java.Lang.Object { }
-    public class Typeface : Java.Lang.Object { }
-    public class Matrix : Java.Lang.Object { }
 
+        public sealed class Config : Java.Lang.Object
+        {
+            Config(string name) { Name = name; }
+            public string Name { get; }
+            public static Config Argb8888 { get; } = new Config("ARGB_8888");
+            public static Config Rgb565 { get; } = new Config("RGB_565");
+        }
+
+        internal Bitmap(int width, int height, Config config, byte[] data) { Width = width; Height = height; BitmapConfig = config; Data = data; }
+
+        public int Width { get; }
+        public int Height { get; }
+        public Config BitmapConfig { get; }
+        // The encoded image it was decoded from, if any.
+        public byte[] Data { get; }
+        public bool IsRecycled { get; private set; }
+
+        public Config GetConfig() => BitmapConfig;
+        public void Recycle() => IsRecycled = true;
+
+        public bool Compress(CompressFormat format, int quality, Stream stream)
+        {
+            var data = Data ?? System.Array.Empty<byte>();
+            stream.Write(data, 0, data.Length);
+            return true;
+        }
+
+        public Task<bool> CompressAsync(CompressFormat format, int quality, Stream stream) => Task.FromResult(Compress(format, quality, stream));
+
+        public static Bitmap CreateBitmap(int width, int height, Config config)
+        {
+            if (width <= 0 || height <= 0)
+                throw new Java.Lang.IllegalArgumentException("width and height must be > 0");
+            return new Bitmap(width, height, config, null);
+        }
+
+        public static Bitmap CreateBitmap(Bitmap source, int x, int y, int width, int height, Matrix m, bool filter)
+            => new Bitmap(m != null && m.Rotation % 180 != 0 ? height : width, m != null && m.Rotation % 180 != 0 ? width : height, source.BitmapConfig, source.Data);
+
+        public static Bitmap CreateScaledBitmap(Bitmap src, int dstWidth, int dstHeight, bool filter) => new Bitmap(dstWidth, dstHeight, src.BitmapConfig, src.Data);
+    }
+
+    // Decodes the size from a PNG header; other formats are kept with an unknown (zero) size.
     public static class BitmapFactory
     {
         public class Options : Java.Lang.Object
@@ -20,7 +59,100 @@ namespace Android.Graphics
             public int InSampleSize { get; set; }
             public int OutWidth { get; set; }
             public int OutHeight { get; set; }
+            public bool InDither { get; set; }
+            public Bitmap.Config InPreferredConfig { get; set; }
         }
+
+        public static Bitmap DecodeByteArray(byte[] data, int offset, int length, Options opts = null)
+        {
+            if (data == null || length <= 0)
+                return null;
+            var bytes = new byte[length];
+            System.Array.Copy(data, offset, bytes, 0, length);
+            int width = 0, height = 0;
+            if (length > 24 && bytes[1] == 'P' && bytes[2] == 'N' && bytes[3] == 'G')
+            {
+                width = (bytes[16] << 24) | (bytes[17] << 16) | (bytes[18] << 8) | bytes[19];
+                height = (bytes[20] << 24) | (bytes[21] << 16) | (bytes[22] << 8) | bytes[23];
+            }
+            if (opts != null)
+            {
+                opts.OutWidth = width;
+                opts.OutHeight = height;
+                if (opts.InJustDecodeBounds)
+                    return null;
+            }
+            var sample = opts?.InSampleSize > 1 ? opts.InSampleSize : 1;
+            return new Bitmap(width / sample, height / sample, opts?.InPreferredConfig ?? Bitmap.Config.Argb8888, bytes);
+        }
+
+        public static Bitmap DecodeStream(Stream stream)
+        {
+            using var memory = new MemoryStream();
+            stream.CopyTo(memory);
+            var bytes = memory.ToArray();
+            return DecodeByteArray(bytes, 0, bytes.Length);
+        }
+
+        public static Bitmap DecodeFile(string pathName, Options opts = null)
+        {
+            if (!File.Exists(pathName))
+                return null;
+            var bytes = File.ReadAllBytes(pathName);
+            return DecodeByteArray(bytes, 0, bytes.Length, opts);
+        }
+
+        public static Task<Bitmap> DecodeFileAsync(string pathName, Options opts = null) => Task.FromResult(DecodeFile(pathName, opts));
+
+        // Resource images are not loaded here.
+        public static Bitmap DecodeResource(Android.Content.Res.Resources res, int id) => null;
+    }
+
+    public class Canvas : Java.Lang.Object
+    {
+        public Canvas() { }
+        public Canvas(Bitmap bitmap) { Bitmap = bitmap; }
+        public Bitmap Bitmap { get; }
+        public void DrawPaint(Paint paint) { }
+        public void DrawText(string text, float x, float y, Paint paint) { }
+        public void DrawBitmap(Bitmap bitmap, float left, float top, Paint paint) { }
+    }
+
+    public class Paint : Java.Lang.Object
+    {
+        public enum Align { Left, Center, Right }
+        public enum Style { Fill, Stroke, FillAndStroke }
+        public Color Color { get; set; }
+        public bool AntiAlias { get; set; }
+        public float TextSize { get; set; }
+        public Align TextAlign { get; set; }
+        public Style PaintStyle { get; private set; }
+        public void SetStyle(Style style) => PaintStyle = style;
+    }
+
+    public class Point : Java.Lang.Object { }
+    public class RectF : Java.Lang.Object { }
+    public class Typeface : Java.Lang.Object { }
+
+    public class Matrix : Java.Lang.Object
+    {
+        public float Rotation { get; private set; }
+        public bool PostRotate(float degrees) { Rotation += degrees; return true; }
+    }
+
+    public class Rect : Java.Lang.Object
+    {
+        public int Left, Top, Right, Bottom;
+        public int Width() => Right - Left;
+        public int Height() => Bottom - Top;
+    }
+
+    public sealed class Insets : Java.Lang.Object
+    {
+        public int Left { get; set; }
+        public int Top { get; set; }
+        public int Right { get; set; }
+        public int Bottom { get; set; }
     }
 
     // An ARGB colour.

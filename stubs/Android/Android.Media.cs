@@ -1,4 +1,5 @@
 // Stand-in for Android.Media (android.media) of Mono.Android.
+using System;
 namespace Android.Media
 {
     public enum Orientation { Undefined = 0, Normal = 1, Rotate180 = 3, Rotate90 = 6, Rotate270 = 8 }
@@ -19,4 +20,110 @@ namespace Android.Media
             void OnScanCompleted(string path, Android.Net.Uri uri);
         }
     }
+}
+
+namespace Android.Media
+{
+    // Holds the audio routing the app sets.
+    public class AudioManager : Java.Lang.Object
+    {
+        public const string ActionHeadsetPlug = "android.intent.action.HEADSET_PLUG";
+        public bool SpeakerphoneOn { get; set; }
+        public bool BluetoothScoOn { get; set; }
+        public bool BluetoothScoStarted { get; private set; }
+        public bool MicrophoneMute { get; set; }
+        public Mode Mode { get; set; }
+        public RingerMode RingerMode { get; set; } = RingerMode.Normal;
+        public AudioFocus Focus { get; private set; }
+        public void StartBluetoothSco() => BluetoothScoStarted = true;
+        public void StopBluetoothSco() => BluetoothScoStarted = false;
+        public AudioFocusRequest RequestAudioFocus(IOnAudioFocusChangeListener l, Stream streamType, AudioFocus durationHint) { Focus = durationHint; return AudioFocusRequest.Granted; }
+        public AudioFocusRequest AbandonAudioFocus(IOnAudioFocusChangeListener l) { Focus = AudioFocus.None; return AudioFocusRequest.Granted; }
+        // Connected audio devices, as the host sets them.
+        public AudioDeviceInfo[] Devices { get; set; } = new AudioDeviceInfo[0];
+        public AudioDeviceInfo[] GetDevices(GetDevicesTargets flags) => Devices;
+
+        public interface IOnAudioFocusChangeListener : Android.Runtime.IJavaObject { }
+    }
+
+    public sealed class AudioDeviceInfo : Java.Lang.Object
+    {
+        public AudioDeviceInfo(AudioDeviceType type) { Type = type; }
+        public AudioDeviceType Type { get; }
+    }
+
+    public enum AudioDeviceType { Unknown = 0, BuiltinEarpiece = 1, BuiltinSpeaker = 2, WiredHeadset = 3, WiredHeadphones = 4, BluetoothSco = 7, UsbDevice = 11 }
+
+    [Flags]
+    public enum GetDevicesTargets { Inputs = 1, Outputs = 2, All = 3 }
+
+    public enum RingerMode { Silent = 0, Vibrate = 1, Normal = 2 }
+    public enum Stream { VoiceCall = 0, System = 1, Ring = 2, Music = 3, Alarm = 4, Notification = 5 }
+    public enum AudioFocus { None = 0, Gain = 1, GainTransient = 2, GainTransientMayDuck = 3 }
+    public enum AudioFocusRequest { Failed = 0, Granted = 1 }
+
+    public enum Mode { Current = -1, Normal = 0, Ringtone = 1, InCall = 2, InCommunication = 3 }
+
+    public class MediaPlayer : Java.Lang.Object
+    {
+        public interface IOnCompletionListener : Android.Runtime.IJavaObject { }
+        public interface IOnPreparedListener : Android.Runtime.IJavaObject { }
+    }
+
+    public class RingtoneManager : Java.Lang.Object
+    {
+        public const string ActionRingtonePicker = "android.intent.action.RINGTONE_PICKER";
+        public const string ExtraRingtoneType = "android.intent.extra.ringtone.TYPE";
+        public const string ExtraRingtoneShowDefault = "android.intent.extra.ringtone.SHOW_DEFAULT";
+        public const string ExtraRingtoneShowSilent = "android.intent.extra.ringtone.SHOW_SILENT";
+        public const string ExtraRingtoneDefaultUri = "android.intent.extra.ringtone.DEFAULT_URI";
+        public const string ExtraRingtoneExistingUri = "android.intent.extra.ringtone.EXISTING_URI";
+        public const string ExtraRingtonePickedUri = "android.intent.extra.ringtone.PICKED_URI";
+        public static Android.Net.Uri GetDefaultUri(RingtoneType type) => Android.Net.Uri.Parse("content://settings/system/" + (type == RingtoneType.Ringtone ? "ringtone" : type == RingtoneType.Alarm ? "alarm_alert" : "notification_sound"));
+    }
+
+    [Flags]
+    public enum RingtoneType { Ringtone = 1, Notification = 2, Alarm = 4, All = 7 }
+
+    public sealed class AudioAttributes : Java.Lang.Object
+    {
+        public AudioUsageKind Usage { get; private set; }
+        public AudioContentType ContentType { get; private set; }
+
+        public sealed class Builder : Java.Lang.Object
+        {
+            readonly AudioAttributes attributes = new AudioAttributes();
+            public Builder SetUsage(AudioUsageKind usage) { attributes.Usage = usage; return this; }
+            public Builder SetContentType(AudioContentType contentType) { attributes.ContentType = contentType; return this; }
+            public AudioAttributes Build() => attributes;
+        }
+    }
+
+    public enum AudioContentType { Unknown = 0, Speech = 1, Music = 2, Movie = 3, Sonification = 4 }
+    public enum AudioUsageKind { Unknown = 0, Media = 1, VoiceCommunication = 2, Alarm = 4, Notification = 5, NotificationRingtone = 6, NotificationEvent = 10 }
+
+    // No EXIF data is read here: every image has normal orientation.
+    public class ExifInterface : Java.Lang.Object
+    {
+        public const string TagOrientation = "Orientation";
+        public ExifInterface(string filename) { }
+        public int GetAttributeInt(string tag, int defaultValue) => defaultValue;
+    }
+
+    // No media is parsed here: no metadata is found.
+    public class MediaMetadataRetriever : Java.Lang.Object
+    {
+        public void SetDataSource(string path) { }
+        public string ExtractMetadata(MetadataKey keyCode) => null;
+    }
+
+    public enum MetadataKey { Duration = 9, VideoWidth = 18, VideoHeight = 19, VideoRotation = 24 }
+
+    // No video frames here: no thumbnail is made.
+    public class ThumbnailUtils : Java.Lang.Object
+    {
+        public static System.Threading.Tasks.Task<Android.Graphics.Bitmap> CreateVideoThumbnailAsync(string filePath, ThumbnailKind kind) => System.Threading.Tasks.Task.FromResult<Android.Graphics.Bitmap>(null);
+    }
+
+    public enum ThumbnailKind { MiniKind = 1, FullScreenKind = 2, MicroKind = 3 }
 }

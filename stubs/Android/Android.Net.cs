@@ -37,6 +37,19 @@ namespace Android.Net
     }
 }
 
+namespace Android.Net
+{
+    public class ConnectivityManager : Java.Lang.Object
+    {
+        public NetworkInfo ActiveNetworkInfo { get; set; } = new NetworkInfo();
+    }
+
+    public class NetworkInfo : Java.Lang.Object
+    {
+        public bool IsRoaming { get; set; }
+    }
+}
+
 namespace Android.Net.Wifi
 {
     public class WifiManager : Java.Lang.Object

@@ -59,10 +59,29 @@ namespace Android.OS
         public static Looper MyLooper() => main;
     }
 
+    public abstract class Vibrator : Java.Lang.Object
+    {
+        public long[] Pattern { get; private set; }
+        public void Vibrate(long[] pattern, int repeat) => Pattern = pattern;
+        public void Vibrate(VibrationEffect vibe) => Pattern = vibe.Timings;
+        public void Cancel() => Pattern = null;
+    }
+
+    // The device's vibrator; it holds the pattern it plays.
+    public sealed class DeviceVibrator : Vibrator { }
+
+    public class VibrationEffect : Java.Lang.Object
+    {
+        internal long[] Timings { get; private set; }
+        public static VibrationEffect CreateWaveform(long[] timings, int repeat) => new VibrationEffect { Timings = timings };
+    }
+
     public sealed class PowerManager : Java.Lang.Object
     {
         public WakeLock NewWakeLock(WakeLockFlags levelAndFlags, string tag) => new WakeLock();
         public bool IsIgnoringBatteryOptimizations(string packageName) => true;
+        public bool IsInteractive { get; set; } = true;
+        public bool IsDeviceIdleMode { get; set; }
 
         public sealed class WakeLock : Java.Lang.Object
         {
@@ -82,5 +101,7 @@ namespace Android.OS
         public static string DirectoryMovies => "Movies";
         public static string DirectoryMusic => "Music";
         public static string DirectoryDocuments => "Documents";
+        // Public folders lie under the machine's temporary folder.
+        public static Java.IO.File GetExternalStoragePublicDirectory(string type) => new Java.IO.File(System.IO.Path.Combine(System.IO.Path.GetTempPath(), type));
     }
 }

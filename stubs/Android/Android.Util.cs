@@ -6,6 +6,16 @@ namespace Android.Util
     public interface IAttributeSet : IJavaObject { }
     public class SparseArray : Java.Lang.Object { }
 
+    public class TypedValue : Java.Lang.Object
+    {
+        public DataType Type { get; set; }
+        public int Data { get; set; }
+        public int ResourceId { get; set; }
+        public static int ComplexToDimensionPixelSize(int data, DisplayMetrics metrics) => data;
+    }
+
+    public enum DataType { Null = 0, Reference = 1, Dimension = 5, FirstColorInt = 28, LastColorInt = 31 }
+
     public class DisplayMetrics : Java.Lang.Object
     {
         public float Density { get; set; } = 1f;

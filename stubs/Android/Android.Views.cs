@@ -22,6 +22,30 @@ namespace Android.Views
 
         public int BackgroundColor { get; private set; }
         public void SetBackgroundColor(Android.Graphics.Color color) => BackgroundColor = color.ToArgb();
+        public int BackgroundResource { get; private set; }
+        public void SetBackgroundResource(int resid) => BackgroundResource = resid;
+        public ViewGroup.LayoutParams LayoutParameters { get; set; } = new ViewGroup.LayoutParams(-1, -2);
+        public float ScaleX { get; set; } = 1;
+        public float ScaleY { get; set; } = 1;
+        public float TranslationX { get; set; }
+        public float TranslationY { get; set; }
+        public float Alpha { get; set; } = 1;
+        public float X { get; private set; }
+        public float Y { get; private set; }
+        public void SetX(float x) => X = x;
+        public void SetY(float y) => Y = y;
+        public int Bottom { get; set; }
+        public bool Selected { get; set; }
+        public bool HasFocus { get; private set; }
+        public bool RequestFocus() { HasFocus = true; FocusChange?.Invoke(this, new FocusChangeEventArgs(true)); return true; }
+        public void ClearFocus() { HasFocus = false; FocusChange?.Invoke(this, new FocusChangeEventArgs(false)); }
+        public event EventHandler<FocusChangeEventArgs> FocusChange;
+        public Android.OS.IBinder WindowToken { get; } = new Android.OS.Binder();
+        public void RequestLayout() { }
+        public ViewPropertyAnimator Animate() => new ViewPropertyAnimator(this);
+        public View FindViewWithTag(Java.Lang.Object tag) => Tag?.ToString() == tag?.ToString() ? this : (this as ViewGroup)?.FindChild(v => v.FindViewWithTag(tag));
+        public IOnSystemUiVisibilityChangeListener SystemUiVisibilityChangeListener { get; private set; }
+        public void SetOnSystemUiVisibilityChangeListener(IOnSystemUiVisibilityChangeListener l) => SystemUiVisibilityChangeListener = l;
 
         public event EventHandler Click;
         public event EventHandler<LongClickEventArgs> LongClick;
@@ -29,6 +53,15 @@ namespace Android.Views
         public bool PerformLongClick() { var e = new LongClickEventArgs(true); LongClick?.Invoke(this, e); return e.Handled; }
 
         public virtual View FindViewById(int id) => Id == id ? this : null;
+        public virtual bool OnTouchEvent(MotionEvent e) => false;
+        public virtual bool NestedScrollingEnabled { get; set; }
+        public virtual bool HasNestedScrollingParent => false;
+        public virtual bool StartNestedScroll(ScrollAxis axes) => false;
+        public virtual void StopNestedScroll() { }
+        public virtual bool DispatchNestedScroll(int dxConsumed, int dyConsumed, int dxUnconsumed, int dyUnconsumed, int[] offsetInWindow) => false;
+        public virtual bool DispatchNestedPreScroll(int dx, int dy, int[] consumed, int[] offsetInWindow) => false;
+        public virtual bool DispatchNestedFling(float velocityX, float velocityY, bool consumed) => false;
+        public virtual bool DispatchNestedPreFling(float velocityX, float velocityY) => false;
         public T FindViewById<T>(int id) where T : View => FindViewById(id) as T;
 
         public class LongClickEventArgs : EventArgs
@@ -38,6 +71,150 @@ namespace Android.Views
         }
 
         public interface IOnClickListener : IJavaObject { }
+        public interface IOnSystemUiVisibilityChangeListener : IJavaObject
+        {
+            void OnSystemUiVisibilityChange(StatusBarVisibility visibility);
+        }
+
+        public class FocusChangeEventArgs : EventArgs
+        {
+            public FocusChangeEventArgs(bool hasFocus) { HasFocus = hasFocus; }
+            public bool HasFocus { get; }
+        }
+    }
+
+    // Animates at once to the values asked for.
+    public class ViewPropertyAnimator : Java.Lang.Object
+    {
+        readonly View view;
+        internal ViewPropertyAnimator(View view) { this.view = view; }
+        public ViewPropertyAnimator TranslationY(float value) { view.TranslationY = value; return this; }
+        public ViewPropertyAnimator Alpha(float value) { view.Alpha = value; return this; }
+        public ViewPropertyAnimator SetDuration(long duration) => this;
+        public ViewPropertyAnimator WithEndAction(Java.Lang.IRunnable runnable) { runnable?.Run(); return this; }
+        public void Start() { }
+    }
+
+    public interface IMenuItem : IJavaObject
+    {
+        int ItemId { get; }
+        bool HasSubMenu { get; }
+        ISubMenu SubMenu { get; }
+        Java.Lang.ICharSequence TitleFormatted { get; }
+        IMenuItem SetChecked(bool @checked);
+        IMenuItem SetIcon(Android.Graphics.Drawables.Drawable icon);
+        IMenuItem SetIcon(int iconRes);
+        IMenuItem SetIntent(Android.Content.Intent intent);
+        IMenuItem SetTitle(string title);
+        IMenuItem SetVisible(bool visible);
+    }
+
+    public interface IMenu : IJavaObject
+    {
+        IMenuItem Add(int groupId, int itemId, int order, string title);
+        void Clear();
+        IMenuItem FindItem(int id);
+        IMenuItem GetItem(int index);
+        int Size();
+    }
+
+    public interface ISubMenu : IMenu { }
+
+    // A menu holds its items; an item holds its title, icon and flags.
+    public class Menu : Java.Lang.Object, ISubMenu
+    {
+        readonly System.Collections.Generic.List<Item> items = new System.Collections.Generic.List<Item>();
+
+        public IMenuItem Add(int groupId, int itemId, int order, string title) { var i = new Item(itemId, title); items.Add(i); return i; }
+        public void Clear() => items.Clear();
+        public IMenuItem FindItem(int id)
+        {
+            foreach (var i in items)
+            {
+                if (i.ItemId == id) return i;
+                if (i.SubMenuItems?.FindItem(id) is IMenuItem found) return found;
+            }
+            return null;
+        }
+        public IMenuItem GetItem(int index) => items[index];
+        public int Size() => items.Count;
+
+        sealed class Item : Java.Lang.Object, IMenuItem
+        {
+            public Item(int id, string title) { ItemId = id; Title = title; }
+            public int ItemId { get; }
+            public string Title { get; private set; }
+            public bool Checked { get; private set; }
+            public bool Visible { get; private set; } = true;
+            public object Icon { get; private set; }
+            public Android.Content.Intent Intent { get; private set; }
+            internal Menu SubMenuItems { get; set; }
+            public bool HasSubMenu => SubMenuItems != null;
+            public ISubMenu SubMenu => SubMenuItems;
+            public Java.Lang.ICharSequence TitleFormatted => Title == null ? null : new Java.Lang.String(Title);
+            public IMenuItem SetChecked(bool @checked) { Checked = @checked; return this; }
+            public IMenuItem SetIcon(Android.Graphics.Drawables.Drawable icon) { Icon = icon; return this; }
+            public IMenuItem SetIcon(int iconRes) { Icon = iconRes; return this; }
+            public IMenuItem SetIntent(Android.Content.Intent intent) { Intent = intent; return this; }
+            public IMenuItem SetTitle(string title) { Title = title; return this; }
+            public IMenuItem SetVisible(bool visible) { Visible = visible; return this; }
+        }
+    }
+
+    // Menus are built by the host's inflater when it has one.
+    public class MenuInflater : Java.Lang.Object
+    {
+        public static Action<int, IMenu> InflateMenu { get; set; }
+        public void Inflate(int menuRes, IMenu menu) => InflateMenu?.Invoke(menuRes, menu);
+    }
+
+    // Layouts are built by the host's inflater when it has one.
+    public class LayoutInflater : Java.Lang.Object
+    {
+        readonly Context context;
+        LayoutInflater(Context context) { this.context = context; }
+        public static LayoutInflater From(Context context) => new LayoutInflater(context);
+        public View Inflate(int resource, ViewGroup root) => Inflate(resource, root, root != null);
+        public View Inflate(int resource, ViewGroup root, bool attachToRoot)
+        {
+            var view = Android.App.Activity.Inflate?.Invoke(context ?? root?.Context, resource);
+            if (attachToRoot && root != null && view != null) { root.AddView(view); return root; }
+            return view;
+        }
+    }
+
+    public sealed class MotionEvent : Java.Lang.Object
+    {
+        MotionEvent(MotionEventActions action, float x, float y) { ActionMasked = action; this.x = x; this.y = y; }
+        float x, y;
+        public MotionEventActions ActionMasked { get; }
+        public float GetX() => x;
+        public float GetY() => y;
+        public void OffsetLocation(float deltaX, float deltaY) { x += deltaX; y += deltaY; }
+        public static MotionEvent Obtain(long downTime, long eventTime, MotionEventActions action, float x, float y, MetaKeyStates metaState) => new MotionEvent(action, x, y);
+        public static MotionEvent Obtain(MotionEvent other) => new MotionEvent(other.ActionMasked, other.x, other.y);
+    }
+
+    public enum MotionEventActions { Down = 0, Up = 1, Move = 2, Cancel = 3, Outside = 4, PointerDown = 5, PointerUp = 6 }
+
+    [Flags]
+    public enum MetaKeyStates { None = 0 }
+
+    public class KeyEvent : Java.Lang.Object
+    {
+    }
+
+    public enum Keycode { Back = 4, Menu = 82, VolumeUp = 24, VolumeDown = 25 }
+
+    public class GestureDetector : Java.Lang.Object
+    {
+        public interface IOnGestureListener : IJavaObject { }
+    }
+
+    public abstract class OrientationEventListener : Java.Lang.Object
+    {
+        protected OrientationEventListener(Context context) { }
+        public abstract void OnOrientationChanged(int orientation);
     }
 
     public abstract class ViewGroup : View
@@ -51,7 +228,30 @@ namespace Android.Views
         public View GetChildAt(int index) => index >= 0 && index < children.Count ? children[index] : null;
         public virtual void AddView(View child) { children.Add(child); child.Parent = this; }
         public virtual void RemoveView(View child) { children.Remove(child); child.Parent = null; }
+        public virtual bool OnInterceptTouchEvent(MotionEvent ev) => false;
         public virtual void RemoveAllViews() { foreach (var c in children) c.Parent = null; children.Clear(); }
+
+        internal View FindChild(Func<View, View> find)
+        {
+            foreach (var c in children)
+                if (find(c) is View v) return v;
+            return null;
+        }
+
+        public class LayoutParams : Java.Lang.Object
+        {
+            public const int MatchParent = -1, WrapContent = -2;
+            public LayoutParams(int width, int height) { Width = width; Height = height; }
+            public int Width { get; set; }
+            public int Height { get; set; }
+        }
+
+        public class MarginLayoutParams : LayoutParams
+        {
+            public MarginLayoutParams(int width, int height) : base(width, height) { }
+            public int LeftMargin, TopMargin, RightMargin, BottomMargin;
+            public void SetMargins(int left, int top, int right, int bottom) { LeftMargin = left; TopMargin = top; RightMargin = right; BottomMargin = bottom; }
+        }
 
         public override View FindViewById(int id)
         {
@@ -60,6 +260,52 @@ namespace Android.Views
                 if (c.FindViewById(id) is View v) return v;
             return null;
         }
+    }
+
+    [Flags]
+    public enum ScrollAxis { None = 0, Horizontal = 1, Vertical = 2 }
+
+    public enum SurfaceOrientation { Rotation0 = 0, Rotation90 = 1, Rotation180 = 2, Rotation270 = 3 }
+
+    [Flags]
+    public enum GravityFlags { NoGravity = 0, CenterHorizontal = 1, CenterVertical = 16, Center = 17, Top = 48, Bottom = 80, Left = 3, Right = 5, Start = 8388611, End = 8388613 }
+
+    public class Display : Java.Lang.Object
+    {
+        public SurfaceOrientation Rotation { get; set; }
+        public void GetMetrics(Android.Util.DisplayMetrics outMetrics) { }
+    }
+
+    public interface IWindowManager : IJavaObject
+    {
+        Display DefaultDisplay { get; }
+        WindowMetrics CurrentWindowMetrics { get; }
+    }
+
+    public sealed class WindowMetrics : Java.Lang.Object
+    {
+        public Android.Graphics.Rect Bounds { get; } = new Android.Graphics.Rect();
+        public WindowInsets WindowInsets { get; } = new WindowInsets();
+    }
+
+    public sealed class WindowInsets : Java.Lang.Object
+    {
+        public Android.Graphics.Insets GetInsetsIgnoringVisibility(int typeMask) => new Android.Graphics.Insets();
+        public static class Type
+        {
+            public static int SystemBars() => 7;
+        }
+    }
+
+    public class ViewConfiguration : Java.Lang.Object
+    {
+        public bool HasPermanentMenuKey { get; set; }
+        public static ViewConfiguration Get(Context context) => new ViewConfiguration();
+    }
+
+    public class KeyCharacterMap : Java.Lang.Object
+    {
+        public static bool DeviceHasKey(Keycode keyCode) => true;
     }
 
     public enum ViewStates { Visible = 0, Invisible = 4, Gone = 8 }
@@ -85,6 +331,11 @@ namespace Android.Views
         public int NavigationBarColor { get; private set; }
         public View DecorView { get; } = new View(null);
         public void AddFlags(WindowManagerFlags flags) => Flags |= flags;
+        public void SetFlags(WindowManagerFlags flags, WindowManagerFlags mask) => Flags = (Flags & ~mask) | (flags & mask);
+        public GravityFlags Gravity { get; private set; }
+        public void SetGravity(GravityFlags gravity) => Gravity = gravity;
+        public Android.Graphics.Drawables.Drawable BackgroundDrawable { get; private set; }
+        public void SetBackgroundDrawable(Android.Graphics.Drawables.Drawable drawable) => BackgroundDrawable = drawable;
         public void ClearFlags(WindowManagerFlags flags) => Flags &= ~flags;
         public void SetStatusBarColor(Android.Graphics.Color color) => StatusBarColor = color.ToArgb();
         public void SetNavigationBarColor(Android.Graphics.Color color) => NavigationBarColor = color.ToArgb();
@@ -114,4 +365,13 @@ namespace Android.Views.InputMethods
 
     [System.Flags]
     public enum ShowFlags { Implicit = 1, Forced = 2 }
+}
+
+namespace Android.Views.InputMethods
+{
+    public class EditorInfo : Java.Lang.Object
+    {
+    }
+
+    public interface IInputConnection : Android.Runtime.IJavaObject { }
 }

@@ -9,11 +9,51 @@ namespace AndroidX.AppCompat.App
     {
         public AppCompatActivity() { }
         protected AppCompatActivity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+
+        public ActionBar SupportActionBar { get; private set; }
+        public void SetSupportActionBar(AndroidX.AppCompat.Widget.Toolbar toolbar) => SupportActionBar = new ActionBar();
+        public AndroidX.AppCompat.View.ActionMode StartSupportActionMode(AndroidX.AppCompat.View.ActionMode.ICallback callback) => new AndroidX.AppCompat.View.ActionMode(callback);
+    }
+
+    public class ActionBar : Java.Lang.Object
+    {
+        public bool DisplayUseLogoEnabled { get; private set; }
+        public bool DisplayHomeAsUpEnabled { get; private set; }
+        public bool DisplayShowTitleEnabled { get; private set; }
+        public void SetDisplayUseLogoEnabled(bool useLogo) => DisplayUseLogoEnabled = useLogo;
+        public void SetDisplayHomeAsUpEnabled(bool showHomeAsUp) => DisplayHomeAsUpEnabled = showHomeAsUp;
+        public void SetDisplayShowTitleEnabled(bool showTitle) => DisplayShowTitleEnabled = showTitle;
+    }
+}
+
+namespace AndroidX.AppCompat.View
+{
+    // An action mode holds its title and menu until it is finished.
+    public class ActionMode : Java.Lang.Object
+    {
+        readonly ICallback callback;
+        public ActionMode(ICallback callback) { this.callback = callback; }
+        public string Title { get; set; }
+        public Android.Views.MenuInflater MenuInflater { get; } = new Android.Views.MenuInflater();
+        public bool Finished { get; private set; }
+        public void Finish() => Finished = true;
+        public interface ICallback : IJavaObject { }
     }
 }
 
 namespace AndroidX.AppCompat.Widget
 {
+    public class AppCompatCheckBox : Android.Widget.CheckBox
+    {
+        public AppCompatCheckBox(Context context) : base(context) { }
+        public AppCompatCheckBox(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+
+    public class PopupMenu : Java.Lang.Object
+    {
+        public interface IOnMenuItemClickListener : IJavaObject { }
+    }
+
     public class AppCompatButton : Android.Widget.Button
     {
         protected AppCompatButton(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
@@ -30,6 +70,7 @@ namespace AndroidX.AppCompat.Widget
 
     public class Toolbar : Android.Views.ViewGroup
     {
+        public int PopupTheme { get; set; }
         protected Toolbar(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public Toolbar(Context context) : base(context) { }
         public Toolbar(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }

@@ -1,5 +1,6 @@
 // Stand-in for AndroidX.Core (androidx.core) of the AndroidX bindings.
 using System;
+using System.Collections.Generic;
 using Android.App;
 using Android.Content;
 
@@ -8,10 +9,16 @@ namespace AndroidX.Core.Content
     public class ContextCompat : Java.Lang.Object
     {
         public static int GetColor(Context context, int id) => Android.Content.Res.Resources.Colors.TryGetValue(id, out var c) ? c : 0;
+        public static Android.Content.Res.ColorStateList GetColorStateList(Context context, int id) => Android.Content.Res.ColorStateList.ValueOf(new Android.Graphics.Color(GetColor(context, id)));
+        // Permissions granted to the app, as the host grants them.
+        public static HashSet<string> Granted { get; } = new HashSet<string>();
+        public static Android.Content.PM.Permission CheckSelfPermission(Context context, string permission)
+            => Granted.Contains(permission) ? Android.Content.PM.Permission.Granted : Android.Content.PM.Permission.Denied;
     }
 
     public class FileProvider : ContentProvider
     {
+        public static Android.Net.Uri GetUriForFile(Context context, string authority, Java.IO.File file) => Android.Net.Uri.Parse($"content://{authority}{file.AbsolutePath}");
     }
 
     public abstract class ContentProvider : Java.Lang.Object { }
@@ -21,20 +28,59 @@ namespace AndroidX.Core.App
 {
     public class ActivityCompat : AndroidX.Core.Content.ContextCompat
     {
+        // Permission requests made, in order, for the host to answer through OnRequestPermissionsResult.
+        public static List<string[]> Requested { get; } = new List<string[]>();
+        public static void RequestPermissions(Android.App.Activity activity, string[] permissions, int requestCode) { lock (Requested) Requested.Add(permissions); }
+        public static bool ShouldShowRequestPermissionRationale(Android.App.Activity activity, string permission) => false;
     }
 
     public class NotificationCompat : Java.Lang.Object
     {
+        // A builder holds what is set on it; Build gives a notification with the same values.
         public class Builder : Java.Lang.Object
         {
+            readonly Notification notification = new Notification();
             public Builder(Context context) { }
-            public Builder(Context context, string channelId) { ChannelId = channelId; }
-            public string ChannelId { get; }
+            public Builder(Context context, string channelId) { notification.ChannelId = channelId; }
+            Builder Set(System.Action<Notification> set) { set(notification); return this; }
+            public Builder SetContentTitle(string title) => Set(n => n.Title = title);
+            public Builder SetContentText(string text) => Set(n => n.Text = text);
+            public Builder SetContentIntent(PendingIntent intent) => Set(n => n.ContentIntent = intent);
+            public Builder SetSmallIcon(int icon) => Set(n => n.Icon = icon);
+            public Builder SetLargeIcon(Android.Graphics.Bitmap icon) => Set(n => n.LargeIcon = icon);
+            public Builder SetAutoCancel(bool autoCancel) => Set(n => n.AutoCancel = autoCancel);
+            public Builder SetOnlyAlertOnce(bool onlyAlertOnce) => Set(n => n.OnlyAlertOnce = onlyAlertOnce);
+            public Builder SetCategory(string category) => Set(n => n.Category = category);
+            public Builder SetPriority(int priority) => Set(n => n.Priority = priority);
+            public Builder SetVisibility(int visibility) => Set(n => n.Visibility = visibility);
+            public Builder SetDefaults(int defaults) => Set(n => n.Defaults = defaults);
+            public Builder SetSound(Android.Net.Uri sound) => Set(n => n.Sound = sound);
+            public Builder SetNumber(int number) => Set(n => n.Number = number);
+            public Builder SetWhen(long when) => Set(n => n.When = when);
+            public Builder SetProgress(int max, int progress, bool indeterminate) => Set(n => { n.ProgressMax = max; n.Progress = progress; });
+            public Builder SetStyle(Style style) => Set(n => n.Style = style);
+            public Builder AddAction(Action action) => Set(n => n.Actions.Add(action));
+            public Notification Build() => notification;
         }
 
-        public abstract class Style : Java.Lang.Object { }
-        public class BigTextStyle : Style { }
-        public class InboxStyle : Style { }
+        public abstract class Style : Java.Lang.Object
+        {
+            public string SummaryText { get; protected set; }
+        }
+
+        public class BigTextStyle : Style
+        {
+            public string Text { get; private set; }
+            public BigTextStyle BigText(string text) { Text = text; return this; }
+            public BigTextStyle SetSummaryText(string text) { SummaryText = text; return this; }
+        }
+
+        public class InboxStyle : Style
+        {
+            public System.Collections.Generic.List<string> Lines { get; } = new System.Collections.Generic.List<string>();
+            public InboxStyle AddLine(string line) { Lines.Add(line); return this; }
+            public InboxStyle SetSummaryText(string text) { SummaryText = text; return this; }
+        }
 
         public class Action : Java.Lang.Object
         {
@@ -42,23 +88,45 @@ namespace AndroidX.Core.App
             public int Icon { get; }
             public string Title { get; }
             public PendingIntent Intent { get; }
+            public RemoteInput RemoteInput { get; private set; }
 
             public sealed class Builder : Java.Lang.Object
             {
+                readonly Action action;
+                public Builder(int icon, string title, PendingIntent intent) { action = new Action(icon, title, intent); }
+                public Builder AddRemoteInput(RemoteInput remoteInput) { action.RemoteInput = remoteInput; return this; }
+                public Action Build() => action;
             }
         }
     }
 
-    public sealed class NotificationManagerCompat : Java.Lang.Object
+    public class ShareCompat : Java.Lang.Object
     {
-        public static NotificationManagerCompat From(Context context) => new NotificationManagerCompat();
     }
 
+    // The notifications shown, by id.
+    public sealed class NotificationManagerCompat : Java.Lang.Object
+    {
+        static readonly NotificationManagerCompat instance = new NotificationManagerCompat();
+        public static NotificationManagerCompat From(Context context) => instance;
+        public System.Collections.Generic.Dictionary<int, Notification> Shown { get; } = new System.Collections.Generic.Dictionary<int, Notification>();
+        public void Notify(int id, Notification notification) { lock (Shown) Shown[id] = notification; }
+        public void Cancel(int id) { lock (Shown) Shown.Remove(id); }
+    }
+
+    // The reply typed into a notification travels in the intent's extras under the result key.
     public sealed class RemoteInput : Java.Lang.Object
     {
+        public string ResultKey { get; private set; }
+        public string Label { get; private set; }
+        public static Android.OS.Bundle GetResultsFromIntent(Intent intent) => intent?.GetBundleExtra("android.remoteinput.resultsData");
+
         public sealed class Builder : Java.Lang.Object
         {
-            public Builder(string resultKey) { }
+            readonly RemoteInput input = new RemoteInput();
+            public Builder(string resultKey) { input.ResultKey = resultKey; }
+            public Builder SetLabel(string label) { input.Label = label; return this; }
+            public RemoteInput Build() => input;
         }
     }
 }
@@ -68,5 +136,46 @@ namespace AndroidX.Core.Provider
     public sealed class FontRequest : Java.Lang.Object
     {
         public FontRequest(string providerAuthority, string providerPackage, string query, int certificates) { }
+    }
+}
+
+namespace AndroidX.Core.Content.Resources
+{
+    public static class ResourcesCompat
+    {
+    }
+}
+
+namespace AndroidX.Core.View
+{
+    public class GestureDetectorCompat : Java.Lang.Object
+    {
+    }
+
+    public interface INestedScrollingChild : Android.Runtime.IJavaObject { }
+
+    public class NestedScrollingChildHelper : Java.Lang.Object
+    {
+        public NestedScrollingChildHelper(Android.Views.View view) { }
+    }
+}
+
+namespace AndroidX.Core.View.InputMethod
+{
+    public static class InputConnectionCompat
+    {
+        public interface IOnCommitContentListener : Android.Runtime.IJavaObject { }
+    }
+
+    public class InputContentInfoCompat : Java.Lang.Object
+    {
+    }
+}
+
+namespace AndroidX.Core.Widget
+{
+    public class NestedScrollView : Android.Widget.FrameLayout
+    {
+        public NestedScrollView(Context context) : base(context) { }
     }
 }

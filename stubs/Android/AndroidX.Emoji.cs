@@ -17,3 +17,18 @@ namespace AndroidX.Emoji.Text
         public FontRequestEmojiCompatConfig(Context context, AndroidX.Core.Provider.FontRequest request) { }
     }
 }
+
+namespace AndroidX.Emoji.Widget
+{
+    public class EmojiTextView : Android.Widget.TextView
+    {
+        public EmojiTextView(Context context) : base(context) { }
+        public EmojiTextView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+
+    public class EmojiEditText : Android.Widget.EditText
+    {
+        public EmojiEditText(Context context) : base(context) { }
+        public EmojiEditText(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+}

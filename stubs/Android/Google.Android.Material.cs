@@ -26,3 +26,16 @@ namespace Google.Android.Material.Tabs
         public TabLayout(Context context) : base(context) { }
     }
 }
+
+namespace Google.Android.Material.AppBar
+{
+    public class AppBarLayout : global::Android.Widget.LinearLayout
+    {
+        public AppBarLayout(Context context) : base(context) { }
+
+        public interface IOnOffsetChangedListener : IJavaObject
+        {
+            void OnOffsetChanged(AppBarLayout appBarLayout, int verticalOffset);
+        }
+    }
+}

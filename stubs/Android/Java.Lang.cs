@@ -70,6 +70,11 @@ namespace Java.Lang
 
     public interface IComparable : IJavaObject { }
 
+    public interface IRunnable : IJavaObject
+    {
+        void Run();
+    }
+
     public sealed class Character : Object { }
 
     public interface ICharSequence : IJavaObject { }
@@ -89,6 +94,26 @@ namespace Java.Lang
         public IntPtr Handle => IntPtr.Zero;
         public void Dispose() { }
     }
+
+    public class Exception : Throwable
+    {
+        public Exception() { }
+        public Exception(string message) : base(message) { }
+    }
+
+    public class RuntimeException : Exception
+    {
+        public RuntimeException() { }
+        public RuntimeException(string message) : base(message) { }
+    }
+
+    public class IllegalArgumentException : RuntimeException
+    {
+        public IllegalArgumentException() { }
+        public IllegalArgumentException(string message) : base(message) { }
+    }
+
+    public class NoSuchFieldException : Exception { }
 
     public class Thread : Object
     {
@@ -110,6 +135,17 @@ namespace Java.Lang
     {
         public Class(Type type) { Name = type.FullName; }
         public string Name { get; }
+        // No Java fields can be reached here.
+        public Java.Lang.Reflect.Field GetDeclaredField(string name) => throw new NoSuchFieldException();
         public static Class FromType(Type type) => new Class(type);
+    }
+}
+
+namespace Java.Lang.Reflect
+{
+    public sealed class Field : Java.Lang.Object
+    {
+        public bool Accessible { get; set; }
+        public Java.Lang.Object Get(Java.Lang.Object obj) => null;
     }
 }

@@ -57,9 +57,11 @@ namespace Org.Webrtc
 
     public class MediaStreamTrack : Java.Lang.Object
     {
+        bool enabled = true;
         public MediaStreamTrack(string id) { Id = id; }
         public string Id { get; }
-        public bool Enabled { get; set; } = true;
+        public bool Enabled() => enabled;
+        public bool SetEnabled(bool enable) { enabled = enable; return true; }
     }
 
     public class VideoTrack : MediaStreamTrack
@@ -76,7 +78,13 @@ namespace Org.Webrtc
     }
 
     public class MediaSource : Java.Lang.Object { }
-    public class VideoSource : MediaSource { }
+    public class VideoSource : MediaSource
+    {
+        public ICapturerObserver CapturerObserver { get; } = new Observer();
+        sealed class Observer : Java.Lang.Object, ICapturerObserver { }
+    }
+
+    public interface ICapturerObserver : Android.Runtime.IJavaObject { }
     public class AudioSource : MediaSource { }
 
     public class MediaStream : Java.Lang.Object
@@ -136,12 +144,55 @@ namespace Org.Webrtc
     {
         public SurfaceViewRenderer(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
         public RendererCommon.ScalingType ScalingType { get; private set; }
+        public bool Mirror { get; private set; }
+        public void SetMirror(bool mirror) => Mirror = mirror;
+        public void Release() { }
         public void SetScalingType(RendererCommon.ScalingType scalingType) => ScalingType = scalingType;
     }
 
     public static class RendererCommon
     {
         public enum ScalingType { ScaleAspectFit, ScaleAspectFill, ScaleAspectBalanced }
+    }
+
+    // No cameras here: enumerators list no devices.
+    public interface ICameraEnumerator : Android.Runtime.IJavaObject
+    {
+        string[] GetDeviceNames();
+        bool IsFrontFacing(string deviceName);
+        ICameraVideoCapturer CreateCapturer(string deviceName, Java.Lang.Object eventsHandler);
+    }
+
+    public class Camera1Enumerator : Java.Lang.Object, ICameraEnumerator
+    {
+        public Camera1Enumerator(bool captureToTexture) { }
+        public string[] GetDeviceNames() => System.Array.Empty<string>();
+        public bool IsFrontFacing(string deviceName) => false;
+        public ICameraVideoCapturer CreateCapturer(string deviceName, Java.Lang.Object eventsHandler) => null;
+    }
+
+    public class Camera2Enumerator : Java.Lang.Object, ICameraEnumerator
+    {
+        public Camera2Enumerator(Context context) { }
+        public static bool IsSupported(Context context) => false;
+        public string[] GetDeviceNames() => System.Array.Empty<string>();
+        public bool IsFrontFacing(string deviceName) => false;
+        public ICameraVideoCapturer CreateCapturer(string deviceName, Java.Lang.Object eventsHandler) => null;
+    }
+
+    // A camera capturer holds whether it captures and at what size.
+    public interface ICameraVideoCapturer : Android.Runtime.IJavaObject
+    {
+        void Initialize(SurfaceTextureHelper surfaceTextureHelper, Context applicationContext, ICapturerObserver capturerObserver);
+        void StartCapture(int width, int height, int framerate);
+        void StopCapture();
+        void SwitchCamera(ICameraVideoCapturerCameraSwitchHandler switchEventsHandler);
+    }
+
+    public interface ICameraVideoCapturerCameraSwitchHandler : Android.Runtime.IJavaObject
+    {
+        void OnCameraSwitchDone(bool isFrontCamera);
+        void OnCameraSwitchError(string errorDescription);
     }
 
     public class PeerConnectionFactory : Java.Lang.Object

@@ -6,6 +6,10 @@ using System.Threading.Tasks;
 
 namespace Xamarin.Essentials
 {
+    public class FeatureNotSupportedException : NotSupportedException { }
+    public class FeatureNotEnabledException : InvalidOperationException { }
+    public class PermissionException : UnauthorizedAccessException { }
+
     public static class Platform
     {
         public static Android.App.Application Application { get; private set; }

@@ -41,6 +41,7 @@ using Debug = System.Diagnostics.Debug;
 using Bitmap = Android.Graphics.Bitmap;
 using File = System.IO.File;
 using Path = System.IO.Path;
+using Stream = System.IO.Stream;
 using Environment = Android.OS.Environment;
 using HttpClientHandler = System.Net.Http.HttpClientHandler;
 using HttpClient = System.Net.Http.HttpClient;

@@ -14,6 +14,8 @@ namespace Torrobex.Communication
         Offline,
         ClientError,
         SelfOffline,
-        NoGroupMember
+        NoGroupMember,
+        NotInFriendsList,
+        NoConnection
     }
 }

@@ -816,7 +816,7 @@ namespace Torrobex.Communication
                     const RequestType sendType = RequestType.GenerateVerificationCode;
                     var parameters = new Dictionary<string, object>
                         {
-                            { mode == AuthMode.Mail ? "Mail" : "Phone", authToVerify },
+                            { mode == AuthMode.EMail ? "Mail" : "Phone", authToVerify },
                             { "Language", Thread.CurrentThread.CurrentCulture.TwoLetterISOLanguageName },
                         };
                     var request = CreateSendRequest(waitId, sendType, parameters);
@@ -1714,7 +1714,7 @@ namespace Torrobex.Communication
                 post.Id = friendId;
                 if (Rtc.GetPeer(users, PeerType.Data) is DataPeer dataPeer)
                 {
-                    var send = await dataPeer.SendMessage(RtcDataType.NewPost, new RtcPosts { NewPosts = new() { post } }).ConfigureAwait(false);
+                    var send = await dataPeer.SendMessage(RtcDataType.PostMessage, new RtcPosts { NewPosts = new() { post } }).ConfigureAwait(false);
                     if (send)
                     {
                         needCall = false;

@@ -127,7 +127,7 @@ namespace Torrobex.Communication
                     if (dataPeer != null)
                     {
                         var sendResult = await dataPeer.SendMessage(
-                            RtcDataType.Message, CreateChatMessageToSend(new() { messageToSend[friendId] })).ConfigureAwait(false);
+                            RtcDataType.ChatMessage, CreateChatMessageToSend(new() { messageToSend[friendId] })).ConfigureAwait(false);
 
                         // A failed send drops the data peer, so the call below opens a new
                         // connection.

@@ -1048,7 +1048,7 @@ namespace Torrobex.Communication
                         var save = await SettingsDb.GetGlobalBoolValueAsync(SettingsDb.SAVERECEIVEDTOALBUM, false);
                         if (save)
                         {
-                            await ifUIHelper.CopyToGallery(targetFilename, media.Original, receivedMessage.Type.MessageToMediaType())
+                            await ifUIHelper.CopyToGallery(targetFilename, media.Original, MediaHelper.MessageToMediaType(receivedMessage.Type))
                                 .ConfigureAwait(false);
                         }
                     }

@@ -108,7 +108,7 @@ namespace Torrobex.Communication
                     using NetworkInfo activeConnection = connectivityManager.ActiveNetworkInfo;
                     // Roaming is read from the active network info. Within this branch, Essentials
                     // reports cellular.
-                    state = activeConnection.IsRoaming ? ConnectState.Roaming : ConnectState.Cell;
+                    state = activeConnection.IsRoaming ? ConnectState.Roaming : ConnectState.MobileData;
                 }
             }
 

@@ -51,7 +51,7 @@ namespace Torrobex.Communication
 
             private async void SendNotAFriendOrNotAllowedClient(PeerUsers users, PeerType type)
             {
-                _ = await SendSignalMessage(users.FriendId, users.UserId, type == PeerType.Control ? RtcType.DesktopNotAllowed : RtcType.NotInFriendList, type, type == PeerType.Control ? TargetTypes.Web : TargetTypes.App, null, false).ConfigureAwait(false);
+                _ = await SendSignalMessage(users.FriendId, users.UserId, type == PeerType.Control ? RtcType.NotAllowedClient : RtcType.NotInFriendList, type, type == PeerType.Control ? TargetTypes.Web : TargetTypes.App, null, false).ConfigureAwait(false);
             }
 
             private async void SendDisconnectToFriend(PeerUsers users, TargetTypes targetType, PeerType callType)

@@ -43,7 +43,10 @@ namespace Torrobex.Communication
         Ad = 10,
 
         [ObfuscationAttribute(Exclude = true)]
-        File = 11
+        File = 11,
+
+        [ObfuscationAttribute(Exclude = true)]
+        Download = 12
     }
 
     /// <summary>
@@ -149,7 +152,13 @@ namespace Torrobex.Communication
         SendFeedback = 21,
 
         [ObfuscationAttribute(Exclude = true)]
-        ConnectDesktop = 22
+        ConnectDesktop = 22,
+
+        // The same requests under the names the callers use; the server takes either.
+        GetInvite = 17,
+        GetInviteLinkAndText = 18,
+        InvokeRemoveInvites = 4,
+        SignalOffline = 19
     }
 
     /// <summary>

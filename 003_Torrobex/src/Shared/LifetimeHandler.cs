@@ -46,7 +46,7 @@ namespace Torrobex.Shared
 
             int currentLifeTime;
             // If time is starting
-            if (ConversationHelper.GetTimeState(times) == TimeState.NotStarted)
+            if (ConversationHelper.GetTimeState(times) == TimeState.None)
             {
                 // The countdown has not started, so the full lifetime remains.
                 currentLifeTime = lifetime;

@@ -24,6 +24,22 @@ namespace Torrobex.Shared
             this.thisWeekNumber = dtf.Calendar.GetWeekOfYear(DateTime.Today, dtf.CalendarWeekRule, dtf.FirstDayOfWeek);
         }
         /// <summary>
+        /// The group a media item falls in by its time: this week, this month, last month, or its
+        /// month and year.
+        /// </summary>
+        internal string GetSortString(long timeTicks)
+        {
+            var date = new DateTime(timeTicks, DateTimeKind.Utc).ToLocalTime().Date;
+            if (date.Year == today.Year && dtf.Calendar.GetWeekOfYear(date, dtf.CalendarWeekRule, dtf.FirstDayOfWeek) == thisWeekNumber)
+                return thisWeek;
+            if (date.Year == today.Year && date.Month == today.Month)
+                return thisMonth;
+            if (date.Year == lastMonthToday.Year && date.Month == lastMonthToday.Month)
+                return lastMonth;
+            return $"{dtf.GetMonthName(date.Month)} {date.Year}";
+        }
+
+        /// <summary>
         /// Adds a header item the first time a group name appears, then numbers items within that
         /// group starting at 0.
         /// </summary>

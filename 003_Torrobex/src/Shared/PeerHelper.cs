@@ -56,7 +56,7 @@ namespace Torrobex.Shared
                 case RtcDataType.ChatRead:
                     message = new RtcTimeSync() { LastTicks = ticks, GroupId = groupId };
                     break;
-                case RtcDataType.EndCall:
+                case RtcDataType.StopCall:
                 case RtcDataType.RejectCall:
                     message = groupId;
                     break;
@@ -158,7 +158,7 @@ namespace Torrobex.Shared
             foreach (string receipient in Receipients)
             {
 #pragma warning disable CS0612 // Typ oder Element ist veraltet
-                if (await Globals.Client.SendDirect(userId, receipient, RtcDataType.UploadMessage, CommClientHelper.CreateChatMessageToSend(new List<ChatMessage> { messageToSend }, false)).ConfigureAwait(false))
+                if (await Globals.Client.SendDirect(userId, receipient, RtcDataType.ChatMessage, CommClientHelper.CreateChatMessageToSend(new List<ChatMessage> { messageToSend }, false)).ConfigureAwait(false))
 #pragma warning restore CS0612 // Typ oder Element ist veraltet
                 {
                     result = true;
@@ -227,7 +227,7 @@ namespace Torrobex.Shared
         }
         internal void SendVideoState(bool videoEnabled)
         {
-            SendMessageToFriend(videoEnabled ? RtcDataType.VideoEnabled : RtcDataType.VideoDisabled, false);
+            SendMessageToFriend(videoEnabled ? RtcDataType.VideoOn : RtcDataType.VideoOff, false);
         }
         internal void SendStopCall()
         {
@@ -295,7 +295,7 @@ namespace Torrobex.Shared
 
         internal async void SendCall(bool videoEnabled)
         {
-            List<MultiCallResult> result = await SendMessageToFriendAsync(videoEnabled ? RtcDataType.StartCallVideo : RtcDataType.StartCallAudio, false, DateTime.UtcNow.Ticks).ConfigureAwait(false);
+            List<MultiCallResult> result = await SendMessageToFriendAsync(videoEnabled ? RtcDataType.VideoCall : RtcDataType.AudioCall, false, DateTime.UtcNow.Ticks).ConfigureAwait(false);
             // Only a one-to-one call with a failed result raises an error; group results are
             // ignored.
             if (result.Count == 1 && result[0].CallResult != CallResult.Success)

@@ -266,7 +266,7 @@ namespace Torrobex.Shared
 
                                 if (!string.IsNullOrWhiteSpace(contentType) && contentType.StartsWith("image", StringComparison.InvariantCultureIgnoreCase))
                                 {
-                                    result = contentType.EndsWith("gif", StringComparison.InvariantCultureIgnoreCase) ? WebImageType.Gif : WebImageType.Image;
+                                    result = contentType.EndsWith("gif", StringComparison.InvariantCultureIgnoreCase) ? WebImageType.Gif : WebImageType.Picture;
                                 }
                             }
                         }

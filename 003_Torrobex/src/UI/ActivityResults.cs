@@ -27,6 +27,8 @@ namespace Torrobex.UI
         Update = 16,
         Invite = 17,
         AppLock = 18,
-        SaveAs = 19
+        SaveAs = 19,
+        StartActivity = 20,
+        SelectAudioFiles = 21
     }
 }

@@ -74,7 +74,7 @@ namespace Torrobex.UI
             if(Image != null)
             {
                 if (clickableToolbar) { Image.Click += ProfileNameClick; }
-                ifUIHelper.SetProfileImageAsync(Image, friend.Picture, friend.IsGroup ? friend.Broadcast ? UserImageType.Broadcast : UserImageType.Group : UserImageType.Profile_Small, CircleBorder, CircleBorderColor);
+                ifUIHelper.SetProfileImageAsync(Image, friend.Picture, friend.IsGroup ? friend.Broadcast ? UserImageType.Broadcast : UserImageType.Group : UserImageType.User, CircleBorder, CircleBorderColor);
             }
         }
 

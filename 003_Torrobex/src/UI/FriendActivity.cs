@@ -13,7 +13,7 @@ using Torrobex.Data;
 using Torrobex.Resources.Strings;
 using Com.Lilarcor.Cheeseknife;
 using Com.Elretia.Typeface;
-using Com.Elretia.Typeface.GoogleMaterial;
+using static Com.Elretia.Typeface.GoogleMaterial;
 using System;
 using Torrobex.Shared;
 using UI = Torrobex.UI;

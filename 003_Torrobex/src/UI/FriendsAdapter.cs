@@ -10,7 +10,7 @@ using Torrobex.Resources.Strings;
 using Torrobex.Shared;
 using Torrobex.UI;
 using Com.Elretia.Typeface;
-using Com.Elretia.Typeface.GoogleMaterial;
+using static Com.Elretia.Typeface.GoogleMaterial;
 using System.Collections.Generic;
 using Torrobex.Common;
 using Shared = Torrobex.Shared;

@@ -95,7 +95,7 @@ namespace Torrobex.UI
                         Intent groupIntent = new Intent(context, typeof(GroupActivity));
                         groupIntent.PutExtra(ActivityConsts.BROADCAST, broadcast);
 
-                        starter.StartActivityForResult(groupIntent, (int)ActivityResults.InNewChat);
+                        starter.StartActivityForResult(groupIntent, (int)ActivityResults.AddGroup);
                 }
 
                 internal void StartEditGroup(Android.App.Activity starter, string groupId, bool broadcast)
@@ -104,13 +104,13 @@ namespace Torrobex.UI
                         groupIntent.PutExtra(ActivityConsts.GROUPID, groupId);
                         groupIntent.PutExtra(ActivityConsts.BROADCAST, broadcast);
 
-                        starter.StartActivityForResult(groupIntent, (int)ActivityResults.InEditGroup);
+                        starter.StartActivityForResult(groupIntent, (int)ActivityResults.EditGroup);
                 }
 
                 internal void StartMediaList(Android.App.Activity starter, string userId, string friendId)
                 {
                         Intent mediaIntent = CreateCommIntent(userId, friendId, typeof(MediaListActivity));
-                        starter.StartActivityForResult(mediaIntent, (int)ActivityResults.DeleteItem);
+                        starter.StartActivityForResult(mediaIntent, (int)ActivityResults.Gallery);
                 }
 
                 internal void StartGallery(Android.App.Activity starter, string userId, string friendId, GalleryItem selectedItem, bool fromList)
@@ -119,7 +119,7 @@ namespace Torrobex.UI
                         mediaIntent.PutExtra(ActivityConsts.FROMLIST, fromList);
                         mediaIntent.PutExtra(ActivityConsts.SELECTEDFILE, JsonHelper.ConvertToJson<GalleryItem>(selectedItem));
 
-                        starter.StartActivityForResult(mediaIntent, (int)ActivityResults.DeleteItem);
+                        starter.StartActivityForResult(mediaIntent, (int)ActivityResults.Gallery);
                 }
 
                 /// <summary>
@@ -170,7 +170,7 @@ namespace Torrobex.UI
                         Intent postIntent = new Intent(context, typeof(PostActivity));
                         postIntent.PutExtra(ActivityConsts.POSTID, postId);
 
-                        starter.StartActivityForResult(postIntent, (int)ActivityResults.InPostComment);
+                        starter.StartActivityForResult(postIntent, (int)ActivityResults.Post);
                 }
 
                 internal void StartSettings(Android.App.Activity starter, string fragment)
@@ -182,7 +182,7 @@ namespace Torrobex.UI
                                 settingsIntent.PutExtra(ActivityConsts.EXTRASHOWFRAGMENT, fragment);
                         }
 
-                        starter.StartActivityForResult(settingsIntent, (int)ActivityResults.InSettings);
+                        starter.StartActivityForResult(settingsIntent, (int)ActivityResults.Settings);
                 }
 
                 internal Intent CreateShortcutIntent(string userId, string friendId)

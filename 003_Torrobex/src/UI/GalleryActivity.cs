@@ -16,7 +16,6 @@ using Torrobex.Common;
 using Torrobex.Communication;
 using Torrobex.Json;
 using Torrobex.Resources.Strings;
-using Torrobex.Settings;
 using Torrobex.Shared;
 using Com.Elretia.Typeface;
 using ImageViews.Photo;

@@ -11,7 +11,7 @@ using AndroidX.AppCompat.Widget;
 using AndroidX.Lifecycle;
 using AndroidX.RecyclerView.Widget;
 using Com.Lilarcor.Cheeseknife;
-using Com.Elretia.Typeface.GoogleMaterial;
+using static Com.Elretia.Typeface.GoogleMaterial;
 using Torrobex.Common;
 using Torrobex.Communication;
 using Torrobex.Data;

@@ -3,7 +3,7 @@ using Torrobex.Common;
 using Torrobex.Communication;
 using Torrobex.Data;
 using Torrobex.Shared;
-using Com.Elretia.Typeface.GoogleMaterial;
+using static Com.Elretia.Typeface.GoogleMaterial;
 using System.Collections.Generic;
 
 namespace Torrobex.UI

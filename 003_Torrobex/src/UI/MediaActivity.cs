@@ -71,7 +71,7 @@ namespace Torrobex.UI
                 // The rationale text and request code follow the camera when it is missing, and
                 // the microphone otherwise. The answer arrives in OnRequestPermissionsResult.
                 if (permissions.Count > 0)
-                    Common.PermissionsRequests.RequestPermission(this, permissions.ToArray(), !hasCamera ? Torrobex.Resources.Strings.GlobalResources.PermissionVideo : Torrobex.Resources.Strings.GlobalResources.PermissionMicrophone, !hasCamera ? Common.PermissionResults.Camera : Common.PermissionResults.Audio);
+                    Common.PermissionsRequests.RequestPermission(this, permissions.ToArray(), !hasCamera ? Torrobex.Resources.Strings.GlobalResources.PermissionVideo : Torrobex.Resources.Strings.GlobalResources.PermissionMicrophone, !hasCamera ? Common.PermissionResults.Camera : Common.PermissionResults.Microphone);
             }
         }
 

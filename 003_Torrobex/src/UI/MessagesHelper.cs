@@ -1,8 +1,8 @@
 using System;
 using System.Collections.Generic;
 using Android.App;
-using Com.Elretia.Typeface.FontAwesome;
-using Com.Elretia.Typeface.GoogleMaterial;
+using static Com.Elretia.Typeface.FontAwesome;
+using static Com.Elretia.Typeface.GoogleMaterial;
 using Torrobex.Communication;
 using Torrobex.Resources.Strings;
 using Torrobex.Shared;

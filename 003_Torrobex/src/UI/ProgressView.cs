@@ -4,7 +4,7 @@ using Android.Views;
 using Android.Widget;
 using Torrobex.Common;
 using Torrobex.Shared;
-using Com.Elretia.Typeface.FontAwesome;
+using static Com.Elretia.Typeface.FontAwesome;
 using System.Linq;
 
 using Icon = Com.Elretia.Typeface.FontAwesome.Icon;

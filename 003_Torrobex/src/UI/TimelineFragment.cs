@@ -37,7 +37,7 @@ namespace Torrobex.UI
         private PostsOnScrollListener onScrollListner;
         private const string FRIENDSTATE = "FRIENDSTATE";
 
-        private async void DeletePosts()
+        internal async void DeletePosts()
         {
             // Nothing is deleted when nothing is selected. The selection ends either way once a
             // deletion was attempted.

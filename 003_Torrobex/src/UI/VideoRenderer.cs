@@ -1,14 +1,10 @@
 using Android.Content;
 using Android.Util;
 using Org.Webrtc;
+using Torrobex.Communication;
 
 namespace Torrobex.UI
 {
-    /// <summary>
-    /// What a renderer shows: nothing, the local camera, a friend's video or a shared screen.
-    /// </summary>
-    internal enum VideoMode { None, Local, Remote, Share }
-
     /// <summary>
     /// A video view that remembers which stream it shows.
     /// </summary>
@@ -19,5 +15,48 @@ namespace Torrobex.UI
         }
 
         internal VideoMode Mode { get; set; }
+    }
+}
+
+namespace Torrobex.UI
+{
+    /// <summary>
+    /// The renderer that fills the call screen.
+    /// </summary>
+    internal class FullRenderer : VideoRenderer
+    {
+        public FullRenderer(Context context, IAttributeSet attrs) : base(context, attrs)
+        {
+        }
+
+        /// <summary>
+        /// Back to the unzoomed, centred picture.
+        /// </summary>
+        internal void ResetZoom()
+        {
+            ScaleX = ScaleY = 1;
+            TranslationX = TranslationY = 0;
+        }
+    }
+
+    /// <summary>
+    /// A small renderer over the call screen; it keeps the screen size and the navigation bar
+    /// side so that it can be placed clear of the bar.
+    /// </summary>
+    internal class SmallRenderer : VideoRenderer
+    {
+        public SmallRenderer(Context context, IAttributeSet attrs) : base(context, attrs)
+        {
+        }
+
+        internal Common.NavigationBarPositions Orientation { get; private set; }
+
+        internal Common.Dimension Display { get; private set; }
+
+        internal void SetScreenDimensions(Common.NavigationBarPositions orientation, Common.Dimension display)
+        {
+            Orientation = orientation;
+            Display = display;
+        }
     }
 }

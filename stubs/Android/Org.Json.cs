@@ -1,0 +1,7 @@
+// Stand-in for Org.Json (org.json) of Mono.Android.
+namespace Org.Json
+{
+    public class JSONObject : Java.Lang.Object
+    {
+    }
+}
