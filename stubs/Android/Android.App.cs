@@ -13,7 +13,13 @@ namespace Android.App
         protected Fragment(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
     }
 
-    public class Dialog : Java.Lang.Object, Android.Content.IDialogInterface { }
+    public class Dialog : Java.Lang.Object, Android.Content.IDialogInterface
+    {
+        public Dialog() { }
+        public Dialog(Context context) { Context = context; }
+        public Context Context { get; }
+        public Window Window { get; } = new Window();
+    }
 
     public enum Result { Canceled = 0, Ok = -1, FirstUser = 1 }
 
@@ -69,6 +75,7 @@ namespace Android.App
         public virtual void OnRequestPermissionsResult(int requestCode, string[] permissions, Android.Content.PM.Permission[] grantResults) { }
         public virtual void OnConfigurationChanged(Android.Content.Res.Configuration newConfig) { }
         public virtual bool OnKeyUp(Keycode keyCode, KeyEvent e) => false;
+        public virtual bool OnKeyDown(Keycode keyCode, KeyEvent e) => false;
         public virtual void Finish() { IsFinishing = true; }
         public void SetResult(Result resultCode) { }
         public void SetResult(Result resultCode, Intent data) { }
@@ -83,6 +90,13 @@ namespace Android.App
         public T FindViewById<T>(int id) where T : View => FindViewById(id) as T;
         public ActivityManager.TaskDescription TaskDescription { get; private set; }
         public Android.Content.PM.ScreenOrientation RequestedOrientation { get; set; }
+        public string LocalClassName => GetType().FullName;
+        public string Title { get; set; }
+        public bool ShowWhenLocked { get; private set; }
+        public bool TurnScreenOn { get; private set; }
+        public void SetShowWhenLocked(bool showWhenLocked) => ShowWhenLocked = showWhenLocked;
+        public void SetTurnScreenOn(bool turnScreenOn) => TurnScreenOn = turnScreenOn;
+        public void FinishAndRemoveTask() => Finish();
         public int ThemeResId { get; private set; }
         public override void SetTheme(int resid) => ThemeResId = resid;
         public View CurrentFocus => FindFocus(ContentView);
@@ -109,6 +123,7 @@ namespace Android.App
         {
             public ComponentName Service { get; set; }
             public bool Foreground { get; set; }
+            public bool Started { get; set; } = true;
         }
 
         public class TaskDescription : Java.Lang.Object
@@ -295,16 +310,6 @@ namespace Android.App
         public void RequestDismissKeyguard(Activity activity, KeyguardDismissCallback callback) => Locked = false;
 
         public abstract class KeyguardDismissCallback : Java.Lang.Object { }
-    }
-
-    // A task stack holds its intents; its pending intent starts the last one.
-    public sealed class TaskStackBuilder : Java.Lang.Object
-    {
-        readonly List<Intent> intents = new List<Intent>();
-        public static TaskStackBuilder Create(Context context) => new TaskStackBuilder();
-        public TaskStackBuilder AddNextIntentWithParentStack(Intent nextIntent) { intents.Add(nextIntent); return this; }
-        public Intent EditIntentAt(int index) => intents[index];
-        public PendingIntent GetPendingIntent(int requestCode, int flags) => PendingIntent.GetActivity(null, requestCode, intents[intents.Count - 1], (PendingIntentFlags)flags);
     }
 
     [AttributeUsage(AttributeTargets.Class | AttributeTargets.Assembly, AllowMultiple = true)]

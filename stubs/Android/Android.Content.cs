@@ -24,6 +24,7 @@ namespace Android.Content
         public const string BluetoothService = "bluetooth";
         public const string KeyguardService = "keyguard";
         public const string ShortcutService = "shortcut";
+        public const string VibratorManagerService = "vibrator_manager";
 
         public Android.Content.Res.Resources.Theme Theme { get; } = new Android.Content.Res.Resources.Theme();
         public virtual void SetTheme(int resid) { }
@@ -62,6 +63,9 @@ namespace Android.Content
             [AlarmService] = () => new Android.App.AlarmManager(),
             [ActivityService] = () => new Android.App.ActivityManager(),
             [VibratorService] = () => new Android.OS.DeviceVibrator(),
+            [VibratorManagerService] = () => new Android.OS.VibratorManager(),
+            [ShortcutService] = () => new Android.Content.PM.ShortcutManager(),
+            [BluetoothService] = () => new Android.Bluetooth.BluetoothManager(),
         };
         public virtual Java.Lang.Object GetSystemService(string name)
         {
@@ -101,6 +105,22 @@ namespace Android.Content
     }
 
     public interface IDialogInterface : IJavaObject { }
+
+    public class IntentSender : Java.Lang.Object { }
+
+    public interface IDialogInterfaceOnCancelListener : IJavaObject { }
+
+    public class ClipDescription : Java.Lang.Object
+    {
+        readonly string[] mimeTypes;
+        public ClipDescription(string label, string[] mimeTypes) { this.mimeTypes = mimeTypes; }
+        public string[] FilterMimeTypes(string mimeType)
+        {
+            var prefix = mimeType.TrimEnd('*');
+            var result = System.Array.FindAll(mimeTypes, m => mimeType == "*/*" || m.StartsWith(prefix));
+            return result.Length == 0 ? null : result;
+        }
+    }
 
     public class ClipboardManager : Java.Lang.Object
     {
@@ -199,6 +219,7 @@ namespace Android.Content
         public Intent PutExtra(string name, string[] value) => Put(name, value);
         public Intent PutExtra(string name, IParcelable value) => Put(name, value);
         public Intent PutExtra(string name, Bundle value) => Put(name, value);
+        public Intent PutExtras(Intent src) { foreach (var e in src.extras) extras[e.Key] = e.Value; return this; }
         public Intent PutExtras(Bundle extras) { foreach (var k in extras.KeySet()) Put(k, extras.Get(k)); return this; }
 
         public bool HasExtra(string name) => extras.ContainsKey(name);
@@ -213,7 +234,13 @@ namespace Android.Content
         public Bundle GetBundleExtra(string name) => Get<Bundle>(name, null);
         public Java.Lang.Object GetParcelableExtra(string name) => Get<Java.Lang.Object>(name, null);
 
-        public static Intent CreateChooser(Intent target, string title) => new Intent("android.intent.action.CHOOSER").PutExtra("android.intent.extra.INTENT", (IParcelable)null).Put("target", target);
+        public static Intent CreateChooser(Intent target, string title)
+        {
+            var chooser = new Intent("android.intent.action.CHOOSER");
+            chooser.extras["android.intent.extra.INTENT"] = target;
+            chooser.extras["android.intent.extra.TITLE"] = title;
+            return chooser;
+        }
     }
 
     [Flags]
@@ -389,6 +416,35 @@ namespace Android.Content.PM
     }
 
     public class ResolveInfo : Java.Lang.Object { }
+
+    // A shortcut holds what its builder set.
+    public class ShortcutInfo : Java.Lang.Object
+    {
+        public string Id { get; private set; }
+        public Intent Intent { get; private set; }
+        public string ShortLabel { get; private set; }
+        public string LongLabel { get; private set; }
+        public Android.Graphics.Drawables.Icon Icon { get; private set; }
+
+        public class Builder : Java.Lang.Object
+        {
+            readonly ShortcutInfo info = new ShortcutInfo();
+            public Builder(Context context, string id) { info.Id = id; }
+            public Builder SetIntent(Intent intent) { info.Intent = intent; return this; }
+            public Builder SetShortLabel(string shortLabel) { info.ShortLabel = shortLabel; return this; }
+            public Builder SetLongLabel(string longLabel) { info.LongLabel = longLabel; return this; }
+            public Builder SetIcon(Android.Graphics.Drawables.Icon icon) { info.Icon = icon; return this; }
+            public ShortcutInfo Build() => info;
+        }
+    }
+
+    // Holds the shortcuts pinned to the launcher.
+    public class ShortcutManager : Java.Lang.Object
+    {
+        public List<ShortcutInfo> Pinned { get; } = new List<ShortcutInfo>();
+        public bool IsRequestPinShortcutSupported => true;
+        public bool RequestPinShortcut(ShortcutInfo shortcut, Android.Content.IntentSender resultIntent) { Pinned.Add(shortcut); return true; }
+    }
 
     [Flags]
     public enum PackageInfoFlags { Activities = 1, MatchDefaultOnly = 0x10000 }

@@ -176,10 +176,23 @@ namespace Android.Graphics.Drawables
 {
     public abstract class Drawable : Java.Lang.Object { }
 
+    public sealed class ColorDrawable : Drawable
+    {
+        public ColorDrawable(Color color) { Color = color; }
+        public Color Color { get; }
+    }
+
+    public sealed class Icon : Java.Lang.Object
+    {
+        public Bitmap Bitmap { get; private set; }
+        public static Icon CreateWithBitmap(Bitmap bits) => new Icon { Bitmap = bits };
+    }
+
     public class BitmapDrawable : Drawable
     {
         public BitmapDrawable() { }
         public BitmapDrawable(Android.Content.Res.Resources res, Bitmap bitmap) { Bitmap = bitmap; }
+        public BitmapDrawable(Bitmap bitmap) { Bitmap = bitmap; }
         public Bitmap Bitmap { get; protected set; }
     }
 }

@@ -127,3 +127,19 @@ namespace Android.Media
 
     public enum ThumbnailKind { MiniKind = 1, FullScreenKind = 2, MicroKind = 3 }
 }
+
+namespace Android.Media
+{
+    // A recorder holds its settings and whether it records; no sound is taken here.
+    public class MediaRecorder : Java.Lang.Object
+    {
+        public bool Recording { get; private set; }
+        public string OutputFile { get; private set; }
+        public void SetOutputFile(string path) => OutputFile = path;
+        public void Prepare() { }
+        public void Start() => Recording = true;
+        public void Stop() => Recording = false;
+        public void Reset() => Recording = false;
+        public void Release() => Recording = false;
+    }
+}

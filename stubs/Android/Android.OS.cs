@@ -26,6 +26,7 @@ namespace Android.OS
         public void PutInt(string key, int value) => Put(key, value);
         public void PutBoolean(string key, bool value) => Put(key, value);
         public string GetString(string key) => Get(key) as string;
+        public string GetCharSequence(string key) => Get(key)?.ToString();
         public string GetString(string key, string defaultValue) => Get(key) as string ?? defaultValue;
         public int GetInt(string key, int defaultValue = 0) => Get(key) is int i ? i : defaultValue;
         public bool GetBoolean(string key, bool defaultValue = false) => Get(key) is bool b ? b : defaultValue;
@@ -65,6 +66,11 @@ namespace Android.OS
         public void Vibrate(long[] pattern, int repeat) => Pattern = pattern;
         public void Vibrate(VibrationEffect vibe) => Pattern = vibe.Timings;
         public void Cancel() => Pattern = null;
+    }
+
+    public class VibratorManager : Java.Lang.Object
+    {
+        public Vibrator DefaultVibrator { get; } = new DeviceVibrator();
     }
 
     // The device's vibrator; it holds the pattern it plays.

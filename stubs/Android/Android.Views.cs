@@ -25,6 +25,7 @@ namespace Android.Views
         public int BackgroundResource { get; private set; }
         public void SetBackgroundResource(int resid) => BackgroundResource = resid;
         public ViewGroup.LayoutParams LayoutParameters { get; set; } = new ViewGroup.LayoutParams(-1, -2);
+        public int ScrollY { get; set; }
         public float ScaleX { get; set; } = 1;
         public float ScaleY { get; set; } = 1;
         public float TranslationX { get; set; }
@@ -47,6 +48,16 @@ namespace Android.Views
         public IOnSystemUiVisibilityChangeListener SystemUiVisibilityChangeListener { get; private set; }
         public void SetOnSystemUiVisibilityChangeListener(IOnSystemUiVisibilityChangeListener l) => SystemUiVisibilityChangeListener = l;
 
+        public event EventHandler<TouchEventArgs> Touch;
+        public bool DispatchTouch(MotionEvent e) { var args = new TouchEventArgs(true, e); Touch?.Invoke(this, args); return args.Handled; }
+
+        public class TouchEventArgs : EventArgs
+        {
+            public TouchEventArgs(bool handled, MotionEvent e) { Handled = handled; Event = e; }
+            public bool Handled { get; set; }
+            public MotionEvent Event { get; }
+        }
+
         public event EventHandler Click;
         public event EventHandler<LongClickEventArgs> LongClick;
         public bool PerformClick() { Click?.Invoke(this, EventArgs.Empty); return Click != null; }
@@ -54,6 +65,11 @@ namespace Android.Views
 
         public virtual View FindViewById(int id) => Id == id ? this : null;
         public virtual bool OnTouchEvent(MotionEvent e) => false;
+        protected virtual void OnDetachedFromWindow() { }
+        public int MeasuredWidth { get; private set; }
+        public int MeasuredHeight { get; private set; }
+        protected virtual void OnMeasure(int widthMeasureSpec, int heightMeasureSpec) => SetMeasuredDimension(widthMeasureSpec, heightMeasureSpec);
+        protected void SetMeasuredDimension(int measuredWidth, int measuredHeight) { MeasuredWidth = measuredWidth; MeasuredHeight = measuredHeight; }
         public virtual bool NestedScrollingEnabled { get; set; }
         public virtual bool HasNestedScrollingParent => false;
         public virtual bool StartNestedScroll(ScrollAxis axes) => false;
@@ -188,6 +204,8 @@ namespace Android.Views
         MotionEvent(MotionEventActions action, float x, float y) { ActionMasked = action; this.x = x; this.y = y; }
         float x, y;
         public MotionEventActions ActionMasked { get; }
+        public MotionEventActions Action => ActionMasked;
+        public void Recycle() { }
         public float GetX() => x;
         public float GetY() => y;
         public void OffsetLocation(float deltaX, float deltaY) { x += deltaX; y += deltaY; }
@@ -214,6 +232,11 @@ namespace Android.Views
     public abstract class OrientationEventListener : Java.Lang.Object
     {
         protected OrientationEventListener(Context context) { }
+        protected OrientationEventListener(Context context, Android.Hardware.SensorDelay rate) { }
+        public bool Enabled { get; private set; }
+        public bool CanDetectOrientation() => true;
+        public void Enable() => Enabled = true;
+        public void Disable() => Enabled = false;
         public abstract void OnOrientationChanged(int orientation);
     }
 
@@ -344,6 +367,8 @@ namespace Android.Views
     public class ContextThemeWrapper : ContextWrapper
     {
         public ContextThemeWrapper() { }
+        public ContextThemeWrapper(Context context, int themeResId) : base(context) { ThemeResId = themeResId; }
+        public int ThemeResId { get; }
         protected ContextThemeWrapper(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
     }
 
@@ -371,7 +396,21 @@ namespace Android.Views.InputMethods
 {
     public class EditorInfo : Java.Lang.Object
     {
+        public string[] ContentMimeTypes { get; set; }
     }
 
     public interface IInputConnection : Android.Runtime.IJavaObject { }
+}
+
+namespace Android.Views.Animations
+{
+    public class Animation : Java.Lang.Object
+    {
+        public long Duration { get; set; }
+    }
+
+    public static class AnimationUtils
+    {
+        public static Animation LoadAnimation(Context context, int id) => new Animation();
+    }
 }

@@ -7,6 +7,7 @@ namespace Android.Webkit
     {
         public WebView(Context context) : base(context) { }
         public WebView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+        public WebView(Context context, Android.Util.IAttributeSet attrs, int defStyleAttr) : base(context, attrs) { }
     }
 
     public class MimeTypeMap : Java.Lang.Object
@@ -19,5 +20,34 @@ namespace Android.Webkit
             "mp3" => "audio/mpeg", "m4a" => "audio/mp4", "pdf" => "application/pdf", "txt" => "text/plain",
             _ => null,
         };
+    }
+}
+
+namespace Android.Webkit
+{
+    public interface IValueCallback : Android.Runtime.IJavaObject
+    {
+        void OnReceiveValue(Java.Lang.Object value);
+    }
+
+    public interface IWebResourceRequest : Android.Runtime.IJavaObject
+    {
+        Android.Net.Uri Url { get; }
+    }
+
+    public class WebViewClient : Java.Lang.Object
+    {
+        public virtual bool ShouldOverrideUrlLoading(WebView view, IWebResourceRequest request) => false;
+        public virtual void OnPageFinished(WebView view, string url) { }
+    }
+
+    public class WebChromeClient : Java.Lang.Object
+    {
+        public virtual bool OnShowFileChooser(WebView webView, IValueCallback filePathCallback, FileChooserParams fileChooserParams) => false;
+
+        public abstract class FileChooserParams : Java.Lang.Object
+        {
+            public abstract Android.Content.Intent CreateIntent();
+        }
     }
 }

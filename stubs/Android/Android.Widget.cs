@@ -11,6 +11,12 @@ namespace Android.Widget
         protected FrameLayout(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public FrameLayout(Context context) : base(context) { }
         public FrameLayout(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+
+        public new class LayoutParams : MarginLayoutParams
+        {
+            public LayoutParams(int width, int height) : base(width, height) { }
+            public GravityFlags Gravity { get; set; }
+        }
     }
 
     public class RelativeLayout : ViewGroup
@@ -24,6 +30,14 @@ namespace Android.Widget
         protected LinearLayout(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public LinearLayout(Context context) : base(context) { }
         public LinearLayout(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+        public GravityFlags Gravity { get; private set; }
+        public void SetGravity(GravityFlags gravity) => Gravity = gravity;
+
+        public new class LayoutParams : MarginLayoutParams
+        {
+            public LayoutParams(int width, int height) : base(width, height) { }
+            public float Weight { get; set; }
+        }
     }
 
     public class TextView : View
@@ -33,6 +47,15 @@ namespace Android.Widget
         public TextView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
 
         public virtual string Text { get; set; } = string.Empty;
+        public string Hint { get; set; }
+        public Java.Lang.ICharSequence TextFormatted { get => new Java.Lang.String(Text); set => Text = value?.ToString(); }
+        public Android.Text.Method.IMovementMethod MovementMethod { get; set; }
+        public int TextColor { get; private set; }
+        public void SetTextColor(Android.Graphics.Color color) => TextColor = color.ToArgb();
+        public Android.Graphics.Drawables.Drawable[] CompoundDrawables { get; private set; } = new Android.Graphics.Drawables.Drawable[4];
+        public void SetCompoundDrawablesWithIntrinsicBounds(Android.Graphics.Drawables.Drawable left, Android.Graphics.Drawables.Drawable top, Android.Graphics.Drawables.Drawable right, Android.Graphics.Drawables.Drawable bottom)
+            => CompoundDrawables = new[] { left, top, right, bottom };
+        public Android.Views.GravityFlags Gravity { get; set; }
         public virtual Android.Views.InputMethods.IInputConnection OnCreateInputConnection(Android.Views.InputMethods.EditorInfo outAttrs) => null;
     }
 
@@ -58,6 +81,7 @@ namespace Android.Widget
 
         public Android.Graphics.Drawables.Drawable Drawable { get; private set; }
         public void SetImageDrawable(Android.Graphics.Drawables.Drawable drawable) => Drawable = drawable;
+        public void SetImageBitmap(Android.Graphics.Bitmap bm) => Drawable = new Android.Graphics.Drawables.BitmapDrawable(bm);
     }
 }
 
@@ -75,7 +99,19 @@ namespace Android.Widget
         protected CompoundButton(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         protected CompoundButton(Context context) : base(context) { }
         protected CompoundButton(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
-        public bool Checked { get; set; }
+        bool isChecked;
+        public bool Checked
+        {
+            get => isChecked;
+            set { if (isChecked == value) return; isChecked = value; CheckedChange?.Invoke(this, new CheckedChangeEventArgs(value)); }
+        }
+        public event EventHandler<CheckedChangeEventArgs> CheckedChange;
+
+        public class CheckedChangeEventArgs : EventArgs
+        {
+            public CheckedChangeEventArgs(bool isChecked) { IsChecked = isChecked; }
+            public bool IsChecked { get; }
+        }
     }
 
     public class CheckBox : CompoundButton
@@ -86,6 +122,8 @@ namespace Android.Widget
 
     public class ToggleButton : CompoundButton
     {
+        public string TextOn { get; set; }
+        public string TextOff { get; set; }
         public ToggleButton(Context context) : base(context) { }
         public ToggleButton(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
     }
@@ -98,21 +136,113 @@ namespace Android.Widget
     public class DatePicker : FrameLayout
     {
         public DatePicker(Context context) : base(context) { }
+        public DateTime DateTime { get; set; } = DateTime.Today;
     }
 
+    // A popup menu holds its menu and whether it is shown.
     public class PopupMenu : Java.Lang.Object
     {
+        public PopupMenu(Context context, Android.Views.View anchor) { Anchor = anchor; }
+        public Android.Views.View Anchor { get; }
+        public Android.Views.IMenu Menu { get; } = new Android.Views.Menu();
+        public bool Shown { get; private set; }
+        IOnMenuItemClickListener listener;
+        public void Inflate(int menuRes) => Android.Views.MenuInflater.InflateMenu?.Invoke(menuRes, Menu);
+        public void SetOnMenuItemClickListener(IOnMenuItemClickListener listener) => this.listener = listener;
+        public void Show() => Shown = true;
         public interface IOnMenuItemClickListener : IJavaObject { }
     }
 
-    public class VideoView : View
+    // A video view holds its source and whether it plays; nothing is decoded here.
+    // A progress bar holds its progress and range.
+    public class ProgressBar : View
+    {
+        public ProgressBar(Context context) : base(context) { }
+        public ProgressBar(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+        public int Max { get; set; } = 100;
+        public int Progress { get; set; }
+        public bool Indeterminate { get; set; }
+    }
+
+    public class VideoView : View, MediaController.IMediaPlayerControl
     {
         public VideoView(Context context) : base(context) { }
         public VideoView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+        public Android.Net.Uri VideoUri { get; private set; }
+        public bool IsPlaying { get; private set; }
+        public MediaController MediaController { get; private set; }
+        Android.Media.MediaPlayer.IOnCompletionListener completion;
+        Android.Media.MediaPlayer.IOnPreparedListener prepared;
+        public void SetVideoURI(Android.Net.Uri uri) => VideoUri = uri;
+        public void SetMediaController(MediaController controller) => MediaController = controller;
+        public void SetOnCompletionListener(Android.Media.MediaPlayer.IOnCompletionListener l) => completion = l;
+        public void SetOnPreparedListener(Android.Media.MediaPlayer.IOnPreparedListener l) => prepared = l;
+        public void Start() => IsPlaying = true;
+        public void StopPlayback() => IsPlaying = false;
     }
 
+    // A media controller holds its anchor, player and whether it is shown.
     public class MediaController : FrameLayout
     {
         public MediaController(Context context) : base(context) { }
+        public bool IsShowing { get; private set; }
+        public View Anchor { get; private set; }
+        public IMediaPlayerControl Player { get; private set; }
+        public void SetAnchorView(View view) => Anchor = view;
+        public void SetMediaPlayer(IMediaPlayerControl player) => Player = player;
+        public void Show(int timeout) => IsShowing = true;
+        public void Hide() => IsShowing = false;
+
+        public interface IMediaPlayerControl : IJavaObject { }
+    }
+}
+
+namespace Android.Widget
+{
+    public abstract class AdapterView : ViewGroup
+    {
+        protected AdapterView(Context context) : base(context) { }
+
+        public class ItemClickEventArgs : EventArgs
+        {
+            public ItemClickEventArgs(AdapterView parent, View view, int position, long id) { Parent = parent; View = view; Position = position; Id = id; }
+            public AdapterView Parent { get; }
+            public View View { get; }
+            public int Position { get; }
+            public long Id { get; }
+        }
+    }
+
+    public abstract class BaseAdapter : Java.Lang.Object
+    {
+        public abstract int Count { get; }
+        public abstract Java.Lang.Object GetItem(int position);
+        public abstract long GetItemId(int position);
+        public abstract View GetView(int position, View convertView, ViewGroup parent);
+        public int Changes { get; private set; }
+        public void NotifyDataSetChanged() => Changes++;
+    }
+
+    // A seek bar holds its progress and range.
+    public class SeekBar : View
+    {
+        public SeekBar(Context context) : base(context) { }
+        public SeekBar(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+        int progress;
+        public int Max { get; set; } = 100;
+        public int Progress
+        {
+            get => progress;
+            set { progress = value; ProgressChanged?.Invoke(this, new ProgressChangedEventArgs(this, value, false)); }
+        }
+        public event EventHandler<ProgressChangedEventArgs> ProgressChanged;
+
+        public class ProgressChangedEventArgs : EventArgs
+        {
+            public ProgressChangedEventArgs(SeekBar seekBar, int progress, bool fromUser) { SeekBar = seekBar; Progress = progress; FromUser = fromUser; }
+            public SeekBar SeekBar { get; }
+            public int Progress { get; }
+            public bool FromUser { get; }
+        }
     }
 }

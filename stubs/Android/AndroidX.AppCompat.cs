@@ -43,14 +43,29 @@ namespace AndroidX.AppCompat.View
 
 namespace AndroidX.AppCompat.Widget
 {
+    public class AppCompatSeekBar : Android.Widget.SeekBar
+    {
+        public AppCompatSeekBar(Context context) : base(context) { }
+        public AppCompatSeekBar(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+
     public class AppCompatCheckBox : Android.Widget.CheckBox
     {
         public AppCompatCheckBox(Context context) : base(context) { }
         public AppCompatCheckBox(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
     }
 
+    // A popup menu holds its menu and whether it is shown.
     public class PopupMenu : Java.Lang.Object
     {
+        public PopupMenu(Context context, Android.Views.View anchor) { Anchor = anchor; }
+        public Android.Views.View Anchor { get; }
+        public Android.Views.IMenu Menu { get; } = new Android.Views.Menu();
+        public bool Shown { get; private set; }
+        IOnMenuItemClickListener listener;
+        public void Inflate(int menuRes) => Android.Views.MenuInflater.InflateMenu?.Invoke(menuRes, Menu);
+        public void SetOnMenuItemClickListener(IOnMenuItemClickListener listener) => this.listener = listener;
+        public void Show() => Shown = true;
         public interface IOnMenuItemClickListener : IJavaObject { }
     }
 

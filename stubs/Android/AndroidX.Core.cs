@@ -102,6 +102,30 @@ namespace AndroidX.Core.App
 
     public class ShareCompat : Java.Lang.Object
     {
+        // Builds a send intent; starting it starts a chooser over that intent.
+        public class IntentBuilder : Java.Lang.Object
+        {
+            readonly Context context;
+            readonly Intent intent = new Intent(Intent.ActionSend);
+            string chooserTitle;
+            public IntentBuilder(Context launchingContext) { context = launchingContext; }
+            public IntentBuilder SetType(string mimeType) { intent.SetType(mimeType); return this; }
+            public IntentBuilder SetText(string text) { intent.PutExtra(Intent.ExtraText, text); return this; }
+            public IntentBuilder SetStream(Android.Net.Uri streamUri) { intent.PutExtra(Intent.ExtraStream, streamUri?.ToString()); return this; }
+            public IntentBuilder SetChooserTitle(string title) { chooserTitle = title; return this; }
+            public Intent Intent => intent;
+            public void StartChooser() => context.StartActivity(Intent.CreateChooser(intent, chooserTitle));
+        }
+    }
+
+    // A task stack holds its intents; its pending intent starts the last one.
+    public sealed class TaskStackBuilder : Java.Lang.Object
+    {
+        readonly List<Intent> intents = new List<Intent>();
+        public static TaskStackBuilder Create(Context context) => new TaskStackBuilder();
+        public TaskStackBuilder AddNextIntentWithParentStack(Intent nextIntent) { intents.Add(nextIntent); return this; }
+        public Intent EditIntentAt(int index) => intents[index];
+        public PendingIntent GetPendingIntent(int requestCode, int flags) => PendingIntent.GetActivity(null, requestCode, intents[intents.Count - 1], (PendingIntentFlags)flags);
     }
 
     // The notifications shown, by id.
@@ -150,13 +174,24 @@ namespace AndroidX.Core.View
 {
     public class GestureDetectorCompat : Java.Lang.Object
     {
+        public GestureDetectorCompat(Context context, Android.Views.GestureDetector.IOnGestureListener listener) { }
+        public bool OnTouchEvent(Android.Views.MotionEvent e) => false;
     }
 
     public interface INestedScrollingChild : Android.Runtime.IJavaObject { }
 
+    // No parent takes nested scrolls here.
     public class NestedScrollingChildHelper : Java.Lang.Object
     {
         public NestedScrollingChildHelper(Android.Views.View view) { }
+        public bool NestedScrollingEnabled { get; set; }
+        public bool HasNestedScrollingParent => false;
+        public bool StartNestedScroll(int axes) => false;
+        public void StopNestedScroll() { }
+        public bool DispatchNestedScroll(int dxConsumed, int dyConsumed, int dxUnconsumed, int dyUnconsumed, int[] offsetInWindow) => false;
+        public bool DispatchNestedPreScroll(int dx, int dy, int[] consumed, int[] offsetInWindow) => false;
+        public bool DispatchNestedFling(float velocityX, float velocityY, bool consumed) => false;
+        public bool DispatchNestedPreFling(float velocityX, float velocityY) => false;
     }
 }
 
@@ -164,11 +199,23 @@ namespace AndroidX.Core.View.InputMethod
 {
     public static class InputConnectionCompat
     {
+        public const int InputContentGrantReadUriPermission = 1;
+        public static Android.Views.InputMethods.IInputConnection CreateWrapper(Android.Views.InputMethods.IInputConnection inputConnection, Android.Views.InputMethods.EditorInfo editorInfo, IOnCommitContentListener onCommitContentListener) => inputConnection;
         public interface IOnCommitContentListener : Android.Runtime.IJavaObject { }
     }
 
+    public static class EditorInfoCompat
+    {
+        public static void SetContentMimeTypes(Android.Views.InputMethods.EditorInfo editorInfo, string[] contentMimeTypes) => editorInfo.ContentMimeTypes = contentMimeTypes;
+    }
+
+    // Content committed by a keyboard: its URI and description.
     public class InputContentInfoCompat : Java.Lang.Object
     {
+        public InputContentInfoCompat(Android.Net.Uri contentUri, Android.Content.ClipDescription description) { ContentUri = contentUri; Description = description; }
+        public Android.Net.Uri ContentUri { get; }
+        public Android.Content.ClipDescription Description { get; }
+        public void RequestPermission() { }
     }
 }
 

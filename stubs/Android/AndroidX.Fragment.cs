@@ -6,6 +6,8 @@ namespace AndroidX.Activity
 {
     public class ComponentActivity : Android.App.Activity
     {
+        public OnBackPressedDispatcher OnBackPressedDispatcher { get; } = new OnBackPressedDispatcher();
+        public Result.ActivityResultLauncher RegisterForActivityResult(Result.Contract.ActivityResultContract contract, Result.IActivityResultCallback callback) => new Result.ActivityResultLauncher(contract, callback);
         public ComponentActivity() { }
         protected ComponentActivity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
     }
@@ -13,6 +15,19 @@ namespace AndroidX.Activity
 
 namespace AndroidX.Activity
 {
+    // Holds the back callbacks; the last enabled one takes a back press.
+    public sealed class OnBackPressedDispatcher : Java.Lang.Object
+    {
+        readonly System.Collections.Generic.List<OnBackPressedCallback> callbacks = new System.Collections.Generic.List<OnBackPressedCallback>();
+        public void AddCallback(AndroidX.Lifecycle.ILifecycleOwner owner, OnBackPressedCallback callback) => callbacks.Add(callback);
+        public void AddCallback(Java.Lang.Object owner, OnBackPressedCallback callback) => callbacks.Add(callback);
+        public void OnBackPressed()
+        {
+            for (var i = callbacks.Count - 1; i >= 0; i--)
+                if (callbacks[i].Enabled) { callbacks[i].HandleOnBackPressed(); return; }
+        }
+    }
+
     public abstract class OnBackPressedCallback : Java.Lang.Object
     {
         protected OnBackPressedCallback(bool enabled) { Enabled = enabled; }
@@ -29,12 +44,38 @@ namespace AndroidX.Fragment.App
         protected Fragment(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
 
         public bool IsVisible { get; set; }
+        public AndroidX.Fragment.App.FragmentActivity Activity { get; set; }
+        public Android.Content.Context Context => Activity;
+        public bool HasOptionsMenu { get; set; }
+        public Android.OS.Bundle Arguments { get; set; }
         public virtual void OnCreate(Android.OS.Bundle savedInstanceState) { }
         public virtual Android.Views.View OnCreateView(Android.Views.LayoutInflater inflater, Android.Views.ViewGroup container, Android.OS.Bundle savedInstanceState) => null;
         public virtual void OnViewStateRestored(Android.OS.Bundle savedInstanceState) { }
         public virtual void OnSaveInstanceState(Android.OS.Bundle outState) { }
         public virtual void OnCreateOptionsMenu(Android.Views.IMenu menu, Android.Views.MenuInflater inflater) { }
         public virtual bool OnOptionsItemSelected(Android.Views.IMenuItem item) => false;
+        public virtual void OnDestroy() { }
+        public virtual void OnResume() { }
+        public virtual void OnPause() { }
+        public virtual void OnActivityResult(int requestCode, int resultCode, Android.Content.Intent data) { }
+        public virtual void OnRequestPermissionsResult(int requestCode, string[] permissions, Android.Content.PM.Permission[] grantResults) { }
+    }
+
+    // A dialog fragment holds its dialog.
+    public class DialogFragment : Fragment
+    {
+        public Android.App.Dialog Dialog { get; private set; }
+        public virtual Android.App.Dialog OnCreateDialog(Android.OS.Bundle savedInstanceState) => Dialog = new Android.App.Dialog(Activity);
+        public void Show(FragmentManager manager, string tag) { manager.Fragments.Add(this); IsVisible = true; OnCreateDialog(null); }
+        public void Dismiss() { IsVisible = false; Dialog = null; }
+    }
+
+    public abstract class FragmentPagerAdapter : AndroidX.ViewPager.Widget.PagerAdapter
+    {
+        protected FragmentPagerAdapter(FragmentManager fm) { FragmentManager = fm; }
+        public FragmentManager FragmentManager { get; }
+        public abstract Fragment GetItem(int position);
+        public override bool IsViewFromObject(Android.Views.View view, Java.Lang.Object @object) => false;
     }
 
     public class FragmentActivity : AndroidX.Activity.ComponentActivity
@@ -48,5 +89,54 @@ namespace AndroidX.Fragment.App
     public class FragmentManager : Java.Lang.Object
     {
         public System.Collections.Generic.IList<Fragment> Fragments { get; } = new System.Collections.Generic.List<Fragment>();
+    }
+}
+
+namespace AndroidX.Activity.Result
+{
+    public interface IActivityResultCallback : Android.Runtime.IJavaObject
+    {
+        void OnActivityResult(Java.Lang.Object result);
+    }
+
+    // Launching hands the input to the contract's intent and starts it for a result.
+    public class ActivityResultLauncher : Java.Lang.Object
+    {
+        internal ActivityResultLauncher(Contract.ActivityResultContract contract, IActivityResultCallback callback) { Contract = contract; Callback = callback; }
+        public Contract.ActivityResultContract Contract { get; }
+        public IActivityResultCallback Callback { get; }
+        public Java.Lang.Object LastInput { get; private set; }
+        public void Launch(Java.Lang.Object input) => LastInput = input;
+    }
+
+    public sealed class PickVisualMediaRequest : Java.Lang.Object
+    {
+        public sealed class Builder : Java.Lang.Object
+        {
+            public Builder SetMediaType(Contract.ActivityResultContracts.PickVisualMedia.IVisualMediaType mediaType) => this;
+            public PickVisualMediaRequest Build() => new PickVisualMediaRequest();
+        }
+    }
+}
+
+namespace AndroidX.Activity.Result.Contract
+{
+    public abstract class ActivityResultContract : Java.Lang.Object { }
+
+    public sealed class ActivityResultContracts : Java.Lang.Object
+    {
+        public class PickVisualMedia : ActivityResultContract
+        {
+            public interface IVisualMediaType : Android.Runtime.IJavaObject { }
+            sealed class MediaType : Java.Lang.Object, IVisualMediaType { }
+            public static IVisualMediaType ImageAndVideo { get; } = new MediaType();
+            public static IVisualMediaType ImageOnly { get; } = new MediaType();
+        }
+
+        public class PickMultipleVisualMedia : ActivityResultContract
+        {
+            public PickMultipleVisualMedia(int maxItems) { MaxItems = maxItems; }
+            public int MaxItems { get; }
+        }
     }
 }

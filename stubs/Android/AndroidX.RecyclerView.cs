@@ -12,11 +12,39 @@ namespace AndroidX.RecyclerView.Widget
         public RecyclerView(Context context) : base(context) { }
         public RecyclerView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
 
+        public const int ScrollStateIdle = 0, ScrollStateDragging = 1, ScrollStateSettling = 2;
+        Adapter adapter;
+        readonly System.Collections.Generic.List<IOnItemTouchListener> touchListeners = new System.Collections.Generic.List<IOnItemTouchListener>();
+        public void SetAdapter(Adapter adapter) => this.adapter = adapter;
+        public Adapter GetAdapter() => adapter;
+        public LayoutManager GetLayoutManager() => layoutManager;
+        LayoutManager layoutManager;
+        public void SetLayoutManager(LayoutManager layout) => layoutManager = layout;
+        public void AddOnItemTouchListener(IOnItemTouchListener listener) => touchListeners.Add(listener);
+        public int ScrolledTo { get; private set; }
+        public void ScrollToPosition(int position) => ScrolledTo = position;
+        // Item views carry their adapter position in their tag here; nothing is laid out, so no view is under a point.
+        public View FindChildViewUnder(float x, float y) => null;
+        public int GetChildAdapterPosition(View child) => child?.Tag is Java.Lang.Object tag && int.TryParse(tag.ToString(), out var p) ? p : -1;
+
         public abstract class Adapter : Java.Lang.Object
         {
             public abstract int ItemCount { get; }
             public abstract void OnBindViewHolder(ViewHolder holder, int position);
+            public virtual void OnBindViewHolder(ViewHolder holder, int position, System.Collections.Generic.IList<Java.Lang.Object> payloads) => OnBindViewHolder(holder, position);
             public abstract ViewHolder OnCreateViewHolder(ViewGroup parent, int viewType);
+            public virtual int GetItemViewType(int position) => 0;
+            public virtual void OnViewDetachedFromWindow(Java.Lang.Object holder) { }
+            public virtual long GetItemId(int position) => -1;
+            // How often the views were told to refresh, for the host to redraw.
+            public int Changes { get; private set; }
+            public void NotifyDataSetChanged() => Changes++;
+            public void NotifyItemChanged(int position) => Changes++;
+            public void NotifyItemInserted(int position) => Changes++;
+            public void NotifyItemRemoved(int position) => Changes++;
+            public void NotifyItemRangeInserted(int positionStart, int itemCount) => Changes++;
+            public void NotifyItemRangeChanged(int positionStart, int itemCount) => Changes++;
+            public void NotifyItemRangeRemoved(int positionStart, int itemCount) => Changes++;
         }
 
         public interface IOnItemTouchListener : IJavaObject { }
@@ -45,5 +73,26 @@ namespace AndroidX.RecyclerView.Widget
     public class LinearLayoutManager : RecyclerView.LayoutManager
     {
         public LinearLayoutManager(Context context) { }
+        public LinearLayoutManager(Context context, int orientation, bool reverseLayout) { }
+        public const int Vertical = 1, Horizontal = 0;
+        // Nothing is laid out here: the list shows from its first item.
+        public int FindFirstVisibleItemPosition() => 0;
+        public int FindLastVisibleItemPosition() => 0;
+    }
+}
+
+namespace AndroidX.RecyclerView.Widget
+{
+    public class GridLayoutManager : LinearLayoutManager
+    {
+        public GridLayoutManager(Context context, int spanCount) : base(context) { SpanCount = spanCount; }
+        public int SpanCount { get; set; }
+        public SpanSizeLookup SpanSizeLookupValue { get; private set; }
+        public void SetSpanSizeLookup(SpanSizeLookup spanSizeLookup) => SpanSizeLookupValue = spanSizeLookup;
+
+        public abstract class SpanSizeLookup : Java.Lang.Object
+        {
+            public abstract int GetSpanSize(int position);
+        }
     }
 }

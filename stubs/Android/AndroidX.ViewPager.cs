@@ -7,6 +7,29 @@ namespace AndroidX.ViewPager.Widget
     public partial class ViewPager : Android.Views.ViewGroup
     {
         protected ViewPager(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public ViewPager(Android.Content.Context context) : base(context) { }
+        public ViewPager(Android.Content.Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+
+        PagerAdapter adapter;
+        int currentItem;
+        public PagerAdapter Adapter { get => adapter; set { adapter = value; currentItem = 0; } }
+        public int OffscreenPageLimit { get; set; } = 1;
+        public int CurrentItem { get => currentItem; set => SetCurrentItem(value, true); }
+        public void SetCurrentItem(int item, bool smoothScroll)
+        {
+            if (adapter == null || item < 0 || item >= adapter.Count || item == currentItem) return;
+            currentItem = item;
+            PageSelected?.Invoke(this, new PageSelectedEventArgs(item));
+            PageScrolled?.Invoke(this, new PageScrolledEventArgs(item, 0, 0));
+        }
+        public event EventHandler<PageSelectedEventArgs> PageSelected;
+        public event EventHandler<PageScrolledEventArgs> PageScrolled;
+
+        public class PageSelectedEventArgs : EventArgs
+        {
+            public PageSelectedEventArgs(int position) { Position = position; }
+            public int Position { get; }
+        }
 
         public interface IPageTransformer : IJavaObject { }
     }
@@ -23,5 +46,20 @@ namespace AndroidX.ViewPager.Widget
             public float PositionOffset { get; }
             public int PositionOffsetPixels { get; }
         }
+    }
+}
+
+namespace AndroidX.ViewPager.Widget
+{
+    public abstract class PagerAdapter : Java.Lang.Object
+    {
+        public abstract int Count { get; }
+        public virtual int GetItemPosition(Java.Lang.Object @object) => -1;
+        public virtual Java.Lang.Object InstantiateItem(Android.Views.ViewGroup container, int position) => null;
+        public abstract bool IsViewFromObject(Android.Views.View view, Java.Lang.Object @object);
+        public virtual void DestroyItem(Android.Views.ViewGroup container, int position, Java.Lang.Object @object) { }
+        public virtual Java.Lang.ICharSequence GetPageTitleFormatted(int position) => null;
+        public int Changes { get; private set; }
+        public void NotifyDataSetChanged() => Changes++;
     }
 }

@@ -24,6 +24,8 @@ namespace Google.Android.Material.Tabs
     {
         protected TabLayout(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public TabLayout(Context context) : base(context) { }
+        public AndroidX.ViewPager.Widget.ViewPager ViewPager { get; private set; }
+        public void SetupWithViewPager(AndroidX.ViewPager.Widget.ViewPager viewPager) => ViewPager = viewPager;
     }
 }
 
@@ -37,5 +39,14 @@ namespace Google.Android.Material.AppBar
         {
             void OnOffsetChanged(AppBarLayout appBarLayout, int verticalOffset);
         }
+    }
+}
+
+namespace Google.Android.Material.FloatingActionButton
+{
+    public class FloatingActionButton : global::Android.Widget.ImageButton
+    {
+        public FloatingActionButton(Context context) : base(context) { }
+        public FloatingActionButton(Context context, global::Android.Util.IAttributeSet attrs) : base(context, attrs) { }
     }
 }

@@ -114,6 +114,12 @@ namespace Java.Lang
     }
 
     public class NoSuchFieldException : Exception { }
+    public class NoSuchMethodException : Exception { }
+
+    public sealed class Boolean : Object
+    {
+        public static Class Type { get; } = new Class(typeof(bool));
+    }
 
     public class Thread : Object
     {
@@ -137,6 +143,7 @@ namespace Java.Lang
         public string Name { get; }
         // No Java fields can be reached here.
         public Java.Lang.Reflect.Field GetDeclaredField(string name) => throw new NoSuchFieldException();
+        public Java.Lang.Reflect.Method GetDeclaredMethod(string name, params Class[] parameterTypes) => throw new NoSuchMethodException();
         public static Class FromType(Type type) => new Class(type);
     }
 }
@@ -147,5 +154,10 @@ namespace Java.Lang.Reflect
     {
         public bool Accessible { get; set; }
         public Java.Lang.Object Get(Java.Lang.Object obj) => null;
+    }
+
+    public sealed class Method : Java.Lang.Object
+    {
+        public Java.Lang.Object Invoke(Java.Lang.Object obj, params Java.Lang.Object[] args) => null;
     }
 }

@@ -5,6 +5,20 @@ namespace TheArtOfDev.Edmodo.Cropper
 {
     public static class CropImage
     {
+        public const int CropImageActivityRequestCode = 203;
+        const string ExtraResult = "CROP_IMAGE_EXTRA_RESULT";
+
+        // The cropped image comes back in the result intent as a URI.
+        public static ActivityResult GetActivityResult(Android.Content.Intent data)
+            => data?.GetStringExtra(ExtraResult) is string uri ? new ActivityResult(Android.Net.Uri.Parse(uri)) : null;
+
+        public sealed class ActivityResult : Java.Lang.Object
+        {
+            public ActivityResult(Android.Net.Uri uri) { Uri = uri; }
+            public Android.Net.Uri Uri { get; }
+            public bool IsSuccessful => Uri != null;
+        }
+
         public static ActivityBuilder Activity(Android.Net.Uri uri) => new ActivityBuilder(uri);
 
         public sealed class ActivityBuilder : Java.Lang.Object

@@ -67,6 +67,8 @@ namespace FFImageLoading
         public static ImageService Instance { get; } = new ImageService();
         public FFImageLoading.Config.Configuration Config { get; private set; }
         public void Initialize(FFImageLoading.Config.Configuration configuration) { Config = configuration; }
+        public bool Paused { get; private set; }
+        public void SetPauseWork(bool pauseWork) => Paused = pauseWork;
         public TaskParameter LoadUrl(string url) => new TaskParameter(url);
         public TaskParameter LoadFile(string filepath) => new TaskParameter(filepath);
         public TaskParameter LoadBase64String(string data) => new TaskParameter(data);

@@ -42,11 +42,14 @@ namespace Acr.UserDialogs
         public Action<PromptResult> OnAction { get; set; }
     }
 
+    public enum ToastPosition { Bottom, Top }
+
     public class ToastConfig
     {
         public ToastConfig(string message) { Message = message; }
         public string Message { get; }
         public TimeSpan Duration { get; set; }
+        public ToastPosition Position { get; set; }
     }
 
     public class ProgressDialogConfig

@@ -128,6 +128,21 @@ namespace Xamarin.Essentials
         public ReadOnlyFile File { get; set; }
     }
 
+    public class ShareTextRequest
+    {
+        public string Title { get; set; }
+        public string Subject { get; set; }
+        public string Text { get; set; }
+        public string Uri { get; set; }
+    }
+
+    public static class Share
+    {
+        // Share requests made, in order, for the host to act on.
+        public static List<ShareTextRequest> Requested { get; } = new List<ShareTextRequest>();
+        public static Task RequestAsync(ShareTextRequest request) { Requested.Add(request); return Task.CompletedTask; }
+    }
+
     public static class Launcher
     {
         // Opened files, in order, for the host to act on.

@@ -10,5 +10,17 @@ namespace Com.Elretia.Iconics.Typeface
 
 namespace Com.Elretia.Iconics
 {
-    public class IconicsDrawable : Android.Graphics.Drawables.Drawable { }
+    // An icon drawable holds its icon, size and colours; ToBitmap gives a bitmap of that size.
+    public class IconicsDrawable : Android.Graphics.Drawables.Drawable
+    {
+        public IconicsDrawable() { }
+        public IconicsDrawable(Android.Content.Context context, Typeface.IIcon icon) { Icon = icon; }
+        public Typeface.IIcon Icon { get; }
+        public int SizeXPx { get; set; }
+        public int SizeYPx { get; set; }
+        public int PaddingPx { get; set; }
+        public Android.Content.Res.ColorStateList ColorList { get; set; }
+        public Android.Content.Res.ColorStateList BackgroundColorList { get; set; }
+        public Android.Graphics.Bitmap ToBitmap() => Android.Graphics.Bitmap.CreateBitmap(SizeXPx > 0 ? SizeXPx : 24, SizeYPx > 0 ? SizeYPx : 24, Android.Graphics.Bitmap.Config.Argb8888);
+    }
 }

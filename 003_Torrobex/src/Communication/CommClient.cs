@@ -978,7 +978,7 @@ namespace Torrobex.Communication
                                         if (await FriendsDb.IsFriend(userId, friendId, true).ConfigureAwait(false))
                                         {
                                             // In die vorhandenen Mit dem alwaysconnect-Flag versehen
-                                            await FriendsDb.SaveMustConnectFriend(userId, friendId).ConfigureAwait(false);
+                                            await FriendsDb.SaveMustConnectFriend(userId, friendId, true).ConfigureAwait(false);
                                         }
                                     }
                                 }

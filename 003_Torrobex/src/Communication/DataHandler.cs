@@ -286,7 +286,7 @@ namespace Torrobex.Communication
                                     // For broadcast groups the member is kept. Only the change is
                                     // announced.
                                     if (!group.Broadcast)
-                                        await GroupsDb.RemoveMemberFromGroup(peer.Users.UserId, peer.Users.FriendId, noLongerInGroup.GroupId, DateTime.UtcNow.Ticks).ConfigureAwait(false);
+                                        await GroupsDb.RemoveMemberFromGroup(peer.Users.UserId, peer.Users.FriendId, noLongerInGroup.GroupId, DateTime.UtcNow.Ticks, false, false).ConfigureAwait(false);
                                     await GroupsDb.InformAboutChangedMember(peer.Users.UserId, peer.Users.FriendId, noLongerInGroup.GroupId, !group.Broadcast, group.Broadcast).ConfigureAwait(false);
                                 }
                                 FormOrNoteHelper.OnNoLongerInGroupReceived(peer.Users, noLongerInGroup.GroupId);

@@ -47,7 +47,7 @@ namespace Torrobex.Communication
                 {
                     // Friend pushes must come from an existing friend. Other types skip this
                     // check.
-                    if ((type != WakeUpType.Friend) || await FriendsDb.IsFriend(userId, friendId))
+                    if ((type != WakeUpType.Friend) || await FriendsDb.IsFriend(userId, friendId, true))
                     {
                         // A call does not mark the friend as must connect. Every other type
                         // records the friend so the next connection includes them.
@@ -55,7 +55,7 @@ namespace Torrobex.Communication
                         {
                             if (!string.IsNullOrWhiteSpace(friendId))
                             {
-                                await FriendsDb.SaveMustConnectFriend(userId, friendId);
+                                await FriendsDb.SaveMustConnectFriend(userId, friendId, true);
                             }
                         }
 

@@ -552,7 +552,7 @@ namespace Torrobex.Data
             int result = 0;
             using (var database = new SqliteDatabase())
             {
-                int count = await database.ExecuteScalarAsync<int>("ACCOUNTS", "COUNT(*)").ConfigureAwait(false);
+                int count = await database.ExecuteScalarAsync<int>("ACCOUNTS", "COUNT(*)", null).ConfigureAwait(false);
                 result = count;
             }
             return result;

@@ -28,7 +28,7 @@ namespace Torrobex.Data {
       if (validation != null) {
         using (SqliteDatabase Database = new SqliteDatabase()) {
           // New or updated clients are stored as inactive. Only IsAllowedClient sets ACTIVE to 1.
-          await Database.InsertOrUpdateAsync("WEBCLIENTS", param: new() {
+          await Database.InsertOrUpdateAsync("WEBCLIENTS", values: new() {
             ["ACTIVE"] = 0,
             ["ID"] = validation.Id,
             ["CODE"] = validation.Code,
@@ -36,7 +36,7 @@ namespace Torrobex.Data {
             ["CLIENT"] = validation.Description,
             ["TIMETICKS"] = DateTime.UtcNow.Ticks,
             ["VALIDUNTIL"] = new DateTime(validation.Valid).AddDays(7).Ticks,
-          }, queryParams: new() {
+          }, conflictParams: new() {
             ["ID"] = validation.Id
           }).ConfigureAwait(false);
 
@@ -130,7 +130,7 @@ namespace Torrobex.Data {
       using (SqliteDatabase Database = new SqliteDatabase()) {
         Result = await Database.SelectAsync<Desktop>("WEBCLIENTS", new() {
           "ID", "CODE", "CLIENT AS NAME", "TIMETICKS", "VALIDUNTIL AS VALID", "ACTIVE"
-        }, orderBy: "TIMETICKS").ConfigureAwait(false);
+        }, order: "TIMETICKS").ConfigureAwait(false);
       }
 
       // Callers get an empty list rather than null.

@@ -8,6 +8,7 @@ using Android.OS;
 using Torrobex.Communication;
 using Torrobex.Logs;
 using Torrobex.Shared;
+using Torrobex.UI;
 using AndroidApplication = Android.App.Application;
 
 namespace Torrobex.Services

@@ -68,7 +68,7 @@ namespace Torrobex.Services
                     int Lifetime = Convert.ToInt32(await SettingsDb.GetGlobalStringValueAsync(SettingsDb.LIFETIME, "0"));
                     var Message = new TextMessage() { Text = InputText, Links = await UrlHelper.GetOGDatas(InputText) };
                     string Json = JsonHelper.ConvertToJson(Message, false, false);
-                    PeerHandler.SendMessage(Json, MessageType.Text, null, 0, 0, AllowShare, Lifetime);                    
+                    PeerHandler.SendMessage(Json, MessageType.Text, null, 0, 0, AllowShare, Lifetime, 1, 1);                    
                 }
                 // Notifications are cleared last, after read state and any reply were sent.
                 Globals.Notify.RemoveAllNotifications(UserId, FriendId, Friend.IsGroup, PeerHandler);

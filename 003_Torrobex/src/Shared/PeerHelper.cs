@@ -112,7 +112,7 @@ namespace Torrobex.Shared
             }) : new HashSet<string> { this.friend.Id };
         }
 
-        internal async void SendMessage(string messageToSend, MessageType sendType, Quote quote, long timeTicks, long editedTicks, bool allowShare, int lifetime, int count, int part, bool forwarded)
+        internal async void SendMessage(string messageToSend, MessageType sendType, Quote quote, long timeTicks, long editedTicks, bool allowShare, int lifetime, int count, int part, bool forwarded = false)
         {
             await SendMessageTask(messageToSend, sendType, quote, timeTicks, editedTicks, allowShare, lifetime, count, part, forwarded);
         }

@@ -358,7 +358,7 @@ namespace Torrobex.UI
                 /// <summary>
                 /// Returns null and changes nothing when the layout has no toolbar.
                 /// </summary>
-                internal Toolbar SetToolBar(bool showHome, bool showTitle, bool setAppBarColor = true)
+                internal Toolbar SetToolBar(bool showHome = true, bool showTitle = true, bool setAppBarColor = true)
                 {
                         Toolbar toolbar = FindViewById<Toolbar>(Resource.Id.toolbar);
 

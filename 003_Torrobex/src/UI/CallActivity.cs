@@ -40,7 +40,7 @@ namespace Torrobex.UI
 			SetTheme(Resource.Style.AppTheme);
 			SetFullTransparent();
 
-			base.OnCreate(savedInstanceState, Resource.Layout.CallMain, 0);
+			base.OnCreate(savedInstanceState, Resource.Layout.CallMain, 0, string.Empty);
 			
 			Cheeseknife.Inject(this);
 			

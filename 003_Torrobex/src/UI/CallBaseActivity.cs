@@ -71,7 +71,7 @@ namespace Torrobex.UI
             // A zen_mode value of 0 means Do Not Disturb is off. The per-user IGNOREDND setting
             // rings anyway.
             var zenModeVal = Settings.Global.GetInt(ContentResolver, "zen_mode");
-            var doRing = SettingsDb.GetBoolValue(userId, string.Empty, SettingsDb.IGNOREDND);
+            var doRing = SettingsDb.GetBoolValue(userId, string.Empty, SettingsDb.IGNOREDND, false);
             if(doRing || zenModeVal == 0)
             {
                 var am = (AudioManager)GetSystemService(AudioService);
@@ -130,7 +130,7 @@ namespace Torrobex.UI
             ResetAudio();
             // The missed call is saved with the tick value from the intent, which is 0 when that
             // extra is absent.
-            await MessagesDb.SaveMessage(new ChatMessage { UserId = userId, TimeTicks = ticks, FriendId = friendId, Message = ConvConsts.MISSEDCALL, Type = enableVideo ? MessageType.VideoCall : MessageType.AudioCall });
+            await MessagesDb.SaveMessage(new ChatMessage { UserId = userId, TimeTicks = ticks, FriendId = friendId, Message = ConvConsts.MISSEDCALL, Type = enableVideo ? MessageType.VideoCall : MessageType.AudioCall }, false, true, false);
             FormOrNoteHelper.OnNewMessage(new PeerUsers { UserId = userId, FriendId = friendId }, string.Empty, false);
             Globals.Notify.ShowCallNotification(userId, friendId, enableVideo);
             Finish();

@@ -3,7 +3,6 @@ using AndroidX.Preference;
 using Torrobex.Common;
 using Torrobex.Data;
 using Torrobex.Resources.Strings;
-using Google.Android.Material.Snackbar;
 
 using Settings = Android.Provider.Settings;
 

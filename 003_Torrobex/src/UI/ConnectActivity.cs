@@ -14,7 +14,6 @@ using Com.Google.Zxing;
 using Com.Google.Zxing.Common;
 using Com.Google.Zxing.Qrcode.Decoder;
 using Com.Journeyapps.Barcodescanner;
-using Com.Journeyapps.Barcodescanner.Camera;
 using Com.Lilarcor.Cheeseknife;
 using Com.Elretia.Typeface;
 

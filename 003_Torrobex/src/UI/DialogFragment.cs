@@ -8,7 +8,6 @@ using Android.Widget;
 
 using Xamarin.Essentials;
 
-using Torrobex.Api;
 using Torrobex.Common;
 
 namespace Torrobex.UI

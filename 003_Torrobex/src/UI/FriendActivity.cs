@@ -211,7 +211,7 @@ namespace Torrobex.UI
 			if (e.Position == 1 && !locationStarted)
 			{
 				locationStarted = true;
-				location?.GetLocation();
+				location?.GetLocation(false);
 			}
 		}
 

@@ -9,7 +9,6 @@ using AndroidX.Activity;
 using AndroidX.AppCompat.View;
 using AndroidX.Lifecycle;
 using AndroidX.ViewPager.Widget;
-using Torrobex.Common.Utils;
 using Torrobex.Common;
 using Torrobex.Communication;
 using Torrobex.Data;

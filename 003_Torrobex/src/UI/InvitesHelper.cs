@@ -3,7 +3,6 @@ using Torrobex.Communication;
 using Torrobex.Data;
 using Torrobex.Shared;
 using Com.Google.Zxing.Integration.Android;
-using MaterialDrawer;
 using Java.Lang;
 using System;
 using System.Collections.Generic;

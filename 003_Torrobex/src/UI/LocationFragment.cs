@@ -76,7 +76,7 @@ namespace Torrobex.UI
             base.OnViewStateRestored(savedInstanceState);
 
             activity = Activity as CommActivity;
-            messages = new MessageHelper(activity);
+            messages = new MessageHelper(activity, false);
             
             WebViewHelper.ConfigureWebView(MapView, new MapWebViewClient(activity));
 

@@ -40,7 +40,7 @@ namespace Torrobex.UI
         internal void ShowMessage(string message, MessageColor color)
         {
             lblMessage.Text = message;
-            iconMessage.SetImageDrawable(IconHelper.Drawable(activity, GoogleMaterial.Icon.GmdInfoOutline));
+            iconMessage.SetImageDrawable(IconHelper.Drawable(activity, GoogleMaterial.Icon.GmdInfoOutline, 0));
             // Yellow and Red map to their dark colours; every other value falls back to dark blue.
             messagebar.SetBackgroundColor(new Color(ContextCompat.GetColor(activity, color == MessageColor.Yellow ? Resource.Color.cc_yellow_dark : color == MessageColor.Red ? Resource.Color.cc_danger_dark : Resource.Color.cc_darker_blue)));
             messagebar.Visibility = ViewStates.Visible;

@@ -161,7 +161,7 @@ namespace Torrobex.UI
             activity = Activity as HomeActivity;
 
             // Initialize the app message handler
-            messages = new MessageHelper(activity);
+            messages = new MessageHelper(activity, false);
 
             // Configure the map webview
             WebViewHelper.ConfigureWebView(MapView, new MapWebViewClient(activity, null));

@@ -4,7 +4,6 @@ using Android.Media;
 using Android.Util;
 using Android.Views;
 using Android.Widget;
-using Torrobex.Models;
 using Torrobex.Shared;
 using System;
 using System.Timers;

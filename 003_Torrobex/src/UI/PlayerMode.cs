@@ -1,5 +1,4 @@
 using Android.Media;
-using Android.Media.Session;
 
 namespace Torrobex.UI
 {

@@ -15,7 +15,6 @@ using AndroidX.Core.Content;
 using AndroidX.RecyclerView.Widget;
 using Torrobex.Communication;
 using Torrobex.Common;
-using Torrobex.Icons;
 using Torrobex.Shared;
 using Torrobex.UI;
 using Com.Lilarcor.Cheeseknife;
@@ -23,9 +22,6 @@ using Com.Elretia.Typeface;
 using Java.Lang;
 using static Android.Text.TextUtils;
 using static Torrobex.Common.AndroidHelper;
-using static Torrobex.Shared.CommonClasses;
-using static Torrobex.Shared.WaitForUi;
-using static Torrobex.UI.Bubbles;
 
 namespace Torrobex.UI
 {

@@ -2,7 +2,6 @@ using AndroidX.Emoji.Widget;
 using Torrobex.Communication;
 using Torrobex.Data;
 using Torrobex.Shared;
-using Java.Security;
 using System;
 using System.Linq;
 

@@ -1,5 +1,6 @@
 using System;
 
+using Android.Runtime;
 using Android.App;
 using Android.Content;
 using Android.Content.PM;
@@ -16,7 +17,6 @@ using Torrobex.Common;
 
 using static Torrobex.Data.SettingsDb;
 using static Torrobex.Data.AccountsDb;
-using static Torrobex.Data.ConversationsDb;
 using static Torrobex.Shared.Globals;
 using ActivityResult = TheArtOfDev.Edmodo.Cropper.CropImage.ActivityResult;
 

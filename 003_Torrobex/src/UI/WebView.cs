@@ -14,7 +14,6 @@ using AndroidX.Emoji.Widget;
 using AndroidX.Core.View;
 using Torrobex.Resources.Strings;
 using Android.Views.InputMethods;
-using Torrobex.Names;
 
 namespace Torrobex.UI
 {
