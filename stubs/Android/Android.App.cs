@@ -13,12 +13,25 @@ namespace Android.App
         protected Fragment(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
     }
 
+    // A dialog holds its content view and whether it is shown.
     public class Dialog : Java.Lang.Object, Android.Content.IDialogInterface
     {
         public Dialog() { }
         public Dialog(Context context) { Context = context; }
+        public Dialog(Context context, int themeResId) { Context = context; }
+        protected Dialog(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        protected Dialog(Context context, bool cancelable, EventHandler cancelHandler) { Context = context; }
+        protected Dialog(Context context, bool cancelable, Android.Content.IDialogInterfaceOnCancelListener cancelListener) { Context = context; }
         public Context Context { get; }
         public Window Window { get; } = new Window();
+        public View ContentView { get; private set; }
+        public bool IsShowing { get; private set; }
+        public bool RequestWindowFeature(int featureId) => Window.RequestFeature((WindowFeatures)featureId);
+        public void SetContentView(int layoutResID) => ContentView = Activity.Inflate?.Invoke(Context, layoutResID);
+        public void SetContentView(View view) => ContentView = view;
+        public T FindViewById<T>(int id) where T : View => ContentView?.FindViewById(id) as T;
+        public void Show() => IsShowing = true;
+        public void Dismiss() => IsShowing = false;
     }
 
     public enum Result { Canceled = 0, Ok = -1, FirstUser = 1 }
@@ -105,6 +118,7 @@ namespace Android.App
         public void SetTaskDescription(ActivityManager.TaskDescription taskDescription) => TaskDescription = taskDescription;
         protected virtual void OnPostCreate(Bundle savedInstanceState) { }
         public virtual void StartActivityForResult(Intent intent, int requestCode) => StartActivity(intent);
+        public void StartActivityForResult(Type activityType, int requestCode) => StartActivityForResult(new Intent(this, activityType), requestCode);
     }
 
     public class ActivityManager : Java.Lang.Object
@@ -280,16 +294,14 @@ namespace Android.App
 
 namespace Android.App
 {
-    public class AlertDialog : Dialog
+    // A date dialog holds the date it shows.
+    public class DatePickerDialog : Dialog
     {
-        public class Builder : Java.Lang.Object
-        {
-            public Builder(Context context) { }
-        }
-    }
-
-    public class DatePickerDialog : AlertDialog
-    {
+        public DatePickerDialog(Context context, IOnDateSetListener listener, int year, int month, int dayOfMonth) : base(context) { Year = year; Month = month; DayOfMonth = dayOfMonth; }
+        public DatePickerDialog(Context context, int themeResId, IOnDateSetListener listener, int year, int monthOfYear, int dayOfMonth) : this(context, listener, year, monthOfYear, dayOfMonth) { }
+        public int Year { get; }
+        public int Month { get; }
+        public int DayOfMonth { get; }
         public interface IOnDateSetListener : IJavaObject { }
     }
 

@@ -25,6 +25,7 @@ namespace Android.Content
         public const string KeyguardService = "keyguard";
         public const string ShortcutService = "shortcut";
         public const string VibratorManagerService = "vibrator_manager";
+        public const string LayoutInflaterService = "layout_inflater";
 
         public Android.Content.Res.Resources.Theme Theme { get; } = new Android.Content.Res.Resources.Theme();
         public virtual void SetTheme(int resid) { }
@@ -66,6 +67,7 @@ namespace Android.Content
             [VibratorManagerService] = () => new Android.OS.VibratorManager(),
             [ShortcutService] = () => new Android.Content.PM.ShortcutManager(),
             [BluetoothService] = () => new Android.Bluetooth.BluetoothManager(),
+            [LayoutInflaterService] = () => Android.Views.LayoutInflater.From(Android.App.Application.Context),
         };
         public virtual Java.Lang.Object GetSystemService(string name)
         {
@@ -109,6 +111,12 @@ namespace Android.Content
     public class IntentSender : Java.Lang.Object { }
 
     public interface IDialogInterfaceOnCancelListener : IJavaObject { }
+
+    public class DialogClickEventArgs : EventArgs
+    {
+        public DialogClickEventArgs(int which) { Which = which; }
+        public int Which { get; }
+    }
 
     public class ClipDescription : Java.Lang.Object
     {
@@ -173,6 +181,12 @@ namespace Android.Content
         public const string ActionView = "android.intent.action.VIEW";
         public const string ActionSend = "android.intent.action.SEND";
         public const string ActionSendto = "android.intent.action.SENDTO";
+        public const string ActionSendMultiple = "android.intent.action.SEND_MULTIPLE";
+        public const string ActionGetContent = "android.intent.action.GET_CONTENT";
+        public const string ActionCreateDocument = "android.intent.action.CREATE_DOCUMENT";
+        public const string CategoryOpenable = "android.intent.category.OPENABLE";
+        public const string ExtraAllowMultiple = "android.intent.extra.ALLOW_MULTIPLE";
+        public const string ExtraTitle = "android.intent.extra.TITLE";
         public const string ActionBootCompleted = "android.intent.action.BOOT_COMPLETED";
         public const string ActionScreenOn = "android.intent.action.SCREEN_ON";
         public const string ActionMyPackageReplaced = "android.intent.action.MY_PACKAGE_REPLACED";
@@ -205,6 +219,8 @@ namespace Android.Content
         public Intent AddFlags(ActivityFlags flags) { Flags |= flags; return this; }
         public Intent SetClass(Context packageContext, Type type) { Component = new ComponentName(packageContext, type); return this; }
         public Intent SetComponent(ComponentName component) { Component = component; return this; }
+        public List<string> Categories { get; } = new List<string>();
+        public Intent AddCategory(string category) { Categories.Add(category); return this; }
         public Intent SetDataAndType(Android.Net.Uri data, string type) { Data = data; Type = type; return this; }
         public ClipData ClipData { get; set; }
         // No other app is installed here, so no activity answers an implicit intent.
@@ -220,7 +236,7 @@ namespace Android.Content
         public Intent PutExtra(string name, IParcelable value) => Put(name, value);
         public Intent PutExtra(string name, Bundle value) => Put(name, value);
         public Intent PutExtras(Intent src) { foreach (var e in src.extras) extras[e.Key] = e.Value; return this; }
-        public Intent PutExtras(Bundle extras) { foreach (var k in extras.KeySet()) Put(k, extras.Get(k)); return this; }
+        public Intent PutExtras(Bundle extras) { foreach (var k in extras.KeySet()) Put(k, extras.Raw(k)); return this; }
 
         public bool HasExtra(string name) => extras.ContainsKey(name);
         public void RemoveExtra(string name) => extras.Remove(name);
@@ -290,6 +306,9 @@ namespace Android.Content
                 return Android.Net.Uri.Parse(url + "/" + Inserted.Count);
             }
         }
+        // MIME types of content URIs, as the host registers them.
+        public Dictionary<string, string> Types { get; } = new Dictionary<string, string>();
+        public string GetType(Android.Net.Uri url) => url != null && Types.TryGetValue(url.ToString(), out var t) ? t : null;
         public Android.Database.ICursor Query(Android.Net.Uri uri, string[] projection, string selection, string[] selectionArgs, string sortOrder) => null;
         public System.IO.Stream OpenInputStream(Android.Net.Uri uri) => System.IO.File.OpenRead(uri.Path);
         public System.IO.Stream OpenOutputStream(Android.Net.Uri uri) => System.IO.File.Create(uri.Path);
@@ -398,6 +417,10 @@ namespace Android.Content.PM
         public PackageInfo GetPackageInfo(string packageName, PackageInfoFlags flags)
             => packageName == Android.App.Application.Context?.PackageName ? new PackageInfo() : throw new NameNotFoundException();
         public ResolveInfo ResolveActivity(Intent intent, Android.Content.PM.PackageInfoFlags flags) => null;
+        public const string FeatureCameraFlash = "android.hardware.camera.flash";
+        // Features of the device, as the host sets them.
+        public static HashSet<string> Features { get; } = new HashSet<string>();
+        public bool HasSystemFeature(string name) => Features.Contains(name);
         public ResolveInfo ResolveActivity(Intent intent, ResolveInfoFlags flags) => null;
 
         public sealed class PackageInfoFlags : Java.Lang.Object

@@ -113,9 +113,12 @@ namespace Android.Graphics
         public Canvas() { }
         public Canvas(Bitmap bitmap) { Bitmap = bitmap; }
         public Bitmap Bitmap { get; }
+        public int Width => Bitmap?.Width ?? 0;
+        public int Height => Bitmap?.Height ?? 0;
         public void DrawPaint(Paint paint) { }
         public void DrawText(string text, float x, float y, Paint paint) { }
         public void DrawBitmap(Bitmap bitmap, float left, float top, Paint paint) { }
+        public void DrawBitmap(Bitmap bitmap, Matrix matrix, Paint paint) { }
     }
 
     public class Paint : Java.Lang.Object
@@ -131,8 +134,17 @@ namespace Android.Graphics
     }
 
     public class Point : Java.Lang.Object { }
+
+    public static class PorterDuff
+    {
+        public enum Mode { Clear, Src, Dst, SrcOver, DstOver, SrcIn, DstIn, SrcOut, DstOut, SrcAtop, DstAtop, Xor, Darken, Lighten, Multiply, Screen, Add, Overlay }
+    }
     public class RectF : Java.Lang.Object { }
-    public class Typeface : Java.Lang.Object { }
+    public class Typeface : Java.Lang.Object
+    {
+        public static Typeface Default { get; } = new Typeface();
+        public static Typeface DefaultBold { get; } = new Typeface();
+    }
 
     public class Matrix : Java.Lang.Object
     {
@@ -163,6 +175,10 @@ namespace Android.Graphics
         public Color(int r, int g, int b) : this(unchecked((int)0xFF000000) | (r << 16) | (g << 8) | b) { }
         public Color(int r, int g, int b, int a) : this((a << 24) | (r << 16) | (g << 8) | b) { }
         public int ToArgb() => argb;
+        public byte A => (byte)(argb >> 24);
+        public byte R => (byte)(argb >> 16);
+        public byte G => (byte)(argb >> 8);
+        public byte B => (byte)argb;
         public static implicit operator int(Color c) => c.argb;
         public static Color Transparent => new Color(0);
         public static Color Black => new Color(unchecked((int)0xFF000000));
@@ -174,7 +190,18 @@ namespace Android.Graphics
 
 namespace Android.Graphics.Drawables
 {
-    public abstract class Drawable : Java.Lang.Object { }
+    public abstract class Drawable : Java.Lang.Object
+    {
+        public int FilterColor { get; private set; }
+        public void SetColorFilter(Color color, PorterDuff.Mode mode) => FilterColor = color.ToArgb();
+    }
+
+    // A drawable that stands for an app resource by its id.
+    public sealed class ResourceDrawable : Drawable
+    {
+        public ResourceDrawable(int resourceId) { ResourceId = resourceId; }
+        public int ResourceId { get; }
+    }
 
     public sealed class ColorDrawable : Drawable
     {

@@ -64,8 +64,29 @@ namespace Android.Media
 
     public enum Mode { Current = -1, Normal = 0, Ringtone = 1, InCall = 2, InCommunication = 3 }
 
+    // A player holds its source, position and whether it plays; no sound is decoded here.
     public class MediaPlayer : Java.Lang.Object
     {
+        public string DataSource { get; private set; }
+        public bool IsPlaying { get; private set; }
+        public bool Looping { get; set; }
+        public int CurrentPosition { get; private set; }
+        public int Duration { get; private set; }
+        public AudioAttributes Attributes { get; private set; }
+        public event EventHandler Completion;
+        public static MediaPlayer Create(Android.Content.Context context, Android.Net.Uri uri) => new MediaPlayer { DataSource = uri?.ToString() };
+        public void SetDataSource(string path) => DataSource = path;
+        public void SetDataSource(Android.Content.Context context, Android.Net.Uri uri) => DataSource = uri?.ToString();
+        public void SetAudioAttributes(AudioAttributes attributes) => Attributes = attributes;
+        public void Prepare() { }
+        public void Start() => IsPlaying = true;
+        public void Pause() => IsPlaying = false;
+        public void Stop() { IsPlaying = false; CurrentPosition = 0; }
+        public void SeekTo(int msec) => CurrentPosition = msec;
+        public void Reset() { Stop(); DataSource = null; }
+        public void Release() => Reset();
+        // Plays to the end at once, as a finished playback would.
+        public void Complete() { IsPlaying = false; CurrentPosition = Duration; Completion?.Invoke(this, EventArgs.Empty); }
         public interface IOnCompletionListener : Android.Runtime.IJavaObject { }
         public interface IOnPreparedListener : Android.Runtime.IJavaObject { }
     }
@@ -79,7 +100,19 @@ namespace Android.Media
         public const string ExtraRingtoneDefaultUri = "android.intent.extra.ringtone.DEFAULT_URI";
         public const string ExtraRingtoneExistingUri = "android.intent.extra.ringtone.EXISTING_URI";
         public const string ExtraRingtonePickedUri = "android.intent.extra.ringtone.PICKED_URI";
+        public static Ringtone GetRingtone(Android.Content.Context context, Android.Net.Uri ringtoneUri) => new Ringtone(ringtoneUri);
         public static Android.Net.Uri GetDefaultUri(RingtoneType type) => Android.Net.Uri.Parse("content://settings/system/" + (type == RingtoneType.Ringtone ? "ringtone" : type == RingtoneType.Alarm ? "alarm_alert" : "notification_sound"));
+    }
+
+    // A ringtone holds its URI and whether it plays; its title is the last part of the URI.
+    public class Ringtone : Java.Lang.Object
+    {
+        public Ringtone(Android.Net.Uri uri) { Uri = uri; }
+        public Android.Net.Uri Uri { get; }
+        public bool IsPlaying { get; private set; }
+        public string GetTitle(Android.Content.Context context) => Uri?.LastPathSegment;
+        public void Play() => IsPlaying = true;
+        public void Stop() => IsPlaying = false;
     }
 
     [Flags]
@@ -95,9 +128,14 @@ namespace Android.Media
             readonly AudioAttributes attributes = new AudioAttributes();
             public Builder SetUsage(AudioUsageKind usage) { attributes.Usage = usage; return this; }
             public Builder SetContentType(AudioContentType contentType) { attributes.ContentType = contentType; return this; }
+            public Builder SetFlags(AudioFlags flags) => this;
+            public Builder SetLegacyStreamType(Stream streamType) => this;
             public AudioAttributes Build() => attributes;
         }
     }
+
+    [Flags]
+    public enum AudioFlags { None = 0, AudibilityEnforced = 1 }
 
     public enum AudioContentType { Unknown = 0, Speech = 1, Music = 2, Movie = 3, Sonification = 4 }
     public enum AudioUsageKind { Unknown = 0, Media = 1, VoiceCommunication = 2, Alarm = 4, Notification = 5, NotificationRingtone = 6, NotificationEvent = 10 }
@@ -130,11 +168,23 @@ namespace Android.Media
 
 namespace Android.Media
 {
+    public enum AudioSource { Default = 0, Mic = 1 }
+    public enum OutputFormat { Default = 0, ThreeGpp = 1, Mpeg4 = 2 }
+    public enum AudioEncoder { Default = 0, AmrNb = 1, Aac = 3 }
+
     // A recorder holds its settings and whether it records; no sound is taken here.
     public class MediaRecorder : Java.Lang.Object
     {
+        public AudioSource Source { get; private set; }
+        public OutputFormat Format { get; private set; }
+        public AudioEncoder Encoder { get; private set; }
+        public void SetAudioSource(AudioSource source) => Source = source;
+        public void SetOutputFormat(OutputFormat format) => Format = format;
+        public void SetAudioEncoder(AudioEncoder encoder) => Encoder = encoder;
         public bool Recording { get; private set; }
         public string OutputFile { get; private set; }
+        public MediaRecorder() { }
+        public MediaRecorder(Android.Content.Context context) { }
         public void SetOutputFile(string path) => OutputFile = path;
         public void Prepare() { }
         public void Start() => Recording = true;

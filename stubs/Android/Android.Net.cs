@@ -4,7 +4,7 @@ using System;
 namespace Android.Net
 {
     // A parsed URI string.
-    public abstract class Uri : Java.Lang.Object
+    public abstract class Uri : Java.Lang.Object, Android.OS.IParcelable
     {
         sealed class StringUri : Uri
         {

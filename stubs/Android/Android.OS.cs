@@ -19,23 +19,38 @@ namespace Android.OS
         readonly Dictionary<string, object> values = new Dictionary<string, object>();
         public Bundle() { }
         internal void Put(string key, object value) => values[key] = value;
-        public object Get(string key) => values.TryGetValue(key, out var v) ? v : null;
+        internal object Raw(string key) => Value(key);
+        object Value(string key) => values.TryGetValue(key, out var v) ? v : null;
+        public Java.Lang.Object Get(string key) => Value(key) switch
+        {
+            Java.Lang.Object o => o,
+            string s => s,
+            int i => i,
+            long l => l,
+            bool b => b,
+            double d => d,
+            _ => null,
+        };
         public ICollection<string> KeySet() => values.Keys;
         public bool ContainsKey(string key) => values.ContainsKey(key);
         public void PutString(string key, string value) => Put(key, value);
         public void PutInt(string key, int value) => Put(key, value);
         public void PutBoolean(string key, bool value) => Put(key, value);
-        public string GetString(string key) => Get(key) as string;
-        public string GetCharSequence(string key) => Get(key)?.ToString();
-        public string GetString(string key, string defaultValue) => Get(key) as string ?? defaultValue;
-        public int GetInt(string key, int defaultValue = 0) => Get(key) is int i ? i : defaultValue;
-        public bool GetBoolean(string key, bool defaultValue = false) => Get(key) is bool b ? b : defaultValue;
+        public string GetString(string key) => Value(key) as string;
+        public string GetCharSequence(string key) => Value(key)?.ToString();
+        public string GetString(string key, string defaultValue) => Value(key) as string ?? defaultValue;
+        public int GetInt(string key, int defaultValue = 0) => Value(key) is int i ? i : defaultValue;
+        public bool GetBoolean(string key, bool defaultValue = false) => Value(key) is bool b ? b : defaultValue;
     }
 
     public enum BuildVersionCodes { Lollipop = 21, M = 23, N = 24, O = 26, P = 28, Q = 29, R = 30, S = 31, Tiramisu = 33 }
 
     public static class Build
     {
+        public static class VersionCodes
+        {
+            public const int M = 23, N = 24, O = 26, P = 28, Q = 29, R = 30, S = 31, Tiramisu = 33;
+        }
         public static string Manufacturer { get; set; } = "unknown";
         public static string Model { get; set; } = "stand-in";
         public static class VERSION

@@ -57,6 +57,9 @@ namespace Android
             public const string ReadExternalStorage = "android.permission.READ_EXTERNAL_STORAGE";
             public const string RecordAudio = "android.permission.RECORD_AUDIO";
             public const string WriteExternalStorage = "android.permission.WRITE_EXTERNAL_STORAGE";
+            public const string ReadMediaAudio = "android.permission.READ_MEDIA_AUDIO";
+            public const string ReadMediaImages = "android.permission.READ_MEDIA_IMAGES";
+            public const string ReadMediaVideo = "android.permission.READ_MEDIA_VIDEO";
         }
     }
 }

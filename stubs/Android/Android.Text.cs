@@ -20,6 +20,9 @@ namespace Android.Text
         public SpannableString(string text) { this.text = text ?? string.Empty; }
         public SpannableString(Java.Lang.ICharSequence text) : this(text?.ToString()) { }
         public virtual int Length() => ToString().Length;
+        public char CharAt(int index) => ToString()[index];
+        public Java.Lang.ICharSequence SubSequenceFormatted(int start, int end) => new SpannableString(ToString().Substring(start, end - start));
+        public SpanTypes GetSpanFlags(Java.Lang.Object what) => SpanTypes.ExclusiveExclusive;
         public void SetSpan(Java.Lang.Object what, int start, int end, SpanTypes flags) => spans.Add((what, start, end));
         public void RemoveSpan(Java.Lang.Object what) => spans.RemoveAll(s => s.span == what);
         public Java.Lang.Object[] GetSpans(int start, int end, Java.Lang.Class type)
@@ -52,10 +55,14 @@ namespace Android.Text
         sealed class Spanned : Java.Lang.Object, ISpanned
         {
             readonly string text;
-            public Spanned(string text) { this.text = text; }
+            public Spanned(string text) { this.text = text ?? string.Empty; }
+            public char CharAt(int index) => text[index];
+            public int Length() => text.Length;
+            public Java.Lang.ICharSequence SubSequenceFormatted(int start, int end) => new Spanned(text.Substring(start, end - start));
             public override string ToString() => text;
         }
         public static ISpanned FromHtml(string source, FromHtmlOptions flags) => new Spanned(source);
+        public static ISpanned FromHtml(string source) => new Spanned(source);
     }
 
     public static class TextUtils
@@ -95,4 +102,10 @@ namespace Android.Text.Style
         public string URL { get; }
         public override void OnClick(Android.Views.View widget) { }
     }
+}
+
+namespace Android.Text.Util
+{
+    [Flags]
+    public enum MatchOptions { WebUrls = 1, EmailAddresses = 2, PhoneNumbers = 4, MapAddresses = 8, All = 15 }
 }

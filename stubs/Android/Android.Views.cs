@@ -26,7 +26,23 @@ namespace Android.Views
         public void SetBackgroundResource(int resid) => BackgroundResource = resid;
         public ViewGroup.LayoutParams LayoutParameters { get; set; } = new ViewGroup.LayoutParams(-1, -2);
         public int ScrollY { get; set; }
+        public bool Activated { get; set; }
+        public float Elevation { get; set; }
+        public Android.Graphics.Drawables.Drawable Background { get; set; }
+        public int PaddingLeft { get; private set; }
+        public int PaddingTop { get; private set; }
+        public int PaddingRight { get; private set; }
+        public int PaddingBottom { get; private set; }
+        public void SetPadding(int left, int top, int right, int bottom) { PaddingLeft = left; PaddingTop = top; PaddingRight = right; PaddingBottom = bottom; }
+        IOnClickListener clickListener;
+        public void SetOnClickListener(IOnClickListener l) => clickListener = l;
         public float ScaleX { get; set; } = 1;
+        public TextAlignment TextAlignment { get; set; }
+        public Animations.Animation CurrentAnimation { get; private set; }
+        public void StartAnimation(Animations.Animation animation) => CurrentAnimation = animation;
+        public void ClearAnimation() => CurrentAnimation = null;
+        public LayerType LayerType { get; private set; }
+        public void SetLayerType(LayerType layerType, Android.Graphics.Paint paint) => LayerType = layerType;
         public float ScaleY { get; set; } = 1;
         public float TranslationX { get; set; }
         public float TranslationY { get; set; }
@@ -60,10 +76,17 @@ namespace Android.Views
 
         public event EventHandler Click;
         public event EventHandler<LongClickEventArgs> LongClick;
-        public bool PerformClick() { Click?.Invoke(this, EventArgs.Empty); return Click != null; }
+        public bool PerformClick()
+        {
+            Click?.Invoke(this, EventArgs.Empty);
+            clickListener?.OnClick(this);
+            return Click != null || clickListener != null;
+        }
         public bool PerformLongClick() { var e = new LongClickEventArgs(true); LongClick?.Invoke(this, e); return e.Handled; }
 
         public virtual View FindViewById(int id) => Id == id ? this : null;
+        public bool Post(Action action) { action(); return true; }
+        public static View Inflate(Context context, int resource, ViewGroup root) => LayoutInflater.From(context).Inflate(resource, root);
         public virtual bool OnTouchEvent(MotionEvent e) => false;
         protected virtual void OnDetachedFromWindow() { }
         public int MeasuredWidth { get; private set; }
@@ -86,7 +109,10 @@ namespace Android.Views
             public bool Handled { get; set; }
         }
 
-        public interface IOnClickListener : IJavaObject { }
+        public interface IOnClickListener : IJavaObject
+        {
+            void OnClick(View v);
+        }
         public interface IOnSystemUiVisibilityChangeListener : IJavaObject
         {
             void OnSystemUiVisibilityChange(StatusBarVisibility visibility);
@@ -121,6 +147,7 @@ namespace Android.Views
         IMenuItem SetIcon(Android.Graphics.Drawables.Drawable icon);
         IMenuItem SetIcon(int iconRes);
         IMenuItem SetIntent(Android.Content.Intent intent);
+        Android.Content.Intent Intent { get; }
         IMenuItem SetTitle(string title);
         IMenuItem SetVisible(bool visible);
     }
@@ -203,8 +230,8 @@ namespace Android.Views
     {
         MotionEvent(MotionEventActions action, float x, float y) { ActionMasked = action; this.x = x; this.y = y; }
         float x, y;
-        public MotionEventActions ActionMasked { get; }
-        public MotionEventActions Action => ActionMasked;
+        public MotionEventActions ActionMasked { get; private set; }
+        public MotionEventActions Action { get => ActionMasked; set => ActionMasked = value; }
         public void Recycle() { }
         public float GetX() => x;
         public float GetY() => y;
@@ -250,6 +277,10 @@ namespace Android.Views
         public int ChildCount => children.Count;
         public View GetChildAt(int index) => index >= 0 && index < children.Count ? children[index] : null;
         public virtual void AddView(View child) { children.Add(child); child.Parent = this; }
+        public void AddView(View child, int index) { if (index < 0 || index > children.Count) index = children.Count; children.Insert(index, child); child.Parent = this; }
+        public void AddView(View child, LayoutParams @params) { child.LayoutParameters = @params; AddView(child); }
+        public void AddView(View child, int width, int height) => AddView(child, new LayoutParams(width, height));
+        public void AddView(View child, int index, LayoutParams @params) { child.LayoutParameters = @params; AddView(child, index); }
         public virtual void RemoveView(View child) { children.Remove(child); child.Parent = null; }
         public virtual bool OnInterceptTouchEvent(MotionEvent ev) => false;
         public virtual void RemoveAllViews() { foreach (var c in children) c.Parent = null; children.Clear(); }
@@ -320,6 +351,13 @@ namespace Android.Views
         }
     }
 
+    public class WindowManagerLayoutParams : ViewGroup.LayoutParams
+    {
+        public WindowManagerLayoutParams() : base(-1, -1) { }
+        public int WindowAnimations { get; set; }
+        public float ScreenBrightness { get; set; } = -1;
+    }
+
     public class ViewConfiguration : Java.Lang.Object
     {
         public bool HasPermanentMenuKey { get; set; }
@@ -330,6 +368,10 @@ namespace Android.Views
     {
         public static bool DeviceHasKey(Keycode keyCode) => true;
     }
+
+    public enum WindowFeatures { NoTitle = 1 }
+    public enum LayerType { None = 0, Software = 1, Hardware = 2 }
+    public enum TextAlignment { Inherit = 0, Gravity = 1, TextStart = 2, TextEnd = 3, Center = 4, ViewStart = 5, ViewEnd = 6 }
 
     public enum ViewStates { Visible = 0, Invisible = 4, Gone = 8 }
 
@@ -358,6 +400,14 @@ namespace Android.Views
         public GravityFlags Gravity { get; private set; }
         public void SetGravity(GravityFlags gravity) => Gravity = gravity;
         public Android.Graphics.Drawables.Drawable BackgroundDrawable { get; private set; }
+        public WindowFeatures Features { get; private set; }
+        public WindowManagerLayoutParams Attributes { get; } = new WindowManagerLayoutParams();
+        public int Width { get; private set; } = -1;
+        public int Height { get; private set; } = -2;
+        public void SetLayout(int width, int height) { Width = width; Height = height; }
+        public int BackgroundDrawableResource { get; private set; }
+        public void SetBackgroundDrawableResource(int resId) => BackgroundDrawableResource = resId;
+        public bool RequestFeature(WindowFeatures featureId) { Features |= featureId; return true; }
         public void SetBackgroundDrawable(Android.Graphics.Drawables.Drawable drawable) => BackgroundDrawable = drawable;
         public void ClearFlags(WindowManagerFlags flags) => Flags &= ~flags;
         public void SetStatusBarColor(Android.Graphics.Color color) => StatusBarColor = color.ToArgb();
@@ -407,6 +457,23 @@ namespace Android.Views.Animations
     public class Animation : Java.Lang.Object
     {
         public long Duration { get; set; }
+        public RepeatMode RepeatMode { get; set; } = RepeatMode.Restart;
+        public int RepeatCount { get; set; }
+        public IInterpolator Interpolator { get; set; }
+        public bool FillAfter { get; set; }
+    }
+
+    public enum RepeatMode { Restart = 1, Reverse = 2 }
+
+    public interface IInterpolator : Android.Runtime.IJavaObject { }
+
+    public class LinearInterpolator : Java.Lang.Object, IInterpolator { }
+
+    public class AlphaAnimation : Animation
+    {
+        public AlphaAnimation(float fromAlpha, float toAlpha) { FromAlpha = fromAlpha; ToAlpha = toAlpha; }
+        public float FromAlpha { get; }
+        public float ToAlpha { get; }
     }
 
     public static class AnimationUtils

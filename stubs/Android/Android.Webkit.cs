@@ -8,6 +8,19 @@ namespace Android.Webkit
         public WebView(Context context) : base(context) { }
         public WebView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
         public WebView(Context context, Android.Util.IAttributeSet attrs, int defStyleAttr) : base(context, attrs) { }
+        public WebSettings Settings { get; } = new PlainSettings();
+        public bool HorizontalScrollBarEnabled { get; set; } = true;
+        public bool VerticalScrollBarEnabled { get; set; } = true;
+        public WebViewClient Client { get; private set; }
+        public WebChromeClient ChromeClient { get; private set; }
+        public string Data { get; private set; }
+        public void SetWebViewClient(WebViewClient client) => Client = client;
+        public void SetWebChromeClient(WebChromeClient client) => ChromeClient = client;
+        public void LoadDataWithBaseURL(string baseUrl, string data, string mimeType, string encoding, string historyUrl) => Data = data;
+        // No script engine here: scripts give no value back.
+        public void EvaluateJavascript(string script, IValueCallback resultCallback) => resultCallback?.OnReceiveValue(null);
+
+        sealed class PlainSettings : WebSettings { }
     }
 
     public class MimeTypeMap : Java.Lang.Object
@@ -49,5 +62,20 @@ namespace Android.Webkit
         {
             public abstract Android.Content.Intent CreateIntent();
         }
+    }
+}
+
+namespace Android.Webkit
+{
+    public abstract class WebSettings : Java.Lang.Object
+    {
+        public bool JavaScriptEnabled { get; set; }
+        public bool DomStorageEnabled { get; set; }
+        public bool AllowFileAccess { get; set; }
+        public bool LoadWithOverviewMode { get; set; }
+        public bool UseWideViewPort { get; set; }
+        public RenderPriority Priority { get; private set; }
+        public void SetRenderPriority(RenderPriority priority) => Priority = priority;
+        public enum RenderPriority { Normal, High, Low }
     }
 }

@@ -30,6 +30,8 @@ namespace Android.Widget
         protected LinearLayout(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public LinearLayout(Context context) : base(context) { }
         public LinearLayout(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+        public LinearLayout(Context context, Android.Util.IAttributeSet attrs, int defStyleAttr) : base(context, attrs) { }
+        public LinearLayout(Context context, Android.Util.IAttributeSet attrs, int defStyleAttr, int defStyleRes) : base(context, attrs) { }
         public GravityFlags Gravity { get; private set; }
         public void SetGravity(GravityFlags gravity) => Gravity = gravity;
 
@@ -37,6 +39,7 @@ namespace Android.Widget
         {
             public LayoutParams(int width, int height) : base(width, height) { }
             public float Weight { get; set; }
+            public GravityFlags Gravity { get; set; }
         }
     }
 
@@ -56,6 +59,17 @@ namespace Android.Widget
         public void SetCompoundDrawablesWithIntrinsicBounds(Android.Graphics.Drawables.Drawable left, Android.Graphics.Drawables.Drawable top, Android.Graphics.Drawables.Drawable right, Android.Graphics.Drawables.Drawable bottom)
             => CompoundDrawables = new[] { left, top, right, bottom };
         public Android.Views.GravityFlags Gravity { get; set; }
+        public Android.Text.Util.MatchOptions AutoLinkMask { get; set; }
+        public float TextSize { get; set; }
+        public Android.Graphics.Typeface Typeface { get; set; }
+        public int CompoundDrawablePadding { get; set; }
+        public bool AllCaps { get; private set; }
+        public void SetAllCaps(bool allCaps) => AllCaps = allCaps;
+        public int HintTextColor { get; private set; }
+        public void SetHintTextColor(Android.Graphics.Color color) => HintTextColor = color.ToArgb();
+        public int Lines { get; private set; }
+        public void SetLines(int lines) => Lines = lines;
+        public event EventHandler<Android.Text.TextChangedEventArgs> TextChanged;
         public virtual Android.Views.InputMethods.IInputConnection OnCreateInputConnection(Android.Views.InputMethods.EditorInfo outAttrs) => null;
     }
 
@@ -64,6 +78,8 @@ namespace Android.Widget
         protected EditText(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public EditText(Context context) : base(context) { }
         public EditText(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+        public int SelectionStart { get; private set; }
+        public void SetSelection(int index) => SelectionStart = index;
     }
 
     public class Button : TextView
@@ -78,10 +94,17 @@ namespace Android.Widget
         protected ImageView(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public ImageView(Context context) : base(context) { }
         public ImageView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+        public ImageView(Context context, Android.Util.IAttributeSet attrs, int defStyleAttr) : base(context, attrs) { }
 
         public Android.Graphics.Drawables.Drawable Drawable { get; private set; }
         public void SetImageDrawable(Android.Graphics.Drawables.Drawable drawable) => Drawable = drawable;
         public void SetImageBitmap(Android.Graphics.Bitmap bm) => Drawable = new Android.Graphics.Drawables.BitmapDrawable(bm);
+        public void SetImageResource(int resId) => Drawable = new Android.Graphics.Drawables.ResourceDrawable(resId);
+        ScaleType scaleType = ScaleType.FitCenter;
+        public ScaleType GetScaleType() => scaleType;
+        public void SetScaleType(ScaleType scaleType) => this.scaleType = scaleType;
+
+        public enum ScaleType { Matrix, FitXy, FitStart, FitCenter, FitEnd, Center, CenterCrop, CenterInside }
     }
 }
 
@@ -164,6 +187,14 @@ namespace Android.Widget
         public bool Indeterminate { get; set; }
     }
 
+    public class GridView : AdapterView
+    {
+        public GridView(Context context) : base(context) { }
+        public int NumColumns { get; set; }
+        public Java.Lang.Object Adapter { get; set; }
+        public event EventHandler<ItemClickEventArgs> ItemClick;
+    }
+
     public class VideoView : View, MediaController.IMediaPlayerControl
     {
         public VideoView(Context context) : base(context) { }
@@ -226,6 +257,9 @@ namespace Android.Widget
     // A seek bar holds its progress and range.
     public class SeekBar : View
     {
+        public Android.Graphics.Drawables.Drawable ProgressDrawable { get; set; } = new Android.Graphics.Drawables.ResourceDrawable(0);
+        public Android.Graphics.Drawables.Drawable Thumb { get; private set; } = new Android.Graphics.Drawables.ResourceDrawable(0);
+        public void SetThumb(Android.Graphics.Drawables.Drawable thumb) => Thumb = thumb;
         public SeekBar(Context context) : base(context) { }
         public SeekBar(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
         int progress;

@@ -15,6 +15,37 @@ namespace AndroidX.AppCompat.App
         public AndroidX.AppCompat.View.ActionMode StartSupportActionMode(AndroidX.AppCompat.View.ActionMode.ICallback callback) => new AndroidX.AppCompat.View.ActionMode(callback);
     }
 
+    // A dialog holds its title, message, buttons and view; Show marks it shown.
+    public class AlertDialog : Android.App.Dialog
+    {
+        public AlertDialog(Context context) : base(context) { }
+        public string Title { get; internal set; }
+        public string Message { get; internal set; }
+        public bool Cancelable { get; internal set; } = true;
+        public Android.Views.View View { get; internal set; }
+        public bool Showing { get; private set; }
+        public System.Collections.Generic.Dictionary<int, (string text, EventHandler<Android.Content.DialogClickEventArgs> handler)> Buttons { get; } = new System.Collections.Generic.Dictionary<int, (string, EventHandler<Android.Content.DialogClickEventArgs>)>();
+        public void Show() => Showing = true;
+        public void Dismiss() => Showing = false;
+
+        public class Builder : Java.Lang.Object
+        {
+            readonly AlertDialog dialog;
+            public Builder(Context context) { dialog = new AlertDialog(context); }
+            public Builder(Context context, int themeResId) : this(context) { }
+            public Builder SetTitle(string title) { dialog.Title = title; return this; }
+            public Builder SetMessage(string message) { dialog.Message = message; return this; }
+            public Builder SetCancelable(bool cancelable) { dialog.Cancelable = cancelable; return this; }
+            public Builder SetView(Android.Views.View view) { dialog.View = view; return this; }
+            public Builder SetView(Android.Views.View view, int left, int top, int right, int bottom) { dialog.View = view; return this; }
+            public Builder SetPositiveButton(string text, EventHandler<Android.Content.DialogClickEventArgs> handler) { dialog.Buttons[-1] = (text, handler); return this; }
+            public Builder SetNegativeButton(string text, EventHandler<Android.Content.DialogClickEventArgs> handler) { dialog.Buttons[-2] = (text, handler); return this; }
+            public Builder SetNeutralButton(string text, EventHandler<Android.Content.DialogClickEventArgs> handler) { dialog.Buttons[-3] = (text, handler); return this; }
+            public AlertDialog Create() => dialog;
+            public AlertDialog Show() { dialog.Show(); return dialog; }
+        }
+    }
+
     public class ActionBar : Java.Lang.Object
     {
         public bool DisplayUseLogoEnabled { get; private set; }
@@ -86,6 +117,7 @@ namespace AndroidX.AppCompat.Widget
     public class Toolbar : Android.Views.ViewGroup
     {
         public int PopupTheme { get; set; }
+        public string Title { get; set; }
         protected Toolbar(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public Toolbar(Context context) : base(context) { }
         public Toolbar(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }

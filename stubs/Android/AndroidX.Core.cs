@@ -9,6 +9,7 @@ namespace AndroidX.Core.Content
     public class ContextCompat : Java.Lang.Object
     {
         public static int GetColor(Context context, int id) => Android.Content.Res.Resources.Colors.TryGetValue(id, out var c) ? c : 0;
+        public static Android.Graphics.Drawables.Drawable GetDrawable(Context context, int id) => new Android.Graphics.Drawables.ResourceDrawable(id);
         public static Android.Content.Res.ColorStateList GetColorStateList(Context context, int id) => Android.Content.Res.ColorStateList.ValueOf(new Android.Graphics.Color(GetColor(context, id)));
         // Permissions granted to the app, as the host grants them.
         public static HashSet<string> Granted { get; } = new HashSet<string>();
@@ -113,6 +114,7 @@ namespace AndroidX.Core.App
             public IntentBuilder SetText(string text) { intent.PutExtra(Intent.ExtraText, text); return this; }
             public IntentBuilder SetStream(Android.Net.Uri streamUri) { intent.PutExtra(Intent.ExtraStream, streamUri?.ToString()); return this; }
             public IntentBuilder SetChooserTitle(string title) { chooserTitle = title; return this; }
+            public Intent CreateChooserIntent() => Intent.CreateChooser(intent, chooserTitle);
             public Intent Intent => intent;
             public void StartChooser() => context.StartActivity(Intent.CreateChooser(intent, chooserTitle));
         }

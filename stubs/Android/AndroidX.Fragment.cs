@@ -48,9 +48,14 @@ namespace AndroidX.Fragment.App
         public Android.Content.Context Context => Activity;
         public bool HasOptionsMenu { get; set; }
         public Android.OS.Bundle Arguments { get; set; }
+        public Android.Content.Res.Resources Resources => Activity?.Resources;
+        public void StartActivity(Android.Content.Intent intent) => Activity.StartActivity(intent);
+        public void StartActivityForResult(Android.Content.Intent intent, int requestCode) => Activity.StartActivityForResult(intent, requestCode);
+        public void RequestPermissions(string[] permissions, int requestCode) => AndroidX.Core.App.ActivityCompat.RequestPermissions(Activity, permissions, requestCode);
         public virtual void OnCreate(Android.OS.Bundle savedInstanceState) { }
         public virtual Android.Views.View OnCreateView(Android.Views.LayoutInflater inflater, Android.Views.ViewGroup container, Android.OS.Bundle savedInstanceState) => null;
         public virtual void OnViewStateRestored(Android.OS.Bundle savedInstanceState) { }
+        public virtual void OnViewCreated(Android.Views.View view, Android.OS.Bundle savedInstanceState) { }
         public virtual void OnSaveInstanceState(Android.OS.Bundle outState) { }
         public virtual void OnCreateOptionsMenu(Android.Views.IMenu menu, Android.Views.MenuInflater inflater) { }
         public virtual bool OnOptionsItemSelected(Android.Views.IMenuItem item) => false;
@@ -78,6 +83,14 @@ namespace AndroidX.Fragment.App
         public override bool IsViewFromObject(Android.Views.View view, Java.Lang.Object @object) => false;
     }
 
+    public abstract class FragmentStatePagerAdapter : AndroidX.ViewPager.Widget.PagerAdapter
+    {
+        protected FragmentStatePagerAdapter(FragmentManager fm) { FragmentManager = fm; }
+        public FragmentManager FragmentManager { get; }
+        public abstract Fragment GetItem(int position);
+        public override bool IsViewFromObject(Android.Views.View view, Java.Lang.Object @object) => false;
+    }
+
     public class FragmentActivity : AndroidX.Activity.ComponentActivity
     {
         public FragmentManager SupportFragmentManager { get; } = new FragmentManager();
@@ -85,10 +98,47 @@ namespace AndroidX.Fragment.App
         protected FragmentActivity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
     }
 
-    // Holds the fragments that were added.
+    // Holds the fragments that were added and the back stack of transactions.
     public class FragmentManager : Java.Lang.Object
     {
+        readonly System.Collections.Generic.List<FragmentTransaction> backStack = new System.Collections.Generic.List<FragmentTransaction>();
         public System.Collections.Generic.IList<Fragment> Fragments { get; } = new System.Collections.Generic.List<Fragment>();
+        public int BackStackEntryCount => backStack.Count;
+        public event EventHandler BackStackChanged;
+        public FragmentTransaction BeginTransaction() => new FragmentTransaction(this);
+        internal void Push(FragmentTransaction transaction) { backStack.Add(transaction); BackStackChanged?.Invoke(this, EventArgs.Empty); }
+        public void PopBackStack() => PopBackStackImmediate();
+        public bool PopBackStackImmediate()
+        {
+            if (backStack.Count == 0) return false;
+            var last = backStack[backStack.Count - 1];
+            backStack.RemoveAt(backStack.Count - 1);
+            foreach (var f in last.Added) { Fragments.Remove(f); f.IsVisible = false; }
+            BackStackChanged?.Invoke(this, EventArgs.Empty);
+            return true;
+        }
+    }
+
+    public class FragmentTransaction : Java.Lang.Object
+    {
+        readonly FragmentManager manager;
+        bool addToBackStack;
+        internal System.Collections.Generic.List<Fragment> Added { get; } = new System.Collections.Generic.List<Fragment>();
+        internal FragmentTransaction(FragmentManager manager) { this.manager = manager; }
+        public FragmentTransaction Add(int containerViewId, Fragment fragment) { Added.Add(fragment); return this; }
+        public FragmentTransaction Replace(int containerViewId, Fragment fragment)
+        {
+            foreach (var f in manager.Fragments) f.IsVisible = false;
+            Added.Add(fragment);
+            return this;
+        }
+        public FragmentTransaction AddToBackStack(string name) { addToBackStack = true; return this; }
+        public int Commit()
+        {
+            foreach (var f in Added) { manager.Fragments.Add(f); f.IsVisible = true; }
+            if (addToBackStack) manager.Push(this);
+            return 0;
+        }
     }
 }
 
@@ -113,9 +163,12 @@ namespace AndroidX.Activity.Result
     {
         public sealed class Builder : Java.Lang.Object
         {
-            public Builder SetMediaType(Contract.ActivityResultContracts.PickVisualMedia.IVisualMediaType mediaType) => this;
-            public PickVisualMediaRequest Build() => new PickVisualMediaRequest();
+            Contract.ActivityResultContracts.PickVisualMedia.IVisualMediaType type;
+            public Builder SetMediaType(Contract.ActivityResultContracts.PickVisualMedia.IVisualMediaType mediaType) { type = mediaType; return this; }
+            public PickVisualMediaRequest Build() => new PickVisualMediaRequest { MediaType = type };
         }
+
+        public Contract.ActivityResultContracts.PickVisualMedia.IVisualMediaType MediaType { get; private set; }
     }
 }
 
@@ -128,9 +181,16 @@ namespace AndroidX.Activity.Result.Contract
         public class PickVisualMedia : ActivityResultContract
         {
             public interface IVisualMediaType : Android.Runtime.IJavaObject { }
-            sealed class MediaType : Java.Lang.Object, IVisualMediaType { }
-            public static IVisualMediaType ImageAndVideo { get; } = new MediaType();
-            public static IVisualMediaType ImageOnly { get; } = new MediaType();
+
+            public sealed class ImageOnly : Java.Lang.Object, IVisualMediaType
+            {
+                public static ImageOnly Instance { get; } = new ImageOnly();
+            }
+
+            public sealed class VideoOnly : Java.Lang.Object, IVisualMediaType
+            {
+                public static VideoOnly Instance { get; } = new VideoOnly();
+            }
         }
 
         public class PickMultipleVisualMedia : ActivityResultContract

@@ -8,12 +8,18 @@ namespace AndroidX.Preference
     public class Preference : Java.Lang.Object
     {
         public Preference(Context context) { Context = context; }
+        public Preference(Context context, Android.Util.IAttributeSet attrs) : this(context) { }
+        public Preference(Context context, Android.Util.IAttributeSet attrs, int defStyleAttr) : this(context) { }
         public Context Context { get; }
         public string Key { get; set; }
         public string Title { get; set; }
         public string Summary { get; set; }
         public bool Enabled { get; set; } = true;
         public bool Visible { get; set; } = true;
+        public int LayoutResource { get; set; }
+        public string Fragment { get; set; }
+        public Android.Graphics.Drawables.Drawable Icon { get; set; }
+        public IOnPreferenceChangeListener OnPreferenceChangeListener { get; set; }
 
         public event EventHandler<PreferenceClickEventArgs> PreferenceClick;
         public event EventHandler<PreferenceChangeEventArgs> PreferenceChange;
@@ -50,6 +56,7 @@ namespace AndroidX.Preference
         readonly List<Preference> preferences = new List<Preference>();
         public PreferenceGroup(Context context) : base(context) { }
         public int PreferenceCount => preferences.Count;
+        public Preference GetPreference(int index) => preferences[index];
         public bool AddPreference(Preference preference) { preferences.Add(preference); return true; }
         public bool RemovePreference(Preference preference) => preferences.Remove(preference);
         public Preference FindPreference(string key)
@@ -73,13 +80,34 @@ namespace AndroidX.Preference
         public PreferenceScreen(Context context) : base(context) { }
     }
 
-    public class ListPreference : Preference
+    public abstract class DialogPreference : Preference
+    {
+        protected DialogPreference(Context context) : base(context) { }
+        public string DialogTitle { get; set; }
+        public string DialogMessage { get; set; }
+    }
+
+    public class ListPreference : DialogPreference
     {
         public ListPreference(Context context) : base(context) { }
         public string Value { get; set; }
+        public string[] Entries { get; private set; }
+        public string[] EntryValues { get; set; } = new string[0];
+        public string[] GetEntryValues() => EntryValues;
+        public void SetEntries(string[] entries) => Entries = entries;
     }
 
-    public class EditTextPreference : Preference
+    public class MultiSelectListPreference : DialogPreference
+    {
+        public MultiSelectListPreference(Context context) : base(context) { }
+        public string[] Entries { get; private set; }
+        public string[] EntryValues { get; set; } = new string[0];
+        public string[] GetEntryValues() => EntryValues;
+        public void SetEntries(string[] entries) => Entries = entries;
+        public ICollection<string> Values { get; set; } = new List<string>();
+    }
+
+    public class EditTextPreference : DialogPreference
     {
         public EditTextPreference(Context context) : base(context) { }
         public string Text { get; set; }
@@ -109,5 +137,6 @@ namespace AndroidX.Preference
     public class PreferenceManager : Java.Lang.Object
     {
         public ISharedPreferences SharedPreferences { get; set; }
+        public string SharedPreferencesName { get; set; }
     }
 }

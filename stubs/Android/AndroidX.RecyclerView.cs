@@ -21,6 +21,14 @@ namespace AndroidX.RecyclerView.Widget
         LayoutManager layoutManager;
         public void SetLayoutManager(LayoutManager layout) => layoutManager = layout;
         public void AddOnItemTouchListener(IOnItemTouchListener listener) => touchListeners.Add(listener);
+        readonly System.Collections.Generic.List<OnScrollListener> scrollListeners = new System.Collections.Generic.List<OnScrollListener>();
+        public void AddOnScrollListener(OnScrollListener listener) => scrollListeners.Add(listener);
+        public void RemoveOnScrollListener(OnScrollListener listener) => scrollListeners.Remove(listener);
+        public bool HasFixedSize { get; set; }
+        public int ItemViewCacheSize { get; private set; }
+        public void SetItemViewCacheSize(int size) => ItemViewCacheSize = size;
+        public ItemAnimator Animator { get; private set; }
+        public void SetItemAnimator(ItemAnimator animator) => Animator = animator;
         public int ScrolledTo { get; private set; }
         public void ScrollToPosition(int position) => ScrolledTo = position;
         // Item views carry their adapter position in their tag here; nothing is laid out, so no view is under a point.
@@ -35,11 +43,13 @@ namespace AndroidX.RecyclerView.Widget
             public abstract ViewHolder OnCreateViewHolder(ViewGroup parent, int viewType);
             public virtual int GetItemViewType(int position) => 0;
             public virtual void OnViewDetachedFromWindow(Java.Lang.Object holder) { }
+            public bool HasStableIds { get; set; }
             public virtual long GetItemId(int position) => -1;
             // How often the views were told to refresh, for the host to redraw.
             public int Changes { get; private set; }
             public void NotifyDataSetChanged() => Changes++;
             public void NotifyItemChanged(int position) => Changes++;
+            public void NotifyItemChanged(int position, Java.Lang.Object payload) => Changes++;
             public void NotifyItemInserted(int position) => Changes++;
             public void NotifyItemRemoved(int position) => Changes++;
             public void NotifyItemRangeInserted(int positionStart, int itemCount) => Changes++;
@@ -53,11 +63,19 @@ namespace AndroidX.RecyclerView.Widget
         {
             protected ViewHolder(View itemView) { ItemView = itemView; }
             public View ItemView { get; }
+            // The position it was last bound at.
+            public int AdapterPosition { get; internal set; } = -1;
+            public int Position => AdapterPosition;
+            public int LayoutPosition => AdapterPosition;
         }
 
         public abstract class LayoutManager : Java.Lang.Object
         {
+            public virtual Android.OS.IParcelable OnSaveInstanceState() => null;
+            public virtual void OnRestoreInstanceState(Android.OS.IParcelable state) { }
         }
+
+        public abstract class ItemAnimator : Java.Lang.Object { }
 
         public abstract class OnScrollListener : Java.Lang.Object
         {
@@ -73,7 +91,9 @@ namespace AndroidX.RecyclerView.Widget
     public class LinearLayoutManager : RecyclerView.LayoutManager
     {
         public LinearLayoutManager(Context context) { }
-        public LinearLayoutManager(Context context, int orientation, bool reverseLayout) { }
+        public LinearLayoutManager(Context context, int orientation, bool reverseLayout) { Orientation = orientation; ReverseLayout = reverseLayout; }
+        public int Orientation { get; set; } = Vertical;
+        public bool ReverseLayout { get; set; }
         public const int Vertical = 1, Horizontal = 0;
         // Nothing is laid out here: the list shows from its first item.
         public int FindFirstVisibleItemPosition() => 0;

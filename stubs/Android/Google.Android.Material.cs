@@ -34,6 +34,8 @@ namespace Google.Android.Material.AppBar
     public class AppBarLayout : global::Android.Widget.LinearLayout
     {
         public AppBarLayout(Context context) : base(context) { }
+        readonly System.Collections.Generic.List<IOnOffsetChangedListener> listeners = new System.Collections.Generic.List<IOnOffsetChangedListener>();
+        public void AddOnOffsetChangedListener(IOnOffsetChangedListener listener) => listeners.Add(listener);
 
         public interface IOnOffsetChangedListener : IJavaObject
         {

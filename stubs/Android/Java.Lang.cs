@@ -23,6 +23,23 @@ namespace Java.Lang
 
         public Class Class => new Class(GetType());
 
+        // Managed values become Java boxes, as Mono.Android converts them.
+        public static implicit operator Object(string value) => value == null ? null : new String(value);
+        public static implicit operator Object(int value) => new Boxed(value);
+        public static implicit operator Object(long value) => new Boxed(value);
+        public static implicit operator Object(bool value) => new Boxed(value);
+        public static implicit operator Object(double value) => new Boxed(value);
+        public static implicit operator Object(Object[] value) => value == null ? null : new Boxed(value);
+        public static explicit operator string(Object value) => value?.ToString();
+        public static explicit operator int(Object value) => (int)((Boxed)value).Value;
+
+        sealed class Boxed : Object
+        {
+            public Boxed(object value) { Value = value; }
+            public object Value { get; }
+            public override string ToString() => Value?.ToString();
+        }
+
         protected virtual IntPtr ThresholdClass => IntPtr.Zero;
 
         protected virtual Type ThresholdType => GetType();
@@ -77,12 +94,20 @@ namespace Java.Lang
 
     public sealed class Character : Object { }
 
-    public interface ICharSequence : IJavaObject { }
+    public interface ICharSequence : IJavaObject
+    {
+        char CharAt(int index);
+        int Length();
+        ICharSequence SubSequenceFormatted(int start, int end);
+    }
 
     public sealed class String : Object, ICharSequence
     {
         readonly string value;
-        public String(string value) { this.value = value; }
+        public String(string value) { this.value = value ?? string.Empty; }
+        public char CharAt(int index) => value[index];
+        public int Length() => value.Length;
+        public ICharSequence SubSequenceFormatted(int start, int end) => new String(value.Substring(start, end - start));
         public override string ToString() => value;
     }
 

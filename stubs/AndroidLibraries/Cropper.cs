@@ -36,6 +36,8 @@ namespace TheArtOfDev.Edmodo.Cropper
             public ActivityBuilder SetCropShape(CropImageView.CropShape shape) { Shape = shape; return this; }
             public ActivityBuilder SetGuidelines(CropImageView.Guidelines guidelines) { Guidelines = guidelines; return this; }
             public ActivityBuilder SetActivityTitle(string title) { Title = title; return this; }
+            public float InitialCropWindowPaddingRatio { get; private set; } = 0.1f;
+            public ActivityBuilder SetInitialCropWindowPaddingRatio(float ratio) { InitialCropWindowPaddingRatio = ratio; return this; }
             public void Start(Activity activity) => activity.StartActivityForResult(new Android.Content.Intent("crop").SetData(Uri), 203);
         }
     }

@@ -62,6 +62,13 @@ namespace FFImageLoading
     using FFImageLoading.Drawables;
     using FFImageLoading.Work;
 
+    public interface IScheduledWork
+    {
+        bool IsCancelled { get; }
+        bool IsCompleted { get; }
+        void Cancel();
+    }
+
     public class ImageService
     {
         public static ImageService Instance { get; } = new ImageService();
@@ -77,7 +84,18 @@ namespace FFImageLoading
 
     public static class TaskParameterExtensions
     {
-        public static void Into(this TaskParameter parameters, ImageView imageView) => imageView.SetImageDrawable(new SelfDisposingBitmapDrawable(parameters.Source));
+        public static IScheduledWork Into(this TaskParameter parameters, ImageView imageView)
+        {
+            imageView.SetImageDrawable(new SelfDisposingBitmapDrawable(parameters.Source));
+            return new Done();
+        }
+
+        sealed class Done : IScheduledWork
+        {
+            public bool IsCancelled => false;
+            public bool IsCompleted => true;
+            public void Cancel() { }
+        }
         public static Task IntoAsync(this TaskParameter parameters, ImageView imageView) { parameters.Into(imageView); return Task.CompletedTask; }
         public static Task<SelfDisposingBitmapDrawable> AsBitmapDrawableAsync(this TaskParameter parameters) => Task.FromResult(new SelfDisposingBitmapDrawable(parameters.Source));
     }
@@ -94,6 +112,13 @@ namespace FFImageLoading.Transformations
         public double BorderSize { get; }
         public string BorderHexColor { get; }
         public string Key => $"Circle{BorderSize}{BorderHexColor}";
+    }
+
+    public class RoundedTransformation : ITransformation
+    {
+        public RoundedTransformation(double radius) { Radius = radius; }
+        public double Radius { get; }
+        public string Key => $"Rounded{Radius}";
     }
 
     public class BlurredTransformation : ITransformation

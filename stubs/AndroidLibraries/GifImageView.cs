@@ -18,5 +18,6 @@ namespace Com.Felipecsl.Gifimageview.Library
         public void SetBytes(byte[] bytes) => Bytes = bytes;
         public void StartAnimation() => IsAnimating = true;
         public void StopAnimation() => IsAnimating = false;
+        public void Clear() { IsAnimating = false; Bytes = null; }
     }
 }

@@ -91,8 +91,8 @@ namespace Org.Webrtc
     {
         public MediaStream(string id) { Id = id; }
         public string Id { get; }
-        public IList<VideoTrack> VideoTracks { get; } = new List<VideoTrack>();
-        public IList<AudioTrack> AudioTracks { get; } = new List<AudioTrack>();
+        public System.Collections.IList VideoTracks { get; } = new System.Collections.ArrayList();
+        public System.Collections.IList AudioTracks { get; } = new System.Collections.ArrayList();
         public bool AddTrack(VideoTrack track) { VideoTracks.Add(track); return true; }
         public bool AddTrack(AudioTrack track) { AudioTracks.Add(track); return true; }
     }

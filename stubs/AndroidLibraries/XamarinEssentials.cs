@@ -92,7 +92,21 @@ namespace Xamarin.Essentials
 
     public class Location
     {
+        public Location() { }
         public Location(double latitude, double longitude) { Latitude = latitude; Longitude = longitude; }
+
+        // Great-circle distance between two positions.
+        public static double CalculateDistance(Location locationStart, Location locationEnd, DistanceUnits units)
+        {
+            const double earthRadiusKm = 6371;
+            double Rad(double deg) => deg * System.Math.PI / 180;
+            var dLat = Rad(locationEnd.Latitude - locationStart.Latitude);
+            var dLon = Rad(locationEnd.Longitude - locationStart.Longitude);
+            var a = System.Math.Sin(dLat / 2) * System.Math.Sin(dLat / 2) +
+                    System.Math.Cos(Rad(locationStart.Latitude)) * System.Math.Cos(Rad(locationEnd.Latitude)) * System.Math.Sin(dLon / 2) * System.Math.Sin(dLon / 2);
+            var km = earthRadiusKm * 2 * System.Math.Atan2(System.Math.Sqrt(a), System.Math.Sqrt(1 - a));
+            return units == DistanceUnits.Kilometers ? km : km / 1.609344;
+        }
         public double Latitude { get; set; }
         public double Longitude { get; set; }
     }
@@ -148,6 +162,28 @@ namespace Xamarin.Essentials
         // Opened files, in order, for the host to act on.
         public static List<OpenFileRequest> Opened { get; } = new List<OpenFileRequest>();
         public static Task OpenAsync(OpenFileRequest request) { Opened.Add(request); return Task.CompletedTask; }
+    }
+
+    public enum DistanceUnits { Kilometers, Miles }
+
+    public class FilePickerFileType
+    {
+        public static FilePickerFileType Images { get; } = new FilePickerFileType();
+        public static FilePickerFileType Videos { get; } = new FilePickerFileType();
+        public static FilePickerFileType Pdf { get; } = new FilePickerFileType();
+    }
+
+    public class PickOptions
+    {
+        public string PickerTitle { get; set; }
+        public FilePickerFileType FileTypes { get; set; }
+    }
+
+    // No file browser here: nothing is picked.
+    public static class FilePicker
+    {
+        public static Task<FileResult> PickAsync(PickOptions options = null) => Task.FromResult<FileResult>(null);
+        public static Task<IEnumerable<FileResult>> PickMultipleAsync(PickOptions options = null) => Task.FromResult<IEnumerable<FileResult>>(null);
     }
 
     // No camera or gallery here: nothing is captured or picked.

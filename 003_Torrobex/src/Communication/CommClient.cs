@@ -987,7 +987,7 @@ namespace Torrobex.Communication
                             // News
                             if (helloResult.News != null)
                             {
-                                _ = NewsDb.SaveNews(helloResult.News);
+                                NewsDb.SaveNews(helloResult.News);
                             }
 
                             // Senden letzte Synchronisation

@@ -1,5 +1,6 @@
 #region - - - - - - - - - - - - - Classes - - - - - - - - - - - - -
 
+using System;
 using Android.Graphics.Drawables;
 using Android.OS;
 using Android.Views;

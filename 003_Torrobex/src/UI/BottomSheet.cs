@@ -79,7 +79,7 @@ namespace Torrobex.UI
             if (item.Icon != null)
             {
                 button.CompoundDrawablePadding = ifUIHelper.DPToPixel(8);
-                button.SetCompoundDrawablesWithIntrinsicBounds(IconHelper.Drawable(activity, item.Icon, numericsize: item.Size, color: (ThemeHelper.IsDarkBack ? Android.Resource.Color.White
+                button.SetCompoundDrawablesWithIntrinsicBounds(IconHelper.Drawable(activity, item.Icon, sizeDp: item.Size, colorRes: (ThemeHelper.IsDarkBack ? Android.Resource.Color.White
                         : Android.Resource.Color.Black)), null, null, null);
             }
 

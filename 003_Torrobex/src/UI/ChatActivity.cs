@@ -2,6 +2,7 @@ using System;
 using System.Collections.Concurrent;
 using System.Collections.Generic;
 using System.IO;
+using Stream = System.IO.Stream;
 using System.Linq;
 using System.Threading;
 using System.Threading.Tasks;
@@ -735,7 +736,7 @@ namespace Torrobex.UI
 					MessagesHelper mh = new MessagesHelper();
 					mh.OnYes += async () =>
 					{
-						await GroupsDb.RemoveMemberFromGroup(userId, userId, friendId, DateTime.UtcNow.Ticks, true);
+						await GroupsDb.RemoveMemberFromGroup(userId, userId, friendId, DateTime.UtcNow.Ticks, true, false);
 						peerHandler.SendNoLongerInGroup();
 						SetStatus(string.Empty, "");
 						if (await IsEmptyGroup())
@@ -1148,7 +1149,7 @@ namespace Torrobex.UI
 			if (Intent.Action == Intent.ActionSendto)
 			{
 				var forwardMessages1 = JsonHelper.ConvertToObject<HashSet<ForwardItem>>(Intent.GetStringExtra(ActivityConsts.FORWARDELEMENTS));
-				await convHelper.ForwardItems(peerHandler, forwardMessages1, forwardMessages1.Count);
+				await convHelper.ForwardItems(peerHandler, forwardMessages1, forwardMessages1.Count, 1, true);
 				// Changing the action and removing the extras marks the intent as used, so a
 				// recreated activity does not forward or share the same content again.
 				Intent.SetAction(Intent.ActionView);

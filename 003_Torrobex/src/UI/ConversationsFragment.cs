@@ -12,6 +12,7 @@ using AndroidX.Preference;
 using Torrobex.Communication;
 using Torrobex.Data;
 using Torrobex.Shared;
+using Torrobex.Common;
 
 using Settings = Android.Provider.Settings;
 using Torrobex.Resources.Strings;

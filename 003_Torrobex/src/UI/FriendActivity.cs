@@ -127,7 +127,7 @@ namespace Torrobex.UI
 				foreach (AndroidX.Fragment.App.Fragment fragment in SupportFragmentManager.Fragments)
 				{
 					if (fragment == null) continue;
-					switch ((fragment as MainFragment)?.Name)
+					switch ((fragment as BaseFragment)?.Name)
 					{
 						case "ABOUT":
 							about = (AboutFragment)fragment;

@@ -11,7 +11,7 @@ using AndroidX.AppCompat.Widget;
 using AndroidX.Lifecycle;
 using AndroidX.RecyclerView.Widget;
 using Com.Lilarcor.Cheeseknife;
-using static Com.Elretia.Typeface.GoogleMaterial;
+using Com.Elretia.Typeface;
 using Torrobex.Common;
 using Torrobex.Communication;
 using Torrobex.Data;

@@ -96,8 +96,8 @@ internal class HomeActivity : ProfActivity, ILocationListner, IMultiSelectAdapte
             {
                 if (fragment is not null)
                 {
-                    var mainFragment = fragment as MainFragment;
-                    // Fragments that are not MainFragment give a null name and match no case, so
+                    var mainFragment = fragment as BaseFragment;
+                    // Fragments that are not BaseFragment give a null name and match no case, so
                     // they are skipped.
                     switch (mainFragment?.Name)
                     {

@@ -32,7 +32,7 @@ namespace Torrobex.UI
             // Cancelled results carry no ChatResult and are ignored.
             if ((int)resultCode == (int)Result.Ok)
             {
-                if (requestCode == (int)IntentRequestCode.MediaGallery)
+                if (requestCode == (int)ActivityResults.Gallery)
                 {
                     // Assumes any Ok result from the gallery carries a CHATRESULT extra.
                     ChatResult ChatResult = JsonHelper.ConvertToObject<ChatResult>(data.GetStringExtra(ActivityConsts.CHATRESULT));

@@ -121,7 +121,7 @@ namespace Torrobex.UI
             else
             {
                 // The bitmap is disposed once the using block ends.
-                using (Bitmap bmImage = await ifUIHelper.GetBitmapImage(Item.Media.Filename, picDimension, picDimension, Item.Type, fromCache:true))
+                using (Bitmap bmImage = await ifUIHelper.GetBitmapImage(Item.Media.Filename, picDimension, picDimension, Item.Type, scale:true))
                 {
                     PreviewImage.SetScaleType(ImageView.ScaleType.CenterCrop);
                     PreviewImage.SetImageBitmap(bmImage);
@@ -190,7 +190,7 @@ namespace Torrobex.UI
             GalleryItem item = items[position] as GalleryItem;
             MediaListViewHolder mvh = holder as MediaListViewHolder;
 
-            if (Info == null || Info.Mode == UpdateMode.All)
+            if (Info == null || Info.Mode == ItemRefreshMode.Full)
             {
                 // Initialize
                 mvh.Play.Visibility = ViewStates.Gone;

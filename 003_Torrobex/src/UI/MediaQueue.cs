@@ -113,7 +113,7 @@ namespace Torrobex.UI
 		/// overload; a plain filename is queued as is, without copying.
 		/// </summary>
 		internal async Task<bool> AddUriToMedias(string uriOrFilename, string original, MessageType uriMediaType,
-			bool isURI, bool isRecorded, bool showMaxMessage, bool forwarded)
+			bool isURI, bool isRecorded, bool showMaxMessage, bool forwarded = false)
 		{
 			string origFilename = isURI ? string.Empty : uriOrFilename;
 			string resolvedFilename = string.Empty;
@@ -147,7 +147,7 @@ namespace Torrobex.UI
 		{
 			bool showMaxMessage = false;
 
-			string fileExt = MimeTypes.GetExtension(mediaData.Type);
+			string fileExt = System.Linq.Enumerable.FirstOrDefault(MimeTypes.GetMimeTypeExtensions(mediaData.Type ?? string.Empty));
 			if (mediaData.Data != null)
 			{ // single file selected
 				MessageType uriMediaType = ifUIHelper.GetMediaType(mediaData.Type);

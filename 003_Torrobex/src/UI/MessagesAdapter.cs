@@ -5,6 +5,7 @@ using Android.App;
 using Android.Content;
 using Android.Graphics;
 using Android.Media;
+using Android.Text.Util;
 using Android.Views;
 using AndroidX.AppCompat.Widget;
 using AndroidX.Core.Content;
@@ -212,7 +213,7 @@ namespace Torrobex.UI
 					// messages, so the row must have been bound before playback starts.
 					if (!File.Exists(((Messages[currentPlaying] as DetailChat)!).ExtraDatas))
 					{
-						_ = new MessagesHelper().ShowMediumNotExists();
+						new MessagesHelper().ShowMediumNotExists();
 					}
 					else
 					{
@@ -457,7 +458,7 @@ namespace Torrobex.UI
 		/// </summary>
 		private void HandleMessageViews(MessagesViewHolder viewHolder, DetailChat currentMessage, int position, LifetimeInfo? info)
 		{
-			if (info == null || info.Mode == ItemRefreshMode.All)
+			if (info == null || info.Mode == ItemRefreshMode.Full)
 			{
 				MediaInfos info2 = ConversationHelper.PrepareMediaMessagesAndCheckIsGif(currentMessage);
 				bool isPdf = currentMessage.Type == MessageType.File && Path.GetExtension(currentMessage.ExtraDatas)?.ToLower() == ".pdf";
@@ -863,11 +864,11 @@ namespace Torrobex.UI
 			bool sender = currentMessage.IsSender;
 			var sentState = ConversationHelper.GetTimeState(currentMessage.SentTicks!);
 			// Received means sending is not done yet while reading is complete.
-			bool recState = sentState == TimeState.Undone && ConversationHelper.GetTimeState(currentMessage.ReadedTicks!) == TimeState.All;
+			bool recState = sentState == TimeState.None && ConversationHelper.GetTimeState(currentMessage.ReadedTicks!) == TimeState.All;
 
 			// Only the user's own media messages show an upload button or upload progress. Audio
 			// and file messages use the separate audio/file progress views.
-			if (currentMessage.IsSender && sentState != TimeState.Undone && ConversationHelper.IsMediaMessage(currentMessage.Type))
+			if (currentMessage.IsSender && sentState != TimeState.None && ConversationHelper.IsMediaMessage(currentMessage.Type))
 			{
 				bool isDownload = currentMessage.Type == MessageType.Audio || currentMessage.Type == MessageType.File;
 				var surePeer = (DataPeer?)Globals.Client.Rtc.GetPeer(currentMessage.Users!, PeerType.Data);
@@ -1309,7 +1310,7 @@ namespace Torrobex.UI
 					}
 					else
 					{
-						_ = new MessagesHelper().ShowMediumNotExists();
+						new MessagesHelper().ShowMediumNotExists();
 					}
 				}
 			}
@@ -1391,7 +1392,7 @@ namespace Torrobex.UI
 						case MessageType.Video:
 							if (!File.Exists(detailItem.ExtraDatas!))
 							{
-								_ = helper.ShowMediumNotExists();
+								helper.ShowMediumNotExists();
 								break;
 							}
 

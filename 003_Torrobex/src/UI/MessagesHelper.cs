@@ -1,8 +1,7 @@
 using System;
 using System.Collections.Generic;
 using Android.App;
-using static Com.Elretia.Typeface.FontAwesome;
-using static Com.Elretia.Typeface.GoogleMaterial;
+using Com.Elretia.Typeface;
 using Torrobex.Communication;
 using Torrobex.Resources.Strings;
 using Torrobex.Shared;

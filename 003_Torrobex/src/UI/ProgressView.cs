@@ -4,7 +4,6 @@ using Android.Views;
 using Android.Widget;
 using Torrobex.Common;
 using Torrobex.Shared;
-using static Com.Elretia.Typeface.FontAwesome;
 using System.Linq;
 
 using Icon = Com.Elretia.Typeface.FontAwesome.Icon;
@@ -26,7 +25,7 @@ namespace Torrobex.UI
         /// Shows delivery and read ticks; when visible is false the rest is skipped.
         /// </summary>
         internal void SetProgress(Context context, bool visible, TimeState sended, bool readed, 
-            bool desktop, bool showPadding, bool useGrey)
+            bool desktop, bool showPadding = false, bool useGrey = false)
         {
             sendReadProgress.Visibility = visible ? ViewStates.Visible : ViewStates.Gone;
             if (visible)

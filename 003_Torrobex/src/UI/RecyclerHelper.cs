@@ -9,7 +9,7 @@ namespace Torrobex.UI
         /// Disabling the item animator avoids flicker when selected rows are rebound; a cache of 20
         /// keeps off-screen views ready.
         /// </summary>
-        internal static void ConfigureRecycler(RecyclerView List, RecyclerView.LayoutManager Layout, RecyclerView.Adapter Adapter, RecyclerView.OnScrollListener OnScrollListner, bool HasFixedSize, bool EnableCache)
+        internal static void ConfigureRecycler(RecyclerView List, RecyclerView.LayoutManager Layout, RecyclerView.Adapter Adapter, RecyclerView.OnScrollListener OnScrollListner = null, bool HasFixedSize = false, bool EnableCache = false)
         {
             if (EnableCache) { List.SetItemViewCacheSize(20); }
             List.HasFixedSize = HasFixedSize;

@@ -42,6 +42,8 @@ namespace Torrobex.UI
             _ => Resource.Style.AppTheme_NoActionBar_Dark,
         };
 
+        internal int GetSettingsTheme() => IsDarkBack ? Resource.Style.AppTheme_NoActionBar_Dark : Resource.Style.AppTheme_NoActionBar;
+
         internal int GetSearchTheme() => IsDarkBack ? Resource.Style.AppTheme_NoActionBar_Dark : Resource.Style.AppTheme;
 
         internal int GetPopupTheme() => IsDarkBack ? Resource.Style.PopupTheme_Dark : Resource.Style.PopupTheme_Light;
@@ -61,10 +63,21 @@ namespace Torrobex.UI
                 activity.Window.SetNavigationBarColor(color);
         }
 
-        internal void SetTaskDescription(Activity activity, bool transparent)
+        /// <summary>
+        /// Unthemed screens (settings, feedback, about) use the app's default colours rather than
+        /// the chosen theme colours.
+        /// </summary>
+        internal void SetTaskDescription(Activity activity, bool isThemed)
         {
-            var color = transparent ? Color.Transparent : new Color(ContextCompat.GetColor(activity, GetThemeColor().PrimaryColor));
-            activity.SetTaskDescription(new ActivityManager.TaskDescription(null, null, color));
+            var color = isThemed ? GetThemeColor().PrimaryColor : Resource.Color.colorPrimary;
+            activity.SetTaskDescription(new ActivityManager.TaskDescription(null, null, new Color(ContextCompat.GetColor(activity, color))));
+        }
+
+        internal void SetUnThemedStatusNavBarColor(Activity activity, bool isThemed)
+        {
+            var color = new Color(ContextCompat.GetColor(activity, isThemed ? PrimaryDarkColor : Resource.Color.colorPrimaryDark));
+            activity.Window.SetStatusBarColor(color);
+            activity.Window.SetNavigationBarColor(color);
         }
 
         internal void SetAppBarColor(Activity activity)
