@@ -1,6 +1,10 @@
 // Stand-in for Android.App (android.app) of Mono.Android.
 using System;
+using System.Collections.Generic;
+using Android.Content;
+using Android.OS;
 using Android.Runtime;
+using Android.Views;
 
 namespace Android.App
 {
@@ -9,5 +13,323 @@ namespace Android.App
         protected Fragment(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
     }
 
-    public class Dialog : Java.Lang.Object, Android.Content.IDialogInterface { }
+    // A dialog holds its content view and whether it is shown.
+    public class Dialog : Java.Lang.Object, Android.Content.IDialogInterface
+    {
+        public Dialog() { }
+        public Dialog(Context context) { Context = context; }
+        public Dialog(Context context, int themeResId) { Context = context; }
+        protected Dialog(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        protected Dialog(Context context, bool cancelable, EventHandler cancelHandler) { Context = context; }
+        protected Dialog(Context context, bool cancelable, Android.Content.IDialogInterfaceOnCancelListener cancelListener) { Context = context; }
+        public Context Context { get; }
+        public Window Window { get; } = new Window();
+        public View ContentView { get; private set; }
+        public bool IsShowing { get; private set; }
+        public bool RequestWindowFeature(int featureId) => Window.RequestFeature((WindowFeatures)featureId);
+        public void SetContentView(int layoutResID) => ContentView = Activity.Inflate?.Invoke(Context, layoutResID);
+        public void SetContentView(View view) => ContentView = view;
+        public T FindViewById<T>(int id) where T : View => ContentView?.FindViewById(id) as T;
+        public void Show() => IsShowing = true;
+        public void Dismiss() => IsShowing = false;
+    }
+
+    public enum Result { Canceled = 0, Ok = -1, FirstUser = 1 }
+
+    public class Application : ContextWrapper
+    {
+        // The running application; the host (or a test) sets it by creating one.
+        public static Context Context { get; set; }
+
+        readonly List<IActivityLifecycleCallbacks> callbacks = new List<IActivityLifecycleCallbacks>();
+
+        public Application() { Context ??= this; }
+        protected Application(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { Context ??= this; }
+
+        public virtual void OnCreate() { }
+        public virtual void OnTerminate() { }
+
+        public void RegisterActivityLifecycleCallbacks(IActivityLifecycleCallbacks callback) => callbacks.Add(callback);
+
+        public interface IActivityLifecycleCallbacks : IJavaObject
+        {
+            void OnActivityCreated(Activity activity, Bundle savedInstanceState);
+            void OnActivityDestroyed(Activity activity);
+            void OnActivityPaused(Activity activity);
+            void OnActivityResumed(Activity activity);
+            void OnActivitySaveInstanceState(Activity activity, Bundle outState);
+            void OnActivityStarted(Activity activity);
+            void OnActivityStopped(Activity activity);
+        }
+    }
+
+    public class Activity : ContextThemeWrapper
+    {
+        public Activity() { }
+        protected Activity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+
+        public Intent Intent { get; set; } = new Intent();
+        public bool IsFinishing { get; private set; }
+        public Window Window { get; } = new Window();
+
+        protected virtual void OnCreate(Bundle savedInstanceState) { }
+        protected virtual void OnStart() { }
+        protected virtual void OnResume() { }
+        protected virtual void OnPause() { }
+        protected virtual void OnStop() { }
+        protected virtual void OnDestroy() { }
+        protected virtual void OnNewIntent(Intent intent) { }
+        protected virtual void OnActivityResult(int requestCode, Result resultCode, Intent data) { }
+        protected virtual void OnRestart() { }
+        protected virtual void OnSaveInstanceState(Bundle outState) { }
+        public virtual bool OnOptionsItemSelected(IMenuItem item) => false;
+        public virtual bool OnCreateOptionsMenu(IMenu menu) => true;
+        public virtual bool OnPrepareOptionsMenu(IMenu menu) => true;
+        public virtual void OnRequestPermissionsResult(int requestCode, string[] permissions, Android.Content.PM.Permission[] grantResults) { }
+        public virtual void OnConfigurationChanged(Android.Content.Res.Configuration newConfig) { }
+        public virtual bool OnKeyUp(Keycode keyCode, KeyEvent e) => false;
+        public virtual bool OnKeyDown(Keycode keyCode, KeyEvent e) => false;
+        public virtual void Finish() { IsFinishing = true; }
+        public void SetResult(Result resultCode) { }
+        public void SetResult(Result resultCode, Intent data) { }
+        public void RunOnUiThread(Action action) => action();
+
+        // The content view; layouts set by id are built by the host's inflater when it has one.
+        public View ContentView { get; private set; }
+        public static Func<Context, int, View> Inflate { get; set; }
+        public virtual void SetContentView(View view) { ContentView = view; }
+        public virtual void SetContentView(int layoutResID) { ContentView = Inflate?.Invoke(this, layoutResID); }
+        public View FindViewById(int id) => ContentView?.FindViewById(id);
+        public T FindViewById<T>(int id) where T : View => FindViewById(id) as T;
+        public ActivityManager.TaskDescription TaskDescription { get; private set; }
+        public Android.Content.PM.ScreenOrientation RequestedOrientation { get; set; }
+        public string LocalClassName => GetType().FullName;
+        public string Title { get; set; }
+        public bool ShowWhenLocked { get; private set; }
+        public bool TurnScreenOn { get; private set; }
+        public void SetShowWhenLocked(bool showWhenLocked) => ShowWhenLocked = showWhenLocked;
+        public void SetTurnScreenOn(bool turnScreenOn) => TurnScreenOn = turnScreenOn;
+        public void FinishAndRemoveTask() => Finish();
+        public int ThemeResId { get; private set; }
+        public override void SetTheme(int resid) => ThemeResId = resid;
+        public View CurrentFocus => FindFocus(ContentView);
+        static View FindFocus(View v) => v == null ? null : v.HasFocus ? v : (v as ViewGroup)?.FindChild(FindFocus);
+        public virtual MenuInflater MenuInflater { get; } = new MenuInflater();
+        public void SetTaskDescription(ActivityManager.TaskDescription taskDescription) => TaskDescription = taskDescription;
+        protected virtual void OnPostCreate(Bundle savedInstanceState) { }
+        public virtual void StartActivityForResult(Intent intent, int requestCode) => StartActivity(intent);
+        public void StartActivityForResult(Type activityType, int requestCode) => StartActivityForResult(new Intent(this, activityType), requestCode);
+    }
+
+    public class ActivityManager : Java.Lang.Object
+    {
+        // Services of the app that run, as started through Context.StartService.
+        public IList<RunningServiceInfo> GetRunningServices(int maxNum)
+        {
+            var result = new List<RunningServiceInfo>();
+            lock (Context.Started)
+                foreach (var intent in Context.Started)
+                    if (intent.Component != null) result.Add(new RunningServiceInfo { Service = intent.Component });
+            return result;
+        }
+
+        public class RunningServiceInfo : Java.Lang.Object
+        {
+            public ComponentName Service { get; set; }
+            public bool Foreground { get; set; }
+            public bool Started { get; set; } = true;
+        }
+
+        public class TaskDescription : Java.Lang.Object
+        {
+            public TaskDescription(string label, Android.Graphics.Bitmap icon, int colorPrimary) { Label = label; PrimaryColor = colorPrimary; }
+            public string Label { get; }
+            public int PrimaryColor { get; }
+        }
+    }
+
+    public class Service : ContextWrapper
+    {
+        public Service() { }
+        protected Service(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+
+        public virtual void OnCreate() { }
+        public virtual void OnDestroy() { }
+        public virtual void OnLowMemory() { }
+        public virtual void OnTaskRemoved(Intent rootIntent) { }
+        public Notification ForegroundNotification { get; private set; }
+        public void StartForeground(int id, Notification notification) => ForegroundNotification = notification;
+        public void StartForeground(int id, Notification notification, Android.Content.PM.ForegroundService foregroundServiceType) => ForegroundNotification = notification;
+        public void StopForeground(StopForegroundFlags flags) => ForegroundNotification = null;
+        public virtual IBinder OnBind(Intent intent) => null;
+        public virtual StartCommandResult OnStartCommand(Intent intent, StartCommandFlags flags, int startId) => StartCommandResult.Sticky;
+        public void StopSelf() { }
+    }
+
+    [Flags]
+    public enum StopForegroundFlags { Remove = 1, Detach = 2 }
+
+    public enum StartCommandResult { StickyCompatibility = 0, Sticky = 1, NotSticky = 2, RedeliverIntent = 3 }
+
+    [Flags]
+    public enum StartCommandFlags { Redelivery = 1, Retry = 2 }
+
+    // A notification holds what its builder set.
+    public class Notification : Java.Lang.Object
+    {
+        public const string CATEGORY_SERVICE = "service";
+        public const int DEFAULT_LIGHTS = 4, DEFAULT_SOUND = 1, DEFAULT_VIBRATE = 2;
+        public const int PRIORITY_HIGH = 1;
+        public const int VISIBILITY_SECRET = -1;
+        public string ChannelId { get; set; }
+        public string Title { get; set; }
+        public string Text { get; set; }
+        public PendingIntent ContentIntent { get; set; }
+        public int Icon { get; set; }
+        public Android.Graphics.Bitmap LargeIcon { get; set; }
+        public bool AutoCancel { get; set; }
+        public bool OnlyAlertOnce { get; set; }
+        public string Category { get; set; }
+        public int Priority { get; set; }
+        public int Visibility { get; set; }
+        public int Defaults { get; set; }
+        public Android.Net.Uri Sound { get; set; }
+        public int Number { get; set; }
+        public long When { get; set; }
+        public int ProgressMax { get; set; }
+        public int Progress { get; set; }
+        public Java.Lang.Object Style { get; set; }
+        public List<Java.Lang.Object> Actions { get; } = new List<Java.Lang.Object>();
+    }
+
+    public class NotificationChannel : Java.Lang.Object
+    {
+        public NotificationChannel(string id, Java.Lang.ICharSequence name, NotificationImportance importance)
+        {
+            Id = id; Importance = importance;
+        }
+        public NotificationChannel(string id, string name, NotificationImportance importance)
+        {
+            Id = id; Importance = importance;
+        }
+        public string Id { get; }
+        public NotificationImportance Importance { get; set; }
+        public string Description { get; set; }
+        public NotificationVisibility LockscreenVisibility { get; set; }
+        public bool ShowBadge { get; private set; } = true;
+        public bool Lights { get; private set; }
+        public bool Vibration { get; private set; }
+        public Android.Net.Uri Sound { get; private set; }
+        public void SetShowBadge(bool showBadge) => ShowBadge = showBadge;
+        public void EnableLights(bool lights) => Lights = lights;
+        public void EnableVibration(bool vibration) => Vibration = vibration;
+        public void SetSound(Android.Net.Uri sound, Android.Media.AudioAttributes audioAttributes) => Sound = sound;
+    }
+
+    public enum NotificationImportance { Unspecified = -1000, None = 0, Min = 1, Low = 2, Default = 3, High = 4, Max = 5 }
+    public enum NotificationPriority { Min = -2, Low = -1, Default = 0, High = 1, Max = 2 }
+    public enum NotificationVisibility { Secret = -1, Private = 0, Public = 1 }
+
+    // Holds the notification channels.
+    public class NotificationManager : Java.Lang.Object
+    {
+        readonly List<NotificationChannel> channels = new List<NotificationChannel>();
+        public IList<NotificationChannel> NotificationChannels => channels.ToArray();
+        public void CreateNotificationChannel(NotificationChannel channel) { channels.RemoveAll(c => c.Id == channel.Id); channels.Add(channel); }
+        public void DeleteNotificationChannel(string channelId) => channels.RemoveAll(c => c.Id == channelId);
+    }
+
+    public sealed class PendingIntent : Java.Lang.Object
+    {
+        public Intent Intent { get; private set; }
+        public static PendingIntent GetActivity(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
+        public static PendingIntent GetBroadcast(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
+        public static PendingIntent GetService(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
+    }
+
+    [Flags]
+    public enum PendingIntentFlags { OneShot = 0x40000000, NoCreate = 0x20000000, CancelCurrent = 0x10000000, UpdateCurrent = 0x08000000, Immutable = 0x04000000, Mutable = 0x02000000 }
+
+    [AttributeUsage(AttributeTargets.Class)]
+    public sealed class ActivityAttribute : Attribute
+    {
+        public string Label { get; set; }
+        public bool MainLauncher { get; set; }
+        public bool Exported { get; set; }
+        public string Theme { get; set; }
+        public Android.Content.PM.ScreenOrientation ScreenOrientation { get; set; }
+        public Android.Content.PM.ConfigChanges ConfigurationChanges { get; set; }
+        public Android.Content.PM.LaunchMode LaunchMode { get; set; }
+        public bool TurnScreenOn { get; set; }
+        public bool ShowWhenLocked { get; set; }
+        public bool ShowForAllUsers { get; set; }
+        public bool ExcludeFromRecents { get; set; }
+        public Type ParentActivity { get; set; }
+        public bool NoHistory { get; set; }
+        public string Name { get; set; }
+    }
+
+    [AttributeUsage(AttributeTargets.Class, AllowMultiple = true)]
+    public sealed class IntentFilterAttribute : Attribute
+    {
+        public IntentFilterAttribute(string[] actions) { Actions = actions; }
+        public string[] Actions { get; }
+        public string[] Categories { get; set; }
+        public string DataScheme { get; set; }
+        public string DataHost { get; set; }
+        public string DataPathPrefix { get; set; }
+        public bool AutoVerify { get; set; }
+        public int Priority { get; set; }
+    }
+
+    [AttributeUsage(AttributeTargets.Class)]
+    public sealed class ServiceAttribute : Attribute
+    {
+        public string Name { get; set; }
+        public bool Exported { get; set; }
+        public bool Enabled { get; set; }
+        public Android.Content.PM.ForegroundService ForegroundServiceType { get; set; }
+    }
+}
+
+namespace Android.App
+{
+    // A date dialog holds the date it shows.
+    public class DatePickerDialog : Dialog
+    {
+        public DatePickerDialog(Context context, IOnDateSetListener listener, int year, int month, int dayOfMonth) : base(context) { Year = year; Month = month; DayOfMonth = dayOfMonth; }
+        public DatePickerDialog(Context context, int themeResId, IOnDateSetListener listener, int year, int monthOfYear, int dayOfMonth) : this(context, listener, year, monthOfYear, dayOfMonth) { }
+        public int Year { get; }
+        public int Month { get; }
+        public int DayOfMonth { get; }
+        public interface IOnDateSetListener : IJavaObject { }
+    }
+
+    // Holds the alarms set, by their pending intent.
+    public class AlarmManager : Java.Lang.Object
+    {
+        public Dictionary<PendingIntent, long> Alarms { get; } = new Dictionary<PendingIntent, long>();
+        public void SetExactAndAllowWhileIdle(AlarmType type, long triggerAtMillis, PendingIntent operation) => Alarms[operation] = triggerAtMillis;
+        public void Cancel(PendingIntent operation) => Alarms.Remove(operation);
+    }
+
+    public enum AlarmType { Rtc = 1, RtcWakeup = 0, ElapsedRealtime = 3, ElapsedRealtimeWakeup = 2 }
+
+    public class KeyguardManager : Java.Lang.Object
+    {
+        public bool Locked { get; set; }
+        public bool InKeyguardRestrictedInputMode() => Locked;
+        public void RequestDismissKeyguard(Activity activity, KeyguardDismissCallback callback) => Locked = false;
+
+        public abstract class KeyguardDismissCallback : Java.Lang.Object { }
+    }
+
+    [AttributeUsage(AttributeTargets.Class | AttributeTargets.Assembly, AllowMultiple = true)]
+    public sealed class MetaDataAttribute : Attribute
+    {
+        public MetaDataAttribute(string name) { Name = name; }
+        public string Name { get; }
+        public string Value { get; set; }
+        public string Resource { get; set; }
+    }
 }

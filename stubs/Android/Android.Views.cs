@@ -1,5 +1,7 @@
-// Stand-in for Android.Views (android.view) of Mono.Android.
+// Stand-in for Android.Views (android.view) of Mono.Android: views hold their state and children.
 using System;
+using System.Collections.Generic;
+using Android.Content;
 using Android.Runtime;
 
 namespace Android.Views
@@ -7,14 +9,475 @@ namespace Android.Views
     public class View : Java.Lang.Object
     {
         protected View(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public View(Context context) { Context = context; }
+        public View(Context context, Android.Util.IAttributeSet attrs) { Context = context; }
 
-        public interface IOnClickListener : IJavaObject { }
+        public Context Context { get; }
+        public int Id { get; set; }
+        public ViewStates Visibility { get; set; }
+        public bool Enabled { get; set; } = true;
+        public Java.Lang.Object Tag { get; set; }
+        public ViewGroup Parent { get; internal set; }
+        public StatusBarVisibility SystemUiVisibility { get; set; }
+
+        public int BackgroundColor { get; private set; }
+        public void SetBackgroundColor(Android.Graphics.Color color) => BackgroundColor = color.ToArgb();
+        public int BackgroundResource { get; private set; }
+        public void SetBackgroundResource(int resid) => BackgroundResource = resid;
+        public ViewGroup.LayoutParams LayoutParameters { get; set; } = new ViewGroup.LayoutParams(-1, -2);
+        public int ScrollY { get; set; }
+        public bool Activated { get; set; }
+        public float Elevation { get; set; }
+        public Android.Graphics.Drawables.Drawable Background { get; set; }
+        public int PaddingLeft { get; private set; }
+        public int PaddingTop { get; private set; }
+        public int PaddingRight { get; private set; }
+        public int PaddingBottom { get; private set; }
+        public void SetPadding(int left, int top, int right, int bottom) { PaddingLeft = left; PaddingTop = top; PaddingRight = right; PaddingBottom = bottom; }
+        IOnClickListener clickListener;
+        public void SetOnClickListener(IOnClickListener l) => clickListener = l;
+        public float ScaleX { get; set; } = 1;
+        public TextAlignment TextAlignment { get; set; }
+        public Animations.Animation CurrentAnimation { get; private set; }
+        public void StartAnimation(Animations.Animation animation) => CurrentAnimation = animation;
+        public void ClearAnimation() => CurrentAnimation = null;
+        public LayerType LayerType { get; private set; }
+        public void SetLayerType(LayerType layerType, Android.Graphics.Paint paint) => LayerType = layerType;
+        public float ScaleY { get; set; } = 1;
+        public float TranslationX { get; set; }
+        public float TranslationY { get; set; }
+        public float Alpha { get; set; } = 1;
+        public float X { get; private set; }
+        public float Y { get; private set; }
+        public void SetX(float x) => X = x;
+        public void SetY(float y) => Y = y;
+        public int Bottom { get; set; }
+        public bool Selected { get; set; }
+        public bool HasFocus { get; private set; }
+        public bool RequestFocus() { HasFocus = true; FocusChange?.Invoke(this, new FocusChangeEventArgs(true)); return true; }
+        public void ClearFocus() { HasFocus = false; FocusChange?.Invoke(this, new FocusChangeEventArgs(false)); }
+        public event EventHandler<FocusChangeEventArgs> FocusChange;
+        public Android.OS.IBinder WindowToken { get; } = new Android.OS.Binder();
+        public void RequestLayout() { }
+        public ViewPropertyAnimator Animate() => new ViewPropertyAnimator(this);
+        public View FindViewWithTag(Java.Lang.Object tag) => Tag?.ToString() == tag?.ToString() ? this : (this as ViewGroup)?.FindChild(v => v.FindViewWithTag(tag));
+        public IOnSystemUiVisibilityChangeListener SystemUiVisibilityChangeListener { get; private set; }
+        public void SetOnSystemUiVisibilityChangeListener(IOnSystemUiVisibilityChangeListener l) => SystemUiVisibilityChangeListener = l;
+
+        public event EventHandler<TouchEventArgs> Touch;
+        public bool DispatchTouch(MotionEvent e) { var args = new TouchEventArgs(true, e); Touch?.Invoke(this, args); return args.Handled; }
+
+        public class TouchEventArgs : EventArgs
+        {
+            public TouchEventArgs(bool handled, MotionEvent e) { Handled = handled; Event = e; }
+            public bool Handled { get; set; }
+            public MotionEvent Event { get; }
+        }
+
+        public event EventHandler Click;
+        public event EventHandler<LongClickEventArgs> LongClick;
+        public bool PerformClick()
+        {
+            Click?.Invoke(this, EventArgs.Empty);
+            clickListener?.OnClick(this);
+            return Click != null || clickListener != null;
+        }
+        public bool PerformLongClick() { var e = new LongClickEventArgs(true); LongClick?.Invoke(this, e); return e.Handled; }
+
+        public virtual View FindViewById(int id) => Id == id ? this : null;
+        public bool Post(Action action) { action(); return true; }
+        public static View Inflate(Context context, int resource, ViewGroup root) => LayoutInflater.From(context).Inflate(resource, root);
+        public virtual bool OnTouchEvent(MotionEvent e) => false;
+        protected virtual void OnDetachedFromWindow() { }
+        public int MeasuredWidth { get; private set; }
+        public int MeasuredHeight { get; private set; }
+        protected virtual void OnMeasure(int widthMeasureSpec, int heightMeasureSpec) => SetMeasuredDimension(widthMeasureSpec, heightMeasureSpec);
+        protected void SetMeasuredDimension(int measuredWidth, int measuredHeight) { MeasuredWidth = measuredWidth; MeasuredHeight = measuredHeight; }
+        public virtual bool NestedScrollingEnabled { get; set; }
+        public virtual bool HasNestedScrollingParent => false;
+        public virtual bool StartNestedScroll(ScrollAxis axes) => false;
+        public virtual void StopNestedScroll() { }
+        public virtual bool DispatchNestedScroll(int dxConsumed, int dyConsumed, int dxUnconsumed, int dyUnconsumed, int[] offsetInWindow) => false;
+        public virtual bool DispatchNestedPreScroll(int dx, int dy, int[] consumed, int[] offsetInWindow) => false;
+        public virtual bool DispatchNestedFling(float velocityX, float velocityY, bool consumed) => false;
+        public virtual bool DispatchNestedPreFling(float velocityX, float velocityY) => false;
+        public T FindViewById<T>(int id) where T : View => FindViewById(id) as T;
+
+        public class LongClickEventArgs : EventArgs
+        {
+            public LongClickEventArgs(bool handled) { Handled = handled; }
+            public bool Handled { get; set; }
+        }
+
+        public interface IOnClickListener : IJavaObject
+        {
+            void OnClick(View v);
+        }
+        public interface IOnSystemUiVisibilityChangeListener : IJavaObject
+        {
+            void OnSystemUiVisibilityChange(StatusBarVisibility visibility);
+        }
+
+        public class FocusChangeEventArgs : EventArgs
+        {
+            public FocusChangeEventArgs(bool hasFocus) { HasFocus = hasFocus; }
+            public bool HasFocus { get; }
+        }
+    }
+
+    // Animates at once to the values asked for.
+    public class ViewPropertyAnimator : Java.Lang.Object
+    {
+        readonly View view;
+        internal ViewPropertyAnimator(View view) { this.view = view; }
+        public ViewPropertyAnimator TranslationY(float value) { view.TranslationY = value; return this; }
+        public ViewPropertyAnimator Alpha(float value) { view.Alpha = value; return this; }
+        public ViewPropertyAnimator SetDuration(long duration) => this;
+        public ViewPropertyAnimator WithEndAction(Java.Lang.IRunnable runnable) { runnable?.Run(); return this; }
+        public void Start() { }
+    }
+
+    public interface IMenuItem : IJavaObject
+    {
+        int ItemId { get; }
+        bool HasSubMenu { get; }
+        ISubMenu SubMenu { get; }
+        Java.Lang.ICharSequence TitleFormatted { get; }
+        IMenuItem SetChecked(bool @checked);
+        IMenuItem SetIcon(Android.Graphics.Drawables.Drawable icon);
+        IMenuItem SetIcon(int iconRes);
+        IMenuItem SetIntent(Android.Content.Intent intent);
+        Android.Content.Intent Intent { get; }
+        IMenuItem SetTitle(string title);
+        IMenuItem SetVisible(bool visible);
+    }
+
+    public interface IMenu : IJavaObject
+    {
+        IMenuItem Add(int groupId, int itemId, int order, string title);
+        void Clear();
+        IMenuItem FindItem(int id);
+        IMenuItem GetItem(int index);
+        int Size();
+    }
+
+    public interface ISubMenu : IMenu { }
+
+    // A menu holds its items; an item holds its title, icon and flags.
+    public class Menu : Java.Lang.Object, ISubMenu
+    {
+        readonly System.Collections.Generic.List<Item> items = new System.Collections.Generic.List<Item>();
+
+        public IMenuItem Add(int groupId, int itemId, int order, string title) { var i = new Item(itemId, title); items.Add(i); return i; }
+        public void Clear() => items.Clear();
+        public IMenuItem FindItem(int id)
+        {
+            foreach (var i in items)
+            {
+                if (i.ItemId == id) return i;
+                if (i.SubMenuItems?.FindItem(id) is IMenuItem found) return found;
+            }
+            return null;
+        }
+        public IMenuItem GetItem(int index) => items[index];
+        public int Size() => items.Count;
+
+        sealed class Item : Java.Lang.Object, IMenuItem
+        {
+            public Item(int id, string title) { ItemId = id; Title = title; }
+            public int ItemId { get; }
+            public string Title { get; private set; }
+            public bool Checked { get; private set; }
+            public bool Visible { get; private set; } = true;
+            public object Icon { get; private set; }
+            public Android.Content.Intent Intent { get; private set; }
+            internal Menu SubMenuItems { get; set; }
+            public bool HasSubMenu => SubMenuItems != null;
+            public ISubMenu SubMenu => SubMenuItems;
+            public Java.Lang.ICharSequence TitleFormatted => Title == null ? null : new Java.Lang.String(Title);
+            public IMenuItem SetChecked(bool @checked) { Checked = @checked; return this; }
+            public IMenuItem SetIcon(Android.Graphics.Drawables.Drawable icon) { Icon = icon; return this; }
+            public IMenuItem SetIcon(int iconRes) { Icon = iconRes; return this; }
+            public IMenuItem SetIntent(Android.Content.Intent intent) { Intent = intent; return this; }
+            public IMenuItem SetTitle(string title) { Title = title; return this; }
+            public IMenuItem SetVisible(bool visible) { Visible = visible; return this; }
+        }
+    }
+
+    // Menus are built by the host's inflater when it has one.
+    public class MenuInflater : Java.Lang.Object
+    {
+        public static Action<int, IMenu> InflateMenu { get; set; }
+        public void Inflate(int menuRes, IMenu menu) => InflateMenu?.Invoke(menuRes, menu);
+    }
+
+    // Layouts are built by the host's inflater when it has one.
+    public class LayoutInflater : Java.Lang.Object
+    {
+        readonly Context context;
+        LayoutInflater(Context context) { this.context = context; }
+        public static LayoutInflater From(Context context) => new LayoutInflater(context);
+        public View Inflate(int resource, ViewGroup root) => Inflate(resource, root, root != null);
+        public View Inflate(int resource, ViewGroup root, bool attachToRoot)
+        {
+            var view = Android.App.Activity.Inflate?.Invoke(context ?? root?.Context, resource);
+            if (attachToRoot && root != null && view != null) { root.AddView(view); return root; }
+            return view;
+        }
+    }
+
+    public sealed class MotionEvent : Java.Lang.Object
+    {
+        MotionEvent(MotionEventActions action, float x, float y) { ActionMasked = action; this.x = x; this.y = y; }
+        float x, y;
+        public MotionEventActions ActionMasked { get; private set; }
+        public MotionEventActions Action { get => ActionMasked; set => ActionMasked = value; }
+        public void Recycle() { }
+        public float GetX() => x;
+        public float GetY() => y;
+        public void OffsetLocation(float deltaX, float deltaY) { x += deltaX; y += deltaY; }
+        public static MotionEvent Obtain(long downTime, long eventTime, MotionEventActions action, float x, float y, MetaKeyStates metaState) => new MotionEvent(action, x, y);
+        public static MotionEvent Obtain(MotionEvent other) => new MotionEvent(other.ActionMasked, other.x, other.y);
+    }
+
+    public enum MotionEventActions { Down = 0, Up = 1, Move = 2, Cancel = 3, Outside = 4, PointerDown = 5, PointerUp = 6 }
+
+    [Flags]
+    public enum MetaKeyStates { None = 0 }
+
+    public class KeyEvent : Java.Lang.Object
+    {
+    }
+
+    public enum Keycode { Back = 4, Menu = 82, VolumeUp = 24, VolumeDown = 25 }
+
+    public class GestureDetector : Java.Lang.Object
+    {
+        public interface IOnGestureListener : IJavaObject { }
+    }
+
+    public abstract class OrientationEventListener : Java.Lang.Object
+    {
+        protected OrientationEventListener(Context context) { }
+        protected OrientationEventListener(Context context, Android.Hardware.SensorDelay rate) { }
+        public bool Enabled { get; private set; }
+        public bool CanDetectOrientation() => true;
+        public void Enable() => Enabled = true;
+        public void Disable() => Enabled = false;
+        public abstract void OnOrientationChanged(int orientation);
     }
 
     public abstract class ViewGroup : View
     {
+        readonly List<View> children = new List<View>();
         protected ViewGroup(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        protected ViewGroup(Context context) : base(context) { }
+        protected ViewGroup(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+
+        public int ChildCount => children.Count;
+        public View GetChildAt(int index) => index >= 0 && index < children.Count ? children[index] : null;
+        public virtual void AddView(View child) { children.Add(child); child.Parent = this; }
+        public void AddView(View child, int index) { if (index < 0 || index > children.Count) index = children.Count; children.Insert(index, child); child.Parent = this; }
+        public void AddView(View child, LayoutParams @params) { child.LayoutParameters = @params; AddView(child); }
+        public void AddView(View child, int width, int height) => AddView(child, new LayoutParams(width, height));
+        public void AddView(View child, int index, LayoutParams @params) { child.LayoutParameters = @params; AddView(child, index); }
+        public virtual void RemoveView(View child) { children.Remove(child); child.Parent = null; }
+        public virtual bool OnInterceptTouchEvent(MotionEvent ev) => false;
+        public virtual void RemoveAllViews() { foreach (var c in children) c.Parent = null; children.Clear(); }
+
+        internal View FindChild(Func<View, View> find)
+        {
+            foreach (var c in children)
+                if (find(c) is View v) return v;
+            return null;
+        }
+
+        public class LayoutParams : Java.Lang.Object
+        {
+            public const int MatchParent = -1, WrapContent = -2;
+            public LayoutParams(int width, int height) { Width = width; Height = height; }
+            public int Width { get; set; }
+            public int Height { get; set; }
+        }
+
+        public class MarginLayoutParams : LayoutParams
+        {
+            public MarginLayoutParams(int width, int height) : base(width, height) { }
+            public int LeftMargin, TopMargin, RightMargin, BottomMargin;
+            public void SetMargins(int left, int top, int right, int bottom) { LeftMargin = left; TopMargin = top; RightMargin = right; BottomMargin = bottom; }
+        }
+
+        public override View FindViewById(int id)
+        {
+            if (Id == id) return this;
+            foreach (var c in children)
+                if (c.FindViewById(id) is View v) return v;
+            return null;
+        }
+    }
+
+    [Flags]
+    public enum ScrollAxis { None = 0, Horizontal = 1, Vertical = 2 }
+
+    public enum SurfaceOrientation { Rotation0 = 0, Rotation90 = 1, Rotation180 = 2, Rotation270 = 3 }
+
+    [Flags]
+    public enum GravityFlags { NoGravity = 0, CenterHorizontal = 1, CenterVertical = 16, Center = 17, Top = 48, Bottom = 80, Left = 3, Right = 5, Start = 8388611, End = 8388613 }
+
+    public class Display : Java.Lang.Object
+    {
+        public SurfaceOrientation Rotation { get; set; }
+        public void GetMetrics(Android.Util.DisplayMetrics outMetrics) { }
+    }
+
+    public interface IWindowManager : IJavaObject
+    {
+        Display DefaultDisplay { get; }
+        WindowMetrics CurrentWindowMetrics { get; }
+    }
+
+    public sealed class WindowMetrics : Java.Lang.Object
+    {
+        public Android.Graphics.Rect Bounds { get; } = new Android.Graphics.Rect();
+        public WindowInsets WindowInsets { get; } = new WindowInsets();
+    }
+
+    public sealed class WindowInsets : Java.Lang.Object
+    {
+        public Android.Graphics.Insets GetInsetsIgnoringVisibility(int typeMask) => new Android.Graphics.Insets();
+        public static class Type
+        {
+            public static int SystemBars() => 7;
+        }
+    }
+
+    public class WindowManagerLayoutParams : ViewGroup.LayoutParams
+    {
+        public WindowManagerLayoutParams() : base(-1, -1) { }
+        public int WindowAnimations { get; set; }
+        public float ScreenBrightness { get; set; } = -1;
+    }
+
+    public class ViewConfiguration : Java.Lang.Object
+    {
+        public bool HasPermanentMenuKey { get; set; }
+        public static ViewConfiguration Get(Context context) => new ViewConfiguration();
+    }
+
+    public class KeyCharacterMap : Java.Lang.Object
+    {
+        public static bool DeviceHasKey(Keycode keyCode) => true;
+    }
+
+    public enum WindowFeatures { NoTitle = 1 }
+    public enum LayerType { None = 0, Software = 1, Hardware = 2 }
+    public enum TextAlignment { Inherit = 0, Gravity = 1, TextStart = 2, TextEnd = 3, Center = 4, ViewStart = 5, ViewEnd = 6 }
+
+    public enum ViewStates { Visible = 0, Invisible = 4, Gone = 8 }
+
+    [Flags]
+    public enum StatusBarVisibility { Visible = 0, Hidden = 4 }
+
+    [Flags]
+    public enum SystemUiFlags { Visible = 0, LowProfile = 1, HideNavigation = 2, Fullscreen = 4, LayoutStable = 256, LayoutHideNavigation = 512, LayoutFullscreen = 1024, Immersive = 2048, ImmersiveSticky = 4096, LightStatusBar = 8192 }
+
+    [Flags]
+    public enum WindowManagerFlags
+    {
+        KeepScreenOn = 0x80, Fullscreen = 0x400, ShowWhenLocked = 0x80000, TurnScreenOn = 0x200000, DismissKeyguard = 0x400000,
+        TranslucentStatus = 0x4000000, TranslucentNavigation = 0x8000000, DrawsSystemBarBackgrounds = unchecked((int)0x80000000), Secure = 0x2000,
+    }
+
+    // A window holds its flags, bar colours and decor view.
+    public class Window : Java.Lang.Object
+    {
+        public WindowManagerFlags Flags { get; private set; }
+        public int StatusBarColor { get; private set; }
+        public int NavigationBarColor { get; private set; }
+        public View DecorView { get; } = new View(null);
+        public void AddFlags(WindowManagerFlags flags) => Flags |= flags;
+        public void SetFlags(WindowManagerFlags flags, WindowManagerFlags mask) => Flags = (Flags & ~mask) | (flags & mask);
+        public GravityFlags Gravity { get; private set; }
+        public void SetGravity(GravityFlags gravity) => Gravity = gravity;
+        public Android.Graphics.Drawables.Drawable BackgroundDrawable { get; private set; }
+        public WindowFeatures Features { get; private set; }
+        public WindowManagerLayoutParams Attributes { get; } = new WindowManagerLayoutParams();
+        public int Width { get; private set; } = -1;
+        public int Height { get; private set; } = -2;
+        public void SetLayout(int width, int height) { Width = width; Height = height; }
+        public int BackgroundDrawableResource { get; private set; }
+        public void SetBackgroundDrawableResource(int resId) => BackgroundDrawableResource = resId;
+        public bool RequestFeature(WindowFeatures featureId) { Features |= featureId; return true; }
+        public void SetBackgroundDrawable(Android.Graphics.Drawables.Drawable drawable) => BackgroundDrawable = drawable;
+        public void ClearFlags(WindowManagerFlags flags) => Flags &= ~flags;
+        public void SetStatusBarColor(Android.Graphics.Color color) => StatusBarColor = color.ToArgb();
+        public void SetNavigationBarColor(Android.Graphics.Color color) => NavigationBarColor = color.ToArgb();
+    }
+
+    public class ContextThemeWrapper : ContextWrapper
+    {
+        public ContextThemeWrapper() { }
+        public ContextThemeWrapper(Context context, int themeResId) : base(context) { ThemeResId = themeResId; }
+        public int ThemeResId { get; }
+        protected ContextThemeWrapper(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
     }
 
     public class Surface : Java.Lang.Object { }
+}
+
+namespace Android.Views.InputMethods
+{
+    // Holds whether the soft keyboard is shown.
+    public class InputMethodManager : Java.Lang.Object
+    {
+        public bool KeyboardShown { get; private set; }
+        public bool HideSoftInputFromWindow(Android.OS.IBinder windowToken, HideSoftInputFlags flags) { KeyboardShown = false; return true; }
+        public bool ShowSoftInput(View view, ShowFlags flags) { KeyboardShown = true; return true; }
+    }
+
+    [System.Flags]
+    public enum HideSoftInputFlags { None = 0, ImplicitOnly = 1, NotAlways = 2 }
+
+    [System.Flags]
+    public enum ShowFlags { Implicit = 1, Forced = 2 }
+}
+
+namespace Android.Views.InputMethods
+{
+    public class EditorInfo : Java.Lang.Object
+    {
+        public string[] ContentMimeTypes { get; set; }
+    }
+
+    public interface IInputConnection : Android.Runtime.IJavaObject { }
+}
+
+namespace Android.Views.Animations
+{
+    public class Animation : Java.Lang.Object
+    {
+        public long Duration { get; set; }
+        public RepeatMode RepeatMode { get; set; } = RepeatMode.Restart;
+        public int RepeatCount { get; set; }
+        public IInterpolator Interpolator { get; set; }
+        public bool FillAfter { get; set; }
+    }
+
+    public enum RepeatMode { Restart = 1, Reverse = 2 }
+
+    public interface IInterpolator : Android.Runtime.IJavaObject { }
+
+    public class LinearInterpolator : Java.Lang.Object, IInterpolator { }
+
+    public class AlphaAnimation : Animation
+    {
+        public AlphaAnimation(float fromAlpha, float toAlpha) { FromAlpha = fromAlpha; ToAlpha = toAlpha; }
+        public float FromAlpha { get; }
+        public float ToAlpha { get; }
+    }
+
+    public static class AnimationUtils
+    {
+        public static Animation LoadAnimation(Context context, int id) => new Animation();
+    }
 }

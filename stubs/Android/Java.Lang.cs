@@ -21,6 +21,25 @@ namespace Java.Lang
 
         public virtual JniPeerMembers JniPeerMembers => null;
 
+        public Class Class => new Class(GetType());
+
+        // Managed values become Java boxes, as Mono.Android converts them.
+        public static implicit operator Object(string value) => value == null ? null : new String(value);
+        public static implicit operator Object(int value) => new Boxed(value);
+        public static implicit operator Object(long value) => new Boxed(value);
+        public static implicit operator Object(bool value) => new Boxed(value);
+        public static implicit operator Object(double value) => new Boxed(value);
+        public static implicit operator Object(Object[] value) => value == null ? null : new Boxed(value);
+        public static explicit operator string(Object value) => value?.ToString();
+        public static explicit operator int(Object value) => (int)((Boxed)value).Value;
+
+        sealed class Boxed : Object
+        {
+            public Boxed(object value) { Value = value; }
+            public object Value { get; }
+            public override string ToString() => Value?.ToString();
+        }
+
         protected virtual IntPtr ThresholdClass => IntPtr.Zero;
 
         protected virtual Type ThresholdType => GetType();
@@ -68,5 +87,102 @@ namespace Java.Lang
 
     public interface IComparable : IJavaObject { }
 
+    public interface IRunnable : IJavaObject
+    {
+        void Run();
+    }
+
     public sealed class Character : Object { }
+
+    public interface ICharSequence : IJavaObject
+    {
+        char CharAt(int index);
+        int Length();
+        ICharSequence SubSequenceFormatted(int start, int end);
+    }
+
+    public sealed class String : Object, ICharSequence
+    {
+        readonly string value;
+        public String(string value) { this.value = value ?? string.Empty; }
+        public char CharAt(int index) => value[index];
+        public int Length() => value.Length;
+        public ICharSequence SubSequenceFormatted(int start, int end) => new String(value.Substring(start, end - start));
+        public override string ToString() => value;
+    }
+
+    // A Java throwable; here a managed exception.
+    public class Throwable : System.Exception, IJavaObject
+    {
+        public Throwable() { }
+        public Throwable(string message) : base(message) { }
+        public IntPtr Handle => IntPtr.Zero;
+        public void Dispose() { }
+    }
+
+    public class Exception : Throwable
+    {
+        public Exception() { }
+        public Exception(string message) : base(message) { }
+    }
+
+    public class RuntimeException : Exception
+    {
+        public RuntimeException() { }
+        public RuntimeException(string message) : base(message) { }
+    }
+
+    public class IllegalArgumentException : RuntimeException
+    {
+        public IllegalArgumentException() { }
+        public IllegalArgumentException(string message) : base(message) { }
+    }
+
+    public class NoSuchFieldException : Exception { }
+    public class NoSuchMethodException : Exception { }
+
+    public sealed class Boolean : Object
+    {
+        public static Class Type { get; } = new Class(typeof(bool));
+    }
+
+    public class Thread : Object
+    {
+        public static IUncaughtExceptionHandler DefaultUncaughtExceptionHandler { get; set; }
+
+        public interface IUncaughtExceptionHandler : IJavaObject
+        {
+            void UncaughtException(Thread t, Throwable e);
+        }
+    }
+
+    public static class JavaSystem
+    {
+        public static long CurrentTimeMillis() => DateTimeOffset.UtcNow.ToUnixTimeMilliseconds();
+        public static void Exit(int status) => System.Environment.Exit(status);
+    }
+
+    public sealed class Class : Object
+    {
+        public Class(Type type) { Name = type.FullName; }
+        public string Name { get; }
+        // No Java fields can be reached here.
+        public Java.Lang.Reflect.Field GetDeclaredField(string name) => throw new NoSuchFieldException();
+        public Java.Lang.Reflect.Method GetDeclaredMethod(string name, params Class[] parameterTypes) => throw new NoSuchMethodException();
+        public static Class FromType(Type type) => new Class(type);
+    }
+}
+
+namespace Java.Lang.Reflect
+{
+    public sealed class Field : Java.Lang.Object
+    {
+        public bool Accessible { get; set; }
+        public Java.Lang.Object Get(Java.Lang.Object obj) => null;
+    }
+
+    public sealed class Method : Java.Lang.Object
+    {
+        public Java.Lang.Object Invoke(Java.Lang.Object obj, params Java.Lang.Object[] args) => null;
+    }
 }

@@ -816,7 +816,7 @@ namespace Torrobex.Communication
                     const RequestType sendType = RequestType.GenerateVerificationCode;
                     var parameters = new Dictionary<string, object>
                         {
-                            { mode == AuthMode.Mail ? "Mail" : "Phone", authToVerify },
+                            { mode == AuthMode.EMail ? "Mail" : "Phone", authToVerify },
                             { "Language", Thread.CurrentThread.CurrentCulture.TwoLetterISOLanguageName },
                         };
                     var request = CreateSendRequest(waitId, sendType, parameters);
@@ -978,7 +978,7 @@ namespace Torrobex.Communication
                                         if (await FriendsDb.IsFriend(userId, friendId, true).ConfigureAwait(false))
                                         {
                                             // In die vorhandenen Mit dem alwaysconnect-Flag versehen
-                                            await FriendsDb.SaveMustConnectFriend(userId, friendId).ConfigureAwait(false);
+                                            await FriendsDb.SaveMustConnectFriend(userId, friendId, true).ConfigureAwait(false);
                                         }
                                     }
                                 }
@@ -987,7 +987,7 @@ namespace Torrobex.Communication
                             // News
                             if (helloResult.News != null)
                             {
-                                _ = NewsDb.SaveNews(helloResult.News);
+                                NewsDb.SaveNews(helloResult.News);
                             }
 
                             // Senden letzte Synchronisation
@@ -1714,7 +1714,7 @@ namespace Torrobex.Communication
                 post.Id = friendId;
                 if (Rtc.GetPeer(users, PeerType.Data) is DataPeer dataPeer)
                 {
-                    var send = await dataPeer.SendMessage(RtcDataType.NewPost, new RtcPosts { NewPosts = new() { post } }).ConfigureAwait(false);
+                    var send = await dataPeer.SendMessage(RtcDataType.PostMessage, new RtcPosts { NewPosts = new() { post } }).ConfigureAwait(false);
                     if (send)
                     {
                         needCall = false;

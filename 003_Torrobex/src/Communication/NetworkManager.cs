@@ -14,7 +14,6 @@ using Torrobex.Json;
 using Torrobex.Resources;
 using Torrobex.Services;
 using Torrobex.Shared;
-using Torrobex.Shared.Calls;
 
 namespace Torrobex.Communication
 {
@@ -109,7 +108,7 @@ namespace Torrobex.Communication
                     using NetworkInfo activeConnection = connectivityManager.ActiveNetworkInfo;
                     // Roaming is read from the active network info. Within this branch, Essentials
                     // reports cellular.
-                    state = activeConnection.IsRoaming ? ConnectState.Roaming : ConnectState.Cell;
+                    state = activeConnection.IsRoaming ? ConnectState.Roaming : ConnectState.MobileData;
                 }
             }
 

@@ -4,7 +4,7 @@ using System.Linq;
 using System.Threading.Tasks;
 using Torrobex.Auth;
 using Torrobex.Communication;
-using Torrobex.Data.ObjectReader;
+using static Torrobex.Data.ObjectReader;
 using Torrobex.Json;
 using Torrobex.Shared;
 
@@ -552,7 +552,7 @@ namespace Torrobex.Data
             int result = 0;
             using (var database = new SqliteDatabase())
             {
-                int count = await database.ExecuteScalarAsync<int>("ACCOUNTS", "COUNT(*)").ConfigureAwait(false);
+                int count = await database.ExecuteScalarAsync<int>("ACCOUNTS", "COUNT(*)", null).ConfigureAwait(false);
                 result = count;
             }
             return result;

@@ -2,6 +2,7 @@ using System;
 using System.Collections.Concurrent;
 using System.Collections.Generic;
 using System.IO;
+using Stream = System.IO.Stream;
 using System.Linq;
 using System.Threading;
 using System.Threading.Tasks;
@@ -23,10 +24,8 @@ using Android.Views.InputMethods;
 using Android.Widget;
 using AndroidX.Activity.Result;
 using AndroidX.Activity.Result.Contract;
-using AndroidX.AppCompat.View.Menu;
 using AndroidX.AppCompat.Widget;
 using AndroidX.CoordinatorLayout.Widget;
-using AndroidX.Core.Graphics.Drawable;
 using AndroidX.RecyclerView.Widget;
 using AndroidX.ViewPager.Widget;
 using Torrobex.Resources.Strings;
@@ -42,13 +41,11 @@ using Com.XW.Repo;
 using HtmlAgilityPack;
 using Java.IO;
 using Java.Lang;
-using Java.Util;
 using TheArtOfDev.Edmodo.Cropper;
 using Xamarin.Essentials;
 using static AndroidX.Activity.Result.Contract.ActivityResultContracts;
 using Exception = System.Exception;
 using File = System.IO.File;
-using Google.Android.Material.ProgressIndicator;
 using V7View = AndroidX.AppCompat.View;
 using static Android.Views.View;
 using static Com.XW.Repo.BubbleSeekBar;
@@ -739,7 +736,7 @@ namespace Torrobex.UI
 					MessagesHelper mh = new MessagesHelper();
 					mh.OnYes += async () =>
 					{
-						await GroupsDb.RemoveMemberFromGroup(userId, userId, friendId, DateTime.UtcNow.Ticks, true);
+						await GroupsDb.RemoveMemberFromGroup(userId, userId, friendId, DateTime.UtcNow.Ticks, true, false);
 						peerHandler.SendNoLongerInGroup();
 						SetStatus(string.Empty, "");
 						if (await IsEmptyGroup())
@@ -1152,7 +1149,7 @@ namespace Torrobex.UI
 			if (Intent.Action == Intent.ActionSendto)
 			{
 				var forwardMessages1 = JsonHelper.ConvertToObject<HashSet<ForwardItem>>(Intent.GetStringExtra(ActivityConsts.FORWARDELEMENTS));
-				await convHelper.ForwardItems(peerHandler, forwardMessages1, forwardMessages1.Count);
+				await convHelper.ForwardItems(peerHandler, forwardMessages1, forwardMessages1.Count, 1, true);
 				// Changing the action and removing the extras marks the intent as used, so a
 				// recreated activity does not forward or share the same content again.
 				Intent.SetAction(Intent.ActionView);

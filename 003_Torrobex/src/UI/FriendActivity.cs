@@ -13,7 +13,7 @@ using Torrobex.Data;
 using Torrobex.Resources.Strings;
 using Com.Lilarcor.Cheeseknife;
 using Com.Elretia.Typeface;
-using Com.Elretia.Typeface.GoogleMaterial;
+using static Com.Elretia.Typeface.GoogleMaterial;
 using System;
 using Torrobex.Shared;
 using UI = Torrobex.UI;
@@ -127,7 +127,7 @@ namespace Torrobex.UI
 				foreach (AndroidX.Fragment.App.Fragment fragment in SupportFragmentManager.Fragments)
 				{
 					if (fragment == null) continue;
-					switch ((fragment as MainFragment)?.Name)
+					switch ((fragment as BaseFragment)?.Name)
 					{
 						case "ABOUT":
 							about = (AboutFragment)fragment;
@@ -211,7 +211,7 @@ namespace Torrobex.UI
 			if (e.Position == 1 && !locationStarted)
 			{
 				locationStarted = true;
-				location?.GetLocation();
+				location?.GetLocation(false);
 			}
 		}
 

@@ -9,7 +9,6 @@ using AndroidX.Activity;
 using AndroidX.AppCompat.View;
 using AndroidX.Lifecycle;
 using AndroidX.ViewPager.Widget;
-using Torrobex.Common.Utils;
 using Torrobex.Common;
 using Torrobex.Communication;
 using Torrobex.Data;
@@ -97,8 +96,8 @@ internal class HomeActivity : ProfActivity, ILocationListner, IMultiSelectAdapte
             {
                 if (fragment is not null)
                 {
-                    var mainFragment = fragment as MainFragment;
-                    // Fragments that are not MainFragment give a null name and match no case, so
+                    var mainFragment = fragment as BaseFragment;
+                    // Fragments that are not BaseFragment give a null name and match no case, so
                     // they are skipped.
                     switch (mainFragment?.Name)
                     {

@@ -1,0 +1,125 @@
+// Stand-in for AndroidX.AppCompat (androidx.appcompat) of the AndroidX bindings.
+using System;
+using Android.Content;
+using Android.Runtime;
+
+namespace AndroidX.AppCompat.App
+{
+    public class AppCompatActivity : AndroidX.Fragment.App.FragmentActivity
+    {
+        public AppCompatActivity() { }
+        protected AppCompatActivity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+
+        public ActionBar SupportActionBar { get; private set; }
+        public void SetSupportActionBar(AndroidX.AppCompat.Widget.Toolbar toolbar) => SupportActionBar = new ActionBar();
+        public AndroidX.AppCompat.View.ActionMode StartSupportActionMode(AndroidX.AppCompat.View.ActionMode.ICallback callback) => new AndroidX.AppCompat.View.ActionMode(callback);
+    }
+
+    // A dialog holds its title, message, buttons and view; Show marks it shown.
+    public class AlertDialog : Android.App.Dialog
+    {
+        public AlertDialog(Context context) : base(context) { }
+        public string Title { get; internal set; }
+        public string Message { get; internal set; }
+        public bool Cancelable { get; internal set; } = true;
+        public Android.Views.View View { get; internal set; }
+        public bool Showing { get; private set; }
+        public System.Collections.Generic.Dictionary<int, (string text, EventHandler<Android.Content.DialogClickEventArgs> handler)> Buttons { get; } = new System.Collections.Generic.Dictionary<int, (string, EventHandler<Android.Content.DialogClickEventArgs>)>();
+        public void Show() => Showing = true;
+        public void Dismiss() => Showing = false;
+
+        public class Builder : Java.Lang.Object
+        {
+            readonly AlertDialog dialog;
+            public Builder(Context context) { dialog = new AlertDialog(context); }
+            public Builder(Context context, int themeResId) : this(context) { }
+            public Builder SetTitle(string title) { dialog.Title = title; return this; }
+            public Builder SetMessage(string message) { dialog.Message = message; return this; }
+            public Builder SetCancelable(bool cancelable) { dialog.Cancelable = cancelable; return this; }
+            public Builder SetView(Android.Views.View view) { dialog.View = view; return this; }
+            public Builder SetView(Android.Views.View view, int left, int top, int right, int bottom) { dialog.View = view; return this; }
+            public Builder SetPositiveButton(string text, EventHandler<Android.Content.DialogClickEventArgs> handler) { dialog.Buttons[-1] = (text, handler); return this; }
+            public Builder SetNegativeButton(string text, EventHandler<Android.Content.DialogClickEventArgs> handler) { dialog.Buttons[-2] = (text, handler); return this; }
+            public Builder SetNeutralButton(string text, EventHandler<Android.Content.DialogClickEventArgs> handler) { dialog.Buttons[-3] = (text, handler); return this; }
+            public AlertDialog Create() => dialog;
+            public AlertDialog Show() { dialog.Show(); return dialog; }
+        }
+    }
+
+    public class ActionBar : Java.Lang.Object
+    {
+        public bool DisplayUseLogoEnabled { get; private set; }
+        public bool DisplayHomeAsUpEnabled { get; private set; }
+        public bool DisplayShowTitleEnabled { get; private set; }
+        public void SetDisplayUseLogoEnabled(bool useLogo) => DisplayUseLogoEnabled = useLogo;
+        public void SetDisplayHomeAsUpEnabled(bool showHomeAsUp) => DisplayHomeAsUpEnabled = showHomeAsUp;
+        public void SetDisplayShowTitleEnabled(bool showTitle) => DisplayShowTitleEnabled = showTitle;
+    }
+}
+
+namespace AndroidX.AppCompat.View
+{
+    // An action mode holds its title and menu until it is finished.
+    public class ActionMode : Java.Lang.Object
+    {
+        readonly ICallback callback;
+        public ActionMode(ICallback callback) { this.callback = callback; }
+        public string Title { get; set; }
+        public Android.Views.MenuInflater MenuInflater { get; } = new Android.Views.MenuInflater();
+        public bool Finished { get; private set; }
+        public void Finish() => Finished = true;
+        public interface ICallback : IJavaObject { }
+    }
+}
+
+namespace AndroidX.AppCompat.Widget
+{
+    public class AppCompatSeekBar : Android.Widget.SeekBar
+    {
+        public AppCompatSeekBar(Context context) : base(context) { }
+        public AppCompatSeekBar(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+
+    public class AppCompatCheckBox : Android.Widget.CheckBox
+    {
+        public AppCompatCheckBox(Context context) : base(context) { }
+        public AppCompatCheckBox(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+
+    // A popup menu holds its menu and whether it is shown.
+    public class PopupMenu : Java.Lang.Object
+    {
+        public PopupMenu(Context context, Android.Views.View anchor) { Anchor = anchor; }
+        public Android.Views.View Anchor { get; }
+        public Android.Views.IMenu Menu { get; } = new Android.Views.Menu();
+        public bool Shown { get; private set; }
+        IOnMenuItemClickListener listener;
+        public void Inflate(int menuRes) => Android.Views.MenuInflater.InflateMenu?.Invoke(menuRes, Menu);
+        public void SetOnMenuItemClickListener(IOnMenuItemClickListener listener) => this.listener = listener;
+        public void Show() => Shown = true;
+        public interface IOnMenuItemClickListener : IJavaObject { }
+    }
+
+    public class AppCompatButton : Android.Widget.Button
+    {
+        protected AppCompatButton(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public AppCompatButton(Context context) : base(context) { }
+        public AppCompatButton(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+
+    public class AppCompatEditText : Android.Widget.EditText
+    {
+        protected AppCompatEditText(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public AppCompatEditText(Context context) : base(context) { }
+        public AppCompatEditText(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+
+    public class Toolbar : Android.Views.ViewGroup
+    {
+        public int PopupTheme { get; set; }
+        public string Title { get; set; }
+        protected Toolbar(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public Toolbar(Context context) : base(context) { }
+        public Toolbar(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+}

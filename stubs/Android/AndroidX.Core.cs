@@ -1,0 +1,230 @@
+// Stand-in for AndroidX.Core (androidx.core) of the AndroidX bindings.
+using System;
+using System.Collections.Generic;
+using Android.App;
+using Android.Content;
+
+namespace AndroidX.Core.Content
+{
+    public class ContextCompat : Java.Lang.Object
+    {
+        public static int GetColor(Context context, int id) => Android.Content.Res.Resources.Colors.TryGetValue(id, out var c) ? c : 0;
+        public static Android.Graphics.Drawables.Drawable GetDrawable(Context context, int id) => new Android.Graphics.Drawables.ResourceDrawable(id);
+        public static Android.Content.Res.ColorStateList GetColorStateList(Context context, int id) => Android.Content.Res.ColorStateList.ValueOf(new Android.Graphics.Color(GetColor(context, id)));
+        // Permissions granted to the app, as the host grants them.
+        public static HashSet<string> Granted { get; } = new HashSet<string>();
+        public static Android.Content.PM.Permission CheckSelfPermission(Context context, string permission)
+            => Granted.Contains(permission) ? Android.Content.PM.Permission.Granted : Android.Content.PM.Permission.Denied;
+    }
+
+    public class FileProvider : ContentProvider
+    {
+        public static Android.Net.Uri GetUriForFile(Context context, string authority, Java.IO.File file) => Android.Net.Uri.Parse($"content://{authority}{file.AbsolutePath}");
+    }
+
+    public abstract class ContentProvider : Java.Lang.Object { }
+}
+
+namespace AndroidX.Core.App
+{
+    public class ActivityCompat : AndroidX.Core.Content.ContextCompat
+    {
+        // Permission requests made, in order, for the host to answer through OnRequestPermissionsResult.
+        public static List<string[]> Requested { get; } = new List<string[]>();
+        public static void RequestPermissions(Android.App.Activity activity, string[] permissions, int requestCode) { lock (Requested) Requested.Add(permissions); }
+        public static bool ShouldShowRequestPermissionRationale(Android.App.Activity activity, string permission) => false;
+    }
+
+    public class NotificationCompat : Java.Lang.Object
+    {
+        // A builder holds what is set on it; Build gives a notification with the same values.
+        public class Builder : Java.Lang.Object
+        {
+            readonly Notification notification = new Notification();
+            public Builder(Context context) { }
+            public Builder(Context context, string channelId) { notification.ChannelId = channelId; }
+            Builder Set(System.Action<Notification> set) { set(notification); return this; }
+            public Builder SetContentTitle(string title) => Set(n => n.Title = title);
+            public Builder SetContentText(string text) => Set(n => n.Text = text);
+            public Builder SetContentIntent(PendingIntent intent) => Set(n => n.ContentIntent = intent);
+            public Builder SetSmallIcon(int icon) => Set(n => n.Icon = icon);
+            public Builder SetLargeIcon(Android.Graphics.Bitmap icon) => Set(n => n.LargeIcon = icon);
+            public Builder SetAutoCancel(bool autoCancel) => Set(n => n.AutoCancel = autoCancel);
+            public Builder SetOnlyAlertOnce(bool onlyAlertOnce) => Set(n => n.OnlyAlertOnce = onlyAlertOnce);
+            public Builder SetCategory(string category) => Set(n => n.Category = category);
+            public Builder SetPriority(int priority) => Set(n => n.Priority = priority);
+            public Builder SetVisibility(int visibility) => Set(n => n.Visibility = visibility);
+            public Builder SetDefaults(int defaults) => Set(n => n.Defaults = defaults);
+            public Builder SetSound(Android.Net.Uri sound) => Set(n => n.Sound = sound);
+            public Builder SetNumber(int number) => Set(n => n.Number = number);
+            public Builder SetWhen(long when) => Set(n => n.When = when);
+            public Builder SetProgress(int max, int progress, bool indeterminate) => Set(n => { n.ProgressMax = max; n.Progress = progress; });
+            public Builder SetStyle(Style style) => Set(n => n.Style = style);
+            public Builder AddAction(Action action) => Set(n => n.Actions.Add(action));
+            public Notification Build() => notification;
+        }
+
+        public abstract class Style : Java.Lang.Object
+        {
+            public string SummaryText { get; protected set; }
+        }
+
+        public class BigTextStyle : Style
+        {
+            public string Text { get; private set; }
+            public BigTextStyle BigText(string text) { Text = text; return this; }
+            public BigTextStyle SetSummaryText(string text) { SummaryText = text; return this; }
+        }
+
+        public class InboxStyle : Style
+        {
+            public System.Collections.Generic.List<string> Lines { get; } = new System.Collections.Generic.List<string>();
+            public InboxStyle AddLine(string line) { Lines.Add(line); return this; }
+            public InboxStyle SetSummaryText(string text) { SummaryText = text; return this; }
+        }
+
+        public class Action : Java.Lang.Object
+        {
+            public Action(int icon, string title, PendingIntent intent) { Icon = icon; Title = title; Intent = intent; }
+            public int Icon { get; }
+            public string Title { get; }
+            public PendingIntent Intent { get; }
+            public RemoteInput RemoteInput { get; private set; }
+
+            public sealed class Builder : Java.Lang.Object
+            {
+                readonly Action action;
+                public Builder(int icon, string title, PendingIntent intent) { action = new Action(icon, title, intent); }
+                public Builder AddRemoteInput(RemoteInput remoteInput) { action.RemoteInput = remoteInput; return this; }
+                public Action Build() => action;
+            }
+        }
+    }
+
+    public class ShareCompat : Java.Lang.Object
+    {
+        // Builds a send intent; starting it starts a chooser over that intent.
+        public class IntentBuilder : Java.Lang.Object
+        {
+            readonly Context context;
+            readonly Intent intent = new Intent(Intent.ActionSend);
+            string chooserTitle;
+            public IntentBuilder(Context launchingContext) { context = launchingContext; }
+            public IntentBuilder SetType(string mimeType) { intent.SetType(mimeType); return this; }
+            public IntentBuilder SetText(string text) { intent.PutExtra(Intent.ExtraText, text); return this; }
+            public IntentBuilder SetStream(Android.Net.Uri streamUri) { intent.PutExtra(Intent.ExtraStream, streamUri?.ToString()); return this; }
+            public IntentBuilder SetChooserTitle(string title) { chooserTitle = title; return this; }
+            public Intent CreateChooserIntent() => Intent.CreateChooser(intent, chooserTitle);
+            public Intent Intent => intent;
+            public void StartChooser() => context.StartActivity(Intent.CreateChooser(intent, chooserTitle));
+        }
+    }
+
+    // A task stack holds its intents; its pending intent starts the last one.
+    public sealed class TaskStackBuilder : Java.Lang.Object
+    {
+        readonly List<Intent> intents = new List<Intent>();
+        public static TaskStackBuilder Create(Context context) => new TaskStackBuilder();
+        public TaskStackBuilder AddNextIntentWithParentStack(Intent nextIntent) { intents.Add(nextIntent); return this; }
+        public Intent EditIntentAt(int index) => intents[index];
+        public PendingIntent GetPendingIntent(int requestCode, int flags) => PendingIntent.GetActivity(null, requestCode, intents[intents.Count - 1], (PendingIntentFlags)flags);
+    }
+
+    // The notifications shown, by id.
+    public sealed class NotificationManagerCompat : Java.Lang.Object
+    {
+        static readonly NotificationManagerCompat instance = new NotificationManagerCompat();
+        public static NotificationManagerCompat From(Context context) => instance;
+        public System.Collections.Generic.Dictionary<int, Notification> Shown { get; } = new System.Collections.Generic.Dictionary<int, Notification>();
+        public void Notify(int id, Notification notification) { lock (Shown) Shown[id] = notification; }
+        public void Cancel(int id) { lock (Shown) Shown.Remove(id); }
+    }
+
+    // The reply typed into a notification travels in the intent's extras under the result key.
+    public sealed class RemoteInput : Java.Lang.Object
+    {
+        public string ResultKey { get; private set; }
+        public string Label { get; private set; }
+        public static Android.OS.Bundle GetResultsFromIntent(Intent intent) => intent?.GetBundleExtra("android.remoteinput.resultsData");
+
+        public sealed class Builder : Java.Lang.Object
+        {
+            readonly RemoteInput input = new RemoteInput();
+            public Builder(string resultKey) { input.ResultKey = resultKey; }
+            public Builder SetLabel(string label) { input.Label = label; return this; }
+            public RemoteInput Build() => input;
+        }
+    }
+}
+
+namespace AndroidX.Core.Provider
+{
+    public sealed class FontRequest : Java.Lang.Object
+    {
+        public FontRequest(string providerAuthority, string providerPackage, string query, int certificates) { }
+    }
+}
+
+namespace AndroidX.Core.Content.Resources
+{
+    public static class ResourcesCompat
+    {
+    }
+}
+
+namespace AndroidX.Core.View
+{
+    public class GestureDetectorCompat : Java.Lang.Object
+    {
+        public GestureDetectorCompat(Context context, Android.Views.GestureDetector.IOnGestureListener listener) { }
+        public bool OnTouchEvent(Android.Views.MotionEvent e) => false;
+    }
+
+    public interface INestedScrollingChild : Android.Runtime.IJavaObject { }
+
+    // No parent takes nested scrolls here.
+    public class NestedScrollingChildHelper : Java.Lang.Object
+    {
+        public NestedScrollingChildHelper(Android.Views.View view) { }
+        public bool NestedScrollingEnabled { get; set; }
+        public bool HasNestedScrollingParent => false;
+        public bool StartNestedScroll(int axes) => false;
+        public void StopNestedScroll() { }
+        public bool DispatchNestedScroll(int dxConsumed, int dyConsumed, int dxUnconsumed, int dyUnconsumed, int[] offsetInWindow) => false;
+        public bool DispatchNestedPreScroll(int dx, int dy, int[] consumed, int[] offsetInWindow) => false;
+        public bool DispatchNestedFling(float velocityX, float velocityY, bool consumed) => false;
+        public bool DispatchNestedPreFling(float velocityX, float velocityY) => false;
+    }
+}
+
+namespace AndroidX.Core.View.InputMethod
+{
+    public static class InputConnectionCompat
+    {
+        public const int InputContentGrantReadUriPermission = 1;
+        public static Android.Views.InputMethods.IInputConnection CreateWrapper(Android.Views.InputMethods.IInputConnection inputConnection, Android.Views.InputMethods.EditorInfo editorInfo, IOnCommitContentListener onCommitContentListener) => inputConnection;
+        public interface IOnCommitContentListener : Android.Runtime.IJavaObject { }
+    }
+
+    public static class EditorInfoCompat
+    {
+        public static void SetContentMimeTypes(Android.Views.InputMethods.EditorInfo editorInfo, string[] contentMimeTypes) => editorInfo.ContentMimeTypes = contentMimeTypes;
+    }
+
+    // Content committed by a keyboard: its URI and description.
+    public class InputContentInfoCompat : Java.Lang.Object
+    {
+        public InputContentInfoCompat(Android.Net.Uri contentUri, Android.Content.ClipDescription description) { ContentUri = contentUri; Description = description; }
+        public Android.Net.Uri ContentUri { get; }
+        public Android.Content.ClipDescription Description { get; }
+        public void RequestPermission() { }
+    }
+}
+
+namespace AndroidX.Core.Widget
+{
+    public class NestedScrollView : Android.Widget.FrameLayout
+    {
+        public NestedScrollView(Context context) : base(context) { }
+    }
+}

@@ -1,0 +1,54 @@
+// Stand-in for Google.Android.Material (com.google.android.material) of the Material bindings.
+using System;
+using Android.Content;
+using Android.Runtime;
+
+namespace Google.Android.Material.TextField
+{
+    public class TextInputLayout : global::Android.Widget.LinearLayout
+    {
+        protected TextInputLayout(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public TextInputLayout(Context context) : base(context) { }
+    }
+
+    public class TextInputEditText : AndroidX.AppCompat.Widget.AppCompatEditText
+    {
+        protected TextInputEditText(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public TextInputEditText(Context context) : base(context) { }
+    }
+}
+
+namespace Google.Android.Material.Tabs
+{
+    public class TabLayout : global::Android.Widget.FrameLayout
+    {
+        protected TabLayout(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public TabLayout(Context context) : base(context) { }
+        public AndroidX.ViewPager.Widget.ViewPager ViewPager { get; private set; }
+        public void SetupWithViewPager(AndroidX.ViewPager.Widget.ViewPager viewPager) => ViewPager = viewPager;
+    }
+}
+
+namespace Google.Android.Material.AppBar
+{
+    public class AppBarLayout : global::Android.Widget.LinearLayout
+    {
+        public AppBarLayout(Context context) : base(context) { }
+        readonly System.Collections.Generic.List<IOnOffsetChangedListener> listeners = new System.Collections.Generic.List<IOnOffsetChangedListener>();
+        public void AddOnOffsetChangedListener(IOnOffsetChangedListener listener) => listeners.Add(listener);
+
+        public interface IOnOffsetChangedListener : IJavaObject
+        {
+            void OnOffsetChanged(AppBarLayout appBarLayout, int verticalOffset);
+        }
+    }
+}
+
+namespace Google.Android.Material.FloatingActionButton
+{
+    public class FloatingActionButton : global::Android.Widget.ImageButton
+    {
+        public FloatingActionButton(Context context) : base(context) { }
+        public FloatingActionButton(Context context, global::Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+}
