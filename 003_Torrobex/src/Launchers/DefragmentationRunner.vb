@@ -202,8 +202,8 @@ Namespace Launchers
         _path = Nothing
         _statusData = Nothing
         _jobList = jobList
-        ThreadPool.QueueUserWorkItem(AddressOf JobWorker)
         _isEngineBusy = True
+        ThreadPool.QueueUserWorkItem(AddressOf JobWorker)
       Else
         If _jobList IsNot Nothing AndAlso CInt(_jobList(0).OperationId) = 0 Then
           ' Stop clears the busy flag, so the recursive Start takes the idle branch.
