@@ -10,10 +10,31 @@ namespace Android.App
 {
     public class Fragment : Java.Lang.Object
     {
+        public Fragment() { }
         protected Fragment(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public Activity Activity { get; set; }
+        public virtual void OnCreate(Bundle savedInstanceState) { }
+        public virtual View OnCreateView(LayoutInflater inflater, ViewGroup container, Bundle savedInstanceState) => null;
+        public virtual void OnViewCreated(View view, Bundle savedInstanceState) { }
     }
 
     // A dialog holds its content view and whether it is shown.
+    // Holds the platform fragments that were put in.
+    public class FragmentManager : Java.Lang.Object
+    {
+        public List<Fragment> Fragments { get; } = new List<Fragment>();
+        public FragmentTransaction BeginTransaction() => new FragmentTransaction(this);
+    }
+
+    public class FragmentTransaction : Java.Lang.Object
+    {
+        readonly FragmentManager manager;
+        readonly List<Fragment> added = new List<Fragment>();
+        internal FragmentTransaction(FragmentManager manager) { this.manager = manager; }
+        public FragmentTransaction Replace(int containerViewId, Fragment fragment) { manager.Fragments.Clear(); added.Add(fragment); return this; }
+        public int Commit() { manager.Fragments.AddRange(added); return 0; }
+    }
+
     public class Dialog : Java.Lang.Object, Android.Content.IDialogInterface
     {
         public Dialog() { }
@@ -104,6 +125,7 @@ namespace Android.App
         public ActivityManager.TaskDescription TaskDescription { get; private set; }
         public Android.Content.PM.ScreenOrientation RequestedOrientation { get; set; }
         public string LocalClassName => GetType().FullName;
+        public ComponentName ComponentName => new ComponentName(this, GetType());
         public string Title { get; set; }
         public bool ShowWhenLocked { get; private set; }
         public bool TurnScreenOn { get; private set; }
@@ -115,6 +137,7 @@ namespace Android.App
         public View CurrentFocus => FindFocus(ContentView);
         static View FindFocus(View v) => v == null ? null : v.HasFocus ? v : (v as ViewGroup)?.FindChild(FindFocus);
         public virtual MenuInflater MenuInflater { get; } = new MenuInflater();
+        public FragmentManager FragmentManager { get; } = new FragmentManager();
         public void SetTaskDescription(ActivityManager.TaskDescription taskDescription) => TaskDescription = taskDescription;
         protected virtual void OnPostCreate(Bundle savedInstanceState) { }
         public virtual void StartActivityForResult(Intent intent, int requestCode) => StartActivity(intent);
@@ -322,6 +345,13 @@ namespace Android.App
         public void RequestDismissKeyguard(Activity activity, KeyguardDismissCallback callback) => Locked = false;
 
         public abstract class KeyguardDismissCallback : Java.Lang.Object { }
+    }
+
+    public class SearchableInfo : Java.Lang.Object { }
+
+    public class SearchManager : Java.Lang.Object
+    {
+        public SearchableInfo GetSearchableInfo(ComponentName componentName) => new SearchableInfo();
     }
 
     [AttributeUsage(AttributeTargets.Class | AttributeTargets.Assembly, AllowMultiple = true)]

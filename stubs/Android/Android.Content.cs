@@ -26,6 +26,7 @@ namespace Android.Content
         public const string ShortcutService = "shortcut";
         public const string VibratorManagerService = "vibrator_manager";
         public const string LayoutInflaterService = "layout_inflater";
+        public const string SearchService = "search";
 
         public Android.Content.Res.Resources.Theme Theme { get; } = new Android.Content.Res.Resources.Theme();
         public virtual void SetTheme(int resid) { }
@@ -67,6 +68,7 @@ namespace Android.Content
             [VibratorManagerService] = () => new Android.OS.VibratorManager(),
             [ShortcutService] = () => new Android.Content.PM.ShortcutManager(),
             [BluetoothService] = () => new Android.Bluetooth.BluetoothManager(),
+            [SearchService] = () => new Android.App.SearchManager(),
             [LayoutInflaterService] = () => Android.Views.LayoutInflater.From(Android.App.Application.Context),
         };
         public virtual Java.Lang.Object GetSystemService(string name)
@@ -181,6 +183,7 @@ namespace Android.Content
         public const string ActionView = "android.intent.action.VIEW";
         public const string ActionSend = "android.intent.action.SEND";
         public const string ActionSendto = "android.intent.action.SENDTO";
+        public const string ActionSearch = "android.intent.action.SEARCH";
         public const string ActionSendMultiple = "android.intent.action.SEND_MULTIPLE";
         public const string ActionGetContent = "android.intent.action.GET_CONTENT";
         public const string ActionCreateDocument = "android.intent.action.CREATE_DOCUMENT";
@@ -513,6 +516,9 @@ namespace Android.Content.Res
         public static Dictionary<int, int> Dimensions { get; } = new Dictionary<int, int>();
         public int GetDimensionPixelSize(int id) => Dimensions.TryGetValue(id, out var d) ? d : 0;
         public int GetIdentifier(string name, string defType, string defPackage) => 0;
+        // Raw resources by id, as the host loads them; an unknown one reads as empty.
+        public static Dictionary<int, byte[]> Raw { get; } = new Dictionary<int, byte[]>();
+        public System.IO.Stream OpenRawResource(int id) => new System.IO.MemoryStream(Raw.TryGetValue(id, out var b) ? b : new byte[0], false);
         public Android.Util.DisplayMetrics DisplayMetrics { get; } = new Android.Util.DisplayMetrics();
         public string GetString(int id) => Strings.TryGetValue(id, out var s) ? s : string.Empty;
     }

@@ -116,6 +116,7 @@ namespace Android.Graphics
         public int Width => Bitmap?.Width ?? 0;
         public int Height => Bitmap?.Height ?? 0;
         public void DrawPaint(Paint paint) { }
+        public void DrawLine(float startX, float startY, float stopX, float stopY, Paint paint) { }
         public void DrawText(string text, float x, float y, Paint paint) { }
         public void DrawBitmap(Bitmap bitmap, float left, float top, Paint paint) { }
         public void DrawBitmap(Bitmap bitmap, Matrix matrix, Paint paint) { }
@@ -126,6 +127,8 @@ namespace Android.Graphics
         public enum Align { Left, Center, Right }
         public enum Style { Fill, Stroke, FillAndStroke }
         public Color Color { get; set; }
+        public int Alpha { get; set; } = 255;
+        public float StrokeWidth { get; set; }
         public bool AntiAlias { get; set; }
         public float TextSize { get; set; }
         public Align TextAlign { get; set; }
@@ -184,6 +187,8 @@ namespace Android.Graphics
         public static Color Black => new Color(unchecked((int)0xFF000000));
         public static Color White => new Color(unchecked((int)0xFFFFFFFF));
         public static Color DarkGray => new Color(unchecked((int)0xFF444444));
+        public static Color LightGray => new Color(unchecked((int)0xFFCCCCCC));
+        public static Color Red => new Color(unchecked((int)0xFFFF0000));
         public static Color ParseColor(string colorString) => new Color(unchecked((int)System.Convert.ToUInt32(colorString.TrimStart('#').PadLeft(8, 'F'), 16)));
     }
 }

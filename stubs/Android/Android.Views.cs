@@ -11,6 +11,7 @@ namespace Android.Views
         protected View(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public View(Context context) { Context = context; }
         public View(Context context, Android.Util.IAttributeSet attrs) { Context = context; }
+        public View(Context context, Android.Util.IAttributeSet attrs, int defStyleAttr) { Context = context; }
 
         public Context Context { get; }
         public int Id { get; set; }
@@ -51,6 +52,9 @@ namespace Android.Views
         public float Y { get; private set; }
         public void SetX(float x) => X = x;
         public void SetY(float y) => Y = y;
+        public int Left { get; set; }
+        public int Top { get; set; }
+        public int Right { get; set; }
         public int Bottom { get; set; }
         public bool Selected { get; set; }
         public bool HasFocus { get; private set; }
@@ -89,6 +93,8 @@ namespace Android.Views
         public static View Inflate(Context context, int resource, ViewGroup root) => LayoutInflater.From(context).Inflate(resource, root);
         public virtual bool OnTouchEvent(MotionEvent e) => false;
         protected virtual void OnDetachedFromWindow() { }
+        protected virtual void OnLayout(bool changed, int left, int top, int right, int bottom) { }
+        protected virtual void OnDraw(Android.Graphics.Canvas canvas) { }
         public int MeasuredWidth { get; private set; }
         public int MeasuredHeight { get; private set; }
         protected virtual void OnMeasure(int widthMeasureSpec, int heightMeasureSpec) => SetMeasuredDimension(widthMeasureSpec, heightMeasureSpec);
@@ -148,7 +154,11 @@ namespace Android.Views
         IMenuItem SetIcon(int iconRes);
         IMenuItem SetIntent(Android.Content.Intent intent);
         Android.Content.Intent Intent { get; }
+        View ActionView { get; set; }
+        bool ExpandActionView();
         IMenuItem SetTitle(string title);
+        IMenuItem SetTitle(Java.Lang.ICharSequence title);
+        Android.Graphics.Drawables.Drawable Icon { get; }
         IMenuItem SetVisible(bool visible);
     }
 
@@ -189,7 +199,7 @@ namespace Android.Views
             public string Title { get; private set; }
             public bool Checked { get; private set; }
             public bool Visible { get; private set; } = true;
-            public object Icon { get; private set; }
+            public Android.Graphics.Drawables.Drawable Icon { get; private set; }
             public Android.Content.Intent Intent { get; private set; }
             internal Menu SubMenuItems { get; set; }
             public bool HasSubMenu => SubMenuItems != null;
@@ -197,10 +207,14 @@ namespace Android.Views
             public Java.Lang.ICharSequence TitleFormatted => Title == null ? null : new Java.Lang.String(Title);
             public IMenuItem SetChecked(bool @checked) { Checked = @checked; return this; }
             public IMenuItem SetIcon(Android.Graphics.Drawables.Drawable icon) { Icon = icon; return this; }
-            public IMenuItem SetIcon(int iconRes) { Icon = iconRes; return this; }
+            public IMenuItem SetIcon(int iconRes) { Icon = new Android.Graphics.Drawables.ResourceDrawable(iconRes); return this; }
+            public IMenuItem SetTitle(Java.Lang.ICharSequence title) { Title = title?.ToString(); return this; }
             public IMenuItem SetIntent(Android.Content.Intent intent) { Intent = intent; return this; }
             public IMenuItem SetTitle(string title) { Title = title; return this; }
             public IMenuItem SetVisible(bool visible) { Visible = visible; return this; }
+            public View ActionView { get; set; }
+            public bool Expanded { get; private set; }
+            public bool ExpandActionView() { Expanded = true; return true; }
         }
     }
 
@@ -379,12 +393,12 @@ namespace Android.Views
     public enum StatusBarVisibility { Visible = 0, Hidden = 4 }
 
     [Flags]
-    public enum SystemUiFlags { Visible = 0, LowProfile = 1, HideNavigation = 2, Fullscreen = 4, LayoutStable = 256, LayoutHideNavigation = 512, LayoutFullscreen = 1024, Immersive = 2048, ImmersiveSticky = 4096, LightStatusBar = 8192 }
+    public enum SystemUiFlags { Visible = 0, LowProfile = 1, HideNavigation = 2, Fullscreen = 4, LayoutStable = 256, LayoutHideNavigation = 512, LayoutFullscreen = 1024, Immersive = 2048, ImmersiveSticky = 4096, LightStatusBar = 8192, LightNavigationBar = 16 }
 
     [Flags]
     public enum WindowManagerFlags
     {
-        KeepScreenOn = 0x80, Fullscreen = 0x400, ShowWhenLocked = 0x80000, TurnScreenOn = 0x200000, DismissKeyguard = 0x400000,
+        KeepScreenOn = 0x80, Fullscreen = 0x400, LayoutNoLimits = 0x200, ShowWhenLocked = 0x80000, TurnScreenOn = 0x200000, DismissKeyguard = 0x400000,
         TranslucentStatus = 0x4000000, TranslucentNavigation = 0x8000000, DrawsSystemBarBackgrounds = unchecked((int)0x80000000), Secure = 0x2000,
     }
 

@@ -280,3 +280,37 @@ namespace Android.Widget
         }
     }
 }
+
+namespace Android.Widget
+{
+    public class ScrollView : FrameLayout
+    {
+        public ScrollView(Context context) : base(context) { }
+        public ScrollView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+
+    public class RadioButton : CompoundButton
+    {
+        public RadioButton(Context context) : base(context) { }
+    }
+
+    // A radio group checks one button at a time and tells which one.
+    public class RadioGroup : LinearLayout
+    {
+        public RadioGroup(Context context) : base(context) { }
+        public int CheckedRadioButtonId { get; private set; } = -1;
+        public event EventHandler<CheckedChangeEventArgs> CheckedChange;
+        public void Check(int id)
+        {
+            CheckedRadioButtonId = id;
+            CheckedChange?.Invoke(this, new CheckedChangeEventArgs(this, id));
+        }
+
+        public class CheckedChangeEventArgs : EventArgs
+        {
+            public CheckedChangeEventArgs(RadioGroup group, int checkedId) { Group = group; CheckedId = checkedId; }
+            public RadioGroup Group { get; }
+            public int CheckedId { get; }
+        }
+    }
+}

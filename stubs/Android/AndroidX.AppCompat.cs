@@ -80,6 +80,37 @@ namespace AndroidX.AppCompat.Widget
         public AppCompatSeekBar(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
     }
 
+    public class SwitchCompat : Android.Widget.CompoundButton
+    {
+        public SwitchCompat(Context context) : base(context) { }
+        public SwitchCompat(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+
+    // A search view holds its query and hint; submitting hands the query to its listener.
+    public class SearchView : Android.Widget.LinearLayout
+    {
+        public SearchView(Context context) : base(context) { }
+        IOnQueryTextListener listener;
+        public string Query { get; private set; }
+        public string QueryHint { get; set; }
+        public bool Iconified { get; set; } = true;
+        public Android.App.SearchableInfo SearchableInfo { get; private set; }
+        public void SetSearchableInfo(Android.App.SearchableInfo searchable) => SearchableInfo = searchable;
+        public void SetOnQueryTextListener(IOnQueryTextListener listener) => this.listener = listener;
+        public void SetQuery(string query, bool submit)
+        {
+            Query = query;
+            listener?.OnQueryTextChange(query);
+            if (submit) listener?.OnQueryTextSubmit(query);
+        }
+
+        public interface IOnQueryTextListener : IJavaObject
+        {
+            bool OnQueryTextChange(string newText);
+            bool OnQueryTextSubmit(string query);
+        }
+    }
+
     public class AppCompatCheckBox : Android.Widget.CheckBox
     {
         public AppCompatCheckBox(Context context) : base(context) { }

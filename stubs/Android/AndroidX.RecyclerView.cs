@@ -13,6 +13,7 @@ namespace AndroidX.RecyclerView.Widget
         public RecyclerView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
 
         public const int ScrollStateIdle = 0, ScrollStateDragging = 1, ScrollStateSettling = 2;
+        public const int NoPosition = -1;
         Adapter adapter;
         readonly System.Collections.Generic.List<IOnItemTouchListener> touchListeners = new System.Collections.Generic.List<IOnItemTouchListener>();
         public void SetAdapter(Adapter adapter) => this.adapter = adapter;

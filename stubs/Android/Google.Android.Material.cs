@@ -52,3 +52,30 @@ namespace Google.Android.Material.FloatingActionButton
         public FloatingActionButton(Context context, global::Android.Util.IAttributeSet attrs) : base(context, attrs) { }
     }
 }
+
+namespace Google.Android.Material.Navigation
+{
+    public abstract class NavigationBarView : global::Android.Widget.FrameLayout
+    {
+        protected NavigationBarView(Context context) : base(context) { }
+        public global::Android.Views.IMenu Menu { get; } = new global::Android.Views.Menu();
+    }
+}
+
+namespace Google.Android.Material.BottomNavigation
+{
+    public class BottomNavigationView : Navigation.NavigationBarView
+    {
+        public BottomNavigationView(Context context) : base(context) { }
+    }
+
+    public class BottomNavigationMenuView : global::Android.Widget.FrameLayout
+    {
+        public BottomNavigationMenuView(Context context) : base(context) { }
+    }
+
+    public class BottomNavigationItemView : global::Android.Widget.FrameLayout
+    {
+        public BottomNavigationItemView(Context context) : base(context) { }
+    }
+}

@@ -24,7 +24,7 @@ namespace Torrobex.UI
         private void SetResult()
         {
             var functions = new AccountFunctions();
-            functions.SetAccountsResult(this, deletedAccounts.ToArray());
+            functions.SetAccountsResult(this, deletedAccounts.ToArray(), false);
         }
 
         /// <summary>

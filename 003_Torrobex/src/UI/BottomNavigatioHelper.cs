@@ -31,16 +31,16 @@ namespace Torrobex.UI
         internal void CreateBottomTabs()
         {
             tabs.Menu.Add(0, 0, 0, Resources.Strings.ProfilesResources.TimelineTab).SetIcon(IconHelper.Drawable(activity, Com.Elretia.Typeface.Ionicons.Icon.IonCalendar
-                    , color: (ThemeHelper.BackTheme == ThemeHelper.BackColors.Light ? Android.Resource.Color.Black
+                    , sizeDp: 0, colorRes: (ThemeHelper.BackTheme == ThemeHelper.BackColors.Light ? Android.Resource.Color.Black
                     : Android.Resource.Color.White)));
             tabs.Menu.Add(0, 1, 1, Resources.Strings.ProfilesResources.FriendsTab).SetIcon(IconHelper.Drawable(activity, Com.Elretia.Typeface.Ionicons.Icon.IonPersonStalker
-                , color: (ThemeHelper.BackTheme == ThemeHelper.BackColors.Light ? Android.Resource.Color.Black
+                , sizeDp: 0, colorRes: (ThemeHelper.BackTheme == ThemeHelper.BackColors.Light ? Android.Resource.Color.Black
                     : Android.Resource.Color.White)));
             tabs.Menu.Add(0, 2, 2, Resources.Strings.ProfilesResources.ChatsTab).SetIcon(IconHelper.Drawable(activity, Com.Elretia.Typeface.Ionicons.Icon.IonChatbubbles
-                , color: (ThemeHelper.BackTheme == ThemeHelper.BackColors.Light ? Android.Resource.Color.Black
+                , sizeDp: 0, colorRes: (ThemeHelper.BackTheme == ThemeHelper.BackColors.Light ? Android.Resource.Color.Black
                     : Android.Resource.Color.White)));
             tabs.Menu.Add(0, 3, 3, Resources.Strings.ProfilesResources.MoreTab).SetIcon(IconHelper.Drawable(activity, Com.Elretia.Typeface.Ionicons.Icon.IonIosMore
-                , color: (ThemeHelper.BackTheme == ThemeHelper.BackColors.Light ? Android.Resource.Color.Black
+                , sizeDp: 0, colorRes: (ThemeHelper.BackTheme == ThemeHelper.BackColors.Light ? Android.Resource.Color.Black
                     : Android.Resource.Color.White)));
             // A custom badge layout is inflated into every item view. SetBadgeTextOnTab can only
             // find BadgeText after this has run.

@@ -99,7 +99,7 @@ namespace Torrobex.UI
             base.OnCreate(savedInstanceState, false);
             SetContentView(Resource.Layout.feedback);
             Cheeseknife.Inject(this);
-            var toolbar = SetToolBar(isMain: true);
+            var toolbar = SetToolBar(showHome: true);
             toolbar.Title = GlobalResources.Feedback;
             messages = new MessageHelper (this, true);
             messages.ShowMessage(GlobalResources.SendInfo, MessageColor.Blue);

@@ -1,6 +1,7 @@
 using Android.Content;
 using Android.Graphics.Drawables;
 using Android.Views;
+using Android.Widget;
 using AndroidX.RecyclerView.Widget;
 using Torrobex.Common;
 using Torrobex.Shared;

@@ -8,7 +8,7 @@ namespace Torrobex.UI
     /// friends, chats, more) come in with the fragments they show.
     /// </summary>
     [Activity(Label = "@string/my_name")]
-    internal class MainActivity : BaseActivity
+    internal class MainActivity : MultiSelectActivity
     {
         protected override void OnCreate(Bundle savedInstanceState)
         {

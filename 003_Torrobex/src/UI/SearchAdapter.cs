@@ -43,12 +43,12 @@ namespace Torrobex.UI
 			var vh = holder as SearchViewHolder;
 			// Runs a synchronous database lookup on every bind, so scrolling waits for each
 			// friendship check.
-			var isFriend = AsyncHelper.RunSync(() => FriendsDb.IsFriend(Globals.User.Id, Profiles[position].Id));
+			var isFriend = AsyncHelper.RunSync(() => FriendsDb.IsFriend(Globals.User.Id, Profiles[position].Id, true));
 
 			vh!.Name.Text = Profiles[position].Name;
 			vh.Check.Visibility = isFriend ? ViewStates.Visible : ViewStates.Gone;
 
-			_ = ifUIHelper.SetProfileImageAsync(vh.ProfilePicture, Profiles[position].Picture, UserImageType.User);
+			ifUIHelper.SetProfileImageAsync(vh.ProfilePicture, Profiles[position].Picture, UserImageType.User);
 		}
 
 		private async void OnClick(int position)

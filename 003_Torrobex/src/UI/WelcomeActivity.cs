@@ -31,7 +31,7 @@ namespace Torrobex.UI
             // is told not to set a theme itself.
             SetTheme(ThemeHelper.BackTheme == ThemeHelper.BackColors.Dark ? Resource.Style.SplashThemeDark : (ThemeHelper.BackTheme == ThemeHelper.BackColors.Black) ? Resource.Style.SplashThemeBlack : Resource.Style.SplashThemeWhite);
 
-            base.OnCreate(savedInstanceState, setTheme: false, finishApp: false);
+            base.OnCreate(savedInstanceState, canSetTheme: false);
 
             // Always-enabled callback with an empty handler, so system back does nothing on this
             // screen.
