@@ -113,7 +113,6 @@ namespace Android.App
         public virtual void Finish() { IsFinishing = true; }
         public void SetResult(Result resultCode) { }
         public void SetResult(Result resultCode, Intent data) { }
-        public void RunOnUiThread(Action action) => action();
 
         // The content view; layouts set by id are built by the host's inflater when it has one.
         public View ContentView { get; private set; }
@@ -267,7 +266,6 @@ namespace Android.App
         public Intent Intent { get; private set; }
         public static PendingIntent GetActivity(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
         public static PendingIntent GetBroadcast(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
-        public static PendingIntent GetService(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
     }
 
     [Flags]

@@ -16,7 +16,6 @@ namespace Android.Content
         public const string AudioService = "audio";
         public const string ClipboardService = "clipboard";
         public const string LocationService = "location";
-        public const string TelephonyService = "phone";
         public const string VibratorService = "vibrator";
         public const string WindowService = "window";
         public const string ActivityService = "activity";
@@ -45,9 +44,6 @@ namespace Android.Content
 
         public virtual void StartActivity(Intent intent) { lock (Started) Started.Add(intent); }
         public virtual ComponentName StartService(Intent service) { lock (Started) Started.Add(service); return new ComponentName(this, service.Component?.ClassName); }
-        public virtual ComponentName StartForegroundService(Intent service) => StartService(service);
-        public virtual bool StopService(Intent service) => true;
-        public virtual void SendBroadcast(Intent intent) { }
         public virtual Intent RegisterReceiver(BroadcastReceiver receiver, IntentFilter filter) => null;
         public virtual void UnregisterReceiver(BroadcastReceiver receiver) { }
         // One service object per name for the whole app, made on first use.
@@ -82,7 +78,6 @@ namespace Android.Content
         }
         public virtual string GetString(int resId) => Android.Content.Res.Resources.Strings.TryGetValue(resId, out var s) ? s : string.Empty;
         public virtual Java.IO.File CacheDir => new Java.IO.File(System.IO.Path.GetTempPath());
-        public virtual Java.IO.File FilesDir => new Java.IO.File(System.IO.Path.GetTempPath());
         public virtual Java.IO.File GetExternalFilesDir(string type) => new Java.IO.File(System.IO.Path.Combine(System.IO.Path.GetTempPath(), type ?? string.Empty));
 
         readonly Dictionary<string, ISharedPreferences> prefs = new Dictionary<string, ISharedPreferences>();
@@ -144,7 +139,6 @@ namespace Android.Content
         public string Label { get; private set; }
         public int ItemCount => items.Count;
         public Item GetItemAt(int index) => items[index];
-        public void AddItem(Item item) => items.Add(item);
         public static ClipData NewPlainText(string label, string text) { var c = new ClipData { Label = label }; c.items.Add(new Item(text)); return c; }
         public static ClipData NewRawUri(string label, Android.Net.Uri uri) { var c = new ClipData { Label = label }; c.items.Add(new Item(uri)); return c; }
 
@@ -195,10 +189,8 @@ namespace Android.Content
         public const string ActionMyPackageReplaced = "android.intent.action.MY_PACKAGE_REPLACED";
         public const string CategoryDefault = "android.intent.category.DEFAULT";
         public const string CategoryBrowsable = "android.intent.category.BROWSABLE";
-        public const string CategoryLauncher = "android.intent.category.LAUNCHER";
         public const string ExtraText = "android.intent.extra.TEXT";
         public const string ExtraStream = "android.intent.extra.STREAM";
-        public const string ExtraSubject = "android.intent.extra.SUBJECT";
 
         readonly Dictionary<string, object> extras = new Dictionary<string, object>();
 
@@ -206,7 +198,6 @@ namespace Android.Content
         public Intent(string action) { Action = action; }
         public Intent(string action, Android.Net.Uri uri) { Action = action; Data = uri; }
         public Intent(Context packageContext, Type type) { Component = new ComponentName(packageContext, type); }
-        public Intent(Intent o) { Action = o.Action; Data = o.Data; Flags = o.Flags; Component = o.Component; foreach (var e in o.extras) extras[e.Key] = e.Value; }
 
         public string Action { get; set; }
         public Android.Net.Uri Data { get; set; }
@@ -241,15 +232,12 @@ namespace Android.Content
         public Intent PutExtras(Intent src) { foreach (var e in src.extras) extras[e.Key] = e.Value; return this; }
         public Intent PutExtras(Bundle extras) { foreach (var k in extras.KeySet()) Put(k, extras.Raw(k)); return this; }
 
-        public bool HasExtra(string name) => extras.ContainsKey(name);
         public void RemoveExtra(string name) => extras.Remove(name);
         T Get<T>(string name, T defaultValue) => extras.TryGetValue(name, out var v) && v is T t ? t : defaultValue;
         public string GetStringExtra(string name) => Get<string>(name, null);
         public int GetIntExtra(string name, int defaultValue) => Get(name, defaultValue);
         public long GetLongExtra(string name, long defaultValue) => Get(name, defaultValue);
         public bool GetBooleanExtra(string name, bool defaultValue) => Get(name, defaultValue);
-        public double GetDoubleExtra(string name, double defaultValue) => Get(name, defaultValue);
-        public string[] GetStringArrayExtra(string name) => Get<string[]>(name, null);
         public Bundle GetBundleExtra(string name) => Get<Bundle>(name, null);
         public Java.Lang.Object GetParcelableExtra(string name) => Get<Java.Lang.Object>(name, null);
 
@@ -278,7 +266,6 @@ namespace Android.Content
         public IntentFilter() { }
         public IntentFilter(string action) { actions.Add(action); }
         public void AddAction(string action) => actions.Add(action);
-        public bool HasAction(string action) => actions.Contains(action);
     }
 
     public abstract class BroadcastReceiver : Java.Lang.Object
@@ -478,7 +465,6 @@ namespace Android.Content.PM
     public class PackageInfo : Java.Lang.Object
     {
         public string VersionName { get; set; } = "1.0";
-        public long LongVersionCode { get; set; } = 1;
     }
 }
 

@@ -146,7 +146,6 @@ namespace Android.Graphics
     public class Typeface : Java.Lang.Object
     {
         public static Typeface Default { get; } = new Typeface();
-        public static Typeface DefaultBold { get; } = new Typeface();
     }
 
     public class Matrix : Java.Lang.Object
@@ -189,7 +188,6 @@ namespace Android.Graphics
         public static Color DarkGray => new Color(unchecked((int)0xFF444444));
         public static Color LightGray => new Color(unchecked((int)0xFFCCCCCC));
         public static Color Red => new Color(unchecked((int)0xFFFF0000));
-        public static Color ParseColor(string colorString) => new Color(unchecked((int)System.Convert.ToUInt32(colorString.TrimStart('#').PadLeft(8, 'F'), 16)));
     }
 }
 

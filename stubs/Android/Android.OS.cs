@@ -51,28 +51,11 @@ namespace Android.OS
         {
             public const int M = 23, N = 24, O = 26, P = 28, Q = 29, R = 30, S = 31, Tiramisu = 33;
         }
-        public static string Manufacturer { get; set; } = "unknown";
-        public static string Model { get; set; } = "stand-in";
         public static class VERSION
         {
             public static BuildVersionCodes SdkInt { get; set; } = BuildVersionCodes.Tiramisu;
             public static string Release { get; set; } = "13";
         }
-    }
-
-    public class Handler : Java.Lang.Object
-    {
-        public Handler() { }
-        public Handler(Looper looper) { }
-        public bool Post(Action action) { action(); return true; }
-        public bool PostDelayed(Action action, long delayMillis) { System.Threading.Tasks.Task.Delay((int)delayMillis).ContinueWith(_ => action()); return true; }
-    }
-
-    public sealed class Looper : Java.Lang.Object
-    {
-        static readonly Looper main = new Looper();
-        public static Looper MainLooper => main;
-        public static Looper MyLooper() => main;
     }
 
     public abstract class Vibrator : Java.Lang.Object
@@ -118,7 +101,6 @@ namespace Android.OS
     public static class Environment
     {
         public static string DirectoryPictures => "Pictures";
-        public static string DirectoryDownloads => "Download";
         public static string DirectoryMovies => "Movies";
         public static string DirectoryMusic => "Music";
         public static string DirectoryDocuments => "Documents";

@@ -16,7 +16,6 @@ namespace Android.Provider
 
         public static class Global
         {
-            public const string AirplaneModeOn = "airplane_mode_on";
             // The device's global settings, as the host sets them; "zen_mode" 0 is do-not-disturb off.
             public static global::System.Collections.Generic.Dictionary<string, int> Values { get; } = new global::System.Collections.Generic.Dictionary<string, int>();
             public static int GetInt(Android.Content.ContentResolver cr, string name) => Values.TryGetValue(name, out var v) ? v : 0;

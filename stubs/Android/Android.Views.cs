@@ -69,7 +69,6 @@ namespace Android.Views
         public void SetOnSystemUiVisibilityChangeListener(IOnSystemUiVisibilityChangeListener l) => SystemUiVisibilityChangeListener = l;
 
         public event EventHandler<TouchEventArgs> Touch;
-        public bool DispatchTouch(MotionEvent e) { var args = new TouchEventArgs(true, e); Touch?.Invoke(this, args); return args.Handled; }
 
         public class TouchEventArgs : EventArgs
         {
@@ -86,7 +85,6 @@ namespace Android.Views
             clickListener?.OnClick(this);
             return Click != null || clickListener != null;
         }
-        public bool PerformLongClick() { var e = new LongClickEventArgs(true); LongClick?.Invoke(this, e); return e.Handled; }
 
         public virtual View FindViewById(int id) => Id == id ? this : null;
         public bool Post(Action action) { action(); return true; }
@@ -273,7 +271,6 @@ namespace Android.Views
     public abstract class OrientationEventListener : Java.Lang.Object
     {
         protected OrientationEventListener(Context context) { }
-        protected OrientationEventListener(Context context, Android.Hardware.SensorDelay rate) { }
         public bool Enabled { get; private set; }
         public bool CanDetectOrientation() => true;
         public void Enable() => Enabled = true;
@@ -369,7 +366,6 @@ namespace Android.Views
     {
         public WindowManagerLayoutParams() : base(-1, -1) { }
         public int WindowAnimations { get; set; }
-        public float ScreenBrightness { get; set; } = -1;
     }
 
     public class ViewConfiguration : Java.Lang.Object
@@ -490,8 +486,4 @@ namespace Android.Views.Animations
         public float ToAlpha { get; }
     }
 
-    public static class AnimationUtils
-    {
-        public static Animation LoadAnimation(Context context, int id) => new Animation();
-    }
 }

@@ -51,7 +51,6 @@ namespace Android.Webkit
     public class WebViewClient : Java.Lang.Object
     {
         public virtual bool ShouldOverrideUrlLoading(WebView view, IWebResourceRequest request) => false;
-        public virtual void OnPageFinished(WebView view, string url) { }
     }
 
     public class WebChromeClient : Java.Lang.Object
@@ -60,7 +59,6 @@ namespace Android.Webkit
 
         public abstract class FileChooserParams : Java.Lang.Object
         {
-            public abstract Android.Content.Intent CreateIntent();
         }
     }
 }
@@ -72,8 +70,6 @@ namespace Android.Webkit
         public bool JavaScriptEnabled { get; set; }
         public bool DomStorageEnabled { get; set; }
         public bool AllowFileAccess { get; set; }
-        public bool LoadWithOverviewMode { get; set; }
-        public bool UseWideViewPort { get; set; }
         public RenderPriority Priority { get; private set; }
         public void SetRenderPriority(RenderPriority priority) => Priority = priority;
         public enum RenderPriority { Normal, High, Low }

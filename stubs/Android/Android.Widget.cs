@@ -101,7 +101,6 @@ namespace Android.Widget
         public void SetImageBitmap(Android.Graphics.Bitmap bm) => Drawable = new Android.Graphics.Drawables.BitmapDrawable(bm);
         public void SetImageResource(int resId) => Drawable = new Android.Graphics.Drawables.ResourceDrawable(resId);
         ScaleType scaleType = ScaleType.FitCenter;
-        public ScaleType GetScaleType() => scaleType;
         public void SetScaleType(ScaleType scaleType) => this.scaleType = scaleType;
 
         public enum ScaleType { Matrix, FitXy, FitStart, FitCenter, FitEnd, Center, CenterCrop, CenterInside }

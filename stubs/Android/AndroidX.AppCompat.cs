@@ -40,7 +40,6 @@ namespace AndroidX.AppCompat.App
             public Builder SetView(Android.Views.View view, int left, int top, int right, int bottom) { dialog.View = view; return this; }
             public Builder SetPositiveButton(string text, EventHandler<Android.Content.DialogClickEventArgs> handler) { dialog.Buttons[-1] = (text, handler); return this; }
             public Builder SetNegativeButton(string text, EventHandler<Android.Content.DialogClickEventArgs> handler) { dialog.Buttons[-2] = (text, handler); return this; }
-            public Builder SetNeutralButton(string text, EventHandler<Android.Content.DialogClickEventArgs> handler) { dialog.Buttons[-3] = (text, handler); return this; }
             public AlertDialog Create() => dialog;
             public AlertDialog Show() { dialog.Show(); return dialog; }
         }

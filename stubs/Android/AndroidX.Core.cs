@@ -116,7 +116,6 @@ namespace AndroidX.Core.App
             public IntentBuilder SetChooserTitle(string title) { chooserTitle = title; return this; }
             public Intent CreateChooserIntent() => Intent.CreateChooser(intent, chooserTitle);
             public Intent Intent => intent;
-            public void StartChooser() => context.StartActivity(Intent.CreateChooser(intent, chooserTitle));
         }
     }
 

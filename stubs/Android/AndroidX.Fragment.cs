@@ -47,7 +47,6 @@ namespace AndroidX.Fragment.App
         public AndroidX.Fragment.App.FragmentActivity Activity { get; set; }
         public Android.Content.Context Context => Activity;
         public bool HasOptionsMenu { get; set; }
-        public Android.OS.Bundle Arguments { get; set; }
         public Android.Content.Res.Resources Resources => Activity?.Resources;
         public void StartActivity(Android.Content.Intent intent) => Activity.StartActivity(intent);
         public void StartActivityForResult(Android.Content.Intent intent, int requestCode) => Activity.StartActivityForResult(intent, requestCode);

@@ -25,7 +25,6 @@ namespace AndroidX.Preference
         public event EventHandler<PreferenceChangeEventArgs> PreferenceChange;
         public virtual void OnBindViewHolder(PreferenceViewHolder holder) { }
         public bool PerformClick() { var e = new PreferenceClickEventArgs(true, this); PreferenceClick?.Invoke(this, e); return e.Handled; }
-        public bool CallChangeListener(Java.Lang.Object newValue) { var e = new PreferenceChangeEventArgs(true, this, newValue); PreferenceChange?.Invoke(this, e); return e.Handled; }
 
         public class PreferenceClickEventArgs : EventArgs
         {
@@ -57,7 +56,6 @@ namespace AndroidX.Preference
         public PreferenceGroup(Context context) : base(context) { }
         public int PreferenceCount => preferences.Count;
         public Preference GetPreference(int index) => preferences[index];
-        public bool AddPreference(Preference preference) { preferences.Add(preference); return true; }
         public bool RemovePreference(Preference preference) => preferences.Remove(preference);
         public Preference FindPreference(string key)
         {
@@ -128,7 +126,6 @@ namespace AndroidX.Preference
         public Preference FindPreference(string key) => PreferenceScreen?.FindPreference(key);
         // Preference screens from XML are built by the host's inflater when it has one.
         public static Action<PreferenceFragmentCompat, int, string> InflatePreferences { get; set; }
-        public void SetPreferencesFromResource(int preferencesResId, string key) => InflatePreferences?.Invoke(this, preferencesResId, key);
         public void AddPreferencesFromResource(int preferencesResId) => InflatePreferences?.Invoke(this, preferencesResId, null);
 
         public interface IOnPreferenceStartFragmentCallback : Android.Runtime.IJavaObject { }

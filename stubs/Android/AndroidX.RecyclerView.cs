@@ -51,11 +51,8 @@ namespace AndroidX.RecyclerView.Widget
             public void NotifyDataSetChanged() => Changes++;
             public void NotifyItemChanged(int position) => Changes++;
             public void NotifyItemChanged(int position, Java.Lang.Object payload) => Changes++;
-            public void NotifyItemInserted(int position) => Changes++;
             public void NotifyItemRemoved(int position) => Changes++;
             public void NotifyItemRangeInserted(int positionStart, int itemCount) => Changes++;
-            public void NotifyItemRangeChanged(int positionStart, int itemCount) => Changes++;
-            public void NotifyItemRangeRemoved(int positionStart, int itemCount) => Changes++;
         }
 
         public interface IOnItemTouchListener : IJavaObject { }
@@ -67,7 +64,6 @@ namespace AndroidX.RecyclerView.Widget
             // The position it was last bound at.
             public int AdapterPosition { get; internal set; } = -1;
             public int Position => AdapterPosition;
-            public int LayoutPosition => AdapterPosition;
         }
 
         public abstract class LayoutManager : Java.Lang.Object

@@ -53,7 +53,7 @@ namespace AndroidX.ViewPager.Widget
 {
     public abstract class PagerAdapter : Java.Lang.Object
     {
-        public const int PositionUnchanged = -1, PositionNone = -2;
+        public const int PositionNone = -2;
         public abstract int Count { get; }
         public virtual int GetItemPosition(Java.Lang.Object @object) => -1;
         public virtual Java.Lang.Object InstantiateItem(Android.Views.ViewGroup container, int position) => null;

@@ -16,7 +16,6 @@ namespace TheArtOfDev.Edmodo.Cropper
         {
             public ActivityResult(Android.Net.Uri uri) { Uri = uri; }
             public Android.Net.Uri Uri { get; }
-            public bool IsSuccessful => Uri != null;
         }
 
         public static ActivityBuilder Activity(Android.Net.Uri uri) => new ActivityBuilder(uri);

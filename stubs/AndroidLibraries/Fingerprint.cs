@@ -11,7 +11,6 @@ namespace Plugin.Fingerprint.Abstractions
     {
         public bool Authenticated => Status == FingerprintAuthenticationResultStatus.Succeeded;
         public FingerprintAuthenticationResultStatus Status { get; set; }
-        public string ErrorMessage { get; set; }
     }
 
     public class AuthenticationRequestConfiguration

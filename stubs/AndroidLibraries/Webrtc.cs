@@ -132,12 +132,7 @@ namespace Org.Webrtc
 
     public class DataChannel : Java.Lang.Object
     {
-        public class Buffer : Java.Lang.Object
-        {
-            public Buffer(Java.Nio.ByteBuffer data, bool binary) { Data = data; Binary = binary; }
-            public Java.Nio.ByteBuffer Data { get; }
-            public bool Binary { get; }
-        }
+        public class Buffer : Java.Lang.Object { }
     }
 
     public class SurfaceViewRenderer : Android.Views.View, IVideoSink

@@ -28,7 +28,6 @@ namespace Xamarin.Essentials
         public static string VersionString { get; set; } = "1.0";
     }
 
-    public enum DevicePlatform { Unknown, Android }
     public enum DeviceIdiom { Unknown, Phone, Tablet, Desktop, TV, Watch }
 
     public static class DeviceInfo
@@ -145,7 +144,6 @@ namespace Xamarin.Essentials
     public class ShareTextRequest
     {
         public string Title { get; set; }
-        public string Subject { get; set; }
         public string Text { get; set; }
         public string Uri { get; set; }
     }
@@ -170,12 +168,10 @@ namespace Xamarin.Essentials
     {
         public static FilePickerFileType Images { get; } = new FilePickerFileType();
         public static FilePickerFileType Videos { get; } = new FilePickerFileType();
-        public static FilePickerFileType Pdf { get; } = new FilePickerFileType();
     }
 
     public class PickOptions
     {
-        public string PickerTitle { get; set; }
         public FilePickerFileType FileTypes { get; set; }
     }
 
