@@ -16,7 +16,6 @@ namespace Android.Content
         public const string AudioService = "audio";
         public const string ClipboardService = "clipboard";
         public const string LocationService = "location";
-        public const string TelephonyService = "phone";
         public const string VibratorService = "vibrator";
         public const string WindowService = "window";
         public const string ActivityService = "activity";
@@ -26,6 +25,7 @@ namespace Android.Content
         public const string ShortcutService = "shortcut";
         public const string VibratorManagerService = "vibrator_manager";
         public const string LayoutInflaterService = "layout_inflater";
+        public const string SearchService = "search";
 
         public Android.Content.Res.Resources.Theme Theme { get; } = new Android.Content.Res.Resources.Theme();
         public virtual void SetTheme(int resid) { }
@@ -44,9 +44,6 @@ namespace Android.Content
 
         public virtual void StartActivity(Intent intent) { lock (Started) Started.Add(intent); }
         public virtual ComponentName StartService(Intent service) { lock (Started) Started.Add(service); return new ComponentName(this, service.Component?.ClassName); }
-        public virtual ComponentName StartForegroundService(Intent service) => StartService(service);
-        public virtual bool StopService(Intent service) => true;
-        public virtual void SendBroadcast(Intent intent) { }
         public virtual Intent RegisterReceiver(BroadcastReceiver receiver, IntentFilter filter) => null;
         public virtual void UnregisterReceiver(BroadcastReceiver receiver) { }
         // One service object per name for the whole app, made on first use.
@@ -67,6 +64,7 @@ namespace Android.Content
             [VibratorManagerService] = () => new Android.OS.VibratorManager(),
             [ShortcutService] = () => new Android.Content.PM.ShortcutManager(),
             [BluetoothService] = () => new Android.Bluetooth.BluetoothManager(),
+            [SearchService] = () => new Android.App.SearchManager(),
             [LayoutInflaterService] = () => Android.Views.LayoutInflater.From(Android.App.Application.Context),
         };
         public virtual Java.Lang.Object GetSystemService(string name)
@@ -80,7 +78,6 @@ namespace Android.Content
         }
         public virtual string GetString(int resId) => Android.Content.Res.Resources.Strings.TryGetValue(resId, out var s) ? s : string.Empty;
         public virtual Java.IO.File CacheDir => new Java.IO.File(System.IO.Path.GetTempPath());
-        public virtual Java.IO.File FilesDir => new Java.IO.File(System.IO.Path.GetTempPath());
         public virtual Java.IO.File GetExternalFilesDir(string type) => new Java.IO.File(System.IO.Path.Combine(System.IO.Path.GetTempPath(), type ?? string.Empty));
 
         readonly Dictionary<string, ISharedPreferences> prefs = new Dictionary<string, ISharedPreferences>();
@@ -142,7 +139,6 @@ namespace Android.Content
         public string Label { get; private set; }
         public int ItemCount => items.Count;
         public Item GetItemAt(int index) => items[index];
-        public void AddItem(Item item) => items.Add(item);
         public static ClipData NewPlainText(string label, string text) { var c = new ClipData { Label = label }; c.items.Add(new Item(text)); return c; }
         public static ClipData NewRawUri(string label, Android.Net.Uri uri) { var c = new ClipData { Label = label }; c.items.Add(new Item(uri)); return c; }
 
@@ -181,6 +177,7 @@ namespace Android.Content
         public const string ActionView = "android.intent.action.VIEW";
         public const string ActionSend = "android.intent.action.SEND";
         public const string ActionSendto = "android.intent.action.SENDTO";
+        public const string ActionSearch = "android.intent.action.SEARCH";
         public const string ActionSendMultiple = "android.intent.action.SEND_MULTIPLE";
         public const string ActionGetContent = "android.intent.action.GET_CONTENT";
         public const string ActionCreateDocument = "android.intent.action.CREATE_DOCUMENT";
@@ -192,10 +189,8 @@ namespace Android.Content
         public const string ActionMyPackageReplaced = "android.intent.action.MY_PACKAGE_REPLACED";
         public const string CategoryDefault = "android.intent.category.DEFAULT";
         public const string CategoryBrowsable = "android.intent.category.BROWSABLE";
-        public const string CategoryLauncher = "android.intent.category.LAUNCHER";
         public const string ExtraText = "android.intent.extra.TEXT";
         public const string ExtraStream = "android.intent.extra.STREAM";
-        public const string ExtraSubject = "android.intent.extra.SUBJECT";
 
         readonly Dictionary<string, object> extras = new Dictionary<string, object>();
 
@@ -203,7 +198,6 @@ namespace Android.Content
         public Intent(string action) { Action = action; }
         public Intent(string action, Android.Net.Uri uri) { Action = action; Data = uri; }
         public Intent(Context packageContext, Type type) { Component = new ComponentName(packageContext, type); }
-        public Intent(Intent o) { Action = o.Action; Data = o.Data; Flags = o.Flags; Component = o.Component; foreach (var e in o.extras) extras[e.Key] = e.Value; }
 
         public string Action { get; set; }
         public Android.Net.Uri Data { get; set; }
@@ -238,15 +232,12 @@ namespace Android.Content
         public Intent PutExtras(Intent src) { foreach (var e in src.extras) extras[e.Key] = e.Value; return this; }
         public Intent PutExtras(Bundle extras) { foreach (var k in extras.KeySet()) Put(k, extras.Raw(k)); return this; }
 
-        public bool HasExtra(string name) => extras.ContainsKey(name);
         public void RemoveExtra(string name) => extras.Remove(name);
         T Get<T>(string name, T defaultValue) => extras.TryGetValue(name, out var v) && v is T t ? t : defaultValue;
         public string GetStringExtra(string name) => Get<string>(name, null);
         public int GetIntExtra(string name, int defaultValue) => Get(name, defaultValue);
         public long GetLongExtra(string name, long defaultValue) => Get(name, defaultValue);
         public bool GetBooleanExtra(string name, bool defaultValue) => Get(name, defaultValue);
-        public double GetDoubleExtra(string name, double defaultValue) => Get(name, defaultValue);
-        public string[] GetStringArrayExtra(string name) => Get<string[]>(name, null);
         public Bundle GetBundleExtra(string name) => Get<Bundle>(name, null);
         public Java.Lang.Object GetParcelableExtra(string name) => Get<Java.Lang.Object>(name, null);
 
@@ -275,7 +266,6 @@ namespace Android.Content
         public IntentFilter() { }
         public IntentFilter(string action) { actions.Add(action); }
         public void AddAction(string action) => actions.Add(action);
-        public bool HasAction(string action) => actions.Contains(action);
     }
 
     public abstract class BroadcastReceiver : Java.Lang.Object
@@ -475,7 +465,6 @@ namespace Android.Content.PM
     public class PackageInfo : Java.Lang.Object
     {
         public string VersionName { get; set; } = "1.0";
-        public long LongVersionCode { get; set; } = 1;
     }
 }
 
@@ -513,6 +502,9 @@ namespace Android.Content.Res
         public static Dictionary<int, int> Dimensions { get; } = new Dictionary<int, int>();
         public int GetDimensionPixelSize(int id) => Dimensions.TryGetValue(id, out var d) ? d : 0;
         public int GetIdentifier(string name, string defType, string defPackage) => 0;
+        // Raw resources by id, as the host loads them; an unknown one reads as empty.
+        public static Dictionary<int, byte[]> Raw { get; } = new Dictionary<int, byte[]>();
+        public System.IO.Stream OpenRawResource(int id) => new System.IO.MemoryStream(Raw.TryGetValue(id, out var b) ? b : new byte[0], false);
         public Android.Util.DisplayMetrics DisplayMetrics { get; } = new Android.Util.DisplayMetrics();
         public string GetString(int id) => Strings.TryGetValue(id, out var s) ? s : string.Empty;
     }

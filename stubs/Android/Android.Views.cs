@@ -11,6 +11,7 @@ namespace Android.Views
         protected View(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public View(Context context) { Context = context; }
         public View(Context context, Android.Util.IAttributeSet attrs) { Context = context; }
+        public View(Context context, Android.Util.IAttributeSet attrs, int defStyleAttr) { Context = context; }
 
         public Context Context { get; }
         public int Id { get; set; }
@@ -51,6 +52,9 @@ namespace Android.Views
         public float Y { get; private set; }
         public void SetX(float x) => X = x;
         public void SetY(float y) => Y = y;
+        public int Left { get; set; }
+        public int Top { get; set; }
+        public int Right { get; set; }
         public int Bottom { get; set; }
         public bool Selected { get; set; }
         public bool HasFocus { get; private set; }
@@ -65,7 +69,6 @@ namespace Android.Views
         public void SetOnSystemUiVisibilityChangeListener(IOnSystemUiVisibilityChangeListener l) => SystemUiVisibilityChangeListener = l;
 
         public event EventHandler<TouchEventArgs> Touch;
-        public bool DispatchTouch(MotionEvent e) { var args = new TouchEventArgs(true, e); Touch?.Invoke(this, args); return args.Handled; }
 
         public class TouchEventArgs : EventArgs
         {
@@ -82,13 +85,14 @@ namespace Android.Views
             clickListener?.OnClick(this);
             return Click != null || clickListener != null;
         }
-        public bool PerformLongClick() { var e = new LongClickEventArgs(true); LongClick?.Invoke(this, e); return e.Handled; }
 
         public virtual View FindViewById(int id) => Id == id ? this : null;
         public bool Post(Action action) { action(); return true; }
         public static View Inflate(Context context, int resource, ViewGroup root) => LayoutInflater.From(context).Inflate(resource, root);
         public virtual bool OnTouchEvent(MotionEvent e) => false;
         protected virtual void OnDetachedFromWindow() { }
+        protected virtual void OnLayout(bool changed, int left, int top, int right, int bottom) { }
+        protected virtual void OnDraw(Android.Graphics.Canvas canvas) { }
         public int MeasuredWidth { get; private set; }
         public int MeasuredHeight { get; private set; }
         protected virtual void OnMeasure(int widthMeasureSpec, int heightMeasureSpec) => SetMeasuredDimension(widthMeasureSpec, heightMeasureSpec);
@@ -148,7 +152,11 @@ namespace Android.Views
         IMenuItem SetIcon(int iconRes);
         IMenuItem SetIntent(Android.Content.Intent intent);
         Android.Content.Intent Intent { get; }
+        View ActionView { get; set; }
+        bool ExpandActionView();
         IMenuItem SetTitle(string title);
+        IMenuItem SetTitle(Java.Lang.ICharSequence title);
+        Android.Graphics.Drawables.Drawable Icon { get; }
         IMenuItem SetVisible(bool visible);
     }
 
@@ -189,7 +197,7 @@ namespace Android.Views
             public string Title { get; private set; }
             public bool Checked { get; private set; }
             public bool Visible { get; private set; } = true;
-            public object Icon { get; private set; }
+            public Android.Graphics.Drawables.Drawable Icon { get; private set; }
             public Android.Content.Intent Intent { get; private set; }
             internal Menu SubMenuItems { get; set; }
             public bool HasSubMenu => SubMenuItems != null;
@@ -197,10 +205,14 @@ namespace Android.Views
             public Java.Lang.ICharSequence TitleFormatted => Title == null ? null : new Java.Lang.String(Title);
             public IMenuItem SetChecked(bool @checked) { Checked = @checked; return this; }
             public IMenuItem SetIcon(Android.Graphics.Drawables.Drawable icon) { Icon = icon; return this; }
-            public IMenuItem SetIcon(int iconRes) { Icon = iconRes; return this; }
+            public IMenuItem SetIcon(int iconRes) { Icon = new Android.Graphics.Drawables.ResourceDrawable(iconRes); return this; }
+            public IMenuItem SetTitle(Java.Lang.ICharSequence title) { Title = title?.ToString(); return this; }
             public IMenuItem SetIntent(Android.Content.Intent intent) { Intent = intent; return this; }
             public IMenuItem SetTitle(string title) { Title = title; return this; }
             public IMenuItem SetVisible(bool visible) { Visible = visible; return this; }
+            public View ActionView { get; set; }
+            public bool Expanded { get; private set; }
+            public bool ExpandActionView() { Expanded = true; return true; }
         }
     }
 
@@ -259,7 +271,6 @@ namespace Android.Views
     public abstract class OrientationEventListener : Java.Lang.Object
     {
         protected OrientationEventListener(Context context) { }
-        protected OrientationEventListener(Context context, Android.Hardware.SensorDelay rate) { }
         public bool Enabled { get; private set; }
         public bool CanDetectOrientation() => true;
         public void Enable() => Enabled = true;
@@ -355,7 +366,6 @@ namespace Android.Views
     {
         public WindowManagerLayoutParams() : base(-1, -1) { }
         public int WindowAnimations { get; set; }
-        public float ScreenBrightness { get; set; } = -1;
     }
 
     public class ViewConfiguration : Java.Lang.Object
@@ -379,12 +389,12 @@ namespace Android.Views
     public enum StatusBarVisibility { Visible = 0, Hidden = 4 }
 
     [Flags]
-    public enum SystemUiFlags { Visible = 0, LowProfile = 1, HideNavigation = 2, Fullscreen = 4, LayoutStable = 256, LayoutHideNavigation = 512, LayoutFullscreen = 1024, Immersive = 2048, ImmersiveSticky = 4096, LightStatusBar = 8192 }
+    public enum SystemUiFlags { Visible = 0, LowProfile = 1, HideNavigation = 2, Fullscreen = 4, LayoutStable = 256, LayoutHideNavigation = 512, LayoutFullscreen = 1024, Immersive = 2048, ImmersiveSticky = 4096, LightStatusBar = 8192, LightNavigationBar = 16 }
 
     [Flags]
     public enum WindowManagerFlags
     {
-        KeepScreenOn = 0x80, Fullscreen = 0x400, ShowWhenLocked = 0x80000, TurnScreenOn = 0x200000, DismissKeyguard = 0x400000,
+        KeepScreenOn = 0x80, Fullscreen = 0x400, LayoutNoLimits = 0x200, ShowWhenLocked = 0x80000, TurnScreenOn = 0x200000, DismissKeyguard = 0x400000,
         TranslucentStatus = 0x4000000, TranslucentNavigation = 0x8000000, DrawsSystemBarBackgrounds = unchecked((int)0x80000000), Secure = 0x2000,
     }
 
@@ -476,8 +486,4 @@ namespace Android.Views.Animations
         public float ToAlpha { get; }
     }
 
-    public static class AnimationUtils
-    {
-        public static Animation LoadAnimation(Context context, int id) => new Animation();
-    }
 }

@@ -101,7 +101,6 @@ namespace Android.Widget
         public void SetImageBitmap(Android.Graphics.Bitmap bm) => Drawable = new Android.Graphics.Drawables.BitmapDrawable(bm);
         public void SetImageResource(int resId) => Drawable = new Android.Graphics.Drawables.ResourceDrawable(resId);
         ScaleType scaleType = ScaleType.FitCenter;
-        public ScaleType GetScaleType() => scaleType;
         public void SetScaleType(ScaleType scaleType) => this.scaleType = scaleType;
 
         public enum ScaleType { Matrix, FitXy, FitStart, FitCenter, FitEnd, Center, CenterCrop, CenterInside }
@@ -277,6 +276,40 @@ namespace Android.Widget
             public SeekBar SeekBar { get; }
             public int Progress { get; }
             public bool FromUser { get; }
+        }
+    }
+}
+
+namespace Android.Widget
+{
+    public class ScrollView : FrameLayout
+    {
+        public ScrollView(Context context) : base(context) { }
+        public ScrollView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
+    }
+
+    public class RadioButton : CompoundButton
+    {
+        public RadioButton(Context context) : base(context) { }
+    }
+
+    // A radio group checks one button at a time and tells which one.
+    public class RadioGroup : LinearLayout
+    {
+        public RadioGroup(Context context) : base(context) { }
+        public int CheckedRadioButtonId { get; private set; } = -1;
+        public event EventHandler<CheckedChangeEventArgs> CheckedChange;
+        public void Check(int id)
+        {
+            CheckedRadioButtonId = id;
+            CheckedChange?.Invoke(this, new CheckedChangeEventArgs(this, id));
+        }
+
+        public class CheckedChangeEventArgs : EventArgs
+        {
+            public CheckedChangeEventArgs(RadioGroup group, int checkedId) { Group = group; CheckedId = checkedId; }
+            public RadioGroup Group { get; }
+            public int CheckedId { get; }
         }
     }
 }

@@ -13,6 +13,7 @@ namespace AndroidX.RecyclerView.Widget
         public RecyclerView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
 
         public const int ScrollStateIdle = 0, ScrollStateDragging = 1, ScrollStateSettling = 2;
+        public const int NoPosition = -1;
         Adapter adapter;
         readonly System.Collections.Generic.List<IOnItemTouchListener> touchListeners = new System.Collections.Generic.List<IOnItemTouchListener>();
         public void SetAdapter(Adapter adapter) => this.adapter = adapter;
@@ -50,11 +51,8 @@ namespace AndroidX.RecyclerView.Widget
             public void NotifyDataSetChanged() => Changes++;
             public void NotifyItemChanged(int position) => Changes++;
             public void NotifyItemChanged(int position, Java.Lang.Object payload) => Changes++;
-            public void NotifyItemInserted(int position) => Changes++;
             public void NotifyItemRemoved(int position) => Changes++;
             public void NotifyItemRangeInserted(int positionStart, int itemCount) => Changes++;
-            public void NotifyItemRangeChanged(int positionStart, int itemCount) => Changes++;
-            public void NotifyItemRangeRemoved(int positionStart, int itemCount) => Changes++;
         }
 
         public interface IOnItemTouchListener : IJavaObject { }
@@ -66,7 +64,6 @@ namespace AndroidX.RecyclerView.Widget
             // The position it was last bound at.
             public int AdapterPosition { get; internal set; } = -1;
             public int Position => AdapterPosition;
-            public int LayoutPosition => AdapterPosition;
         }
 
         public abstract class LayoutManager : Java.Lang.Object
