@@ -6,5 +6,8 @@ namespace Java.Nio
         ByteBuffer(byte[] array) { Array = array; }
         public byte[] Array { get; }
         public static ByteBuffer Wrap(byte[] array) => new ByteBuffer(array);
+        int position;
+        public int Remaining() => Array.Length - position;
+        public ByteBuffer Get(byte[] dst) { System.Array.Copy(Array, position, dst, 0, dst.Length); position += dst.Length; return this; }
     }
 }

@@ -1,4 +1,4 @@
-// Stand-in for the WebRTC Android library (Org.Webrtc): no native engine here; objects hold what they are given.
+// Stand-in for the WebRTC Android library (Org.Webrtc): no native engine here; objects hold what they are given, and peer connections of this process pair up with each other.
 using System.Collections.Generic;
 using Android.Content;
 
@@ -102,8 +102,80 @@ namespace Org.Webrtc
         public static SurfaceTextureHelper Create(string threadName, IEglBaseContext sharedContext) => new SurfaceTextureHelper();
     }
 
+    // Connections in this process pair up by the ids in their descriptions; the offer's channels open on
+    // both sides once the answer is set. Callbacks come on a worker thread, as from WebRTC's own.
     public class PeerConnection : Java.Lang.Object
     {
+        static readonly Dictionary<string, PeerConnection> live = new Dictionary<string, PeerConnection>();
+        readonly string id = System.Guid.NewGuid().ToString("N");
+        readonly IObserver observer;
+        readonly List<DataChannel> channels = new List<DataChannel>();
+        readonly List<IceCandidate> remoteCandidates = new List<IceCandidate>();
+        PeerConnection remote;
+
+        internal PeerConnection(IObserver observer)
+        {
+            this.observer = observer;
+            lock (live) live[id] = this;
+        }
+
+        public DataChannel CreateDataChannel(string label, DataChannel.Init init)
+        {
+            var channel = new DataChannel(label);
+            channels.Add(channel);
+            return channel;
+        }
+
+        public void CreateOffer(ISdpObserver sdpObserver, MediaConstraints constraints) =>
+            System.Threading.Tasks.Task.Run(() => sdpObserver.OnCreateSuccess(new SessionDescription(SessionDescription.SdpType.Offer, "stand-in " + id)));
+
+        public void CreateAnswer(ISdpObserver sdpObserver, MediaConstraints constraints) =>
+            System.Threading.Tasks.Task.Run(() => sdpObserver.OnCreateSuccess(new SessionDescription(SessionDescription.SdpType.Answer, "stand-in " + id)));
+
+        public void SetLocalDescription(ISdpObserver sdpObserver, SessionDescription sdp) => System.Threading.Tasks.Task.Run(() =>
+        {
+            sdpObserver.OnSetSuccess();
+            observer.OnIceCandidate(new IceCandidate("data", 0, $"candidate:{id} 1 udp 1 127.0.0.1 9 typ host"));
+        });
+
+        public void SetRemoteDescription(ISdpObserver sdpObserver, SessionDescription sdp) => System.Threading.Tasks.Task.Run(() =>
+        {
+            lock (live) live.TryGetValue(sdp.Description.Substring(sdp.Description.LastIndexOf(' ') + 1), out remote);
+            if (remote == null)
+            {
+                sdpObserver.OnSetFailure("no such peer");
+                return;
+            }
+            sdpObserver.OnSetSuccess();
+            if (sdp.Type == SessionDescription.SdpType.Answer)
+                foreach (var channel in channels)
+                {
+                    var other = channel.PairWith(remote.channels);
+                    remote.observer.OnDataChannel(other);
+                    channel.Open();
+                    other.Open();
+                }
+        });
+
+        public bool AddIceCandidate(IceCandidate candidate)
+        {
+            remoteCandidates.Add(candidate);
+            return true;
+        }
+
+        public void Close()
+        {
+            lock (live) live.Remove(id);
+            foreach (var channel in channels.ToArray())
+                channel.Close();
+        }
+
+        public interface IObserver : Android.Runtime.IJavaObject
+        {
+            void OnIceCandidate(IceCandidate candidate);
+            void OnDataChannel(DataChannel dataChannel);
+        }
+
         public class IceServer : Java.Lang.Object
         {
             public string Uri { get; private set; }
@@ -130,8 +202,86 @@ namespace Org.Webrtc
         public string Sdp { get; }
     }
 
+    public interface ISdpObserver : Android.Runtime.IJavaObject
+    {
+        void OnCreateSuccess(SessionDescription sdp);
+        void OnSetSuccess();
+        void OnCreateFailure(string error);
+        void OnSetFailure(string error);
+    }
+
+    public class SessionDescription : Java.Lang.Object
+    {
+        public SessionDescription(SdpType type, string description) { Type = type; Description = description; }
+        public SdpType Type { get; }
+        public string Description { get; }
+
+        public sealed class SdpType : Java.Lang.Object
+        {
+            public static readonly SdpType Offer = new SdpType("offer"), Answer = new SdpType("answer");
+            readonly string name;
+            SdpType(string name) { this.name = name; }
+            public string CanonicalForm() => name;
+            public static SdpType FromCanonicalForm(string canonical) => canonical == Offer.name ? Offer : Answer;
+        }
+    }
+
+    // A channel hands what is sent to its pair, in order; closing one closes both.
     public class DataChannel : Java.Lang.Object
     {
+        readonly string label;
+        IObserver observer;
+        DataChannel pair;
+        State state = State.Connecting;
+        System.Threading.Tasks.Task delivered = System.Threading.Tasks.Task.CompletedTask;
+
+        internal DataChannel(string label) { this.label = label; }
+
+        public string Label() => label;
+        public State InvokeState() => state;
+        public void RegisterObserver(IObserver observer) => this.observer = observer;
+
+        internal DataChannel PairWith(List<DataChannel> remoteChannels)
+        {
+            pair = new DataChannel(label) { pair = this };
+            remoteChannels.Add(pair);
+            return pair;
+        }
+
+        internal void Open()
+        {
+            state = State.Open;
+            observer?.OnStateChange();
+        }
+
+        public bool Send(Buffer buffer)
+        {
+            if (state != State.Open)
+                return false;
+            lock (pair)
+                pair.delivered = pair.delivered.ContinueWith(_ => pair.observer?.OnMessage(buffer));
+            return true;
+        }
+
+        public void Close()
+        {
+            if (state == State.Closed)
+                return;
+            state = State.Closed;
+            observer?.OnStateChange();
+            pair?.Close();
+        }
+
+        public enum State { Connecting, Open, Closing, Closed }
+
+        public class Init : Java.Lang.Object { }
+
+        public interface IObserver : Android.Runtime.IJavaObject
+        {
+            void OnStateChange();
+            void OnMessage(Buffer buffer);
+        }
+
         public class Buffer : Java.Lang.Object
         {
             public Buffer(Java.Nio.ByteBuffer data, bool binary) { Data = data; Binary = binary; }
@@ -205,6 +355,7 @@ namespace Org.Webrtc
         public VideoTrack CreateVideoTrack(string id, VideoSource source) => new VideoTrack(id);
         public AudioSource CreateAudioSource(MediaConstraints constraints) => new AudioSource();
         public AudioTrack CreateAudioTrack(string id, AudioSource source) => new AudioTrack(id);
+        public PeerConnection CreatePeerConnection(IList<PeerConnection.IceServer> iceServers, PeerConnection.IObserver observer) => new PeerConnection(observer);
 
         public class Options : Java.Lang.Object { }
 

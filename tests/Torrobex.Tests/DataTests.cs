@@ -21,13 +21,17 @@ namespace Torrobex.Tests
 {
     internal static class TestHome
     {
-        // DataManager keeps its database in the personal folder ($HOME): a new one for this run.
+        // DataManager keeps its database in the personal folder ($HOME/Documents here, "" while it
+        // is missing, which left the file in the working folder): a new one for this run.
         [ModuleInitializer]
         internal static void UseNewHome()
         {
             string home = Path.Combine(Path.GetTempPath(), "torrobex-tests-" + Guid.NewGuid().ToString("N"));
-            Directory.CreateDirectory(home);
+            Directory.CreateDirectory(Path.Combine(home, "Documents"));
             Environment.SetEnvironmentVariable("HOME", home);
+            // No test reaches the address in Globals: ServerFixture sets its own server, others get a closed port.
+            if (string.IsNullOrEmpty(Environment.GetEnvironmentVariable("TORROBEX_SIGNAL_URL")))
+                Environment.SetEnvironmentVariable("TORROBEX_SIGNAL_URL", "http://127.0.0.1:9/AppHub");
         }
     }
 
