@@ -143,7 +143,7 @@ namespace Android.App
         public void StartActivityForResult(Type activityType, int requestCode) => StartActivityForResult(new Intent(this, activityType), requestCode);
     }
 
-    public class ActivityManager : Java.Lang.Object
+    public partial class ActivityManager : Java.Lang.Object
     {
         // Services of the app that run, as started through Context.StartService.
         public IList<RunningServiceInfo> GetRunningServices(int maxNum)
@@ -359,5 +359,14 @@ namespace Android.App
         public string Name { get; }
         public string Value { get; set; }
         public string Resource { get; set; }
+    }
+}
+
+namespace Android.App
+{
+    // For the main screen's warnings: whether the system restricts the app in the background, as the host sets it.
+    public partial class ActivityManager
+    {
+        public bool IsBackgroundRestricted { get; set; }
     }
 }

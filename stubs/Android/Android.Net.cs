@@ -39,7 +39,7 @@ namespace Android.Net
 
 namespace Android.Net
 {
-    public class ConnectivityManager : Java.Lang.Object
+    public partial class ConnectivityManager : Java.Lang.Object
     {
         public NetworkInfo ActiveNetworkInfo { get; set; } = new NetworkInfo();
     }
@@ -68,4 +68,15 @@ namespace Android.Net.Wifi
 namespace Android.Net
 {
     public enum WifiMode { Full = 1, ScanOnly = 2, FullHighPerf = 3, FullLowLatency = 4 }
+}
+
+namespace Android.Net
+{
+    // For the main screen's warnings: the data saver's state, as the host sets it.
+    public partial class ConnectivityManager
+    {
+        public RestrictBackgroundStatus RestrictBackgroundStatus { get; set; } = RestrictBackgroundStatus.Disabled;
+    }
+
+    public enum RestrictBackgroundStatus { Disabled = 1, Whitelisted = 2, Enabled = 3 }
 }

@@ -1,6 +1,10 @@
 using Torrobex.Communication;
 using Torrobex.Logs;
 using System.IO;
+using System.Linq;
+using System.Collections.Generic;
+using System.Threading.Tasks;
+using Environment = Android.OS.Environment;
 
 namespace Torrobex.Shared
 {
@@ -78,6 +82,70 @@ namespace Torrobex.Shared
             }
             // N1 uses the current culture, so the decimal separator depends on the locale.
             return string.Format("{0:N1} {1}", len, Sizes[order]);
+        }
+
+        /// <summary>
+        /// The device's images and videos, newest first: the files in the public Pictures and
+        /// Movies folders and their subfolders.
+        /// </summary>
+        private static List<GalleryItem> GetGalleryMedias()
+        {
+            var result = new List<GalleryItem>();
+            foreach (string type in new[] { Environment.DirectoryPictures, Environment.DirectoryMovies })
+            {
+                string root = Environment.GetExternalStoragePublicDirectory(type).AbsolutePath;
+                if (!Directory.Exists(root)) continue;
+                foreach (string file in Directory.EnumerateFiles(root, "*", SearchOption.AllDirectories))
+                {
+                    string mimeType = MimeTypes.GetMimeType(file);
+                    MediaType mediaType = mimeType.StartsWith("image/") ? MediaType.Image : mimeType.StartsWith("video/") ? MediaType.Video : MediaType.File;
+                    if (mediaType != MediaType.File)
+                        result.Add(new GalleryItem { MediaType = mediaType, Type = MediaToMessageType(mediaType), TimeTicks = File.GetLastWriteTimeUtc(file).Ticks, Media = new MediaItem { Filename = file, Original = Path.GetFileName(file) } });
+                }
+            }
+            return result.OrderByDescending(m => m.TimeTicks).ToList();
+        }
+
+        /// <summary>
+        /// The combined videos and images entries (when there are any), then one entry a folder
+        /// holding media, each shown with its newest item.
+        /// </summary>
+        internal Task<List<MediaFolder>> GetFolderList(string allVideos, string allImages)
+        {
+            return Task.Run(() =>
+            {
+                var medias = GetGalleryMedias();
+                var result = new List<MediaFolder>();
+                foreach (var (path, name, type) in new[] { (ALLVIDEOS, allVideos, MediaType.Video), (ALLIMAGES, allImages, MediaType.Image) })
+                    if (medias.Find(m => m.MediaType == type) is GalleryItem latest)
+                        result.Add(new MediaFolder { Folderpath = path, Foldername = name, Latest = latest });
+                foreach (var folder in medias.GroupBy(m => Path.GetDirectoryName(m.Media.Filename)))
+                    result.Add(new MediaFolder { Folderpath = folder.Key, Foldername = Path.GetFileName(folder.Key), Latest = folder.First() });
+                return result;
+            });
+        }
+
+        /// <summary>
+        /// The images and videos of one folder (or all of one kind for the combined entries),
+        /// grouped by MediaSort.
+        /// </summary>
+        internal Task<MediaLists> GetSortedGalleryMedias(string folderPath, string thisWeek, string thisMonth, string lastMonth)
+        {
+            return Task.Run(() =>
+            {
+                var result = new MediaLists();
+                var mediaSort = new MediaSort(thisWeek, thisMonth, lastMonth);
+                int indexV = 0, indexP = 0;
+                foreach (GalleryItem media in GetGalleryMedias())
+                {
+                    bool inFolder = folderPath == ALLVIDEOS ? media.MediaType == MediaType.Video : folderPath == ALLIMAGES ? media.MediaType == MediaType.Image : Path.GetDirectoryName(media.Media.Filename) == folderPath;
+                    if (inFolder && media.MediaType == MediaType.Video)
+                        MediaSort.AddMediaToList(result.Videos, mediaSort.GetSortString(media.TimeTicks), media, ref indexV);
+                    else if (inFolder)
+                        MediaSort.AddMediaToList(result.Pictures, mediaSort.GetSortString(media.TimeTicks), media, ref indexP);
+                }
+                return result;
+            });
         }
     }
 }

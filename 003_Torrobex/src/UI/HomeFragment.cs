@@ -70,7 +70,7 @@ namespace Torrobex.UI
             // scroll positions and ask for the next page through AddNewItems.
             onScrollListner = new PostsOnScrollListener(this, layoutManager);
 
-            adapter = new PostsAdapter(this);
+            adapter = new PostsAdapter(this, true, false);
 
             RecyclerHelper.ConfigureRecycler(list, layoutManager, adapter, onScrollListner, true, true);
             list.AddOnItemTouchListener(activity);

@@ -26,6 +26,9 @@ namespace Torrobex.UI
 		protected bool canShowFile = true;
 		protected bool canShowAudio = true;
 		protected bool canOpenGallery = true;
+		// Set by screens that show the device's own media; MediaFolderActivity asks for the
+		// storage permission before them.
+		protected bool needDiskAccess;
 
 		protected MediaLists? medias;
 		protected ViewPager? viewPager;

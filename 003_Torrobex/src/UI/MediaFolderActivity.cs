@@ -49,7 +49,7 @@ namespace Torrobex.UI
                     Container.Visibility = ViewStates.Visible;
                     NoResultView.Text = string.Format(GlobalResources.MediasNotFound, GlobalResources.Medias);
                     image.SetImageDrawable(IconHelper.Drawable(
-                        this, Com.Elretia.Typeface.GoogleMaterial.Icon.GmdLocalLibrary));
+                        this, Com.Elretia.Typeface.GoogleMaterial.Icon.GmdLocalLibrary, 0));
                 }
                 else
                 {
@@ -83,7 +83,7 @@ namespace Torrobex.UI
 
         protected override void OnCreate(Bundle savedInstanceState)
         {
-            base.OnCreate(savedInstanceState, Resource.Layout.nolist_layout);
+            base.OnCreate(savedInstanceState, Resource.Layout.nolist_layout, 0, string.Empty);
 
             SetToolBar();
         }
@@ -114,7 +114,7 @@ namespace Torrobex.UI
 
             // An empty grantResults (an interrupted request) does nothing, and the screen stays
             // empty.
-            if (requestCode == Disk && grantResults.Length > 0)
+            if (requestCode == (int)Disk && grantResults.Length > 0)
             {
                 if (grantResults[0] == Android.Content.PM.Permission.Granted)
                 {

@@ -100,7 +100,7 @@ namespace Torrobex.UI
 			lblProfileName.Text = profile.Name;
 
 			var imgProfilePicturePreview = view!.FindViewById<ImageView>(Resource.Id.imgProfileProfilePicture)!;
-			_ = ifUIHelper.SetProfileImageAsync(imgProfilePicturePreview, profile.Picture, UserImageType.User, ifUIHelper.DPToPixel(4), "AAAAAA");
+			ifUIHelper.SetProfileImageAsync(imgProfilePicturePreview, profile.Picture, UserImageType.User, ifUIHelper.DPToPixel(4), "AAAAAA");
 
 			// With no cover image the profile picture is reused as the background, and the flag
 			// tells SetBackgroundImage that the cover is missing.
@@ -166,9 +166,9 @@ namespace Torrobex.UI
 			var messagesHelper = new MessagesHelper();
 			messagesHelper.OnNewText += new MessagesHelper.MessageTextEvent(async (Text) =>
 				{
-					// The custom name is applied locally whether or not the save succeeded; the
-					// result is not checked.
-					var success = await FriendsDb.SetFriendName(Globals.User.Id, profile.Id, Text);
+					// The save gives no result, so the custom name is applied locally once it
+					// has run.
+					await FriendsDb.SetFriendName(Globals.User.Id, profile.Id, Text);
 					profile.CustomName = Text;
 
 					// Name is read back rather than using Text directly, so the label shows
@@ -197,7 +197,7 @@ namespace Torrobex.UI
 			Dismiss();
 
 			var commonFunctions = new CommonFunctions(Context!);
-			_ = commonFunctions.StartChat(Globals.User.Id, profile.Id, null);
+			commonFunctions.StartChat(Globals.User.Id, profile.Id, null);
 		}
 
 		private void AudioClick(object? sender, EventArgs e)

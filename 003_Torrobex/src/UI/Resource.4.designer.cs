@@ -593,6 +593,7 @@ namespace Torrobex.UI
 			public const int WelcomePageFragment3 = 2131562560;
 			public const int WelcomePageFragment4 = 2131562561;
 			public const int WelcomePageFragment5 = 2131562562;
+			public const int scheme_chat = 2131562563;
 		}
 
 		public partial class Menu
