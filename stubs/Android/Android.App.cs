@@ -64,8 +64,8 @@ namespace Android.App
 
         readonly List<IActivityLifecycleCallbacks> callbacks = new List<IActivityLifecycleCallbacks>();
 
-        public Application() { Context ??= this; }
-        protected Application(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { Context ??= this; }
+        public Application() { Context ??= this; LayoutXml.Load(this); }
+        protected Application(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { Context ??= this; LayoutXml.Load(this); }
 
         public virtual void OnCreate() { }
         public virtual void OnTerminate() { }
@@ -116,7 +116,7 @@ namespace Android.App
 
         // The content view; layouts set by id are built by the host's inflater when it has one.
         public View ContentView { get; private set; }
-        public static Func<Context, int, View> Inflate { get; set; }
+        public static Func<Context, int, View> Inflate { get; set; } = LayoutXml.Inflate;
         public virtual void SetContentView(View view) { ContentView = view; }
         public virtual void SetContentView(int layoutResID) { ContentView = Inflate?.Invoke(this, layoutResID); }
         public View FindViewById(int id) => ContentView?.FindViewById(id);

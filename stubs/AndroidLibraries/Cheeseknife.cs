@@ -1,4 +1,4 @@
-// Stand-in for Cheeseknife (Com.Lilarcor.Cheeseknife), the view injection library: fills [InjectView] fields by FindViewById.
+// Stand-in for Cheeseknife (Com.Lilarcor.Cheeseknife), the view injection library: fills [InjectView] fields and properties by FindViewById.
 using System;
 using System.Reflection;
 using Android.App;
@@ -23,9 +23,14 @@ namespace Com.Lilarcor.Cheeseknife
         {
             const BindingFlags all = BindingFlags.Instance | BindingFlags.Public | BindingFlags.NonPublic;
             for (var type = parent.GetType(); type != null; type = type.BaseType)
+            {
                 foreach (var field in type.GetFields(all | BindingFlags.DeclaredOnly))
                     if (field.GetCustomAttribute<InjectView>() is InjectView attr)
                         field.SetValue(parent, find(attr.ResourceId));
+                foreach (var property in type.GetProperties(all | BindingFlags.DeclaredOnly))
+                    if (property.GetCustomAttribute<InjectView>() is InjectView attr)
+                        property.SetValue(parent, find(attr.ResourceId));
+            }
         }
     }
 }

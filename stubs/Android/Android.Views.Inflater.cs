@@ -1,0 +1,102 @@
+// Stand-in for Android's layout inflater and resource loading: views, strings and colours from the app's Resources/ files (embedded in its assembly).
+using System;
+using System.Linq;
+using System.Reflection;
+using System.Xml.Linq;
+using Android.Content;
+
+namespace Android.Views
+{
+    // Activity.Inflate's default: the layout id is named by the app's Resource.Layout, its file Resources/layout/<name>.xml
+    // gives the views (element names as in Android), android:id by Resource.Id, android:text with @string/ from values/strings.xml.
+    public static class LayoutXml
+    {
+        static readonly XNamespace android = "http://schemas.android.com/apk/res/android";
+        const BindingFlags Any = BindingFlags.Public | BindingFlags.NonPublic | BindingFlags.Instance | BindingFlags.Static;
+        static Type resource;
+
+        // The app's Resource class: in the assembly of the context (an activity of the app) or of the running Application.
+        static Type ResourceClass(Context context)
+        {
+            foreach (var asm in new[] { context?.GetType().Assembly, Android.App.Application.Context?.GetType().Assembly })
+                if (asm?.GetTypes().FirstOrDefault(t => t.Name == "Resource" && t.GetNestedType("Layout") != null) is Type t)
+                    return t;
+            return resource;
+        }
+
+        static XElement File(string path) =>
+            resource?.Assembly.GetManifestResourceStream("Resources/" + path) is System.IO.Stream s ? XElement.Load(s) : null;
+
+        static FieldInfo[] Fields(string kind) => resource.GetNestedType(kind)?.GetFields(Any) ?? new FieldInfo[0];
+
+        // Fills the host's string and colour tables from values/strings.xml and values/colors.xml, once per app.
+        public static void Load(Context context)
+        {
+            var found = ResourceClass(context);
+            if (found == null || found == resource) return;
+            resource = found;
+            var strings = File("values/strings.xml")?.Elements("string");
+            foreach (var f in Fields("String"))
+                if (strings?.FirstOrDefault(s => (string)s.Attribute("name") == f.Name) is XElement s)
+                    Android.Content.Res.Resources.Strings[(int)f.GetValue(null)] = s.Value;
+            var colors = File("values/colors.xml")?.Elements("color");
+            foreach (var f in Fields("Color"))
+                if (colors?.FirstOrDefault(c => (string)c.Attribute("name") == f.Name) is XElement c)
+                    Android.Content.Res.Resources.Colors[(int)f.GetValue(null)] = (int)Convert.ToUInt32(c.Value.TrimStart('#').PadLeft(8, 'F'), 16);
+        }
+
+        public static View Inflate(Context context, int layoutId)
+        {
+            Load(context);
+            var name = Fields("Layout").FirstOrDefault(f => f.IsLiteral && (int)f.GetValue(null) == layoutId)?.Name;
+            var root = name == null ? null : File($"layout/{name}.xml");
+            return root == null ? null : Build(context, root);
+        }
+
+        static View Build(Context context, XElement e)
+        {
+            if (e.Name.LocalName == "include")
+                return Build(context, File($"layout/{((string)e.Attribute("layout")).Split('/')[1]}.xml"));
+            var type = ViewType(e.Name.LocalName == "view" ? (string)e.Attribute("class") : e.Name.LocalName);
+            var ctor = type.GetConstructor(Any, null, new[] { typeof(Context) }, null);
+            var view = (View)(ctor != null ? ctor.Invoke(new object[] { context })
+                : type.GetConstructor(Any, null, new[] { typeof(Context), typeof(Android.Util.IAttributeSet) }, null).Invoke(new object[] { context, null }));
+            if (((string)e.Attribute(android + "id"))?.Split('/') is [_, var id])
+                view.Id = (int)resource.GetNestedType("Id").GetField(id, Any).GetValue(null);
+            if (view is Android.Widget.TextView text && (string)e.Attribute(android + "text") is string t)
+                text.Text = t.StartsWith("@string/") ? File("values/strings.xml").Elements("string").First(s => (string)s.Attribute("name") == t[8..]).Value : t;
+            if (view is ViewGroup group)
+                foreach (var child in e.Elements())
+                {
+                    var v = Build(context, child);
+                    v.LayoutParameters = Params(group.GetType(), Size((string)child.Attribute(android + "layout_width")), Size((string)child.Attribute(android + "layout_height")));
+                    group.AddView(v);
+                }
+            return view;
+        }
+
+        static int Size(string value) => value == "match_parent" || value == "fill_parent" ? ViewGroup.LayoutParams.MatchParent : ViewGroup.LayoutParams.WrapContent;
+
+        // The parent's own LayoutParams class, as Android's generateLayoutParams gives it.
+        static ViewGroup.LayoutParams Params(Type parent, int width, int height)
+        {
+            for (var t = parent; t != null; t = t.BaseType)
+                if (t.GetNestedType("LayoutParams")?.GetConstructor(new[] { typeof(int), typeof(int) }) is ConstructorInfo c)
+                    return (ViewGroup.LayoutParams)c.Invoke(new object[] { width, height });
+            return new ViewGroup.LayoutParams(width, height);
+        }
+
+        // Short names are platform widgets; full names (androidx.*, com.google.android.material.*, the app's own views) match
+        // the C# type of the same name, case aside.
+        static Type ViewType(string name)
+        {
+            var names = name.Contains('.') ? new[] { name, name.StartsWith("com.") ? name[4..] : name }
+                : new[] { "Android.Widget." + name, "Android.Views." + name, "Android.Webkit." + name };
+            foreach (var n in names)
+                foreach (var asm in AppDomain.CurrentDomain.GetAssemblies())
+                    if (asm.GetType(n, false, true) is Type t)
+                        return t;
+            throw new InvalidOperationException($"Error inflating class {name}");
+        }
+    }
+}
