@@ -73,7 +73,15 @@ Public Class TextProvider
     End Property
 
     Public Overrides Function Load() As List(Of FileEntry)
-        Return Directory.GetFiles(_folder).Select(Function(file) New FileEntry(file)).ToList()
+        Dim entries As New List(Of FileEntry)
+        For Each name As String In Directory.GetFiles(_folder)
+            Try
+                entries.Add(New FileEntry(name))
+            Catch ex As FileNotFoundException
+                ' The file went between the listing and the reading of its size: it is left out.
+            End Try
+        Next
+        Return entries
     End Function
 
     Public Overrides Function Columns(ByVal item As FileEntry) As String()
