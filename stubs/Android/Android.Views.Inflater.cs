@@ -1,4 +1,4 @@
-// Stand-in for Android's layout inflater and resource loading: views, strings and colours from the app's Resources/ files (embedded in its assembly).
+// Stand-in for Android's layout, menu and preference inflaters and resource loading: views, menus, preferences, strings and colours from the app's Resources/ files (embedded in its assembly).
 using System;
 using System.Linq;
 using System.Reflection;
@@ -48,9 +48,50 @@ namespace Android.Views
         public static View Inflate(Context context, int layoutId)
         {
             Load(context);
-            var name = Fields("Layout").FirstOrDefault(f => f.IsLiteral && (int)f.GetValue(null) == layoutId)?.Name;
-            var root = name == null ? null : File($"layout/{name}.xml");
+            var root = Named("Layout", layoutId) is string name ? File($"layout/{name}.xml") : null;
             return root == null ? null : Build(context, root);
+        }
+
+        static string Named(string kind, int id) => Fields(kind).FirstOrDefault(f => f.IsLiteral && (int)f.GetValue(null) == id)?.Name;
+
+        static int Id(XElement e) => ((string)e.Attribute(android + "id"))?.Split('/') is [_, var id] ? (int)resource.GetNestedType("Id").GetField(id, Any).GetValue(null) : 0;
+
+        static object Create(Type type, Context context) => type.GetConstructor(Any, null, new[] { typeof(Context) }, null) is ConstructorInfo ctor ? ctor.Invoke(new object[] { context })
+            : type.GetConstructor(Any, null, new[] { typeof(Context), typeof(Android.Util.IAttributeSet) }, null).Invoke(new object[] { context, null });
+
+        // MenuInflater's default: Resources/menu/<name>.xml, each <item> by its android:id, an <item> holding a <menu> as a submenu.
+        public static void InflateMenu(int menuId, IMenu menu)
+        {
+            Load(Android.App.Application.Context);
+            if (Named("Menu", menuId) is string name && File($"menu/{name}.xml") is XElement root)
+                AddItems(root, menu);
+        }
+
+        static void AddItems(XElement e, IMenu menu)
+        {
+            foreach (var item in e.Elements("item"))
+                if (item.Element("menu") is XElement sub) AddItems(sub, ((Menu)menu).AddSubMenu(0, Id(item), 0, null));
+                else menu.Add(0, Id(item), 0, null);
+        }
+
+        // PreferenceFragmentCompat's default: Resources/xml/<name>.xml, each element the AndroidX.Preference (or app) type of its name
+        // with its android:key and android:fragment, groups holding their children.
+        public static void InflatePreferences(AndroidX.Preference.PreferenceFragmentCompat fragment, int xmlId, string rootKey)
+        {
+            Load(fragment.Context);
+            if (Named("Xml", xmlId) is string name && File($"xml/{name}.xml") is XElement root)
+                fragment.PreferenceScreen = (AndroidX.Preference.PreferenceScreen)Preference(fragment.Context, root);
+        }
+
+        static AndroidX.Preference.Preference Preference(Context context, XElement e)
+        {
+            var name = e.Name.LocalName;
+            var p = (AndroidX.Preference.Preference)Create(ViewType(name.Contains('.') ? name : "androidx.preference." + name), context);
+            p.Key = (string)e.Attribute(android + "key");
+            p.Fragment = (string)e.Attribute(android + "fragment");
+            foreach (var child in e.Elements())
+                ((AndroidX.Preference.PreferenceGroup)p).AddPreference(Preference(context, child));
+            return p;
         }
 
         static View Build(Context context, XElement e)
@@ -58,11 +99,9 @@ namespace Android.Views
             if (e.Name.LocalName == "include")
                 return Build(context, File($"layout/{((string)e.Attribute("layout")).Split('/')[1]}.xml"));
             var type = ViewType(e.Name.LocalName == "view" ? (string)e.Attribute("class") : e.Name.LocalName);
-            var ctor = type.GetConstructor(Any, null, new[] { typeof(Context) }, null);
-            var view = (View)(ctor != null ? ctor.Invoke(new object[] { context })
-                : type.GetConstructor(Any, null, new[] { typeof(Context), typeof(Android.Util.IAttributeSet) }, null).Invoke(new object[] { context, null }));
-            if (((string)e.Attribute(android + "id"))?.Split('/') is [_, var id])
-                view.Id = (int)resource.GetNestedType("Id").GetField(id, Any).GetValue(null);
+            var view = (View)Create(type, context);
+            if (e.Attribute(android + "id") != null)
+                view.Id = Id(e);
             if (view is Android.Widget.TextView text && (string)e.Attribute(android + "text") is string t)
                 text.Text = t.StartsWith("@string/") ? File("values/strings.xml").Elements("string").First(s => (string)s.Attribute("name") == t[8..]).Value : t;
             if (view is ViewGroup group)

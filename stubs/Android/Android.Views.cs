@@ -177,6 +177,7 @@ namespace Android.Views
         readonly System.Collections.Generic.List<Item> items = new System.Collections.Generic.List<Item>();
 
         public IMenuItem Add(int groupId, int itemId, int order, string title) { var i = new Item(itemId, title); items.Add(i); return i; }
+        public ISubMenu AddSubMenu(int groupId, int itemId, int order, string title) => ((Item)Add(groupId, itemId, order, title)).SubMenuItems = new Menu();
         public void Clear() => items.Clear();
         public IMenuItem FindItem(int id)
         {
@@ -219,7 +220,7 @@ namespace Android.Views
     // Menus are built by the host's inflater when it has one.
     public class MenuInflater : Java.Lang.Object
     {
-        public static Action<int, IMenu> InflateMenu { get; set; }
+        public static Action<int, IMenu> InflateMenu { get; set; } = LayoutXml.InflateMenu;
         public void Inflate(int menuRes, IMenu menu) => InflateMenu?.Invoke(menuRes, menu);
     }
 

@@ -57,6 +57,7 @@ namespace AndroidX.Preference
         public int PreferenceCount => preferences.Count;
         public Preference GetPreference(int index) => preferences[index];
         public bool RemovePreference(Preference preference) => preferences.Remove(preference);
+        public bool AddPreference(Preference preference) { preferences.Add(preference); return true; }
         public Preference FindPreference(string key)
         {
             foreach (var p in preferences)
@@ -125,7 +126,7 @@ namespace AndroidX.Preference
         public virtual bool OnPreferenceTreeClick(Preference preference) => false;
         public Preference FindPreference(string key) => PreferenceScreen?.FindPreference(key);
         // Preference screens from XML are built by the host's inflater when it has one.
-        public static Action<PreferenceFragmentCompat, int, string> InflatePreferences { get; set; }
+        public static Action<PreferenceFragmentCompat, int, string> InflatePreferences { get; set; } = Android.Views.LayoutXml.InflatePreferences;
         public void AddPreferencesFromResource(int preferencesResId) => InflatePreferences?.Invoke(this, preferencesResId, null);
 
         public interface IOnPreferenceStartFragmentCallback : Android.Runtime.IJavaObject { }
