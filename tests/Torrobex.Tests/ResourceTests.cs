@@ -1,3 +1,4 @@
+using System.Linq;
 using System.Reflection;
 using AndroidX.ViewPager.Widget;
 using Google.Android.Material.Tabs;
@@ -8,7 +9,7 @@ using Xunit;
 namespace Torrobex.Tests
 {
     /// <summary>
-    /// The screens build their views from the layouts under Resources/layout.
+    /// The screens build their views from the layouts under Resources/layout, their preferences from Resources/xml.
     /// </summary>
     public class ResourceTests
     {
@@ -29,6 +30,24 @@ namespace Torrobex.Tests
             var row = (ChatsViewHolder)new ChatsAdapter(main).OnCreateViewHolder(pager, 0);
             Assert.Equal(Resource.Id.listItemLayout, row.ListItemLayout.Id);
             Assert.NotNull(row.LastMessage);
+        }
+
+        [Fact]
+        public void SettingsScreenOpensASectionFromItsHeaders()
+        {
+            // The settings screen (settings_activity.xml) shows the headers (xml/headers_*.xml); each header opens its own
+            // section (a name the screen does not know falls back to the headers).
+            var settings = new SettingsActivity();
+            typeof(SettingsActivity).GetMethod("OnCreate", BindingFlags.NonPublic | BindingFlags.Instance, new[] { typeof(Bundle) }).Invoke(settings, new object[] { null });
+            var headers = Assert.IsType<HeadersFragment>(Assert.Single(settings.SupportFragmentManager.Fragments));
+            headers.OnCreatePreferences(null, null);
+
+            for (var i = 0; i < headers.PreferenceScreen.PreferenceCount; i++)
+            {
+                Assert.True(settings.OnPreferenceStartFragment(headers, headers.PreferenceScreen.GetPreference(i)));
+                Assert.IsNotType<HeadersFragment>(settings.SupportFragmentManager.Fragments.Last());
+            }
+            Assert.Equal(8, settings.SupportFragmentManager.Fragments.Select(f => f.GetType()).Distinct().Count()); // the headers and seven sections
         }
     }
 }
