@@ -217,7 +217,7 @@ namespace Android.Views
         }
     }
 
-    // Menus are built by the host's inflater when it has one.
+    // Menus are built by the stand-in's inflater (LayoutXml.InflateMenu) from the app's Resources/menu files.
     public class MenuInflater : Java.Lang.Object
     {
         public static Action<int, IMenu> InflateMenu { get; set; } = LayoutXml.InflateMenu;

@@ -125,7 +125,7 @@ namespace AndroidX.Preference
         public abstract void OnCreatePreferences(Android.OS.Bundle savedInstanceState, string rootKey);
         public virtual bool OnPreferenceTreeClick(Preference preference) => false;
         public Preference FindPreference(string key) => PreferenceScreen?.FindPreference(key);
-        // Preference screens from XML are built by the host's inflater when it has one.
+        // Preference screens are built by the stand-in's inflater (LayoutXml.InflatePreferences) from the app's Resources/xml files.
         public static Action<PreferenceFragmentCompat, int, string> InflatePreferences { get; set; } = Android.Views.LayoutXml.InflatePreferences;
         public void AddPreferencesFromResource(int preferencesResId) => InflatePreferences?.Invoke(this, preferencesResId, null);
 
