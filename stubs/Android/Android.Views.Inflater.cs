@@ -131,10 +131,18 @@ namespace Android.Views
         {
             var names = name.Contains('.') ? new[] { name, name.StartsWith("com.") ? name[4..] : name }
                 : new[] { "Android.Widget." + name, "Android.Views." + name, "Android.Webkit." + name };
-            foreach (var n in names)
-                foreach (var asm in AppDomain.CurrentDomain.GetAssemblies())
-                    if (asm.GetType(n, false, true) is Type t)
-                        return t;
+            // A library view (a binding) may live in an assembly that the app references but has not loaded yet.
+            foreach (var loadReferences in new[] { false, true })
+            {
+                if (loadReferences)
+                    foreach (var asm in AppDomain.CurrentDomain.GetAssemblies())
+                        foreach (var reference in asm.GetReferencedAssemblies())
+                            try { Assembly.Load(reference); } catch (System.IO.IOException) { }
+                foreach (var n in names)
+                    foreach (var asm in AppDomain.CurrentDomain.GetAssemblies())
+                        if (asm.GetType(n, false, true) is Type t)
+                            return t;
+            }
             throw new InvalidOperationException($"Error inflating class {name}");
         }
     }
