@@ -12,7 +12,10 @@ Public MustInherit Class DesktopTest
 
     ''' <summary>The program's data folder goes to a folder of the tests' own.</summary>
     Shared Sub New()
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", IO.Path.Combine(IO.Path.GetTempPath(), "Desktop.Tests-" & Guid.NewGuid().ToString("N")))
+        Dim home As String = IO.Path.Combine(IO.Path.GetTempPath(), "Desktop.Tests-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", home)
+        ' The file dialog opens on the desktop folder, which a machine with no desktop lacks.
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", IO.Directory.CreateDirectory(home).FullName)
     End Sub
 
     Protected Sub New()
