@@ -98,11 +98,6 @@ Public Class SettingsStore
         IO.Directory.CreateDirectory(Paths.c())
         IO.File.WriteAllLines(FilePath, Values().Select(Function(pair) pair.Key & "=" & pair.Value).ToArray())
     End Sub
-
-    ''' <summary>Forgets what was read, so that the file is read again.</summary>
-    Public Shared Sub Reload()
-        _values = Nothing
-    End Sub
 End Class
 
 ''' <summary>The registration dialog: it takes a name and a key, and refuses every key.</summary>
@@ -139,12 +134,6 @@ Public Class PowerManager
     End Enum
 
     Private Shared _action As ExitAction
-
-    Public Shared ReadOnly Property Action As ExitAction
-        Get
-            Return _action
-        End Get
-    End Property
 
     Public Shared Sub SetExitAction(ByVal action As ExitAction)
         If _action = ExitAction.None Then AddHandler Application.ApplicationExit, AddressOf OnApplicationExit

@@ -7,12 +7,6 @@ Public Class SystemInfoReport
         _fileName = If(String.IsNullOrEmpty(fileName), IO.Path.Combine(Paths.ReportFolder, Paths.ReportName), fileName)
     End Sub
 
-    Public ReadOnly Property FileName As String
-        Get
-            Return _fileName
-        End Get
-    End Property
-
     Public Sub Save()
         Dim text As New Text.StringBuilder()
         text.AppendLine(String.Format("{0} {1}, {2:u}", Application.ProductName, Application.ProductVersion, Date.Now))

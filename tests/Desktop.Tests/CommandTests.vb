@@ -99,9 +99,9 @@ Public Class CommandTests
     Public Sub RestartLogOffAndShutDownAreKeptForTheExit()
         Using form As MainForm = NewMainForm()
             Raise(form, "LogOffUser")
-            Assert.Equal(PowerManager.ExitAction.LogOff, PowerManager.Action)
+            Assert.Equal(PowerManager.ExitAction.LogOff, GetType(PowerManager).GetField("_action", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing))
             Raise(form, "ShutDownComputer")
-            Assert.Equal(PowerManager.ExitAction.Shutdown, PowerManager.Action)
+            Assert.Equal(PowerManager.ExitAction.Shutdown, GetType(PowerManager).GetField("_action", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing))
         End Using
     End Sub
 
@@ -146,7 +146,7 @@ Public Class CommandTests
                                        End Sub)
             Raise(form, "ShowSettings")
         End Using
-        SettingsStore.Reload()
+        ForgetSettings()
         Assert.Equal("2", SettingsStore.GetString("Probe"))
     End Sub
 
@@ -158,7 +158,7 @@ Public Class CommandTests
             Raise(form, "form1_FormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
             Raise(form, "form1_FormClosed", New FormClosedEventArgs(CloseReason.UserClosing))
         End Using
-        SettingsStore.Reload()
+        ForgetSettings()
         Using form As MainForm = NewMainForm()
             Assert.Equal(New Size(700, 500), form.Size)
             Assert.Equal("entry", Field(Of CatalogStore)(form, "generalpreviewcontrol_Inspector").Controls.OfType(Of ListBox)().Single().Items.Cast(Of String)().Last())

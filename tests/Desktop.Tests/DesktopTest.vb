@@ -26,6 +26,11 @@ Public MustInherit Class DesktopTest
         ChangeTracker.Clear()
     End Sub
 
+    ''' <summary>The next start reads the settings file again.</summary>
+    Protected Shared Sub ForgetSettings()
+        GetType(SettingsStore).GetField("_values", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
+    End Sub
+
     Protected Shared Function NewMainForm() As MainForm
         Dim context As New AppContext()
         Dim form As New MainForm(context)
