@@ -13,28 +13,58 @@ namespace Android.App
         public Fragment() { }
         protected Fragment(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public Activity Activity { get; set; }
+        internal View View { get; set; }
         public virtual void OnCreate(Bundle savedInstanceState) { }
         public virtual View OnCreateView(LayoutInflater inflater, ViewGroup container, Bundle savedInstanceState) => null;
         public virtual void OnViewCreated(View view, Bundle savedInstanceState) { }
     }
 
-    // A dialog holds its content view and whether it is shown.
-    // Holds the platform fragments that were put in.
+    // Holds the platform fragments that were put in; once its activity has started each one is created and its view
+    // (OnCreateView with the container found by id) put into the container.
     public class FragmentManager : Java.Lang.Object
     {
+        readonly Activity activity;
+        bool started;
+        internal FragmentManager(Activity activity) { this.activity = activity; }
         public List<Fragment> Fragments { get; } = new List<Fragment>();
+        readonly Dictionary<Fragment, int> containers = new Dictionary<Fragment, int>();
+        readonly HashSet<Fragment> created = new HashSet<Fragment>();
         public FragmentTransaction BeginTransaction() => new FragmentTransaction(this);
+
+        internal void Replace(int containerViewId, Fragment fragment)
+        {
+            foreach (var old in Fragments.ToArray())
+                if (containers[old] == containerViewId) { Fragments.Remove(old); created.Remove(old); if (old.View?.Parent is ViewGroup p) p.RemoveView(old.View); }
+            containers[fragment] = containerViewId;
+            fragment.Activity = activity;
+            Fragments.Add(fragment);
+            if (started) Create(fragment);
+        }
+
+        internal void Start() { started = true; foreach (var f in Fragments.ToArray()) Create(f); }
+
+        void Create(Fragment f)
+        {
+            if (!created.Add(f)) return;
+            f.OnCreate(null);
+            var container = activity.FindViewById(containers[f]) as ViewGroup;
+            f.View = f.OnCreateView(LayoutInflater.From(activity), container, null);
+            if (f.View == null) return;
+            if (container != null && f.View.Parent == null) container.AddView(f.View);
+            f.OnViewCreated(f.View, null);
+        }
     }
 
     public class FragmentTransaction : Java.Lang.Object
     {
         readonly FragmentManager manager;
-        readonly List<Fragment> added = new List<Fragment>();
+        readonly List<(int id, Fragment fragment)> replaced = new List<(int, Fragment)>();
         internal FragmentTransaction(FragmentManager manager) { this.manager = manager; }
-        public FragmentTransaction Replace(int containerViewId, Fragment fragment) { manager.Fragments.Clear(); added.Add(fragment); return this; }
-        public int Commit() { manager.Fragments.AddRange(added); return 0; }
+        public FragmentTransaction Replace(int containerViewId, Fragment fragment) { replaced.Add((containerViewId, fragment)); return this; }
+        public int Commit() { foreach (var (id, f) in replaced) manager.Replace(id, f); return 0; }
     }
 
+    // A dialog holds its content view and whether it is shown.
     public class Dialog : Java.Lang.Object, Android.Content.IDialogInterface
     {
         public Dialog() { }
@@ -94,7 +124,7 @@ namespace Android.App
         public Window Window { get; } = new Window();
 
         protected virtual void OnCreate(Bundle savedInstanceState) { }
-        protected virtual void OnStart() { }
+        protected virtual void OnStart() { FragmentManager.Start(); }
         protected virtual void OnResume() { }
         protected virtual void OnPause() { }
         protected virtual void OnStop() { }
@@ -136,7 +166,8 @@ namespace Android.App
         public View CurrentFocus => FindFocus(ContentView);
         static View FindFocus(View v) => v == null ? null : v.HasFocus ? v : (v as ViewGroup)?.FindChild(FindFocus);
         public virtual MenuInflater MenuInflater { get; } = new MenuInflater();
-        public FragmentManager FragmentManager { get; } = new FragmentManager();
+        FragmentManager fragmentManager;
+        public FragmentManager FragmentManager => fragmentManager ??= new FragmentManager(this);
         public void SetTaskDescription(ActivityManager.TaskDescription taskDescription) => TaskDescription = taskDescription;
         protected virtual void OnPostCreate(Bundle savedInstanceState) { }
         public virtual void StartActivityForResult(Intent intent, int requestCode) => StartActivity(intent);
@@ -264,8 +295,31 @@ namespace Android.App
     public sealed class PendingIntent : Java.Lang.Object
     {
         public Intent Intent { get; private set; }
-        public static PendingIntent GetActivity(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
-        public static PendingIntent GetBroadcast(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
+        Context context;
+        public static PendingIntent GetActivity(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent, context = context };
+
+        // As in Android, a broadcast of the same request code, action and target is the same pending intent, now with this intent.
+        static readonly List<(int requestCode, PendingIntent pending)> broadcasts = new List<(int, PendingIntent)>();
+        public static PendingIntent GetBroadcast(Context context, int requestCode, Intent intent, PendingIntentFlags flags)
+        {
+            lock (broadcasts)
+            {
+                var (_, pending) = broadcasts.Find(b => b.requestCode == requestCode && b.pending.Intent.Action == intent.Action && b.pending.Intent.Component?.ClassName == intent.Component?.ClassName);
+                if (pending == null) broadcasts.Add((requestCode, pending = new PendingIntent()));
+                pending.Intent = intent;
+                pending.context = context;
+                return pending;
+            }
+        }
+
+        // A broadcast goes to the receiver class its intent names (OnReceive); an activity is started.
+        public void Send()
+        {
+            if (!broadcasts.Exists(b => b.pending == this)) { context.StartActivity(Intent); return; }
+            foreach (var asm in AppDomain.CurrentDomain.GetAssemblies())
+                if (Intent.Component?.ClassName is string name && asm.GetType(name) is Type type && type.IsSubclassOf(typeof(BroadcastReceiver)))
+                    ((BroadcastReceiver)Activator.CreateInstance(type, true)).OnReceive(context, Intent);
+        }
     }
 
     [Flags]
@@ -326,12 +380,38 @@ namespace Android.App
         public interface IOnDateSetListener : IJavaObject { }
     }
 
-    // Holds the alarms set, by their pending intent.
+    // Holds the alarms set, by their pending intent; each one is sent at its time (wall clock for RTC, else time since start).
     public class AlarmManager : Java.Lang.Object
     {
         public Dictionary<PendingIntent, long> Alarms { get; } = new Dictionary<PendingIntent, long>();
-        public void SetExactAndAllowWhileIdle(AlarmType type, long triggerAtMillis, PendingIntent operation) => Alarms[operation] = triggerAtMillis;
-        public void Cancel(PendingIntent operation) => Alarms.Remove(operation);
+        readonly Dictionary<PendingIntent, System.Threading.Timer> timers = new Dictionary<PendingIntent, System.Threading.Timer>();
+        public void SetExactAndAllowWhileIdle(AlarmType type, long triggerAtMillis, PendingIntent operation)
+        {
+            lock (Alarms)
+            {
+                Cancel(operation);
+                Alarms[operation] = triggerAtMillis;
+                long now = type == AlarmType.Rtc || type == AlarmType.RtcWakeup ? Java.Lang.JavaSystem.CurrentTimeMillis() : System.Environment.TickCount64;
+                timers[operation] = new System.Threading.Timer(_ => Fire(operation, triggerAtMillis), null, Math.Max(0, triggerAtMillis - now), System.Threading.Timeout.Infinite);
+            }
+        }
+        void Fire(PendingIntent operation, long triggerAtMillis)
+        {
+            lock (Alarms)
+            {
+                if (!Alarms.TryGetValue(operation, out var at) || at != triggerAtMillis) return;
+                Cancel(operation);
+            }
+            operation.Send();
+        }
+        public void Cancel(PendingIntent operation)
+        {
+            lock (Alarms)
+            {
+                Alarms.Remove(operation);
+                if (timers.Remove(operation, out var timer)) timer.Dispose();
+            }
+        }
     }
 
     public enum AlarmType { Rtc = 1, RtcWakeup = 0, ElapsedRealtime = 3, ElapsedRealtimeWakeup = 2 }

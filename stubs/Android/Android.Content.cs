@@ -65,6 +65,7 @@ namespace Android.Content
             [ShortcutService] = () => new Android.Content.PM.ShortcutManager(),
             [BluetoothService] = () => new Android.Bluetooth.BluetoothManager(),
             [SearchService] = () => new Android.App.SearchManager(),
+            [WindowService] = () => new Android.Views.WindowManager(),
             [LayoutInflaterService] = () => Android.Views.LayoutInflater.From(Android.App.Application.Context),
         };
         public virtual Java.Lang.Object GetSystemService(string name)

@@ -43,6 +43,9 @@ namespace Android
         public static class Id
         {
             public const int Home = 16908332;
+            public const int Summary = 16908304;
+            public const int Title = 16908310;
+            public const int SwitchWidget = 16908352;
         }
     }
 

@@ -12,6 +12,7 @@ namespace Android.Views
     public static class LayoutXml
     {
         static readonly XNamespace android = "http://schemas.android.com/apk/res/android";
+        static readonly XNamespace app = "http://schemas.android.com/apk/res-auto";
         const BindingFlags Any = BindingFlags.Public | BindingFlags.NonPublic | BindingFlags.Instance | BindingFlags.Static;
         static Type resource;
 
@@ -59,7 +60,8 @@ namespace Android.Views
         static object Create(Type type, Context context) => type.GetConstructor(Any, null, new[] { typeof(Context) }, null) is ConstructorInfo ctor ? ctor.Invoke(new object[] { context })
             : type.GetConstructor(Any, null, new[] { typeof(Context), typeof(Android.Util.IAttributeSet) }, null).Invoke(new object[] { context, null });
 
-        // MenuInflater's default: Resources/menu/<name>.xml, each <item> by its android:id, an <item> holding a <menu> as a submenu.
+        // MenuInflater's default: Resources/menu/<name>.xml, each <item> by its android:id, an <item> holding a <menu> as a submenu,
+        // an item naming app:actionViewClass with a new view of that class as its action view.
         public static void InflateMenu(int menuId, IMenu menu)
         {
             Load(Android.App.Application.Context);
@@ -71,26 +73,35 @@ namespace Android.Views
         {
             foreach (var item in e.Elements("item"))
                 if (item.Element("menu") is XElement sub) AddItems(sub, ((Menu)menu).AddSubMenu(0, Id(item), 0, null));
-                else menu.Add(0, Id(item), 0, null);
+                else if (menu.Add(0, Id(item), 0, null) is IMenuItem added && (string)item.Attribute(app + "actionViewClass") is string viewClass)
+                    added.ActionView = (View)Create(ViewType(viewClass), Android.App.Application.Context);
         }
 
         // PreferenceFragmentCompat's default: Resources/xml/<name>.xml, each element the AndroidX.Preference (or app) type of its name
-        // with its android:key and android:fragment, groups holding their children.
+        // with its android:key and android:fragment, an <intent> child (android:action, android:targetClass) as its intent, groups
+        // holding their children; each is bound to the fragment's store (PreferenceManager).
         public static void InflatePreferences(AndroidX.Preference.PreferenceFragmentCompat fragment, int xmlId, string rootKey)
         {
             Load(fragment.Context);
             if (Named("Xml", xmlId) is string name && File($"xml/{name}.xml") is XElement root)
-                fragment.PreferenceScreen = (AndroidX.Preference.PreferenceScreen)Preference(fragment.Context, root);
+                fragment.PreferenceScreen = (AndroidX.Preference.PreferenceScreen)Preference(fragment, root);
         }
 
-        static AndroidX.Preference.Preference Preference(Context context, XElement e)
+        static AndroidX.Preference.Preference Preference(AndroidX.Preference.PreferenceFragmentCompat fragment, XElement e)
         {
             var name = e.Name.LocalName;
-            var p = (AndroidX.Preference.Preference)Create(ViewType(name.Contains('.') ? name : "androidx.preference." + name), context);
+            var p = (AndroidX.Preference.Preference)Create(ViewType(name.Contains('.') ? name : "androidx.preference." + name), fragment.Context);
             p.Key = (string)e.Attribute(android + "key");
             p.Fragment = (string)e.Attribute(android + "fragment");
             foreach (var child in e.Elements())
-                ((AndroidX.Preference.PreferenceGroup)p).AddPreference(Preference(context, child));
+                if (child.Name.LocalName == "intent")
+                {
+                    p.Intent = new Intent((string)child.Attribute(android + "action"));
+                    if ((string)child.Attribute(android + "targetClass") is string target)
+                        p.Intent.SetComponent(new ComponentName((string)child.Attribute(android + "targetPackage") ?? fragment.Context.PackageName, target));
+                }
+                else ((AndroidX.Preference.PreferenceGroup)p).AddPreference(Preference(fragment, child));
+            p.Attach(fragment.PreferenceManager);
             return p;
         }
 

@@ -241,16 +241,18 @@ namespace Android.Views
 
     public sealed class MotionEvent : Java.Lang.Object
     {
-        MotionEvent(MotionEventActions action, float x, float y) { ActionMasked = action; this.x = x; this.y = y; }
+        MotionEvent(long downTime, long eventTime, MotionEventActions action, float x, float y) { DownTime = downTime; EventTime = eventTime; ActionMasked = action; this.x = x; this.y = y; }
         float x, y;
+        public long DownTime { get; }
+        public long EventTime { get; }
         public MotionEventActions ActionMasked { get; private set; }
         public MotionEventActions Action { get => ActionMasked; set => ActionMasked = value; }
         public void Recycle() { }
         public float GetX() => x;
         public float GetY() => y;
         public void OffsetLocation(float deltaX, float deltaY) { x += deltaX; y += deltaY; }
-        public static MotionEvent Obtain(long downTime, long eventTime, MotionEventActions action, float x, float y, MetaKeyStates metaState) => new MotionEvent(action, x, y);
-        public static MotionEvent Obtain(MotionEvent other) => new MotionEvent(other.ActionMasked, other.x, other.y);
+        public static MotionEvent Obtain(long downTime, long eventTime, MotionEventActions action, float x, float y, MetaKeyStates metaState) => new MotionEvent(downTime, eventTime, action, x, y);
+        public static MotionEvent Obtain(MotionEvent other) => new MotionEvent(other.DownTime, other.EventTime, other.ActionMasked, other.x, other.y);
     }
 
     public enum MotionEventActions { Down = 0, Up = 1, Move = 2, Cancel = 3, Outside = 4, PointerDown = 5, PointerUp = 6 }
@@ -266,7 +268,15 @@ namespace Android.Views
 
     public class GestureDetector : Java.Lang.Object
     {
-        public interface IOnGestureListener : IJavaObject { }
+        public interface IOnGestureListener : IJavaObject
+        {
+            bool OnDown(MotionEvent e);
+            bool OnFling(MotionEvent e1, MotionEvent e2, float velocityX, float velocityY);
+            void OnLongPress(MotionEvent e);
+            bool OnScroll(MotionEvent e1, MotionEvent e2, float distanceX, float distanceY);
+            void OnShowPress(MotionEvent e);
+            bool OnSingleTapUp(MotionEvent e);
+        }
     }
 
     public abstract class OrientationEventListener : Java.Lang.Object
@@ -336,10 +346,28 @@ namespace Android.Views
     [Flags]
     public enum GravityFlags { NoGravity = 0, CenterHorizontal = 1, CenterVertical = 16, Center = 17, Top = 48, Bottom = 80, Left = 3, Right = 5, Start = 8388611, End = 8388613 }
 
+    // The device's screen, as big as its display metrics.
     public class Display : Java.Lang.Object
     {
+        internal Android.Util.DisplayMetrics Metrics { get; } = new Android.Util.DisplayMetrics();
         public SurfaceOrientation Rotation { get; set; }
-        public void GetMetrics(Android.Util.DisplayMetrics outMetrics) { }
+        public void GetMetrics(Android.Util.DisplayMetrics outMetrics) { outMetrics.WidthPixels = Metrics.WidthPixels; outMetrics.HeightPixels = Metrics.HeightPixels; outMetrics.Density = Metrics.Density; }
+    }
+
+    // The "window" service: the one display, its window spanning the screen with no system bars.
+    public class WindowManager : Java.Lang.Object, IWindowManager
+    {
+        public Display DefaultDisplay { get; } = new Display();
+        public WindowMetrics CurrentWindowMetrics
+        {
+            get
+            {
+                var metrics = new WindowMetrics();
+                metrics.Bounds.Right = DefaultDisplay.Metrics.WidthPixels;
+                metrics.Bounds.Bottom = DefaultDisplay.Metrics.HeightPixels;
+                return metrics;
+            }
+        }
     }
 
     public interface IWindowManager : IJavaObject

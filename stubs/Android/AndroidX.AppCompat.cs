@@ -116,9 +116,11 @@ namespace AndroidX.AppCompat.Widget
         public AppCompatCheckBox(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
     }
 
-    // A popup menu holds its menu and whether it is shown.
+    // A popup menu holds its menu and whether it is shown; its window helper sits in the private field "mPopup", as in
+    // AndroidX, where callers reach it by reflection.
     public class PopupMenu : Java.Lang.Object
     {
+        readonly MenuPopupHelper mPopup = new MenuPopupHelper();
         public PopupMenu(Context context, Android.Views.View anchor) { Anchor = anchor; }
         public Android.Views.View Anchor { get; }
         public Android.Views.IMenu Menu { get; } = new Android.Views.Menu();
@@ -128,6 +130,12 @@ namespace AndroidX.AppCompat.Widget
         public void SetOnMenuItemClickListener(IOnMenuItemClickListener listener) => this.listener = listener;
         public void Show() => Shown = true;
         public interface IOnMenuItemClickListener : IJavaObject { }
+
+        sealed class MenuPopupHelper : Java.Lang.Object
+        {
+            public bool ForceShowIcon { get; private set; }
+            public void SetForceShowIcon(bool forceShowIcon) => ForceShowIcon = forceShowIcon;
+        }
     }
 
     public class AppCompatButton : Android.Widget.Button

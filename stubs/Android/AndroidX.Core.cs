@@ -173,10 +173,29 @@ namespace AndroidX.Core.Content.Resources
 
 namespace AndroidX.Core.View
 {
+    // A press released within the long-press time is a tap (OnSingleTapUp), one held longer a long press (OnLongPress).
     public class GestureDetectorCompat : Java.Lang.Object
     {
-        public GestureDetectorCompat(Context context, Android.Views.GestureDetector.IOnGestureListener listener) { }
-        public bool OnTouchEvent(Android.Views.MotionEvent e) => false;
+        public const long LongPressTimeout = 500;
+        readonly Android.Views.GestureDetector.IOnGestureListener listener;
+        Android.Views.MotionEvent down;
+        public GestureDetectorCompat(Context context, Android.Views.GestureDetector.IOnGestureListener listener) { this.listener = listener; }
+        public bool OnTouchEvent(Android.Views.MotionEvent e)
+        {
+            switch (e.ActionMasked)
+            {
+                case Android.Views.MotionEventActions.Down:
+                    down = Android.Views.MotionEvent.Obtain(e);
+                    return listener.OnDown(e);
+                case Android.Views.MotionEventActions.Up when down != null:
+                    var press = down;
+                    down = null;
+                    if (e.EventTime - press.DownTime < LongPressTimeout) return listener.OnSingleTapUp(e);
+                    listener.OnLongPress(press);
+                    return true;
+            }
+            return false;
+        }
     }
 
     public interface INestedScrollingChild : Android.Runtime.IJavaObject { }

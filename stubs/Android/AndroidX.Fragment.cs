@@ -63,23 +63,53 @@ namespace AndroidX.Fragment.App
         public virtual void OnPause() { }
         public virtual void OnActivityResult(int requestCode, int resultCode, Android.Content.Intent data) { }
         public virtual void OnRequestPermissionsResult(int requestCode, string[] permissions, Android.Content.PM.Permission[] grantResults) { }
+
+        // Kept by the fragment manager: where it sits, its view and how far its lifecycle went.
+        internal int ContainerId { get; set; }
+        internal Android.Views.ViewGroup Container { get; set; }
+        internal Android.Views.View CreatedView { get; set; }
+        internal FragmentManager Manager { get; set; }
+        internal const int Initial = 0, Created = 1, ViewCreated = 2, Resumed = 3;
+        internal int State { get; set; }
+
+        // OnCreateView with the container, the view put into it, then OnViewCreated and OnViewStateRestored.
+        internal virtual void PerformCreateView(Android.Views.ViewGroup container)
+        {
+            CreatedView = OnCreateView(Android.Views.LayoutInflater.From(Activity), container, null);
+            if (CreatedView != null)
+            {
+                if (container != null && CreatedView.Parent == null) container.AddView(CreatedView);
+                OnViewCreated(CreatedView, null);
+            }
+            OnViewStateRestored(null);
+        }
     }
 
-    // A dialog fragment holds its dialog.
+    // A dialog fragment holds its dialog: OnCreateDialog, then its view (OnCreateView) as the dialog's content; shown when started.
     public class DialogFragment : Fragment
     {
         public Android.App.Dialog Dialog { get; private set; }
-        public virtual Android.App.Dialog OnCreateDialog(Android.OS.Bundle savedInstanceState) => Dialog = new Android.App.Dialog(Activity);
-        public void Show(FragmentManager manager, string tag) { manager.Fragments.Add(this); IsVisible = true; OnCreateDialog(null); }
-        public void Dismiss() { IsVisible = false; Dialog = null; }
+        public virtual Android.App.Dialog OnCreateDialog(Android.OS.Bundle savedInstanceState) => new Android.App.Dialog(Activity);
+        public void Show(FragmentManager manager, string tag) => manager.BeginTransaction().Add(0, this).Commit();
+        public void Dismiss() { Manager?.Remove(this, true); Dialog?.Dismiss(); Dialog = null; }
+
+        internal override void PerformCreateView(Android.Views.ViewGroup container)
+        {
+            Dialog = OnCreateDialog(null);
+            base.PerformCreateView(null);
+            if (CreatedView != null) Dialog.SetContentView(CreatedView);
+            Dialog.Show();
+        }
     }
 
+    // Pages are their fragments, added to the pager (the container) at once.
     public abstract class FragmentPagerAdapter : AndroidX.ViewPager.Widget.PagerAdapter
     {
         protected FragmentPagerAdapter(FragmentManager fm) { FragmentManager = fm; }
         public FragmentManager FragmentManager { get; }
         public abstract Fragment GetItem(int position);
-        public override bool IsViewFromObject(Android.Views.View view, Java.Lang.Object @object) => false;
+        public override Java.Lang.Object InstantiateItem(Android.Views.ViewGroup container, int position) => FragmentManager.Put(container, GetItem(position));
+        public override bool IsViewFromObject(Android.Views.View view, Java.Lang.Object @object) => ((Fragment)@object).CreatedView == view;
     }
 
     public abstract class FragmentStatePagerAdapter : AndroidX.ViewPager.Widget.PagerAdapter
@@ -87,19 +117,28 @@ namespace AndroidX.Fragment.App
         protected FragmentStatePagerAdapter(FragmentManager fm) { FragmentManager = fm; }
         public FragmentManager FragmentManager { get; }
         public abstract Fragment GetItem(int position);
-        public override bool IsViewFromObject(Android.Views.View view, Java.Lang.Object @object) => false;
+        public override Java.Lang.Object InstantiateItem(Android.Views.ViewGroup container, int position) => FragmentManager.Put(container, GetItem(position));
+        public override bool IsViewFromObject(Android.Views.View view, Java.Lang.Object @object) => ((Fragment)@object).CreatedView == view;
     }
 
+    // Its fragments follow it: created and given their views once it has started, resumed with it.
     public class FragmentActivity : AndroidX.Activity.ComponentActivity
     {
-        public FragmentManager SupportFragmentManager { get; } = new FragmentManager();
+        FragmentManager supportFragmentManager;
+        public FragmentManager SupportFragmentManager => supportFragmentManager ??= new FragmentManager(this);
         public FragmentActivity() { }
         protected FragmentActivity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        protected override void OnStart() { base.OnStart(); SupportFragmentManager.MoveTo(Fragment.ViewCreated); }
+        protected override void OnResume() { base.OnResume(); SupportFragmentManager.MoveTo(Fragment.Resumed); }
     }
 
-    // Holds the fragments that were added and the back stack of transactions.
+    // Holds the fragments that were added and the back stack of transactions; takes fragments through their lifecycle
+    // as far as its activity has gone (OnCreate, OnCreateView into the container found by id, OnViewCreated, OnResume).
     public class FragmentManager : Java.Lang.Object
     {
+        readonly FragmentActivity activity;
+        int state = Fragment.Created;
+        internal FragmentManager(FragmentActivity activity) { this.activity = activity; }
         readonly System.Collections.Generic.List<FragmentTransaction> backStack = new System.Collections.Generic.List<FragmentTransaction>();
         public System.Collections.Generic.IList<Fragment> Fragments { get; } = new System.Collections.Generic.List<Fragment>();
         public int BackStackEntryCount => backStack.Count;
@@ -112,9 +151,54 @@ namespace AndroidX.Fragment.App
             if (backStack.Count == 0) return false;
             var last = backStack[backStack.Count - 1];
             backStack.RemoveAt(backStack.Count - 1);
-            foreach (var f in last.Added) { Fragments.Remove(f); f.IsVisible = false; }
+            foreach (var f in last.Added) Remove(f, true);
+            foreach (var f in last.Removed) Add(f);
             BackStackChanged?.Invoke(this, EventArgs.Empty);
             return true;
+        }
+
+        internal Fragment Put(Android.Views.ViewGroup container, Fragment fragment)
+        {
+            fragment.Container = container;
+            BeginTransaction().Add(container.Id, fragment).Commit();
+            return fragment;
+        }
+
+        internal void MoveTo(int newState)
+        {
+            state = newState;
+            foreach (var f in System.Linq.Enumerable.ToArray(Fragments)) Bring(f);
+        }
+
+        internal void Add(Fragment f)
+        {
+            f.Activity = activity;
+            f.Manager = this;
+            f.IsVisible = true;
+            Fragments.Add(f);
+            Bring(f);
+        }
+
+        void Bring(Fragment f)
+        {
+            if (state < Fragment.ViewCreated) return;
+            if (f.State == Fragment.Initial) { f.State = Fragment.Created; f.OnCreate(null); }
+            if (f.State == Fragment.Created)
+            {
+                f.State = Fragment.ViewCreated;
+                f.PerformCreateView(f.Container ?? (f.ContainerId == 0 ? null : activity.FindViewById(f.ContainerId) as Android.Views.ViewGroup));
+            }
+            if (state == Fragment.Resumed && f.State == Fragment.ViewCreated) { f.State = Fragment.Resumed; f.OnResume(); }
+        }
+
+        // Out of its container; destroyed unless the back stack keeps it.
+        internal void Remove(Fragment f, bool destroy)
+        {
+            Fragments.Remove(f);
+            f.IsVisible = false;
+            if (f.State == Fragment.Resumed) f.OnPause();
+            if (f.State >= Fragment.ViewCreated) { f.CreatedView?.Parent?.RemoveView(f.CreatedView); f.CreatedView = null; f.State = Fragment.Created; }
+            if (destroy && f.State == Fragment.Created) { f.OnDestroy(); f.State = Fragment.Initial; }
         }
     }
 
@@ -122,19 +206,24 @@ namespace AndroidX.Fragment.App
     {
         readonly FragmentManager manager;
         bool addToBackStack;
+        readonly System.Collections.Generic.List<(int id, Fragment fragment, bool replace)> ops = new System.Collections.Generic.List<(int, Fragment, bool)>();
         internal System.Collections.Generic.List<Fragment> Added { get; } = new System.Collections.Generic.List<Fragment>();
+        internal System.Collections.Generic.List<Fragment> Removed { get; } = new System.Collections.Generic.List<Fragment>();
         internal FragmentTransaction(FragmentManager manager) { this.manager = manager; }
-        public FragmentTransaction Add(int containerViewId, Fragment fragment) { Added.Add(fragment); return this; }
-        public FragmentTransaction Replace(int containerViewId, Fragment fragment)
-        {
-            foreach (var f in manager.Fragments) f.IsVisible = false;
-            Added.Add(fragment);
-            return this;
-        }
+        public FragmentTransaction Add(int containerViewId, Fragment fragment) { ops.Add((containerViewId, fragment, false)); return this; }
+        public FragmentTransaction Replace(int containerViewId, Fragment fragment) { ops.Add((containerViewId, fragment, true)); return this; }
         public FragmentTransaction AddToBackStack(string name) { addToBackStack = true; return this; }
         public int Commit()
         {
-            foreach (var f in Added) { manager.Fragments.Add(f); f.IsVisible = true; }
+            foreach (var (id, fragment, replace) in ops)
+            {
+                if (replace)
+                    foreach (var old in System.Linq.Enumerable.ToArray(manager.Fragments))
+                        if (old.ContainerId == id) { manager.Remove(old, !addToBackStack); Removed.Add(old); }
+                fragment.ContainerId = id;
+                manager.Add(fragment);
+                Added.Add(fragment);
+            }
             if (addToBackStack) manager.Push(this);
             return 0;
         }

@@ -16,7 +16,44 @@ namespace AndroidX.RecyclerView.Widget
         public const int NoPosition = -1;
         Adapter adapter;
         readonly System.Collections.Generic.List<IOnItemTouchListener> touchListeners = new System.Collections.Generic.List<IOnItemTouchListener>();
-        public void SetAdapter(Adapter adapter) => this.adapter = adapter;
+        public void SetAdapter(Adapter adapter)
+        {
+            if (this.adapter != null) this.adapter.Observer = null;
+            this.adapter = adapter;
+            if (adapter != null) adapter.Observer = this;
+            BindAll();
+        }
+
+        // Every row the adapter offers is created and bound and held as a child, laid out one under another, RowHeight high.
+        public const int RowHeight = 100;
+        readonly System.Collections.Generic.List<ViewHolder> holders = new System.Collections.Generic.List<ViewHolder>();
+        internal void BindAll()
+        {
+            RemoveAllViews();
+            holders.Clear();
+            for (var i = 0; i < (adapter?.ItemCount ?? 0); i++)
+            {
+                var holder = adapter.OnCreateViewHolder(this, adapter.GetItemViewType(i));
+                holders.Add(holder);
+                AddView(holder.ItemView);
+                Bind(holder, i, new Java.Lang.Object[0]);
+            }
+        }
+
+        internal void Bind(int position, Java.Lang.Object payload)
+        {
+            if (position < 0 || position >= holders.Count) BindAll();
+            else Bind(holders[position], position, payload == null ? new Java.Lang.Object[0] : new[] { payload });
+        }
+
+        void Bind(ViewHolder holder, int position, System.Collections.Generic.IList<Java.Lang.Object> payloads)
+        {
+            holder.AdapterPosition = position;
+            holder.ItemView.Top = position * RowHeight;
+            holder.ItemView.Bottom = holder.ItemView.Top + RowHeight;
+            holder.ItemView.Right = Context?.Resources.DisplayMetrics.WidthPixels ?? 0;
+            adapter.OnBindViewHolder(holder, position, payloads);
+        }
         public Adapter GetAdapter() => adapter;
         public LayoutManager GetLayoutManager() => layoutManager;
         LayoutManager layoutManager;
@@ -32,9 +69,21 @@ namespace AndroidX.RecyclerView.Widget
         public void SetItemAnimator(ItemAnimator animator) => Animator = animator;
         public int ScrolledTo { get; private set; }
         public void ScrollToPosition(int position) => ScrolledTo = position;
-        // Item views carry their adapter position in their tag here; nothing is laid out, so no view is under a point.
-        public View FindChildViewUnder(float x, float y) => null;
-        public int GetChildAdapterPosition(View child) => child?.Tag is Java.Lang.Object tag && int.TryParse(tag.ToString(), out var p) ? p : -1;
+        public View FindChildViewUnder(float x, float y)
+        {
+            for (var i = ChildCount - 1; i >= 0; i--)
+                if (GetChildAt(i) is View v && x >= v.Left && x < v.Right && y >= v.Top && y < v.Bottom) return v;
+            return null;
+        }
+        public int GetChildAdapterPosition(View child) => holders.Find(h => h.ItemView == child)?.AdapterPosition ?? NoPosition;
+
+        // A touch goes to the item touch listeners first, as Android's dispatch does; the one that intercepts it gets it.
+        public bool DispatchTouchEvent(MotionEvent e)
+        {
+            foreach (var l in touchListeners.ToArray())
+                if (l.OnInterceptTouchEvent(this, e)) { l.OnTouchEvent(this, e); return true; }
+            return false;
+        }
 
         public abstract class Adapter : Java.Lang.Object
         {
@@ -46,16 +95,21 @@ namespace AndroidX.RecyclerView.Widget
             public virtual void OnViewDetachedFromWindow(Java.Lang.Object holder) { }
             public bool HasStableIds { get; set; }
             public virtual long GetItemId(int position) => -1;
-            // How often the views were told to refresh, for the host to redraw.
-            public int Changes { get; private set; }
-            public void NotifyDataSetChanged() => Changes++;
-            public void NotifyItemChanged(int position) => Changes++;
-            public void NotifyItemChanged(int position, Java.Lang.Object payload) => Changes++;
-            public void NotifyItemRemoved(int position) => Changes++;
-            public void NotifyItemRangeInserted(int positionStart, int itemCount) => Changes++;
+            // The list it is set on binds its rows again when told of a change.
+            internal RecyclerView Observer { get; set; }
+            public void NotifyDataSetChanged() => Observer?.BindAll();
+            public void NotifyItemChanged(int position) => Observer?.Bind(position, null);
+            public void NotifyItemChanged(int position, Java.Lang.Object payload) => Observer?.Bind(position, payload);
+            public void NotifyItemRemoved(int position) => Observer?.BindAll();
+            public void NotifyItemRangeInserted(int positionStart, int itemCount) => Observer?.BindAll();
         }
 
-        public interface IOnItemTouchListener : IJavaObject { }
+        public interface IOnItemTouchListener : IJavaObject
+        {
+            bool OnInterceptTouchEvent(RecyclerView recyclerView, MotionEvent e);
+            void OnTouchEvent(RecyclerView recyclerView, MotionEvent e);
+            void OnRequestDisallowInterceptTouchEvent(bool disallowIntercept);
+        }
 
         public abstract class ViewHolder : Java.Lang.Object
         {

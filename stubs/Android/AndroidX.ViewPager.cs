@@ -12,13 +12,24 @@ namespace AndroidX.ViewPager.Widget
 
         PagerAdapter adapter;
         int currentItem;
-        public PagerAdapter Adapter { get => adapter; set { adapter = value; currentItem = 0; } }
+        public PagerAdapter Adapter { get => adapter; set { adapter = value; currentItem = 0; pages.Clear(); Populate(); } }
         public int OffscreenPageLimit { get; set; } = 1;
         public int CurrentItem { get => currentItem; set => SetCurrentItem(value, true); }
+
+        // The pages within OffscreenPageLimit of the current one are instantiated, as Android's populate does.
+        readonly System.Collections.Generic.Dictionary<int, Java.Lang.Object> pages = new System.Collections.Generic.Dictionary<int, Java.Lang.Object>();
+        void Populate()
+        {
+            if (adapter == null) return;
+            for (var i = Math.Max(0, currentItem - OffscreenPageLimit); i <= Math.Min(adapter.Count - 1, currentItem + OffscreenPageLimit); i++)
+                if (!pages.ContainsKey(i)) pages[i] = adapter.InstantiateItem(this, i);
+        }
+
         public void SetCurrentItem(int item, bool smoothScroll)
         {
             if (adapter == null || item < 0 || item >= adapter.Count || item == currentItem) return;
             currentItem = item;
+            Populate();
             PageSelected?.Invoke(this, new PageSelectedEventArgs(item));
             PageScrolled?.Invoke(this, new PageScrolledEventArgs(item, 0, 0));
         }

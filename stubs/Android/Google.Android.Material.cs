@@ -25,7 +25,14 @@ namespace Google.Android.Material.Tabs
         protected TabLayout(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public TabLayout(Context context) : base(context) { }
         public AndroidX.ViewPager.Widget.ViewPager ViewPager { get; private set; }
-        public void SetupWithViewPager(AndroidX.ViewPager.Widget.ViewPager viewPager) => ViewPager = viewPager;
+        // One tab per page, titled as its adapter names it.
+        public System.Collections.Generic.List<string> Tabs { get; } = new System.Collections.Generic.List<string>();
+        public void SetupWithViewPager(AndroidX.ViewPager.Widget.ViewPager viewPager)
+        {
+            ViewPager = viewPager;
+            Tabs.Clear();
+            for (var i = 0; i < (viewPager.Adapter?.Count ?? 0); i++) Tabs.Add(viewPager.Adapter.GetPageTitleFormatted(i)?.ToString());
+        }
     }
 }
 

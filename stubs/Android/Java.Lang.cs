@@ -32,6 +32,8 @@ namespace Java.Lang
         public static implicit operator Object(Object[] value) => value == null ? null : new Boxed(value);
         public static explicit operator string(Object value) => value?.ToString();
         public static explicit operator int(Object value) => (int)((Boxed)value).Value;
+        // The managed value a Java box holds.
+        internal static object Unbox(Object value) => value is Boxed b ? b.Value : value is String s ? s.ToString() : value;
 
         sealed class Boxed : Object
         {
@@ -162,13 +164,22 @@ namespace Java.Lang
         public static void Exit(int status) => System.Environment.Exit(status);
     }
 
+    // A class is its stand-in type: declared fields by their name, methods by their Java name (setX is the type's SetX).
     public sealed class Class : Object
     {
-        public Class(Type type) { Name = type.FullName; }
+        const System.Reflection.BindingFlags Declared = System.Reflection.BindingFlags.Public | System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.DeclaredOnly;
+        readonly Type type;
+        public Class(Type type) { this.type = type; Name = type.FullName; }
         public string Name { get; }
-        // No Java fields can be reached here.
-        public Java.Lang.Reflect.Field GetDeclaredField(string name) => throw new NoSuchFieldException();
-        public Java.Lang.Reflect.Method GetDeclaredMethod(string name, params Class[] parameterTypes) => throw new NoSuchMethodException();
+        public Java.Lang.Reflect.Field GetDeclaredField(string name) => type.GetField(name, Declared) is System.Reflection.FieldInfo f ? new Java.Lang.Reflect.Field(f) : throw new NoSuchFieldException();
+        public Java.Lang.Reflect.Method GetDeclaredMethod(string name, params Class[] parameterTypes)
+        {
+            foreach (var m in type.GetMethods(Declared))
+                if (string.Equals(m.Name, name, StringComparison.OrdinalIgnoreCase)
+                    && System.Linq.Enumerable.SequenceEqual(System.Linq.Enumerable.Select(m.GetParameters(), p => p.ParameterType), System.Linq.Enumerable.Select(parameterTypes, c => c.type)))
+                    return new Java.Lang.Reflect.Method(m);
+            throw new NoSuchMethodException();
+        }
         public static Class FromType(Type type) => new Class(type);
     }
 }
@@ -177,12 +188,17 @@ namespace Java.Lang.Reflect
 {
     public sealed class Field : Java.Lang.Object
     {
+        readonly System.Reflection.FieldInfo field;
+        internal Field(System.Reflection.FieldInfo field) { this.field = field; }
         public bool Accessible { get; set; }
-        public Java.Lang.Object Get(Java.Lang.Object obj) => null;
+        public Java.Lang.Object Get(Java.Lang.Object obj) => (Java.Lang.Object)field.GetValue(obj);
     }
 
     public sealed class Method : Java.Lang.Object
     {
-        public Java.Lang.Object Invoke(Java.Lang.Object obj, params Java.Lang.Object[] args) => null;
+        readonly System.Reflection.MethodInfo method;
+        internal Method(System.Reflection.MethodInfo method) { this.method = method; }
+        public Java.Lang.Object Invoke(Java.Lang.Object obj, params Java.Lang.Object[] args) =>
+            method.Invoke(obj, System.Array.ConvertAll(args, Java.Lang.Object.Unbox)) as Java.Lang.Object;
     }
 }

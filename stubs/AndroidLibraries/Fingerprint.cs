@@ -1,4 +1,4 @@
-// Stand-in for Plugin.Fingerprint: no sensor here, so it is never available.
+// Stand-in for Plugin.Fingerprint: the device has a sensor; whether a finger is accepted is set by a test (Accepts), by default yes.
 using System;
 using System.Threading;
 using System.Threading.Tasks;
@@ -34,14 +34,16 @@ namespace Plugin.Fingerprint
 
     public static class CrossFingerprint
     {
-        sealed class NoSensor : IFingerprint
+        sealed class Sensor : IFingerprint
         {
-            public Task<bool> IsAvailableAsync(bool allowAlternativeAuthentication = false) => Task.FromResult(false);
+            public Task<bool> IsAvailableAsync(bool allowAlternativeAuthentication = false) => Task.FromResult(true);
             public Task<FingerprintAuthenticationResult> AuthenticateAsync(AuthenticationRequestConfiguration config, CancellationToken cancellationToken = default)
-                => Task.FromResult(new FingerprintAuthenticationResult { Status = FingerprintAuthenticationResultStatus.NotAvailable });
+                => Task.FromResult(new FingerprintAuthenticationResult { Status = Accepts ? FingerprintAuthenticationResultStatus.Succeeded : FingerprintAuthenticationResultStatus.Failed });
         }
 
-        public static IFingerprint Current { get; set; } = new NoSensor();
+        // The answer of the sensor to the next finger: accepted unless a test says otherwise.
+        public static bool Accepts { get; set; } = true;
+        public static IFingerprint Current { get; set; } = new Sensor();
         public static void SetCurrentActivityResolver(Func<Android.App.Activity> resolver) { }
     }
 }

@@ -1,4 +1,4 @@
-// Stand-in for Firebase messaging and installations and the Play services base (Android.Gms): no Play services here.
+// Stand-in for Firebase messaging and installations and the Play services base (Android.Gms): Play services are reported available.
 using System.Collections.Generic;
 using Android.Content;
 
@@ -27,8 +27,8 @@ namespace Firebase.Installations
     public sealed class FirebaseInstallations : Java.Lang.Object
     {
         public static FirebaseInstallations Instance { get; } = new FirebaseInstallations();
-        // The token the host hands out; empty until one is set.
-        public string Token { get; set; } = string.Empty;
+        // This installation's token, made once, as Play services issue one to each installation.
+        public string Token { get; set; } = System.Guid.NewGuid().ToString("N");
         public Android.Gms.Tasks.Task GetToken(bool forceRefresh) => new Android.Gms.Tasks.Task(new InstallationTokenResult { Token = Token });
     }
 }
@@ -57,12 +57,11 @@ namespace Android.Gms.Common
     public static class ConnectionResult
     {
         public const int Success = 0;
-        public const int ServiceMissing = 1;
     }
 
     public class GoogleApiAvailabilityLight : Java.Lang.Object
     {
         public static GoogleApiAvailabilityLight Instance { get; } = new GoogleApiAvailabilityLight();
-        public virtual int IsGooglePlayServicesAvailable(Context context) => ConnectionResult.ServiceMissing;
+        public virtual int IsGooglePlayServicesAvailable(Context context) => ConnectionResult.Success;
     }
 }

@@ -305,7 +305,7 @@ namespace Org.Webrtc
         public enum ScalingType { ScaleAspectFit, ScaleAspectFill, ScaleAspectBalanced }
     }
 
-    // No cameras here: enumerators list no devices.
+    // The device has one camera, facing front; its capturer runs at the size asked for and its frames are blank (no picture).
     public interface ICameraEnumerator : Android.Runtime.IJavaObject
     {
         string[] GetDeviceNames();
@@ -316,18 +316,33 @@ namespace Org.Webrtc
     public class Camera1Enumerator : Java.Lang.Object, ICameraEnumerator
     {
         public Camera1Enumerator(bool captureToTexture) { }
-        public string[] GetDeviceNames() => System.Array.Empty<string>();
-        public bool IsFrontFacing(string deviceName) => false;
-        public ICameraVideoCapturer CreateCapturer(string deviceName, Java.Lang.Object eventsHandler) => null;
+        public string[] GetDeviceNames() => new[] { CameraCapturer.Device };
+        public bool IsFrontFacing(string deviceName) => deviceName == CameraCapturer.Device;
+        public ICameraVideoCapturer CreateCapturer(string deviceName, Java.Lang.Object eventsHandler) => deviceName == CameraCapturer.Device ? new CameraCapturer() : null;
     }
 
     public class Camera2Enumerator : Java.Lang.Object, ICameraEnumerator
     {
         public Camera2Enumerator(Context context) { }
-        public static bool IsSupported(Context context) => false;
-        public string[] GetDeviceNames() => System.Array.Empty<string>();
-        public bool IsFrontFacing(string deviceName) => false;
-        public ICameraVideoCapturer CreateCapturer(string deviceName, Java.Lang.Object eventsHandler) => null;
+        public static bool IsSupported(Context context) => true;
+        public string[] GetDeviceNames() => new[] { CameraCapturer.Device };
+        public bool IsFrontFacing(string deviceName) => deviceName == CameraCapturer.Device;
+        public ICameraVideoCapturer CreateCapturer(string deviceName, Java.Lang.Object eventsHandler) => deviceName == CameraCapturer.Device ? new CameraCapturer() : null;
+    }
+
+    sealed class CameraCapturer : Java.Lang.Object, ICameraVideoCapturer
+    {
+        internal const string Device = "0";
+        public ICapturerObserver Observer { get; private set; }
+        public bool Capturing { get; private set; }
+        public int Width { get; private set; }
+        public int Height { get; private set; }
+        public int Framerate { get; private set; }
+        public void Initialize(SurfaceTextureHelper surfaceTextureHelper, Context applicationContext, ICapturerObserver capturerObserver) => Observer = capturerObserver;
+        public void StartCapture(int width, int height, int framerate) { Width = width; Height = height; Framerate = framerate; Capturing = true; }
+        public void StopCapture() => Capturing = false;
+        // With one camera there is none to switch to, as WebRTC reports it.
+        public void SwitchCamera(ICameraVideoCapturerCameraSwitchHandler switchEventsHandler) => switchEventsHandler?.OnCameraSwitchError("No camera to switch to.");
     }
 
     // A camera capturer holds whether it captures and at what size.
