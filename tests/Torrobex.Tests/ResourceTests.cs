@@ -42,12 +42,15 @@ namespace Torrobex.Tests
             var headers = Assert.IsType<HeadersFragment>(Assert.Single(settings.SupportFragmentManager.Fragments));
             headers.OnCreatePreferences(null, null);
 
+            var opened = new System.Collections.Generic.HashSet<System.Type>();
             for (var i = 0; i < headers.PreferenceScreen.PreferenceCount; i++)
             {
                 Assert.True(settings.OnPreferenceStartFragment(headers, headers.PreferenceScreen.GetPreference(i)));
-                Assert.IsNotType<HeadersFragment>(settings.SupportFragmentManager.Fragments.Last());
+                // The section replaces the page shown before it.
+                opened.Add(Assert.Single(settings.SupportFragmentManager.Fragments).GetType());
             }
-            Assert.Equal(8, settings.SupportFragmentManager.Fragments.Select(f => f.GetType()).Distinct().Count()); // the headers and seven sections
+            Assert.Equal(7, opened.Count); // seven sections, none of them the headers
+            Assert.DoesNotContain(typeof(HeadersFragment), opened);
         }
     }
 }
