@@ -95,6 +95,15 @@ namespace Org.Webrtc
         public System.Collections.IList AudioTracks { get; } = new System.Collections.ArrayList();
         public bool AddTrack(VideoTrack track) { VideoTracks.Add(track); return true; }
         public bool AddTrack(AudioTrack track) { AudioTracks.Add(track); return true; }
+
+        // The stream as the other side of a connection receives it: same id, the same tracks.
+        internal MediaStream Received()
+        {
+            var received = new MediaStream(Id);
+            foreach (var track in VideoTracks) received.VideoTracks.Add(track);
+            foreach (var track in AudioTracks) received.AudioTracks.Add(track);
+            return received;
+        }
     }
 
     public class SurfaceTextureHelper : Java.Lang.Object
@@ -103,7 +112,8 @@ namespace Org.Webrtc
     }
 
     // Connections in this process pair up by the ids in their descriptions; the offer's channels open on
-    // both sides once the answer is set. Callbacks come on a worker thread, as from WebRTC's own.
+    // both sides once the answer is set, each side gets the other's streams and both are connected.
+    // Closing one leaves the other disconnected. Callbacks come on a worker thread, as from WebRTC's own.
     public class PeerConnection : Java.Lang.Object
     {
         static readonly Dictionary<string, PeerConnection> live = new Dictionary<string, PeerConnection>();
@@ -111,6 +121,7 @@ namespace Org.Webrtc
         readonly IObserver observer;
         readonly List<DataChannel> channels = new List<DataChannel>();
         readonly List<IceCandidate> remoteCandidates = new List<IceCandidate>();
+        readonly List<MediaStream> streams = new List<MediaStream>();
         PeerConnection remote;
 
         internal PeerConnection(IObserver observer)
@@ -124,6 +135,12 @@ namespace Org.Webrtc
             var channel = new DataChannel(label);
             channels.Add(channel);
             return channel;
+        }
+
+        public bool AddStream(MediaStream stream)
+        {
+            streams.Add(stream);
+            return true;
         }
 
         public void CreateOffer(ISdpObserver sdpObserver, MediaConstraints constraints) =>
@@ -155,6 +172,15 @@ namespace Org.Webrtc
                     channel.Open();
                     other.Open();
                 }
+            if (sdp.Type == SessionDescription.SdpType.Answer)
+            {
+                foreach (var stream in streams)
+                    remote.observer.OnAddStream(stream.Received());
+                foreach (var stream in remote.streams)
+                    observer.OnAddStream(stream.Received());
+                observer.OnIceConnectionChange(IceConnectionState.Connected);
+                remote.observer.OnIceConnectionChange(IceConnectionState.Connected);
+            }
         });
 
         public bool AddIceCandidate(IceCandidate candidate)
@@ -168,12 +194,23 @@ namespace Org.Webrtc
             lock (live) live.Remove(id);
             foreach (var channel in channels.ToArray())
                 channel.Close();
+            var other = remote;
+            remote = null;
+            if (other?.remote == this)
+            {
+                other.remote = null;
+                System.Threading.Tasks.Task.Run(() => other.observer.OnIceConnectionChange(IceConnectionState.Disconnected));
+            }
         }
+
+        public enum IceConnectionState { New, Checking, Connected, Completed, Failed, Disconnected, Closed }
 
         public interface IObserver : Android.Runtime.IJavaObject
         {
             void OnIceCandidate(IceCandidate candidate);
             void OnDataChannel(DataChannel dataChannel);
+            void OnAddStream(MediaStream stream);
+            void OnIceConnectionChange(IceConnectionState newState);
         }
 
         public class IceServer : Java.Lang.Object

@@ -95,6 +95,14 @@ namespace Torrobex.Communication
         {
         }
 
+        public virtual void OnAddStream(MediaStream stream)
+        {
+        }
+
+        public virtual void OnIceConnectionChange(PeerConnection.IceConnectionState newState)
+        {
+        }
+
         protected override void Dispose(bool disposing)
         {
             IsConnected = false;
