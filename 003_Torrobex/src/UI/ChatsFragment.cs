@@ -12,7 +12,7 @@ namespace Torrobex.UI
 {
     /// <summary>
     /// The main screen's chats tab, newest first, with the call log when the settings show it. A
-    /// tap opens the chat.
+    /// tap opens the chat; the menu's more item opens the tab's sub menu.
     /// </summary>
     internal class ChatsFragment : MainFragment
     {
@@ -20,6 +20,14 @@ namespace Torrobex.UI
 
         public ChatsFragment() { }
         internal ChatsFragment(string Name) : base(Name) { }
+
+        public override void OnCreate(Bundle savedInstanceState)
+        {
+            base.OnCreate(savedInstanceState);
+            #pragma warning disable CS0618
+            HasOptionsMenu = true;
+            #pragma warning restore CS0618
+        }
 
         public override View OnCreateView(LayoutInflater inflater, ViewGroup container, Bundle savedInstanceState)
         {
@@ -51,6 +59,24 @@ namespace Torrobex.UI
                     adapter.NotifyDataSetChanged();
                 });
             }
+        }
+
+        public override void OnCreateOptionsMenu(IMenu menu, MenuInflater inflater)
+        {
+            IconHelper.PrepareChatsMenu(activity, inflater, menu);
+            base.OnCreateOptionsMenu(menu, inflater);
+        }
+
+        /// <summary>
+        /// The more item opens the tab's sub menu: the own state, a new group or broadcast.
+        /// </summary>
+        public override bool OnOptionsItemSelected(IMenuItem item)
+        {
+            if (item.ItemId != Resource.Id.menu_more)
+                return base.OnOptionsItemSelected(item);
+            var common = new CommonFunctions(activity);
+            new MessagesHelper().CreateChatsTabSubMenu(activity, StatusItemClicked, () => common.StartAddNewGroup(activity, false), () => common.StartAddNewGroup(activity, true));
+            return true;
         }
 
         internal override bool SingleTap(int Position)

@@ -12,7 +12,8 @@ namespace Torrobex.UI
 {
     /// <summary>
     /// The main screen's friends tab: friends and groups, those still waiting for confirmation
-    /// included. A tap opens a friend's profile or a group's chat; the menu opens the user search.
+    /// included. A tap opens a friend's profile or a group's chat; the menu opens the user search
+    /// and the tab's sub menu (the own state).
     /// </summary>
     internal class FriendsFragment : MainFragment, IMultiSelectAdapter
     {
@@ -54,6 +55,11 @@ namespace Torrobex.UI
 
         public override bool OnOptionsItemSelected(IMenuItem item)
         {
+            if (item.ItemId == Resource.Id.menu_more)
+            {
+                new MessagesHelper().CreateFriendsTabSubMenu(activity, StatusItemClicked);
+                return true;
+            }
             if (item.ItemId != Resource.Id.action_search)
                 return base.OnOptionsItemSelected(item);
             activity.StartActivity(new Intent(activity, typeof(SearchActivity)));

@@ -59,6 +59,22 @@ namespace Torrobex.UI
             viewPager.OffscreenPageLimit = 4;
             viewPager.Adapter = new MainAdapter(SupportFragmentManager, home, friends, chats, drawer);
             ConfigureTabs(viewPager, tabLayout);
+            OpenInvite(Intent);
+        }
+
+        /// <summary>
+        /// An invite link that AuthActivity forwarded (its action and data): the invite is loaded
+        /// and shown for the current account to accept. The action is then cleared, so a recreated
+        /// screen does not show it again.
+        /// </summary>
+        private async void OpenInvite(Intent intent)
+        {
+            var link = intent?.Data;
+            if (link == null || intent.Action != Intent.ActionView || Globals.User == null) return;
+            intent.SetAction(Intent.ActionMain);
+            var invite = await new InvitesHelper(this).GetInvite(link.Scheme, link.Host, link.Path);
+            if (invite != null)
+                MainThread.BeginInvokeOnMainThread(() => new InviteFragment(Globals.User, invite).Show(SupportFragmentManager, null));
         }
 
         protected override void OnDestroy()
@@ -69,7 +85,7 @@ namespace Torrobex.UI
 
         /// <summary>
         /// Results of the drawer's screens: the accounts screen may ask to add one, the invites
-        /// screen reports new friends.
+        /// screen reports new friends. A new group from the chats tab's menu opens its chat.
         /// </summary>
         protected override void OnActivityResult(int requestCode, Result resultCode, Intent data)
         {
@@ -85,6 +101,10 @@ namespace Torrobex.UI
                     break;
                 case ActivityResults.HandleInvites when data.GetBooleanExtra(ActivityConsts.ADDNEWFRIENDS, false):
                     UpdateAllLists();
+                    break;
+                case ActivityResults.AddGroup:
+                    UpdateAllLists();
+                    new CommonFunctions(this).StartChat(Globals.User.Id, data.GetStringExtra(ActivityConsts.NEWGROUP));
                     break;
             }
         }

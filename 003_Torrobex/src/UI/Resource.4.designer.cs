@@ -522,6 +522,7 @@ namespace Torrobex.UI
 			public const int vwTDividerWarnings = 2131366297;
 			public const int webContainer = 2131366298;
 			public const int webViewMap = 2131366299;
+			public const int edtPost = 2131366300;
 		}
 
 		public partial class Layout
@@ -594,6 +595,7 @@ namespace Torrobex.UI
 			public const int WelcomePageFragment4 = 2131562561;
 			public const int WelcomePageFragment5 = 2131562562;
 			public const int scheme_chat = 2131562563;
+			public const int post_activity = 2131562564;
 		}
 
 		public partial class Menu
