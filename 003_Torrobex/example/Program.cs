@@ -1,15 +1,18 @@
-// Starts the phone app on the Android stand-in as Android would: the Application class named in the
-// manifest first (ChaosApp.OnCreate), then the activity marked MainLauncher through its lifecycle.
+// Starts the phone app on the Android stand-in as Android would (Android.App.Host: the Application named in the app,
+// then the launcher activity, then each screen and service the app starts), and signs a new user in anonymously
+// through the launcher's own buttons and fields, printing each screen that opens.
 using System;
 using System.IO;
 using System.Linq;
 using System.Net;
 using System.Net.Sockets;
 using System.Reflection;
+using System.Threading;
+using Acr.UserDialogs;
 using Android.App;
-using Android.Content;
-using Bundle = Android.OS.Bundle;
-using Android.Runtime;
+using Android.Views;
+using Android.Widget;
+using Torrobex.UI;
 
 // The server: TORROBEX_SIGNAL_URL (the stand-in in stubs/server), else a loopback port nobody listens on.
 if (string.IsNullOrEmpty(Environment.GetEnvironmentVariable("TORROBEX_SIGNAL_URL")))
@@ -28,36 +31,32 @@ Directory.CreateDirectory(Path.Combine(home, "Documents"));
 Environment.SetEnvironmentVariable("HOME", home);
 Console.WriteLine($"app files: {Environment.GetFolderPath(Environment.SpecialFolder.Personal)}");
 
-Type[] types = Assembly.Load("Torrobex").GetTypes();
-const BindingFlags any = BindingFlags.Public | BindingFlags.NonPublic | BindingFlags.Instance;
+Host.Step += step => Console.WriteLine($"host: {step}");
+Host.Start(Assembly.Load("Torrobex"));
 
-Type appType = types.Single(t => t.IsSubclassOf(typeof(Application)));
-var app = (Application)Activator.CreateInstance(appType, any, null, new object[] { IntPtr.Zero, JniHandleOwnership.DoNotTransfer }, null);
-app.OnCreate();
-Console.WriteLine($"{appType.FullName}: created, OnCreate run (Application.Context is it: {Application.Context == app})");
+// The user's way in: the sign-in buttons show on a new install.
+View Find(int id) => Host.Top.FindViewById(id);
+bool Until(Func<bool> condition) { for (int i = 0; i < 200 && !condition(); i++) { Host.Idle(); Thread.Sleep(100); } return condition(); }
+void Click(int id) => Host.Post(() => Find(id).PerformClick());
+void Type(int id, string text) => Host.Post(() => ((TextView)Find(id)).Text = text);
 
-Type launcherType = types.Single(t => t.GetCustomAttribute<ActivityAttribute>()?.MainLauncher == true);
-var activity = (Activity)Activator.CreateInstance(launcherType, true);
-activity.Intent = new Intent(Intent.ActionMain);
-var lifecycle = (Application.IActivityLifecycleCallbacks)app;
-void Run(string step)
-{
-    var withBundle = launcherType.GetMethod(step, any, new[] { typeof(Bundle) });
-    if (withBundle != null)
-        withBundle.Invoke(activity, new object[] { null });
-    else
-        launcherType.GetMethod(step, any, Type.EmptyTypes).Invoke(activity, null);
-}
+Until(() => Find(Resource.Id.buttonContainer)?.Visibility == ViewStates.Visible);
+Console.WriteLine($"{Host.Top.GetType().Name}: sign-in buttons {Find(Resource.Id.buttonContainer)?.Visibility}");
+Click(Resource.Id.anonButton);
+Until(() => UserDialogs.Shown.OfType<ConfirmConfig>().Any());
+Console.WriteLine("anonymous sign-in: the backup warning is confirmed");
+UserDialogs.Shown.OfType<ConfirmConfig>().Last().OnAction(true);
+Type(Resource.Id.edtPassword, "a secret of mine");
+Click(Resource.Id.btnAnonAction);
+Until(() => Find(Resource.Id.inputAnonName)?.Visibility == ViewStates.Visible);
+Type(Resource.Id.edtAnonName, "Anna");
+Click(Resource.Id.btnAnonAction);
 
-// Android's order: onCreate (which reports the activity created to the Application's callbacks),
-// onStart, onPostCreate, onResume.
-Run("OnCreate");
-lifecycle.OnActivityCreated(activity, null);
-Run("OnStart");
-lifecycle.OnActivityStarted(activity);
-Run("OnPostCreate");
-Run("OnResume");
-lifecycle.OnActivityResumed(activity);
-Console.WriteLine($"{launcherType.FullName}: OnCreate, OnStart, OnPostCreate, OnResume run; orientation {activity.RequestedOrientation}, theme {activity.ThemeResId}, content view {(activity.ContentView == null ? "none" : activity.ContentView.GetType().Name)}, finishing {activity.IsFinishing}");
-Console.WriteLine($"app files now: {string.Join(", ", Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Personal)).Select(Path.GetFileName))}");
-return 0;
+var mainScreen = Host.WaitFor<Activity>(a => a.GetType().Name != "AuthActivity");
+Until(() => Host.Services.Any());
+Console.WriteLine(mainScreen == null ? $"still on {Host.Top?.GetType().Name}" : $"{mainScreen.GetType().Name} on top; services: {string.Join(", ", Host.Services.Select(s => s.GetType().Name))}");
+// The client connects and says hello in the background (the server's log shows it).
+Thread.Sleep(3000);
+Console.WriteLine($"errors: {Host.Errors.Count}");
+Host.Stop();
+return mainScreen == null ? 1 : 0;

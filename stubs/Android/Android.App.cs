@@ -63,6 +63,7 @@ namespace Android.App
         public static Context Context { get; set; }
 
         readonly List<IActivityLifecycleCallbacks> callbacks = new List<IActivityLifecycleCallbacks>();
+        internal List<IActivityLifecycleCallbacks> Callbacks => callbacks;
 
         public Application() { Context ??= this; LayoutXml.Load(this); }
         protected Application(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { Context ??= this; LayoutXml.Load(this); }
@@ -84,7 +85,7 @@ namespace Android.App
         }
     }
 
-    public class Activity : ContextThemeWrapper
+    public partial class Activity : ContextThemeWrapper
     {
         public Activity() { }
         protected Activity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
@@ -110,9 +111,9 @@ namespace Android.App
         public virtual void OnConfigurationChanged(Android.Content.Res.Configuration newConfig) { }
         public virtual bool OnKeyUp(Keycode keyCode, KeyEvent e) => false;
         public virtual bool OnKeyDown(Keycode keyCode, KeyEvent e) => false;
-        public virtual void Finish() { IsFinishing = true; }
-        public void SetResult(Result resultCode) { }
-        public void SetResult(Result resultCode, Intent data) { }
+        public virtual void Finish() { IsFinishing = true; Host.Finished(this); }
+        public void SetResult(Result resultCode) => KeepResult(resultCode, null);
+        public void SetResult(Result resultCode, Intent data) => KeepResult(resultCode, data);
 
         // The content view; layouts set by id are built by the host's inflater when it has one.
         public View ContentView { get; private set; }
@@ -139,7 +140,7 @@ namespace Android.App
         public FragmentManager FragmentManager { get; } = new FragmentManager();
         public void SetTaskDescription(ActivityManager.TaskDescription taskDescription) => TaskDescription = taskDescription;
         protected virtual void OnPostCreate(Bundle savedInstanceState) { }
-        public virtual void StartActivityForResult(Intent intent, int requestCode) => StartActivity(intent);
+        public virtual void StartActivityForResult(Intent intent, int requestCode) { lock (Started) Started.Add(intent); Host.StartActivity(this, intent, requestCode); }
         public void StartActivityForResult(Type activityType, int requestCode) => StartActivityForResult(new Intent(this, activityType), requestCode);
     }
 
@@ -170,7 +171,7 @@ namespace Android.App
         }
     }
 
-    public class Service : ContextWrapper
+    public partial class Service : ContextWrapper
     {
         public Service() { }
         protected Service(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
@@ -185,7 +186,7 @@ namespace Android.App
         public void StopForeground(StopForegroundFlags flags) => ForegroundNotification = null;
         public virtual IBinder OnBind(Intent intent) => null;
         public virtual StartCommandResult OnStartCommand(Intent intent, StartCommandFlags flags, int startId) => StartCommandResult.Sticky;
-        public void StopSelf() { }
+        public void StopSelf() => Host.Stopped(this);
     }
 
     [Flags]
@@ -326,12 +327,12 @@ namespace Android.App
         public interface IOnDateSetListener : IJavaObject { }
     }
 
-    // Holds the alarms set, by their pending intent.
+    // Holds the alarms set, by their pending intent; the host fires each at its time.
     public class AlarmManager : Java.Lang.Object
     {
         public Dictionary<PendingIntent, long> Alarms { get; } = new Dictionary<PendingIntent, long>();
-        public void SetExactAndAllowWhileIdle(AlarmType type, long triggerAtMillis, PendingIntent operation) => Alarms[operation] = triggerAtMillis;
-        public void Cancel(PendingIntent operation) => Alarms.Remove(operation);
+        public void SetExactAndAllowWhileIdle(AlarmType type, long triggerAtMillis, PendingIntent operation) { lock (Alarms) Alarms[operation] = triggerAtMillis; Host.SetAlarm(this, operation, triggerAtMillis); }
+        public void Cancel(PendingIntent operation) { lock (Alarms) Alarms.Remove(operation); }
     }
 
     public enum AlarmType { Rtc = 1, RtcWakeup = 0, ElapsedRealtime = 3, ElapsedRealtimeWakeup = 2 }

@@ -33,7 +33,7 @@ namespace Android.Content
         protected Context() { }
         protected Context(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
 
-        // Started activities and services, in order, for the host to act on.
+        // Started activities and services, in order; Android.App.Host runs those of the app.
         public static List<Intent> Started { get; } = new List<Intent>();
 
         public virtual Context ApplicationContext => Android.App.Application.Context ?? this;
@@ -42,8 +42,8 @@ namespace Android.Content
         public virtual ContentResolver ContentResolver { get; } = new ContentResolver();
         public virtual Android.Content.PM.PackageManager PackageManager { get; } = new Android.Content.PM.PackageManager();
 
-        public virtual void StartActivity(Intent intent) { lock (Started) Started.Add(intent); }
-        public virtual ComponentName StartService(Intent service) { lock (Started) Started.Add(service); return new ComponentName(this, service.Component?.ClassName); }
+        public virtual void StartActivity(Intent intent) { lock (Started) Started.Add(intent); Android.App.Host.StartActivity(this as Android.App.Activity, intent, -1); }
+        public virtual ComponentName StartService(Intent service) { lock (Started) Started.Add(service); Android.App.Host.StartService(service); return new ComponentName(this, service.Component?.ClassName); }
         public virtual Intent RegisterReceiver(BroadcastReceiver receiver, IntentFilter filter) => null;
         public virtual void UnregisterReceiver(BroadcastReceiver receiver) { }
         // One service object per name for the whole app, made on first use.
@@ -65,6 +65,7 @@ namespace Android.Content
             [ShortcutService] = () => new Android.Content.PM.ShortcutManager(),
             [BluetoothService] = () => new Android.Bluetooth.BluetoothManager(),
             [SearchService] = () => new Android.App.SearchManager(),
+            [WindowService] = () => new Android.Views.WindowManager(),
             [LayoutInflaterService] = () => Android.Views.LayoutInflater.From(Android.App.Application.Context),
         };
         public virtual Java.Lang.Object GetSystemService(string name)

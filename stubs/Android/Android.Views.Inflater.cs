@@ -102,6 +102,8 @@ namespace Android.Views
             var view = (View)Create(type, context);
             if (e.Attribute(android + "id") != null)
                 view.Id = Id(e);
+            if ((string)e.Attribute(android + "visibility") is string visibility)
+                view.Visibility = visibility == "gone" ? ViewStates.Gone : visibility == "invisible" ? ViewStates.Invisible : ViewStates.Visible;
             if (view is Android.Widget.TextView text && (string)e.Attribute(android + "text") is string t)
                 text.Text = t.StartsWith("@string/") ? File("values/strings.xml").Elements("string").First(s => (string)s.Attribute("name") == t[8..]).Value : t;
             if (view is ViewGroup group)

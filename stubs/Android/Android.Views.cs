@@ -348,6 +348,13 @@ namespace Android.Views
         WindowMetrics CurrentWindowMetrics { get; }
     }
 
+    // The "window" service: one portrait phone screen of 1080 x 2400 pixels.
+    public class WindowManager : Java.Lang.Object, IWindowManager
+    {
+        public Display DefaultDisplay { get; } = new Display();
+        public WindowMetrics CurrentWindowMetrics { get; } = new WindowMetrics { Bounds = { Right = 1080, Bottom = 2400 } };
+    }
+
     public sealed class WindowMetrics : Java.Lang.Object
     {
         public Android.Graphics.Rect Bounds { get; } = new Android.Graphics.Rect();

@@ -94,6 +94,25 @@ namespace Torrobex.UI
 
         #region Event Handling
 
+        protected override void OnCreate(Bundle savedInstanceState)
+        {
+            base.OnCreate(savedInstanceState);
+            SetContentView(Resource.Layout.auth);
+            Cheeseknife.Inject(this);
+
+            uiHandler = new AuthUIHandler(Intent.GetBooleanExtra(ActivityConsts.ADDNEWACCOUNT, false));
+            uiHandler.OnAuthError += OnAuthError;
+            uiHandler.OnConfigureButtons += ConfigureButtons;
+            uiHandler.OnFinish += Finish;
+            uiHandler.OnHandleAuthFinish += HandleAuthFinish;
+            uiHandler.OnStartAuthRefresh += StartAuthRefresh;
+            uiHandler.OnStartMain += StartMainOnMainThread;
+
+            ConfigureUI();
+            SetDataDefaults();
+            uiHandler.StartAuthActivity();
+        }
+
         private void LogoLongClick(object sender, View.LongClickEventArgs e)
         {
             var mh = new MessagesHelper();

@@ -528,6 +528,7 @@ namespace Torrobex.UI
 		{
 			public const int about = 2131562496;
 			public const int about_layout_activity = 2131562497;
+			public const int auth = 2131562564;
 			public const int AccountLayout = 2131562498;
 			public const int activity_call = 2131562499;
 			public const int activity_video = 2131562500;

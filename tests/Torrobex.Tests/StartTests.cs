@@ -1,0 +1,124 @@
+using System;
+using System.Linq;
+using System.Threading;
+using Acr.UserDialogs;
+using Android.App;
+using Android.Views;
+using Android.Widget;
+using AndroidX.ViewPager.Widget;
+using Torrobex.Data;
+using Torrobex.Resources.Strings;
+using Torrobex.Shared;
+using Torrobex.UI;
+using Xunit;
+
+namespace Torrobex.Tests
+{
+    /// <summary>
+    /// The app as a user meets it: started by the host (Android.App.Host), used through the views of its screens.
+    /// </summary>
+    internal static class AppStart
+    {
+        // A new install: the app's database holds no rows and no user is loaded.
+        internal static void NewInstall()
+        {
+            Host.Stop();
+            var connection = DataManager.Instance.Connection;
+            foreach (var table in connection.QueryScalars<string>("SELECT name FROM sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite_%'"))
+                connection.Execute($"DELETE FROM \"{table}\"");
+            Globals.User = null;
+        }
+
+        // The app started from the launcher, as the host does it.
+        internal static void Launch()
+        {
+            Host.Errors.Clear();
+            Host.Start(typeof(ChaosApp).Assembly);
+        }
+
+        internal static View Find(int id) => Host.Top?.FindViewById(id);
+        internal static void Click(int id) => Host.Post(() => Find(id).PerformClick());
+        internal static void Type(int id, string text) => Host.Post(() => ((TextView)Find(id)).Text = text);
+
+        // Waits for what the app does in the background (20 s at most).
+        internal static bool Until(Func<bool> condition)
+        {
+            for (int i = 0; i < 200 && !condition(); i++) { Host.Idle(); Thread.Sleep(100); }
+            return condition();
+        }
+
+        internal static bool Shows(int id) => Until(() => Find(id)?.Visibility == ViewStates.Visible);
+
+        // The launcher's anonymous sign-in: its button, the backup warning, a password, then the profile name.
+        internal static void SignInAnonymously(string name)
+        {
+            Assert.True(Shows(Resource.Id.buttonContainer));
+            int shown = UserDialogs.Shown.Count;
+            Click(Resource.Id.anonButton);
+            Assert.True(Until(() => UserDialogs.Shown.Skip(shown).OfType<ConfirmConfig>().Any()));
+            UserDialogs.Shown.Skip(shown).OfType<ConfirmConfig>().First().OnAction(true);
+            Type(Resource.Id.edtPassword, "a secret of mine");
+            Click(Resource.Id.btnAnonAction);
+            Assert.True(Shows(Resource.Id.inputAnonName));
+            Type(Resource.Id.edtAnonName, name);
+            Click(Resource.Id.btnAnonAction);
+        }
+    }
+
+    [Collection("server")]
+    public class StartTests
+    {
+        private readonly ServerFixture server;
+
+        public StartTests(ServerFixture server)
+        {
+            this.server = server;
+        }
+
+        [Fact]
+        public void NewUserSignsInAnonymouslyAndTheMainScreenOpensConnected()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            Assert.IsType<AuthActivity>(Host.Top);
+            Assert.True(AppStart.Shows(Resource.Id.buttonContainer));
+
+            AppStart.Click(Resource.Id.anonButton);
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.LastOrDefault() is ConfirmConfig));
+            ((ConfirmConfig)UserDialogs.Shown.Last()).OnAction(true);
+            AppStart.Type(Resource.Id.edtPassword, "a secret of mine");
+            AppStart.Click(Resource.Id.btnAnonAction);
+            Assert.True(AppStart.Shows(Resource.Id.inputAnonName));
+            AppStart.Click(Resource.Id.btnAnonAction);
+            Assert.True(AppStart.Shows(Resource.Id.lblAnonError));
+            Assert.Equal(ProfilesResources.EmptyInput, ((TextView)AppStart.Find(Resource.Id.lblAnonError)).Text);
+            AppStart.Type(Resource.Id.edtAnonName, "Anna");
+            AppStart.Click(Resource.Id.btnAnonAction);
+
+            var main = Host.WaitFor<MainActivity>();
+            Assert.NotNull(main);
+            Assert.Equal(4, main.FindViewById<ViewPager>(Resource.Id.viewPager).Adapter.Count);
+            Assert.Equal("Anna", Globals.User.Name);
+            server.WaitForLog($"hello \\S+ users [^\\n]*({Globals.User.Id})").Wait();
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void SecondStartWithTheStoredAccountOpensTheMainScreen()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Ben");
+            Assert.NotNull(Host.WaitFor<MainActivity>());
+
+            Host.Stop();
+            int shown = UserDialogs.Shown.Count;
+            AppStart.Launch();
+
+            Assert.NotNull(Host.WaitFor<MainActivity>());
+            Assert.Equal("Ben", Globals.User.Name);
+            Assert.Equal(shown, UserDialogs.Shown.Count);
+            Assert.Empty(Host.Errors);
+        }
+    }
+}
