@@ -116,10 +116,10 @@ namespace Torrobex.UI
             switch (item.ItemId)
             {
                 case Android.Resource.Id.Home:
-                case Resource.Id.add:
+                case Resource.Id.action_add:
                     var functions = new AccountFunctions();
                     // Home and add both finish with the deleted ids; only add sets the extra flag.
-                    functions.SetAccountsResult(this, deletedAccounts.ToArray(), item.ItemId == Resource.Id.add);
+                    functions.SetAccountsResult(this, deletedAccounts.ToArray(), item.ItemId == Resource.Id.action_add);
                     Finish();
                     return true;
             }
@@ -131,7 +131,7 @@ namespace Torrobex.UI
         {
             switch (item.ItemId)
             {
-                case Resource.Id.delete:
+                case Resource.Id.action_delete:
                     // Nothing is asked when no row is selected, but the action is still reported
                     // as handled.
                     if (Adapter.SelectedCount > 0)

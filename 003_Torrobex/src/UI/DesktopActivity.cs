@@ -102,7 +102,7 @@ namespace Torrobex.UI
                 case Android.Resource.Id.Home:
                     Finish();
                     return true;
-                case Resource.Id.menu_desktops_add:
+                case Resource.Id.action_add:
                     passwordDialog = new(CreateValidation);
                     passwordDialog.Show(SupportFragmentManager, null);
                     return true;
@@ -116,7 +116,7 @@ namespace Torrobex.UI
         {
             switch (item.ItemId)
             {
-                case Resource.Id.menu_actions_delete:
+                case Resource.Id.action_delete:
                     // With nothing selected the delete action is consumed silently and no
                     // confirmation is asked.
                     if (Adapter.SelectedCount > 0)

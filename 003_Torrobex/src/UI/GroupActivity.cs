@@ -274,7 +274,7 @@ namespace Torrobex.UI
                     SetResult(Result.Canceled);
                     Finish();
                     return true;
-                case Resource.Id.Menu_Delete:
+                case Resource.Id.action_delete:
                     MessagesHelper messagesHelper = new MessagesHelper();
                     messagesHelper.OnYes += async () =>
                     {

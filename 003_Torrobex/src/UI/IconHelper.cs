@@ -201,11 +201,11 @@ namespace Torrobex.UI
 
             popup.Inflate(Resource.Menu.popup);
 
-            IMenuItem Save = popup.Menu.FindItem(Resource.Id.action_save);
+            IMenuItem Save = popup.Menu.FindItem(Resource.Id.action_save_as);
             IMenuItem Edit = popup.Menu.FindItem(Resource.Id.action_edit);
             IMenuItem Copy = popup.Menu.FindItem(Resource.Id.action_copy);
             IMenuItem Share = popup.Menu.FindItem(Resource.Id.action_share);
-            IMenuItem Quote = popup.Menu.FindItem(Resource.Id.action_reply);
+            IMenuItem Quote = popup.Menu.FindItem(Resource.Id.action_quote);
             IMenuItem Delete = popup.Menu.FindItem(Resource.Id.action_delete);
             IMenuItem Forward = popup.Menu.FindItem(Resource.Id.action_forward);
 
@@ -244,10 +244,10 @@ namespace Torrobex.UI
         {
             popup.Inflate(Resource.Menu.popup_audio);
 
-            IMenuItem Receiver = popup.Menu.FindItem(Resource.Id.audio_receiver);
-            IMenuItem Speaker = popup.Menu.FindItem(Resource.Id.audio_speaker);
-            IMenuItem Headset = popup.Menu.FindItem(Resource.Id.audio_headset);
-            IMenuItem Bluetooth = popup.Menu.FindItem(Resource.Id.audio_bluetooth);
+            IMenuItem Receiver = popup.Menu.FindItem(Resource.Id.menu_audio_internal);
+            IMenuItem Speaker = popup.Menu.FindItem(Resource.Id.menu_audio_speaker);
+            IMenuItem Headset = popup.Menu.FindItem(Resource.Id.menu_audio_headset);
+            IMenuItem Bluetooth = popup.Menu.FindItem(Resource.Id.menu_audio_bluetooth);
 
             Receiver.SetIcon(Drawable(activity, GoogleMaterial.Icon.GmdPhonelinkRing, 22, GetColor()));
             Speaker.SetIcon(Drawable(activity, GoogleMaterial.Icon.GmdVolumeUp, 21, GetColor()));
@@ -265,13 +265,13 @@ namespace Torrobex.UI
         {
             activity.MenuInflater.Inflate(Resource.Menu.mediamenu, menu);
 
-            IMenuItem Camera = menu.FindItem(Resource.Id.action_camera);
-            IMenuItem Description = menu.FindItem(Resource.Id.action_description);
+            IMenuItem Camera = menu.FindItem(Resource.Id.menu_camera_direction);
+            IMenuItem Description = menu.FindItem(Resource.Id.action_audio);
 
-            IMenuItem Receiver = Description.SubMenu.FindItem(Resource.Id.audio_receiver);
-            IMenuItem Speaker = Description.SubMenu.FindItem(Resource.Id.audio_speaker);
-            IMenuItem Headset = Description.SubMenu.FindItem(Resource.Id.audio_headset);
-            IMenuItem Bluetooth = Description.SubMenu.FindItem(Resource.Id.audio_bluetooth);
+            IMenuItem Receiver = Description.SubMenu.FindItem(Resource.Id.menu_audio_internal);
+            IMenuItem Speaker = Description.SubMenu.FindItem(Resource.Id.menu_audio_speaker);
+            IMenuItem Headset = Description.SubMenu.FindItem(Resource.Id.menu_audio_headset);
+            IMenuItem Bluetooth = Description.SubMenu.FindItem(Resource.Id.menu_audio_bluetooth);
 
             // The camera icon is white and the submenu icons black, fixed whatever the theme.
             Camera.SetIcon(Drawable(activity, GoogleMaterial.Icon.GmdCameraFront, 22, Android.Resource.Color.White));
@@ -288,12 +288,12 @@ namespace Torrobex.UI
         {
             activity.MenuInflater.Inflate(Resource.Menu.chat, menu);
 
-            IMenuItem Profile = menu.FindItem(Resource.Id.action_profile);
-            IMenuItem Shortcut = menu.FindItem(Resource.Id.action_shortcut);
-            IMenuItem Audio = menu.FindItem(Resource.Id.action_audio);
-            IMenuItem Video = menu.FindItem(Resource.Id.action_video);
-            IMenuItem Edit = menu.FindItem(Resource.Id.action_edit_chat);
-            IMenuItem Leave = menu.FindItem(Resource.Id.action_leave);
+            IMenuItem Profile = menu.FindItem(Resource.Id.action_show_profile);
+            IMenuItem Shortcut = menu.FindItem(Resource.Id.action_create_shortcut);
+            IMenuItem Audio = menu.FindItem(Resource.Id.mnuSelfItemCall);
+            IMenuItem Video = menu.FindItem(Resource.Id.mnuItemCall);
+            IMenuItem Edit = menu.FindItem(Resource.Id.action_edit_group);
+            IMenuItem Leave = menu.FindItem(Resource.Id.action_leave_group);
 
 
             // Groups have no profile or calls; only one-to-one chats get call icons.
@@ -334,10 +334,10 @@ namespace Torrobex.UI
         {
             activity.MenuInflater.Inflate(Resource.Menu.friend_menu, menu);
 
-            IMenuItem Chat = menu.FindItem(Resource.Id.action_chat);
-            IMenuItem Edit = menu.FindItem(Resource.Id.action_edit_friend);
-            IMenuItem Audio = menu.FindItem(Resource.Id.action_audio);
-            IMenuItem Video = menu.FindItem(Resource.Id.action_video);
+            IMenuItem Chat = menu.FindItem(Resource.Id.menu_chat);
+            IMenuItem Edit = menu.FindItem(Resource.Id.menu_edit_name);
+            IMenuItem Audio = menu.FindItem(Resource.Id.mnuSelfItemCall);
+            IMenuItem Video = menu.FindItem(Resource.Id.mnuItemCall);
 
             Edit.SetIcon(Drawable(activity, GoogleMaterial.Icon.GmdEdit, 18, GetColor()));
             // Chat and call icons are white whatever the theme; only the edit icon follows
@@ -353,8 +353,8 @@ namespace Torrobex.UI
         {
             activity.MenuInflater.Inflate(Resource.Menu.scan, menu);
 
-            IMenuItem Share = menu.FindItem(Resource.Id.action_share);
-            IMenuItem Flash = menu.FindItem(Resource.Id.action_flash);
+            IMenuItem Share = menu.FindItem(Resource.Id.menu_scan__share);
+            IMenuItem Flash = menu.FindItem(Resource.Id.menu_scan__flash);
 
             Share.SetIcon(Drawable(activity, GoogleMaterial.Icon.GmdShare, 20, GetColor()));
             // With no flash the item is hidden; otherwise it starts with the flash-off icon.
@@ -433,7 +433,7 @@ namespace Torrobex.UI
         {
             inflater.Inflate(Resource.Menu.refresh, menu);
 
-            IMenuItem Refresh = menu.FindItem(Resource.Id.action_refresh);
+            IMenuItem Refresh = menu.FindItem(Resource.Id.refresh);
             Refresh.SetIcon(Drawable(activity, GoogleMaterial.Icon.GmdRefresh, 20, Android.Resource.Color.White));
             SetLanguagesStrings(menu);
         }
@@ -477,7 +477,7 @@ namespace Torrobex.UI
         {
             activity.MenuInflater.Inflate(Resource.Menu.gallery, menu);
 
-            IMenuItem Album = menu.FindItem(Resource.Id.menu_album);
+            IMenuItem Album = menu.FindItem(Resource.Id.action_open_list);
             IMenuItem Forward = menu.FindItem(Resource.Id.action_forward);
 
             Album.SetIcon(Drawable(activity, GoogleMaterial.Icon.GmdApps, 17, Android.Resource.Color.White));
@@ -489,7 +489,7 @@ namespace Torrobex.UI
         {
             activity.MenuInflater.Inflate(Resource.Menu.mediaselect, menu);
 
-            IMenuItem Selected = menu.FindItem(Resource.Id.menu_selected);
+            IMenuItem Selected = menu.FindItem(Resource.Id.mSelect);
             Selected.SetIcon(Drawable(activity, GoogleMaterial.Icon.GmdCheckBox, 18, GetColor()));
             SetLanguagesStrings(menu);
         }
@@ -515,8 +515,8 @@ namespace Torrobex.UI
         internal static void PrepareHomeMenu(Activity activity, IMenu menu)
         {
             activity.MenuInflater.Inflate(Resource.Menu.Home, menu);
-            IMenuItem edit = menu.FindItem(Resource.Id.action_profile);
-            IMenuItem settings = menu.FindItem(Resource.Id.action_settings);
+            IMenuItem edit = menu.FindItem(Resource.Id.nav_profile);
+            IMenuItem settings = menu.FindItem(Resource.Id.nav_settings);
 
             edit.SetIcon(Drawable(activity, GoogleMaterial.Icon.GmdEdit, 18, Android.Resource.Color.White));
             settings.SetIcon(Drawable(activity, GoogleMaterial.Icon.GmdSettings, 20, Android.Resource.Color.White));

@@ -93,8 +93,8 @@ namespace Torrobex.UI
             switch (item.ItemId)
             {
                 // Both menu items lead to the same home screen.
-                case Resource.Id.menu_status:
-                case Resource.Id.action_useroptions:
+                case Resource.Id.menu_home:
+                case Resource.Id.menu_page:
                     CommonFunctions commonFunctions = new CommonFunctions(Activity);
                     commonFunctions.StartHomeActivity(Activity);
                     return true;

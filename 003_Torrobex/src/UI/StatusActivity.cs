@@ -188,7 +188,7 @@ internal class StatusActivity : MultiSelectActivity
     {
         switch (item.ItemId)
         {
-            case Resource.Id.nav_delete:
+            case Resource.Id.action_delete:
                 DeleteStates();
                 return true;
             default:
