@@ -75,7 +75,7 @@ namespace Android.Views
         }
 
         // PreferenceFragmentCompat's default: Resources/xml/<name>.xml, each element the AndroidX.Preference (or app) type of its name
-        // with its android:key and android:fragment, groups holding their children.
+        // with its android:key and android:fragment, an <intent> child as its Intent, groups holding their children.
         public static void InflatePreferences(AndroidX.Preference.PreferenceFragmentCompat fragment, int xmlId, string rootKey)
         {
             Load(fragment.Context);
@@ -90,7 +90,8 @@ namespace Android.Views
             p.Key = (string)e.Attribute(android + "key");
             p.Fragment = (string)e.Attribute(android + "fragment");
             foreach (var child in e.Elements())
-                ((AndroidX.Preference.PreferenceGroup)p).AddPreference(Preference(context, child));
+                if (child.Name.LocalName == "intent") p.Intent = new Intent((string)child.Attribute(android + "action"));
+                else ((AndroidX.Preference.PreferenceGroup)p).AddPreference(Preference(context, child));
             return p;
         }
 

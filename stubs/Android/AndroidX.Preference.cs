@@ -18,6 +18,7 @@ namespace AndroidX.Preference
         public bool Visible { get; set; } = true;
         public int LayoutResource { get; set; }
         public string Fragment { get; set; }
+        public Intent Intent { get; set; }
         public Android.Graphics.Drawables.Drawable Icon { get; set; }
         public IOnPreferenceChangeListener OnPreferenceChangeListener { get; set; }
 

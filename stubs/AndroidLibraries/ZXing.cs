@@ -21,7 +21,7 @@ namespace Com.Google.Zxing.Integration.Android
         public IntentIntegrator SetDesiredBarcodeFormats(ICollection<string> desiredBarcodeFormats) { DesiredBarcodeFormats = desiredBarcodeFormats; return this; }
         public IntentIntegrator SetPrompt(string prompt) { Prompt = prompt; return this; }
         public IntentIntegrator SetCaptureActivity(Java.Lang.Class captureActivity) { CaptureActivity = captureActivity; return this; }
-        public void InitiateScan() => activity.StartActivityForResult(new Intent("com.google.zxing.client.android.SCAN").PutExtra("PROMPT_MESSAGE", Prompt), RequestCode);
+        public void InitiateScan() => activity.StartActivityForResult(new Intent("com.google.zxing.client.android.SCAN").SetComponent(CaptureActivity == null ? null : new ComponentName(activity, CaptureActivity.Name)).PutExtra("PROMPT_MESSAGE", Prompt), RequestCode);
     }
 }
 
