@@ -500,6 +500,10 @@ namespace Torrobex.UI
 
 		public partial class Layout
 		{
+			// The posts rows, which PostsAdapter names by number.
+			public const int post_card = 2131558583;
+			public const int post_row = 2131558584;
+			public const int post_raw = 2131558559;
 			public const int about = 2131562496;
 			public const int about_layout_activity = 2131562497;
 			public const int AccountLayout = 2131562498;
