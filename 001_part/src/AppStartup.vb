@@ -7,6 +7,8 @@ Public Class AppStartup
     Private Const TrialStartKey As String = "TrialStart"
     Private Const NameKey As String = "RegistrationName"
     Private Const KeyKey As String = "RegistrationKey"
+    ''' <summary>The settings that only this check reads and writes.</summary>
+    Public Shared ReadOnly CheckKeys As String() = {TrialStartKey, NameKey, KeyKey}
 
     Public Shared Event RegistrationChanged As EventHandler
 
@@ -20,12 +22,14 @@ Public Class AppStartup
 
     Public Shared Function TrialDaysLeft() As Integer
         Dim started As Long
-        If Not Long.TryParse(SettingsStore.GetString(TrialStartKey), started) Then
+        If SettingsStore.GetString(TrialStartKey) Is Nothing Then
             started = Date.Today.Ticks
             SettingsStore.SetValue(TrialStartKey, started.ToString())
             SettingsStore.Save()
+        ElseIf Not Long.TryParse(SettingsStore.GetString(TrialStartKey), started) Then
+            Return 0
         End If
-        Return Math.Max(0, TrialDays - (Date.Today - New Date(started)).Days)
+        Return Math.Max(0, Math.Min(TrialDays, TrialDays - (Date.Today - New Date(started)).Days))
     End Function
 
     ''' <summary>Stores the key and tells the program, if the key is valid.</summary>

@@ -28,7 +28,7 @@ Public Class SystemInfoReport
     End Sub
 End Class
 
-''' <summary>The settings form: the program's stored settings, to see and change.</summary>
+''' <summary>The settings form: the program's stored settings, to see and change, but for the licence check's own.</summary>
 Public Class SettingsForm
     Inherits Form
 
@@ -42,7 +42,7 @@ Public Class SettingsForm
         _grid.Columns.Add("Name", "Name")
         _grid.Columns.Add("Value", "Value")
         _grid.Columns(0).ReadOnly = True
-        For Each name As String In SettingsStore.Names()
+        For Each name As String In SettingsStore.Names().Except(AppStartup.CheckKeys)
             _grid.Rows.Add(name, SettingsStore.GetString(name))
         Next
         Dim ok As New Button() With {.Text = "OK", .Dock = DockStyle.Bottom, .DialogResult = DialogResult.OK}

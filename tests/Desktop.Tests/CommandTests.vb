@@ -151,6 +151,18 @@ Public Class CommandTests
     End Sub
 
     <Fact>
+    Public Sub TheSettingsFormLeavesOutTheTrialAndRegistrationAndAFutureStartAddsNoDays()
+        SettingsStore.SetValue("TrialStart", Date.Today.AddDays(100).Ticks.ToString())
+        SettingsStore.SetValue("RegistrationName", "any")
+        SettingsStore.SetValue("RegistrationKey", "any")
+        Using settings As New SettingsForm()
+            Dim names = settings.Controls.OfType(Of DataGridView)().Single().Rows.Cast(Of DataGridViewRow)().Select(Function(row) CStr(row.Cells(0).Value))
+            Assert.Empty(names.Intersect({"TrialStart", "RegistrationName", "RegistrationKey"}))
+        End Using
+        Assert.Equal(AppStartup.TrialDays, AppStartup.TrialDaysLeft())
+    End Sub
+
+    <Fact>
     Public Sub WindowSettingsAndTheCatalogAreSavedAtExitAndRestored()
         Using form As MainForm = NewMainForm()
             form.Size = New Size(700, 500)
