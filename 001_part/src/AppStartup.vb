@@ -113,8 +113,8 @@ Public Class DialogHelper
             Dim keyBox As New TextBox() With {.Location = New Point(90, 42), .Width = 240}
             Dim ok As New Button() With {.Text = "OK", .Location = New Point(174, 90)}
             Dim cancel As New Button() With {.Text = "Cancel", .Location = New Point(255, 90), .DialogResult = DialogResult.Cancel}
-            form.Controls.AddRange(New Control() {New Label() With {.Text = "Name", .Location = New Point(12, 15)}, nameBox,
-                New Label() With {.Text = "Key", .Location = New Point(12, 45)}, keyBox, ok, cancel})
+            form.Controls.AddRange(New Control() {New Label() With {.Text = "Name", .Location = New Point(12, 15), .AutoSize = True}, nameBox,
+                New Label() With {.Text = "Key", .Location = New Point(12, 45), .AutoSize = True}, keyBox, ok, cancel})
             form.CancelButton = cancel
             AddHandler ok.Click, Sub()
                                      If AppStartup.Register(nameBox.Text, keyBox.Text) Then
