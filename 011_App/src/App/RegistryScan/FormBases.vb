@@ -89,7 +89,7 @@ Namespace u
         End Function
 
         Protected Sub SetFormSize(ByVal size As Size)
-            Me.Size = size
+            ClientSize = size
         End Sub
     End Class
 End Namespace
