@@ -39,7 +39,7 @@ Public Class CatalogStore
     Inherits UserControl
 
     Public Event ItemsChanged As EventHandler
-    Private ReadOnly _list As New ListBox() With {.Dock = DockStyle.Fill, .IntegralHeight = False}
+    Private ReadOnly _list As New ListBox() With {.Dock = DockStyle.Fill, .IntegralHeight = False, .ForeColor = SystemColors.WindowText}
 
     Public Sub New()
         Controls.Add(_list)
