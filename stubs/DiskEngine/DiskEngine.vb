@@ -77,7 +77,7 @@ Namespace __n83891d7fe85c33e52c8b4e58
                             clusters += size
                         Next
                         For Each child As String In IO.Directory.GetDirectories(folder)
-                            folders.Push(child)
+                            If (IO.File.GetAttributes(child) And IO.FileAttributes.ReparsePoint) = 0 Then folders.Push(child)
                         Next
                     Catch ex As Exception
                         OnShowDebug(0, New OperationItem(folder), ex.Message, Nothing)
