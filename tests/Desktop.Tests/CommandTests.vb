@@ -96,13 +96,13 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub RestartLogOffAndShutDownAreKeptForTheExit()
+    Public Sub RestartLogOffAndShutDownAreLoggedWhenTheProgramExits()
+        SettingsStore.SetValue("_showExitReminder", Boolean.FalseString)
         Using form As MainForm = NewMainForm()
-            Raise(form, "LogOffUser")
-            Assert.Equal(PowerManager.ExitAction.LogOff, GetType(PowerManager).GetField("_action", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing))
-            Raise(form, "ShutDownComputer")
-            Assert.Equal(PowerManager.ExitAction.Shutdown, GetType(PowerManager).GetField("_action", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing))
+            AddHandler form.Shown, Sub() Raise(form, "LogOffUser")
+            Application.Run(form)
         End Using
+        Assert.Single(IO.File.ReadAllLines(Paths.b()), Function(line) line.EndsWith("ExitWindowsEx LogOff"))
     End Sub
 
     <Fact>

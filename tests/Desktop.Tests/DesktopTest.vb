@@ -39,7 +39,10 @@ Public MustInherit Class DesktopTest
     End Function
 
     Protected Shared Function Field(Of T)(ByVal target As Object, ByVal name As String) As T
-        Return CType(target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target), T)
+        ' A WithEvents field is a property over a field named with an underscore.
+        Dim member = target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+        If member Is Nothing Then member = target.GetType().GetField("_" & name, BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return CType(member.GetValue(target), T)
     End Function
 
     ''' <summary>Calls a handler of the main window, as its ribbon item or event does.</summary>

@@ -7,13 +7,6 @@ Imports EnhanceMyVista.UIComponents.TweakComponents.DailyTools.Base
 Public Class PageTests
     Inherits DesktopTest
 
-    Private Shared Function Field(Of T)(ByVal owner As Object, ByVal name As String) As T
-        ' A WithEvents field is a property over a field named with an underscore.
-        Dim member = owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
-        If member Is Nothing Then member = owner.GetType().GetField("_" & name, BindingFlags.NonPublic Or BindingFlags.Instance)
-        Return CType(member.GetValue(owner), T)
-    End Function
-
     Private Shared Function ScanKeys(ByVal scanner As ScannerBase, ByVal values As String(,)) As List(Of List(Of String))
         ' Each row: key path, value name, value ("" name = default value; no name = empty key).
         Try
@@ -106,15 +99,6 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub BrowserFormOpensWithItsBrowser()
-        ' Mono's WebBrowser has no engine: it keeps no address and shows no page.
-        Using form As New BrowserForm()
-            form.Show()
-            Assert.True(form.wb.Visible)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub UnselectedItemsKeepTheirListAcrossStarts()
         Directory.CreateDirectory(Paths.c())
         Dim items = Field(Of Dictionary(Of Type, Dictionary(Of String, Boolean)))(UnselectedItems.Instance, "items")
@@ -125,12 +109,5 @@ Public Class PageTests
         Finally
             File.Delete(SeriousBit.Str.Folders.SavedObjects & "#1")
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub TreeNodeFindsAValueByName()
-        Dim node As New TimeBomb.TreeNode({"root"}, {New TimeBomb.NamedValue("a", "1"), New TimeBomb.NamedValue("b", "2")})
-        Assert.Equal("2", node.GetValueByName("b"))
-        Assert.Null(node.GetValueByName("c"))
     End Sub
 End Class

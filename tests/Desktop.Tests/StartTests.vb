@@ -1,12 +1,7 @@
-Imports System.Reflection
 Imports DevExpress.XtraBars.Ribbon
 
 Public Class StartTests
     Inherits DesktopTest
-
-    Private Shared Function Field(Of T)(ByVal form As MainForm, ByVal name As String) As T
-        Return CType(GetType(MainForm).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), T)
-    End Function
 
     <Fact>
     Public Sub MainWindowBuildsFivePagesAndDocksTheFirstCommand()
