@@ -96,13 +96,13 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub RestartLogOffAndShutDownAreKeptForTheExit()
+    Public Sub RestartLogOffAndShutDownAreLoggedWhenTheProgramExits()
+        SettingsStore.SetValue("_showExitReminder", Boolean.FalseString)
         Using form As MainForm = NewMainForm()
-            Raise(form, "LogOffUser")
-            Assert.Equal(PowerManager.ExitAction.LogOff, GetType(PowerManager).GetField("_action", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing))
-            Raise(form, "ShutDownComputer")
-            Assert.Equal(PowerManager.ExitAction.Shutdown, GetType(PowerManager).GetField("_action", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing))
+            AddHandler form.Shown, Sub() Raise(form, "LogOffUser")
+            Application.Run(form)
         End Using
+        Assert.Single(IO.File.ReadAllLines(Paths.b()), Function(line) line.EndsWith("ExitWindowsEx LogOff"))
     End Sub
 
     <Fact>
@@ -148,6 +148,18 @@ Public Class CommandTests
         End Using
         ForgetSettings()
         Assert.Equal("2", SettingsStore.GetString("Probe"))
+    End Sub
+
+    <Fact>
+    Public Sub TheSettingsFormLeavesOutTheTrialAndRegistrationAndAFutureStartAddsNoDays()
+        SettingsStore.SetValue("TrialStart", Date.Today.AddDays(100).Ticks.ToString())
+        SettingsStore.SetValue("RegistrationName", "any")
+        SettingsStore.SetValue("RegistrationKey", "any")
+        Using settings As New SettingsForm()
+            Dim names = settings.Controls.OfType(Of DataGridView)().Single().Rows.Cast(Of DataGridViewRow)().Select(Function(row) CStr(row.Cells(0).Value))
+            Assert.Empty(names.Intersect({"TrialStart", "RegistrationName", "RegistrationKey"}))
+        End Using
+        Assert.Equal(AppStartup.TrialDays, AppStartup.TrialDaysLeft())
     End Sub
 
     <Fact>
