@@ -574,7 +574,7 @@ namespace Torrobex.UI
 			public const int WelcomePageFragment4 = 2131562561;
 			public const int WelcomePageFragment5 = 2131562562;
 			public const int scheme_chat = 2131562563;
-			public const int post_activity = 2131562564;
+			public const int post_activity = 2131562565;
 		}
 
 		public partial class Menu
