@@ -51,7 +51,9 @@ namespace Android.App
         public void SetContentView(int layoutResID) => ContentView = Activity.Inflate?.Invoke(Context, layoutResID);
         public void SetContentView(View view) => ContentView = view;
         public T FindViewById<T>(int id) where T : View => ContentView?.FindViewById(id) as T;
-        public void Show() => IsShowing = true;
+        // The dialogs shown, in order, for the host or a test to answer.
+        public static List<Dialog> Shown { get; } = new List<Dialog>();
+        public void Show() { IsShowing = true; lock (Shown) Shown.Add(this); }
         public void Dismiss() => IsShowing = false;
     }
 

@@ -1,0 +1,278 @@
+using System;
+using System.Collections.Generic;
+using System.Linq;
+using System.Threading.Tasks;
+using Acr.UserDialogs;
+using Android.App;
+using Android.Content;
+using Android.Views;
+using AndroidX.AppCompat.Widget;
+using AndroidX.ViewPager.Widget;
+using Org.Webrtc;
+using Torrobex.Auth;
+using Torrobex.Communication;
+using Torrobex.Data;
+using Torrobex.Json;
+using Torrobex.Resources.Strings;
+using Torrobex.Shared;
+using Torrobex.UI;
+using Xunit;
+
+namespace Torrobex.Tests
+{
+    /// <summary>
+    /// The jobs of the screens that the first commit left empty, and the offers it left without a
+    /// caller, each from the main screen through the host.
+    /// </summary>
+    [Collection("server")]
+    public class ScreenJobTests
+    {
+        private readonly ServerFixture server;
+
+        public ScreenJobTests(ServerFixture server)
+        {
+            this.server = server;
+        }
+
+        // A new install whose user signs in: the main screen, connected.
+        private async Task<MainActivity> MainScreen(string name)
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously(name);
+            var main = Host.WaitFor<MainActivity>();
+            Assert.NotNull(main);
+            // Announced to the server, as the sign-in does (once per connection).
+            Assert.True(await Globals.Client.HelloAsync(await AccountsDb.GetShortProfile(Globals.User.Id)));
+            return main;
+        }
+
+        // A further account on this device, online; friends both ways with the shown one.
+        private static async Task<UserInfo> Friend(string name)
+        {
+            UserInfo friend = new AuthHandlerFunctions().GetUserInfo(name, name + "@example.org", name + "@example.org", AuthProviders.Mail);
+            Assert.True(await AccountsDb.InsertOrUpdateAccount(friend, Globals.DeviceId, false, true));
+            Assert.True(await Globals.Client.HelloAsync(await AccountsDb.GetShortProfile(friend.Id)));
+            await FriendsDb.InsertFriends(Globals.User.Id, new() { new InviteProfile { Id = friend.Id, Name = name, Picture = "-" } }, true);
+            await FriendsDb.InsertFriends(friend.Id, new() { new InviteProfile { Id = Globals.User.Id, Name = Globals.User.Name, Picture = "-" } }, true);
+            return friend;
+        }
+
+        private static async Task<T> Until<T>(Func<Task<T>> probe)
+        {
+            for (int i = 0; i < 200; i++)
+            {
+                T value = await probe();
+                if (!Equals(value, default(T)))
+                    return value;
+                await Task.Delay(100);
+            }
+            throw new TimeoutException();
+        }
+
+        private static Task<DetailChat> Received(UserInfo to, string fromId, MessageType type) =>
+            Until(async () => (await MessagesDb.GetChatMessages(new ShortProfile { Id = to.Id }, new ShortProfile { Id = fromId }, false, false)).FirstOrDefault(m => m.Type == type));
+
+        // The button of the last bottom sheet shown whose text is given.
+        private static void ChooseInSheet(string text)
+        {
+            Assert.True(AppStart.Until(() => Dialog.Shown.OfType<BottomSheet>().LastOrDefault()?.IsShowing == true));
+            var main = Dialog.Shown.OfType<BottomSheet>().Last().FindViewById<ViewGroup>(Resource.Id.main);
+            var button = Enumerable.Range(0, main.ChildCount).Select(main.GetChildAt).OfType<AppCompatButton>().Single(b => b.Text == text);
+            Host.Post(() => button.PerformClick());
+        }
+
+        [Fact]
+        public async Task ForwardedMessageReachesTheChosenFriend()
+        {
+            var main = await MainScreen("Fay");
+            UserInfo fay = Globals.User;
+            UserInfo gus = await Friend("gus");
+            var item = new ForwardItem { TimeTicks = DateTime.UtcNow.Ticks, Type = MessageType.Text, Message = JsonHelper.ConvertToJson(new TextMessage { Text = "passed on", Links = new() }, false, false) };
+
+            // As a chat's forward action starts it, from another friend's chat.
+            Host.Post(() => new SelectFunctions().StartSelect(main, "another", new HashSet<ForwardItem> { item }));
+            var select = Host.WaitFor<SelectActivity>();
+            int shown = UserDialogs.Shown.Count;
+            Host.Post(() => select.OnClick(null, 0));
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<ConfirmConfig>().Any()));
+            UserDialogs.Shown.Skip(shown).OfType<ConfirmConfig>().First().OnAction(true);
+
+            Assert.NotNull(Host.WaitFor<ChatActivity>());
+            DetailChat received = await Received(gus, fay.Id, MessageType.Text);
+            Assert.Equal("passed on", ConversationHelper.GetMessage(received.Message).Text);
+        }
+
+        [Fact]
+        public async Task NewPostReachesAFollower()
+        {
+            var main = await MainScreen("Hal");
+            UserInfo hal = Globals.User;
+            UserInfo ivy = await Friend("ivy");
+            // Ivy follows Hal, and her profile has told him so.
+            Assert.True(await FriendsDb.FollowingFriend(new PeerUsers { UserId = ivy.Id, FriendId = hal.Id }, true));
+            DataManager.Instance.Connection.Execute("UPDATE FRIENDS SET ISFOLLOWING = 1 WHERE ID = ? AND FRIENDID = ?", hal.Id, ivy.Id);
+
+            Host.Post(() => new CommonFunctions(main).StartHomeActivity(main));
+            Assert.NotNull(Host.WaitFor<HomeActivity>());
+            AppStart.Click(Resource.Id.btnFab);
+            Assert.NotNull(Host.WaitFor<PostActivity>());
+            AppStart.Type(Resource.Id.edtPost, "Hello followers");
+            AppStart.Click(Resource.Id.btnSend);
+
+            Assert.NotNull(Host.WaitFor<HomeActivity>());
+            Assert.Contains("Hello followers", (await PostsDb.GetPosts(hal.Id, string.Empty, false, false, 10, 0)).Select(p => p.Post));
+            Assert.True(await Until(async () => (await PostsDb.GetPosts(ivy.Id, hal.Id, false, false, 10, 0)).Any(p => p.Post == "Hello followers")));
+        }
+
+        [Fact]
+        public async Task PickedPlaceGoesToTheFriendAsALocationMessage()
+        {
+            var main = await MainScreen("Jan");
+            UserInfo jan = Globals.User;
+            UserInfo kim = await Friend("kim");
+            // The user lets the app know where the device is.
+            AndroidX.Core.Content.ContextCompat.Granted.Add(Android.Manifest.Permission.AccessFineLocation);
+            Xamarin.Essentials.Geolocation.Current = new Xamarin.Essentials.Location(48.1, 11.5);
+
+            Host.Post(() => new CommonFunctions(main).StartChat(jan.Id, kim.Id));
+            Assert.NotNull(Host.WaitFor<ChatActivity>());
+            AppStart.Click(Resource.Id.btn_attachment);
+            ChooseInSheet(MenuResources.Location);
+
+            DetailChat received = await Received(kim, jan.Id, MessageType.Location);
+            var place = JsonHelper.ConvertToObject<GeoLocation>(received.Message);
+            Assert.Equal((48.1, 11.5), (place.Lat, place.Long));
+        }
+
+        /// <summary>
+        /// The call screen's part: its local stream, and what VideoHelper hands on.
+        /// </summary>
+        private sealed class CallScreen : IVideoListener, ICommListner
+        {
+            internal List<string> Events { get; } = new List<string>();
+            public MediaStream LocalStream { get; } = Globals.Client.Rtc.CreateStreams(false, null).Stream;
+            public bool IsActive => true;
+            public ShortProfile User { get; init; }
+            public ShortProfile Friend { get; init; }
+            public void OnAddRemoteStream(MediaStream remoteStream) { lock (Events) Events.Add($"stream {remoteStream.AudioTracks.Count}"); }
+            public void OnConnected() { lock (Events) Events.Add("connected"); }
+            public void OnCloseConnection() { lock (Events) Events.Add("closed"); }
+            public void OnIsInCall() { }
+            public void OnIsRejectedCall() { }
+            public void OnCallNotSupported(bool videoEnabled) { }
+            public void OnRemoveRemoteStream(MediaStream remoteStream, MediaStreamTrack track) { }
+            public void OnReconnect() { }
+            public void OnToggleRemoteVideo(bool videoEnabled) { }
+            public void OnConnectionChanged() { }
+            public void OnProfileReceived(ShortProfile profile) { }
+        }
+
+        [Fact]
+        public async Task CallBetweenTwoUsersConnectsAndBringsTheRemoteStream()
+        {
+            await MainScreen("Lou");
+            UserInfo lou = Globals.User;
+            UserInfo max = await Friend("max");
+            var screen = new CallScreen { User = new ShortProfile { Id = lou.Id }, Friend = new ShortProfile { Id = max.Id } };
+            CommHelper.Register(screen);
+            VideoHelper.Video = screen;
+            try
+            {
+                var call = await Globals.Client.CallUser(lou.Id, max.Id, PeerType.Media);
+
+                Assert.Equal(CallResult.Success, call.CallResult);
+                Assert.True(AppStart.Until(() => { lock (screen.Events) return screen.Events.Contains("connected") && screen.Events.Contains("stream 1"); }));
+                Globals.Client.Rtc.RemoveMediaPeer(new PeerUsers { UserId = max.Id, FriendId = lou.Id });
+                Assert.True(AppStart.Until(() => { lock (screen.Events) return screen.Events.Contains("closed"); }));
+            }
+            finally
+            {
+                VideoHelper.Video = null;
+                CommHelper.Unregister(screen);
+            }
+        }
+
+        [Fact]
+        public async Task UpdateCheckRecordsItsTimeAndReportsNoUpdate()
+        {
+            long before = DateTime.UtcNow.Ticks;
+            int shown = UserDialogs.Shown.Count;
+            var main = await MainScreen("Ned");
+
+            // Each screen's start checks once a day, silently.
+            Assert.InRange(await SettingsDb.GetGlobalLongValueAsync(SettingsDb.LASTUPDATECHECK), before, DateTime.UtcNow.Ticks);
+            Assert.DoesNotContain(UserDialogs.Shown.Skip(shown).OfType<AlertConfig>(), a => a.Message == GlobalResources.NoUpdateAvailable);
+
+            // Asked by hand, as the help page asks.
+            Host.Post(() => new UpdateManager(main, true).CheckForUpdates());
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().Any(a => a.Message == GlobalResources.NoUpdateAvailable)));
+        }
+
+        [Fact]
+        public async Task ChatsTabSubMenuMakesAGroupAndOpensItsChat()
+        {
+            var main = await MainScreen("Ola");
+            UserInfo ola = Globals.User;
+            await Friend("pia");
+            await Friend("quin");
+            var chats = Assert.IsType<ChatsFragment>(((MainAdapter)main.FindViewById<ViewPager>(Resource.Id.viewPager).Adapter).GetItem(2));
+            var menu = new Menu();
+            Host.Post(() =>
+            {
+                chats.Activity ??= main;
+                chats.OnCreate(null);
+                chats.OnCreateView(LayoutInflater.From(main), null, null);
+                chats.OnViewStateRestored(null);
+                chats.OnCreateOptionsMenu(menu, main.MenuInflater);
+                chats.OnOptionsItemSelected(menu.FindItem(Resource.Id.menu_more));
+            });
+            ChooseInSheet(MenuResources.NewGroup);
+
+            var group = Host.WaitFor<GroupActivity>();
+            Assert.NotNull(group);
+            AppStart.Type(Resource.Id.edtGroupname, "Team");
+            Assert.True(AppStart.Until(() => group.FindViewById<AndroidX.RecyclerView.Widget.RecyclerView>(Resource.Id.List).GetAdapter()?.ItemCount == 2));
+            Host.Post(() => { group.OnClick(null, 0); group.OnClick(null, 1); });
+            AppStart.Click(Resource.Id.btnAddGroup);
+
+            var chat = Host.WaitFor<ChatActivity>();
+            Assert.NotNull(chat);
+            var team = Assert.Single(await FriendsDb.GetFriendsOverview(ola.Id, true, false), f => f.IsGroup);
+            Assert.Equal(("Team", team.Id), (team.Name, chat.Intent.GetStringExtra(ActivityConsts.FRIENDID)));
+        }
+
+        [Fact]
+        public async Task InviteLinkOpensTheInviteAndItIsAccepted()
+        {
+            await MainScreen("Rex");
+            UserInfo rex = Globals.User;
+            UserInfo sam = new AuthHandlerFunctions().GetUserInfo("sam", "sam@example.org", "sam@example.org", AuthProviders.Mail);
+            Assert.True(await AccountsDb.InsertOrUpdateAccount(sam, Globals.DeviceId, false, true));
+            Assert.True(await Globals.Client.HelloAsync(await AccountsDb.GetShortProfile(sam.Id)));
+            InviteLink link = await Globals.Client.GetInviteLinkIDAndText(sam);
+
+            // The link opens the app: the launcher hands it on to the main screen.
+            Host.Stop();
+            Host.Start(typeof(ChaosApp).Assembly, new Intent(Intent.ActionView, Android.Net.Uri.Parse(link.LinkText.Substring(link.LinkText.IndexOf("https://"))))
+            {
+                Component = new ComponentName("", typeof(AuthActivity).FullName)
+            });
+            var main = Host.WaitFor<MainActivity>();
+            Assert.NotNull(main);
+            InviteFragment invite = null;
+            Assert.True(AppStart.Until(() => (invite = main.SupportFragmentManager.Fragments.OfType<InviteFragment>().FirstOrDefault()) != null));
+            Host.Post(() =>
+            {
+                invite.Activity ??= main;
+                var view = invite.OnCreateView(LayoutInflater.From(main), null, null);
+                invite.OnViewCreated(view, null);
+                view.FindViewById<AppCompatButton>(Resource.Id.btnInvite).PerformClick();
+            });
+
+            var invites = new InvitesHelper(null);
+            InviteProfile accepted = await Until(async () => (await invites.GetInvitesToHandle(sam.Id)).AcceptedInvites.SingleOrDefault());
+            Assert.Equal(rex.Id, accepted.Id);
+        }
+    }
+}
