@@ -1,11 +1,13 @@
 using System;
 using System.Collections.Generic;
 using System.Linq;
+using System.Text.RegularExpressions;
 using System.Threading.Tasks;
 using Acr.UserDialogs;
 using Android.App;
 using Android.Content;
 using Android.Views;
+using Android.Widget;
 using AndroidX.AppCompat.Widget;
 using AndroidX.ViewPager.Widget;
 using Org.Webrtc;
@@ -145,6 +147,26 @@ namespace Torrobex.Tests
             Assert.Equal((48.1, 11.5), (place.Lat, place.Long));
         }
 
+        [Fact]
+        public async Task CallBetweenTwoUsersConnects()
+        {
+            var main = await MainScreen("Uma");
+            UserInfo uma = Globals.User;
+            UserInfo vic = await Friend("vic");
+            AndroidX.Core.Content.ContextCompat.Granted.Add(Android.Manifest.Permission.RecordAudio);
+
+            // Uma calls; Vic, signed in on the same device, takes the call in the popup.
+            Host.Post(() => new CommonFunctions(main).StartCall(uma.Id, vic.Id, false));
+            Assert.NotNull(Host.WaitFor<CallPopup>());
+            AppStart.Click(Resource.Id.btnGetCall);
+
+            // Vic's call screen shows the call's running time once connected.
+            var answer = Host.WaitFor<MediaActivity>(m => m.Intent.GetStringExtra(ActivityConsts.USERID) == vic.Id);
+            Assert.NotNull(answer);
+            Assert.True(AppStart.Until(() => Regex.IsMatch(answer.FindViewById<TextView>(Resource.Id.lblCallState).Text ?? "", @"^\d\d:\d\d:\d\d$")));
+            Assert.Empty(Host.Errors);
+        }
+
         /// <summary>
         /// The call screen's part: its local stream, and what VideoHelper hands on.
         /// </summary>
@@ -168,8 +190,10 @@ namespace Torrobex.Tests
             public void OnProfileReceived(ShortProfile profile) { }
         }
 
+        // The media peers of both sides hand the call screen the other's stream, and a side that
+        // hangs up leaves the other closed.
         [Fact]
-        public async Task CallBetweenTwoUsersConnectsAndBringsTheRemoteStream()
+        public async Task MediaPeersHandOnTheRemoteStreamAndTheClose()
         {
             await MainScreen("Lou");
             UserInfo lou = Globals.User;
