@@ -81,7 +81,9 @@ namespace Android.App
         public void SetContentView(int layoutResID) => ContentView = Activity.Inflate?.Invoke(Context, layoutResID);
         public void SetContentView(View view) => ContentView = view;
         public T FindViewById<T>(int id) where T : View => ContentView?.FindViewById(id) as T;
-        public void Show() => IsShowing = true;
+        // The dialogs shown, in order, for the host or a test to answer.
+        public static List<Dialog> Shown { get; } = new List<Dialog>();
+        public void Show() { IsShowing = true; lock (Shown) Shown.Add(this); }
         public void Dismiss() => IsShowing = false;
     }
 
@@ -93,6 +95,7 @@ namespace Android.App
         public static Context Context { get; set; }
 
         readonly List<IActivityLifecycleCallbacks> callbacks = new List<IActivityLifecycleCallbacks>();
+        internal List<IActivityLifecycleCallbacks> Callbacks => callbacks;
 
         public Application() { Context ??= this; LayoutXml.Load(this); }
         protected Application(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { Context ??= this; LayoutXml.Load(this); }
@@ -114,7 +117,7 @@ namespace Android.App
         }
     }
 
-    public class Activity : ContextThemeWrapper
+    public partial class Activity : ContextThemeWrapper
     {
         public Activity() { }
         protected Activity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
@@ -140,9 +143,9 @@ namespace Android.App
         public virtual void OnConfigurationChanged(Android.Content.Res.Configuration newConfig) { }
         public virtual bool OnKeyUp(Keycode keyCode, KeyEvent e) => false;
         public virtual bool OnKeyDown(Keycode keyCode, KeyEvent e) => false;
-        public virtual void Finish() { IsFinishing = true; }
-        public void SetResult(Result resultCode) { }
-        public void SetResult(Result resultCode, Intent data) { }
+        public virtual void Finish() { IsFinishing = true; Host.Finished(this); }
+        public void SetResult(Result resultCode) => KeepResult(resultCode, null);
+        public void SetResult(Result resultCode, Intent data) => KeepResult(resultCode, data);
 
         // The content view; layouts set by id are built by the host's inflater when it has one.
         public View ContentView { get; private set; }
@@ -170,7 +173,7 @@ namespace Android.App
         public FragmentManager FragmentManager => fragmentManager ??= new FragmentManager(this);
         public void SetTaskDescription(ActivityManager.TaskDescription taskDescription) => TaskDescription = taskDescription;
         protected virtual void OnPostCreate(Bundle savedInstanceState) { }
-        public virtual void StartActivityForResult(Intent intent, int requestCode) => StartActivity(intent);
+        public virtual void StartActivityForResult(Intent intent, int requestCode) { lock (Started) Started.Add(intent); Host.StartActivity(this, intent, requestCode); }
         public void StartActivityForResult(Type activityType, int requestCode) => StartActivityForResult(new Intent(this, activityType), requestCode);
     }
 
@@ -201,7 +204,7 @@ namespace Android.App
         }
     }
 
-    public class Service : ContextWrapper
+    public partial class Service : ContextWrapper
     {
         public Service() { }
         protected Service(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
@@ -216,7 +219,7 @@ namespace Android.App
         public void StopForeground(StopForegroundFlags flags) => ForegroundNotification = null;
         public virtual IBinder OnBind(Intent intent) => null;
         public virtual StartCommandResult OnStartCommand(Intent intent, StartCommandFlags flags, int startId) => StartCommandResult.Sticky;
-        public void StopSelf() { }
+        public void StopSelf() => Host.Stopped(this);
     }
 
     [Flags]
@@ -295,8 +298,7 @@ namespace Android.App
     public sealed class PendingIntent : Java.Lang.Object
     {
         public Intent Intent { get; private set; }
-        Context context;
-        public static PendingIntent GetActivity(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent, context = context };
+        public static PendingIntent GetActivity(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
 
         // As in Android, a broadcast of the same request code, action and target is the same pending intent, now with this intent.
         static readonly List<(int requestCode, PendingIntent pending)> broadcasts = new List<(int, PendingIntent)>();
@@ -307,18 +309,8 @@ namespace Android.App
                 var (_, pending) = broadcasts.Find(b => b.requestCode == requestCode && b.pending.Intent.Action == intent.Action && b.pending.Intent.Component?.ClassName == intent.Component?.ClassName);
                 if (pending == null) broadcasts.Add((requestCode, pending = new PendingIntent()));
                 pending.Intent = intent;
-                pending.context = context;
                 return pending;
             }
-        }
-
-        // A broadcast goes to the receiver class its intent names (OnReceive); an activity is started.
-        public void Send()
-        {
-            if (!broadcasts.Exists(b => b.pending == this)) { context.StartActivity(Intent); return; }
-            foreach (var asm in AppDomain.CurrentDomain.GetAssemblies())
-                if (Intent.Component?.ClassName is string name && asm.GetType(name) is Type type && type.IsSubclassOf(typeof(BroadcastReceiver)))
-                    ((BroadcastReceiver)Activator.CreateInstance(type, true)).OnReceive(context, Intent);
         }
     }
 
@@ -380,38 +372,12 @@ namespace Android.App
         public interface IOnDateSetListener : IJavaObject { }
     }
 
-    // Holds the alarms set, by their pending intent; each one is sent at its time (wall clock for RTC, else time since start).
+    // Holds the alarms set, by their pending intent; the host fires each at its time.
     public class AlarmManager : Java.Lang.Object
     {
         public Dictionary<PendingIntent, long> Alarms { get; } = new Dictionary<PendingIntent, long>();
-        readonly Dictionary<PendingIntent, System.Threading.Timer> timers = new Dictionary<PendingIntent, System.Threading.Timer>();
-        public void SetExactAndAllowWhileIdle(AlarmType type, long triggerAtMillis, PendingIntent operation)
-        {
-            lock (Alarms)
-            {
-                Cancel(operation);
-                Alarms[operation] = triggerAtMillis;
-                long now = type == AlarmType.Rtc || type == AlarmType.RtcWakeup ? Java.Lang.JavaSystem.CurrentTimeMillis() : System.Environment.TickCount64;
-                timers[operation] = new System.Threading.Timer(_ => Fire(operation, triggerAtMillis), null, Math.Max(0, triggerAtMillis - now), System.Threading.Timeout.Infinite);
-            }
-        }
-        void Fire(PendingIntent operation, long triggerAtMillis)
-        {
-            lock (Alarms)
-            {
-                if (!Alarms.TryGetValue(operation, out var at) || at != triggerAtMillis) return;
-                Cancel(operation);
-            }
-            operation.Send();
-        }
-        public void Cancel(PendingIntent operation)
-        {
-            lock (Alarms)
-            {
-                Alarms.Remove(operation);
-                if (timers.Remove(operation, out var timer)) timer.Dispose();
-            }
-        }
+        public void SetExactAndAllowWhileIdle(AlarmType type, long triggerAtMillis, PendingIntent operation) { lock (Alarms) Alarms[operation] = triggerAtMillis; Host.SetAlarm(this, operation, triggerAtMillis); }
+        public void Cancel(PendingIntent operation) { lock (Alarms) Alarms.Remove(operation); }
     }
 
     public enum AlarmType { Rtc = 1, RtcWakeup = 0, ElapsedRealtime = 3, ElapsedRealtimeWakeup = 2 }

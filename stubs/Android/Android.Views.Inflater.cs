@@ -8,7 +8,7 @@ using Android.Content;
 namespace Android.Views
 {
     // Activity.Inflate's default: the layout id is named by the app's Resource.Layout, its file Resources/layout/<name>.xml
-    // gives the views (element names as in Android), android:id by Resource.Id, android:text with @string/ from values/strings.xml.
+    // gives the views (element names as in Android), android:id by Resource.Id, android:visibility, android:text with @string/ from values/strings.xml.
     public static class LayoutXml
     {
         static readonly XNamespace android = "http://schemas.android.com/apk/res/android";
@@ -113,6 +113,8 @@ namespace Android.Views
             var view = (View)Create(type, context);
             if (e.Attribute(android + "id") != null)
                 view.Id = Id(e);
+            if ((string)e.Attribute(android + "visibility") is string visibility)
+                view.Visibility = visibility == "gone" ? ViewStates.Gone : visibility == "invisible" ? ViewStates.Invisible : ViewStates.Visible;
             if (view is Android.Widget.TextView text && (string)e.Attribute(android + "text") is string t)
                 text.Text = t.StartsWith("@string/") ? File("values/strings.xml").Elements("string").First(s => (string)s.Attribute("name") == t[8..]).Value : t;
             if (view is ViewGroup group)
