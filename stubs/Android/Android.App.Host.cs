@@ -123,11 +123,16 @@ namespace Android.App
             if (queue == null || Resolve(intent, typeof(Activity)) is not Type type) return false;
             Post(() =>
             {
+                // ClearTop ends the activities above an instance that runs; a single-top one takes the intent, another is made anew.
                 if (intent.Flags.HasFlag(ActivityFlags.ClearTop) && Activities.LastOrDefault(a => a.GetType() == type) is Activity existing)
                 {
                     foreach (var above in Activities.SkipWhile(a => a != existing).Skip(1).Reverse()) above.PerformDestroy();
-                    existing.PerformNewIntent(intent);
-                    return;
+                    if (intent.Flags.HasFlag(ActivityFlags.SingleTop) || (type.GetCustomAttribute<ActivityAttribute>()?.LaunchMode ?? Android.Content.PM.LaunchMode.Multiple) != Android.Content.PM.LaunchMode.Multiple)
+                    {
+                        existing.PerformNewIntent(intent);
+                        return;
+                    }
+                    existing.PerformDestroy();
                 }
                 var activity = (Activity)Activator.CreateInstance(type, true);
                 activity.Intent = intent;
