@@ -73,17 +73,25 @@ namespace Android.App
         // Runs the action on the main thread, after what is queued before it.
         public static void Post(Action action)
         {
-            if (queue == null || Thread.CurrentThread == main) Run(action);
-            else queue.Add(action);
+            var q = queue;
+            if (q == null || Thread.CurrentThread == main) Run(action);
+            else Add(q, action);
+        }
+
+        // What is posted while the app stops is dropped, as Android drops it with the process.
+        static bool Add(BlockingCollection<Action> q, Action action)
+        {
+            try { q.Add(action); return true; }
+            catch (InvalidOperationException) { return false; }
         }
 
         // Waits until the main thread has run all that was queued (20 s at most).
         public static bool Idle()
         {
-            if (queue == null || Thread.CurrentThread == main) return true;
+            var q = queue;
+            if (q == null || Thread.CurrentThread == main) return true;
             using var done = new ManualResetEventSlim();
-            queue.Add(done.Set);
-            return done.Wait(20000);
+            return Add(q, done.Set) && done.Wait(20000);
         }
 
         // Waits until an activity of type T (that matches) runs on top and is resumed, and gives it (null after 20 s).
