@@ -396,7 +396,7 @@ namespace Torrobex.Communication
                     await Task.Delay(1000).ConfigureAwait(false);
                 }
 
-                foreach (var userId in acceptedUsers)
+                foreach (var userId in new List<string>(acceptedUsers))
                 {
                     var friendIds = await FriendsDb.GetMustConnectFriends(userId, false).ConfigureAwait(false);
                     foreach (var friendId in friendIds)
