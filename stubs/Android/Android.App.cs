@@ -13,9 +13,11 @@ namespace Android.App
         public Fragment() { }
         protected Fragment(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public Activity Activity { get; set; }
-        public virtual void OnCreate(Bundle savedInstanceState) { }
-        public virtual View OnCreateView(LayoutInflater inflater, ViewGroup container, Bundle savedInstanceState) => null;
-        public virtual void OnViewCreated(View view, Bundle savedInstanceState) { }
+        // A library fragment's Java class (a binding's) runs its own lifecycle bodies.
+        public virtual void OnCreate(Bundle savedInstanceState) => Java.Interop.JavaVM.Super(this, "onCreate", savedInstanceState);
+        public virtual View OnCreateView(LayoutInflater inflater, ViewGroup container, Bundle savedInstanceState)
+            => (View)Java.Interop.JavaVM.Super(this, "onCreateView", inflater, container, savedInstanceState);
+        public virtual void OnViewCreated(View view, Bundle savedInstanceState) => Java.Interop.JavaVM.Super(this, "onViewCreated", view, savedInstanceState);
     }
 
     // A dialog holds its content view and whether it is shown.

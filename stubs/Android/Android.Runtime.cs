@@ -1,4 +1,4 @@
-// Stand-in for Android.Runtime (Mono.Android's JNI layer): no JVM here, so JNI calls return defaults and hold no Java objects.
+// Stand-in for Android.Runtime (Mono.Android's JNI layer): JNIEnv's calls go to the Java objects that JavaVM holds.
 using System;
 using System.Collections.Generic;
 using Java.Interop;
@@ -22,8 +22,11 @@ namespace Android.Runtime
         | AttributeTargets.Field | AttributeTargets.Constructor, AllowMultiple = false)]
     public sealed class RegisterAttribute : Attribute
     {
-        public RegisterAttribute(string name) { }
-        public RegisterAttribute(string name, string signature, string connector) { }
+        public RegisterAttribute(string name) { Name = name; }
+        public RegisterAttribute(string name, string signature, string connector) { Name = name; Signature = signature; Connector = connector; }
+        public string Name { get; }
+        public string Signature { get; }
+        public string Connector { get; }
         public bool DoNotGenerateAcw { get; set; }
     }
 
@@ -35,7 +38,7 @@ namespace Android.Runtime
     // One JNI jvalue for the JNIEnv calls: the raw bits of a primitive or a reference handle.
     public struct JValue
     {
-        readonly long value;
+        internal readonly long value;
         public JValue(bool value) { this.value = value ? 1 : 0; }
         public JValue(int value) { this.value = value; }
         public JValue(float value) { this.value = BitConverter.SingleToInt32Bits(value); }
@@ -50,32 +53,48 @@ namespace Android.Runtime
 
     public static unsafe class JNIEnv
     {
-        public static string GetString(IntPtr value, JniHandleOwnership transfer) => null;
-        public static IntPtr NewString(string text) => IntPtr.Zero;
-        public static void DeleteLocalRef(IntPtr jobject) { }
+        public static string GetString(IntPtr value, JniHandleOwnership transfer)
+        {
+            var text = JavaVM.Deref(value)?.ToString();
+            if (transfer == JniHandleOwnership.TransferLocalRef)
+                JavaVM.Release(value);
+            return text;
+        }
+        public static IntPtr NewString(string text) => JavaVM.Ref(text);
+        public static void DeleteLocalRef(IntPtr jobject) => JavaVM.Release(jobject);
         public static void DeleteGlobalRef(IntPtr jobject) { }
         public static IntPtr NewGlobalRef(IntPtr jobject) => jobject;
-        public static IntPtr ToLocalJniHandle(IJavaObject value) => value == null ? IntPtr.Zero : value.Handle;
-        public static IntPtr NewArray<T>(T[] array) => IntPtr.Zero;
-        public static void CopyArray<T>(IntPtr src, T[] dest) { }
-        public static void CopyArray<T>(T[] src, IntPtr dest) { }
-        public static Array GetArray(IntPtr array_ptr, JniHandleOwnership transfer, Type element_type) => null;
-        public static IntPtr GetObjectClass(IntPtr jobject) => IntPtr.Zero;
-        public static IntPtr GetMethodID(IntPtr kls, string name, string signature) => IntPtr.Zero;
-        public static IntPtr CallObjectMethod(IntPtr jobject, IntPtr jmethod, JValue* parms) => IntPtr.Zero;
-        public static void CallVoidMethod(IntPtr jobject, IntPtr jmethod) { }
-        public static void CallVoidMethod(IntPtr jobject, IntPtr jmethod, JValue* parms) { }
-        // Nothing can be checked without a JVM; invokers built on a handle are taken as they are.
+        public static IntPtr ToLocalJniHandle(IJavaObject value) => JavaVM.Ref(value);
+        // A Java array is a copy of the managed one.
+        public static IntPtr NewArray<T>(T[] array) => JavaVM.Ref(array?.Clone());
+        public static void CopyArray<T>(IntPtr src, T[] dest) => Array.Copy((Array)JavaVM.Deref(src), dest, dest.Length);
+        public static void CopyArray<T>(T[] src, IntPtr dest) => Array.Copy(src, (Array)JavaVM.Deref(dest), src.Length);
+        public static Array GetArray(IntPtr array_ptr, JniHandleOwnership transfer, Type element_type)
+        {
+            var array = JavaVM.ToArray(JavaVM.Deref(array_ptr), element_type);
+            if (transfer == JniHandleOwnership.TransferLocalRef)
+                JavaVM.Release(array_ptr);
+            return array;
+        }
+        public static IntPtr GetObjectClass(IntPtr jobject) => JavaVM.Ref(JavaVM.Deref(jobject)?.GetType());
+        // A method id names the method: "name.signature".
+        public static IntPtr GetMethodID(IntPtr kls, string name, string signature) => JavaVM.Ref(name + "." + signature);
+        public static IntPtr CallObjectMethod(IntPtr jobject, IntPtr jmethod, JValue* parms) => JavaVM.Ref(Call(jobject, jmethod, parms));
+        public static void CallVoidMethod(IntPtr jobject, IntPtr jmethod) => Call(jobject, jmethod, null);
+        public static void CallVoidMethod(IntPtr jobject, IntPtr jmethod, JValue* parms) => Call(jobject, jmethod, parms);
+        static object Call(IntPtr jobject, IntPtr jmethod, JValue* parms) => JavaVM.Invoke(JavaVM.Deref(jobject), null, (string)JavaVM.Deref(jmethod), (long*)parms);
+        // Nothing is checked; invokers built on a handle are taken as they are.
         public static bool IsInstanceOf(IntPtr obj, IntPtr clazz) => true;
-        public static string GetClassNameFromInstance(IntPtr jobject) => null;
-        public static IntPtr StartCreateInstance(string jniClassName, string signature) => IntPtr.Zero;
+        public static string GetClassNameFromInstance(IntPtr jobject) => JavaVM.Deref(jobject)?.GetType().FullName;
+        // A Java callable wrapper (a listener implementor): the managed peer is its own Java object.
+        public static IntPtr StartCreateInstance(string jniClassName, string signature) => JavaVM.NewHandle();
         public static void FinishCreateInstance(IntPtr instance, string signature) { }
     }
 
     // A Java list peer; here a plain managed list.
     public class JavaList<T> : List<T>
     {
-        public static IList<T> FromJniHandle(IntPtr handle, JniHandleOwnership transfer) => null;
+        public static IList<T> FromJniHandle(IntPtr handle, JniHandleOwnership transfer) => (T[])JavaVM.ToArray(JavaVM.Deref(handle), typeof(T));
         public static IntPtr ToLocalJniHandle(IList<T> items) => IntPtr.Zero;
     }
 

@@ -1,6 +1,7 @@
-// Stand-in for Java.Interop, the JNI peer plumbing of the Android runtime: no JVM here, so calls return defaults.
+// Stand-in for Java.Interop, the JNI peer plumbing of the Android runtime: no JVM here, so JNI calls go to C# stand-ins of the Java classes (JavaVM).
 using System;
 using System.Collections.Generic;
+using Android.Runtime;
 
 namespace Java.Interop
 {
@@ -8,13 +9,14 @@ namespace Java.Interop
 
     public struct JniObjectReference
     {
+        public JniObjectReference(IntPtr handle) { Handle = handle; }
         public IntPtr Handle { get; }
     }
 
     // One JNI jvalue: the raw bits of a primitive or a reference handle.
     public struct JniArgumentValue
     {
-        readonly long value;
+        internal readonly long value;
         public JniArgumentValue(bool value) { this.value = value ? 1 : 0; }
         public JniArgumentValue(int value) { this.value = value; }
         public JniArgumentValue(float value) { this.value = BitConverter.SingleToInt32Bits(value); }
@@ -38,43 +40,57 @@ namespace Java.Interop
         public JniPeerMembers(string jniPeerTypeName, Type managedPeerType)
         {
             ManagedPeerType = managedPeerType;
+            JavaVM.Bindings.Add((jniPeerTypeName, managedPeerType));
+            InstanceMethods = new JniInstanceMethods(jniPeerTypeName);
+            StaticMethods = new JniStaticMethods(jniPeerTypeName);
+            StaticFields = new JniStaticFields(jniPeerTypeName);
         }
 
         public Type ManagedPeerType { get; }
         public JniType JniPeerType { get; } = new JniType();
-        public JniInstanceMethods InstanceMethods { get; } = new JniInstanceMethods();
-        public JniStaticMethods StaticMethods { get; } = new JniStaticMethods();
-        public JniStaticFields StaticFields { get; } = new JniStaticFields();
+        public JniInstanceMethods InstanceMethods { get; }
+        public JniStaticMethods StaticMethods { get; }
+        public JniStaticFields StaticFields { get; }
 
+        // Each call goes to the member of that Java name and signature on the Java object behind the peer (JavaVM).
         public sealed unsafe class JniInstanceMethods
         {
-            public JniObjectReference StartCreateInstance(string constructorSignature, Type declaringType, JniArgumentValue* parameters) => default;
+            readonly string type;
+            internal JniInstanceMethods(string type) { this.type = type; }
+            object Call(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters)
+                => JavaVM.Invoke(JavaVM.Deref(((IJavaObject)self).Handle), null, encodedMember, (long*)parameters);
+            public JniObjectReference StartCreateInstance(string constructorSignature, Type declaringType, JniArgumentValue* parameters)
+                => new JniObjectReference(JavaVM.New(type, constructorSignature, (long*)parameters));
             public void FinishCreateInstance(string constructorSignature, IJavaPeerable self, JniArgumentValue* parameters) { }
-            public char InvokeAbstractCharMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => default;
-            public int InvokeAbstractInt32Method(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => default;
-            public JniObjectReference InvokeAbstractObjectMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => default;
-            public void InvokeAbstractVoidMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) { }
-            public bool InvokeVirtualBooleanMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => default;
-            public int InvokeVirtualInt32Method(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => default;
-            public long InvokeVirtualInt64Method(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => default;
-            public JniObjectReference InvokeVirtualObjectMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => default;
-            public float InvokeVirtualSingleMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => default;
-            public void InvokeVirtualVoidMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) { }
+            public char InvokeAbstractCharMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => (char)Call(encodedMember, self, parameters);
+            public int InvokeAbstractInt32Method(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => (int)Call(encodedMember, self, parameters);
+            public JniObjectReference InvokeAbstractObjectMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => new JniObjectReference(JavaVM.Ref(Call(encodedMember, self, parameters)));
+            public void InvokeAbstractVoidMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => Call(encodedMember, self, parameters);
+            public bool InvokeVirtualBooleanMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => (bool)Call(encodedMember, self, parameters);
+            public int InvokeVirtualInt32Method(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => (int)Call(encodedMember, self, parameters);
+            public long InvokeVirtualInt64Method(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => (long)Call(encodedMember, self, parameters);
+            public JniObjectReference InvokeVirtualObjectMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => new JniObjectReference(JavaVM.Ref(Call(encodedMember, self, parameters)));
+            public float InvokeVirtualSingleMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => (float)Call(encodedMember, self, parameters);
+            public void InvokeVirtualVoidMethod(string encodedMember, IJavaPeerable self, JniArgumentValue* parameters) => Call(encodedMember, self, parameters);
         }
 
         public sealed unsafe class JniStaticMethods
         {
-            public int InvokeInt32Method(string encodedMember, JniArgumentValue* parameters) => default;
-            public JniObjectReference InvokeObjectMethod(string encodedMember, JniArgumentValue* parameters) => default;
-            public void InvokeVoidMethod(string encodedMember, JniArgumentValue* parameters) { }
+            readonly string type;
+            internal JniStaticMethods(string type) { this.type = type; }
+            public int InvokeInt32Method(string encodedMember, JniArgumentValue* parameters) => (int)JavaVM.Invoke(null, type, encodedMember, (long*)parameters);
+            public JniObjectReference InvokeObjectMethod(string encodedMember, JniArgumentValue* parameters) => new JniObjectReference(JavaVM.Ref(JavaVM.Invoke(null, type, encodedMember, (long*)parameters)));
+            public void InvokeVoidMethod(string encodedMember, JniArgumentValue* parameters) => JavaVM.Invoke(null, type, encodedMember, (long*)parameters);
         }
 
-        // Static fields written from managed code keep their value for later reads.
+        // Static fields are those of the Java class; one it lacks keeps a value written from managed code for later reads.
         public sealed class JniStaticFields
         {
+            readonly string type;
             readonly Dictionary<string, int> ints = new Dictionary<string, int>();
-            public JniObjectReference GetObjectValue(string encodedMember) => default;
-            public int GetInt32Value(string encodedMember) => ints.TryGetValue(encodedMember, out var v) ? v : 0;
+            internal JniStaticFields(string type) { this.type = type; }
+            public JniObjectReference GetObjectValue(string encodedMember) => new JniObjectReference(JavaVM.Ref(JavaVM.GetField(type, encodedMember)));
+            public int GetInt32Value(string encodedMember) => ints.TryGetValue(encodedMember, out var v) ? v : JavaVM.GetField(type, encodedMember) is int i ? i : 0;
             public void SetValue(string encodedMember, int value) { ints[encodedMember] = value; }
         }
     }

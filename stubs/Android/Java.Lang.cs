@@ -1,4 +1,4 @@
-// Stand-in for Java.Lang (java.lang peers of Mono.Android): a peer holds a handle; without a JVM it stays zero.
+// Stand-in for Java.Lang (java.lang peers of Mono.Android): a peer holds a handle, which names its Java object (JavaVM).
 using System;
 using System.Collections.Generic;
 using Android.Runtime;
@@ -10,7 +10,8 @@ namespace Java.Lang
     {
         static readonly Dictionary<IntPtr, WeakReference<Object>> peers = new Dictionary<IntPtr, WeakReference<Object>>();
 
-        public Object() { }
+        // A managed object made here is its own Java object, as its Java callable wrapper would be.
+        public Object() { SetHandle(JavaVM.NewHandle(), JniHandleOwnership.TransferLocalRef); }
 
         public Object(IntPtr handle, JniHandleOwnership transfer)
         {
@@ -52,13 +53,30 @@ namespace Java.Lang
                     peers[value] = new WeakReference<Object>(this);
         }
 
-        // Returns the live peer registered for a handle; no Java object can be wrapped anew here.
-        public static T GetObject<T>(IntPtr handle, JniHandleOwnership transfer) where T : class, IJavaObject
+        internal void Attach(IntPtr handle) => SetHandle(handle, JniHandleOwnership.TransferLocalRef);
+
+        internal static Object PeerOf(IntPtr handle)
         {
-            if (handle == IntPtr.Zero)
-                return null;
             lock (peers)
-                return peers.TryGetValue(handle, out var peer) && peer.TryGetTarget(out var target) ? target as T : null;
+                return peers.TryGetValue(handle, out var peer) && peer.TryGetTarget(out var target) ? target : null;
+        }
+
+        // The live peer of a handle, or the Java object itself if it is one of that type, or else a new peer of that type
+        // (its invoker for an interface or abstract class) on the handle.
+        public static T GetObject<T>(IntPtr handle, JniHandleOwnership transfer) where T : class, IJavaObject
+            => (T)GetObject(handle, typeof(T));
+
+        internal static IJavaObject GetObject(IntPtr handle, Type type)
+        {
+            if (PeerOf(handle) is Object peer && type.IsInstanceOfType(peer))
+                return peer;
+            var java = JavaVM.Deref(handle);
+            if (java == null || type.IsInstanceOfType(java))
+                return (IJavaObject)java;
+            if (type.IsInterface || type.IsAbstract)
+                type = type.Assembly.GetType(type.FullName + "Invoker", true);
+            return (IJavaObject)Activator.CreateInstance(type, System.Reflection.BindingFlags.Public | System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance,
+                null, new object[] { handle, JniHandleOwnership.DoNotTransfer }, null);
         }
 
         public static T GetObject<T>(IntPtr jnienv, IntPtr handle, JniHandleOwnership transfer) where T : class, IJavaObject
@@ -83,6 +101,8 @@ namespace Java.Lang
     public abstract class Enum : Object
     {
         protected Enum(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
+        public unsafe string Name() => (string)JavaVM.Invoke(JavaVM.Deref(Handle), null, "name.()Ljava/lang/String;", null);
+        public unsafe int Ordinal() => (int)JavaVM.Invoke(JavaVM.Deref(Handle), null, "ordinal.()I", null);
     }
 
     public interface IComparable : IJavaObject { }
@@ -139,6 +159,16 @@ namespace Java.Lang
     }
 
     public class NoSuchFieldException : Exception { }
+
+    // Errors of the Java side: a class or member that its stand-in lacks.
+    public class Error : Throwable
+    {
+        public Error(string message) : base(message) { }
+    }
+
+    public class NoClassDefFoundError : Error { public NoClassDefFoundError(string message) : base(message) { } }
+    public class NoSuchMethodError : Error { public NoSuchMethodError(string message) : base(message) { } }
+    public class NoSuchFieldError : Error { public NoSuchFieldError(string message) : base(message) { } }
     public class NoSuchMethodException : Exception { }
 
     public sealed class Boolean : Object
