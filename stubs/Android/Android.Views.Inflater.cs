@@ -75,7 +75,7 @@ namespace Android.Views
         }
 
         // PreferenceFragmentCompat's default: Resources/xml/<name>.xml, each element the AndroidX.Preference (or app) type of its name
-        // with its android:key and android:fragment, groups holding their children.
+        // with its android:key and android:fragment, an <intent> child as its Intent, groups holding their children.
         public static void InflatePreferences(AndroidX.Preference.PreferenceFragmentCompat fragment, int xmlId, string rootKey)
         {
             Load(fragment.Context);
@@ -90,7 +90,8 @@ namespace Android.Views
             p.Key = (string)e.Attribute(android + "key");
             p.Fragment = (string)e.Attribute(android + "fragment");
             foreach (var child in e.Elements())
-                ((AndroidX.Preference.PreferenceGroup)p).AddPreference(Preference(context, child));
+                if (child.Name.LocalName == "intent") p.Intent = new Intent((string)child.Attribute(android + "action"));
+                else ((AndroidX.Preference.PreferenceGroup)p).AddPreference(Preference(context, child));
             return p;
         }
 
@@ -102,6 +103,8 @@ namespace Android.Views
             var view = (View)Create(type, context);
             if (e.Attribute(android + "id") != null)
                 view.Id = Id(e);
+            if ((string)e.Attribute(android + "visibility") is string visibility)
+                view.Visibility = visibility == "gone" ? ViewStates.Gone : visibility == "invisible" ? ViewStates.Invisible : ViewStates.Visible;
             if (view is Android.Widget.TextView text && (string)e.Attribute(android + "text") is string t)
                 text.Text = t.StartsWith("@string/") ? File("values/strings.xml").Elements("string").First(s => (string)s.Attribute("name") == t[8..]).Value : t;
             if (view is ViewGroup group)

@@ -113,46 +113,28 @@ namespace Torrobex.UI
 			public const int accountName = 2131365888;
 			public const int action_add = 2131365889;
 			public const int action_audio = 2131365890;
-			public const int action_camera = 2131365891;
-			public const int action_chat = 2131365892;
 			public const int action_copy = 2131365893;
 			public const int action_create_shortcut = 2131365894;
 			public const int action_delete = 2131365895;
-			public const int action_description = 2131365896;
 			public const int action_edit = 2131365897;
-			public const int action_edit_chat = 2131365898;
 			public const int action_edit_friend = 2131365899;
 			public const int action_edit_group = 2131365900;
-			public const int action_flash = 2131365901;
 			public const int action_forward = 2131365902;
 			public const int action_galerry = 2131365903;
-			public const int action_leave = 2131365904;
 			public const int action_leave_group = 2131365905;
 			public const int action_open_list = 2131365906;
-			public const int action_profile = 2131365907;
 			public const int action_quote = 2131365908;
-			public const int action_refresh = 2131365909;
-			public const int action_reply = 2131365910;
-			public const int action_save = 2131365911;
 			public const int action_save_as = 2131365912;
 			public const int action_search = 2131365913;
 			public const int action_settings = 2131365914;
 			public const int action_share = 2131365915;
-			public const int action_shortcut = 2131365916;
 			public const int action_show_profile = 2131365917;
-			public const int action_useroptions = 2131365918;
-			public const int action_video = 2131365919;
 			public const int active = 2131365920;
-			public const int add = 2131365921;
 			public const int address = 2131365922;
 			public const int anonButton = 2131365923;
 			public const int anonContainer = 2131365924;
 			public const int appBar = 2131365925;
-			public const int audio_bluetooth = 2131365926;
 			public const int audio_container = 2131365927;
-			public const int audio_headset = 2131365928;
-			public const int audio_receiver = 2131365929;
-			public const int audio_speaker = 2131365930;
 			public const int authLayout = 2131365931;
 			public const int background = 2131365932;
 			public const int BadgeText = 2131365933;
@@ -221,7 +203,6 @@ namespace Torrobex.UI
 			public const int ctStatusItem = 2131365996;
 			public const int ctWarnings = 2131365997;
 			public const int ctWebContainer = 2131365998;
-			public const int delete = 2131365999;
 			public const int distance = 2131366000;
 			public const int divider = 2131366001;
 			public const int dot_indicator = 2131366002;
@@ -397,8 +378,6 @@ namespace Torrobex.UI
 			public const int MapView = 2131366172;
 			public const int mDone = 2131366173;
 			public const int mediaLayout = 2131366174;
-			public const int menu_actions_delete = 2131366175;
-			public const int menu_album = 2131366176;
 			public const int menu_audio_bluetooth = 2131366177;
 			public const int menu_audio_headset = 2131366178;
 			public const int menu_audio_internal = 2131366179;
@@ -406,8 +385,6 @@ namespace Torrobex.UI
 			public const int menu_camera_direction = 2131366181;
 			public const int menu_chat = 2131366182;
 			public const int menu_delete = 2131366183;
-			public const int Menu_Delete = 2131366184;
-			public const int menu_desktops_add = 2131366185;
 			public const int menu_edit_name = 2131366186;
 			public const int menu_forward = 2131366187;
 			public const int menu_home = 2131366188;
@@ -415,8 +392,6 @@ namespace Torrobex.UI
 			public const int menu_page = 2131366190;
 			public const int menu_scan__flash = 2131366191;
 			public const int menu_scan__share = 2131366192;
-			public const int menu_selected = 2131366193;
-			public const int menu_status = 2131366194;
 			public const int message = 2131366195;
 			public const int messagebar = 2131366196;
 			public const int messages_list = 2131366197;
@@ -425,7 +400,6 @@ namespace Torrobex.UI
 			public const int mSelect = 2131366200;
 			public const int my_qrcode = 2131366201;
 			public const int name = 2131366202;
-			public const int nav_delete = 2131366203;
 			public const int nav_profile = 2131366204;
 			public const int nav_settings = 2131366205;
 			public const int NearbyView = 2131366206;
@@ -526,8 +500,13 @@ namespace Torrobex.UI
 
 		public partial class Layout
 		{
+			// The posts rows, which PostsAdapter names by number.
+			public const int post_card = 2131558583;
+			public const int post_row = 2131558584;
+			public const int post_raw = 2131558559;
 			public const int about = 2131562496;
 			public const int about_layout_activity = 2131562497;
+			public const int auth = 2131562564;
 			public const int AccountLayout = 2131562498;
 			public const int activity_call = 2131562499;
 			public const int activity_video = 2131562500;
