@@ -54,7 +54,9 @@ namespace Android.Views
 
         static string Named(string kind, int id) => Fields(kind).FirstOrDefault(f => f.IsLiteral && (int)f.GetValue(null) == id)?.Name;
 
-        static int Id(XElement e) => ((string)e.Attribute(android + "id"))?.Split('/') is [_, var id] ? (int)resource.GetNestedType("Id").GetField(id, Any).GetValue(null) : 0;
+        // An id written as a number (a view the code finds by a bare number) is that number.
+        static int Id(XElement e) => ((string)e.Attribute(android + "id"))?.Split('/') is [_, var id]
+            ? int.TryParse(id, out var number) ? number : (int)resource.GetNestedType("Id").GetField(id, Any).GetValue(null) : 0;
 
         static object Create(Type type, Context context) => type.GetConstructor(Any, null, new[] { typeof(Context) }, null) is ConstructorInfo ctor ? ctor.Invoke(new object[] { context })
             : type.GetConstructor(Any, null, new[] { typeof(Context), typeof(Android.Util.IAttributeSet) }, null).Invoke(new object[] { context, null });
