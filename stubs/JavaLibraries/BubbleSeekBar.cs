@@ -10,9 +10,9 @@ namespace Com.XW.Repo
     // Sets a bar's range and progress at Build.
     public class BubbleConfigBuilder : Java.Lang.Object
     {
-        readonly com.xw.repo.BubbleSeekBar bar;
+        readonly JavaSide.com.xw.repo.BubbleSeekBar bar;
         float min, max, progress;
-        internal BubbleConfigBuilder(com.xw.repo.BubbleSeekBar bar) { this.bar = bar; min = bar.getMin(); max = bar.getMax(); progress = bar.getProgressFloat(); }
+        internal BubbleConfigBuilder(JavaSide.com.xw.repo.BubbleSeekBar bar) { this.bar = bar; min = bar.getMin(); max = bar.getMax(); progress = bar.getProgressFloat(); }
         public BubbleConfigBuilder Min(float min) { this.min = min; return this; }
         public BubbleConfigBuilder Max(float max) { this.max = max; return this; }
         public BubbleConfigBuilder Progress(float progress) { this.progress = progress; return this; }
@@ -20,7 +20,7 @@ namespace Com.XW.Repo
     }
 }
 
-namespace com.xw.repo
+namespace JavaSide.com.xw.repo
 {
     [JavaClass("com/xw/repo/BubbleSeekBar")]
     public class BubbleSeekBar

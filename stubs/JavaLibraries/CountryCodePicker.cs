@@ -6,7 +6,7 @@ using Android.Util;
 using Java.Interop;
 using PhoneNumbers;
 
-namespace com.teldaro
+namespace JavaSide.com.teldaro
 {
     [JavaClass("com/teldaro/CountryCodePicker")]
     public class CountryCodePicker

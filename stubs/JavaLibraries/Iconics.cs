@@ -33,7 +33,7 @@ namespace Com.Elretia.Iconics
     }
 }
 
-namespace com.elretia.iconics.typeface
+namespace JavaSide.com.elretia.iconics.typeface
 {
     // An icon font's icon, a constant of the font's Java enum: its name and its glyph. The constants are the fields that the
     // binding declares; the font file that maps them to glyphs can't be had, so the glyphs are the private use area's code

@@ -66,7 +66,7 @@ namespace Com.Bellaren.Pdfium.Util
     }
 }
 
-namespace com.bellaren.pdfium
+namespace JavaSide.com.bellaren.pdfium
 {
     using Com.Bellaren.Pdfium;
 

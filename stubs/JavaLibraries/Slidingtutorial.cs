@@ -61,7 +61,7 @@ namespace Com.Priletor.Slidingtutorial
     }
 }
 
-namespace com.priletor.slidingtutorial
+namespace JavaSide.com.priletor.slidingtutorial
 {
     using IndicatorOptions = Com.Priletor.Slidingtutorial.IndicatorOptions;
 

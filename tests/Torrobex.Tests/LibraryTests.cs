@@ -1,5 +1,11 @@
 using System.Linq;
 using Android.App;
+using Com.XW.Repo;
+using Torrobex.Auth;
+using Torrobex.Communication;
+using Torrobex.Data;
+using Torrobex.Json;
+using Torrobex.Shared;
 using Android.Content;
 using Android.Views;
 using Android.Widget;
@@ -45,6 +51,37 @@ namespace Torrobex.Tests
             Host.Post(() => next.PerformClick());
             Assert.True(AppStart.Until(() => !Host.Activities.Contains(welcome)));
             Assert.Equal(Result.Ok, welcome.ResultCode);
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void SelfDestructTimeSetOnTheSeekBarGoesWithTheMessage()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Cleo");
+            var main = Host.WaitFor<MainActivity>();
+            UserInfo cleo = Globals.User;
+            // A friend signed in on this device too (the app allows several accounts); both announced to the server.
+            UserInfo dan = new AuthHandlerFunctions().GetUserInfo("dan", "dan@example.org", "dan@example.org", AuthProviders.Mail);
+            Assert.True(AccountsDb.InsertOrUpdateAccount(dan, Globals.DeviceId, true, false).Result);
+            foreach (var user in new[] { cleo, dan })
+                Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(user.Id).Result).Result);
+            FriendsDb.InsertFriends(cleo.Id, new() { new InviteProfile { Id = dan.Id, Name = "dan", Picture = "-" } }, true).Wait();
+            FriendsDb.InsertFriends(dan.Id, new() { new InviteProfile { Id = cleo.Id, Name = "Cleo", Picture = "-" } }, true).Wait();
+
+            Host.Post(() => new CommonFunctions(main).StartChat(cleo.Id, dan.Id));
+            var chat = Host.WaitFor<ChatActivity>();
+            Host.Post(() =>
+            {
+                chat.FindViewById<BubbleSeekBar>(Resource.Id.seek_lifetime).SetProgress(30);
+                chat.FindViewById<EditText>(Resource.Id.edt_chat).Text = "gone in 30";
+                chat.FindViewById(Resource.Id.btn_send).PerformClick();
+            });
+
+            DetailChat received = null;
+            Assert.True(AppStart.Until(() => (received = MessagesDb.GetChatMessages(new ShortProfile { Id = dan.Id }, new ShortProfile { Id = cleo.Id }, false, false).Result.SingleOrDefault()) != null));
+            Assert.Equal(("gone in 30", 30), (ConversationHelper.GetMessage(received.Message).Text, received.Lifetime));
             Assert.Empty(Host.Errors);
         }
     }
