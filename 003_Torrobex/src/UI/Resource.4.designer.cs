@@ -496,6 +496,9 @@ namespace Torrobex.UI
 			public const int vwTDividerWarnings = 2131366297;
 			public const int webContainer = 2131366298;
 			public const int webViewMap = 2131366299;
+			public const int edtPost = 2131366300;
+			// The bottom sheet's title, which BottomSheet finds by this number.
+			public const int sheet_title = 2131362624;
 		}
 
 		public partial class Layout
@@ -573,6 +576,7 @@ namespace Torrobex.UI
 			public const int WelcomePageFragment4 = 2131562561;
 			public const int WelcomePageFragment5 = 2131562562;
 			public const int scheme_chat = 2131562563;
+			public const int post_activity = 2131562565;
 		}
 
 		public partial class Menu
