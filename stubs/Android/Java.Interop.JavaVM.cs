@@ -136,7 +136,7 @@ namespace Java.Interop
             lock (Bindings)
                 return Bindings.Where(b => b.Name == type)
                     .SelectMany(b => b.Type.GetProperties(BindingFlags.Public | BindingFlags.NonPublic | BindingFlags.Static | BindingFlags.DeclaredOnly))
-                    .Select(p => p.GetCustomAttribute<RegisterAttribute>()).Where(a => a != null && a.Signature == null)
+                    .Select(p => p.GetCustomAttribute<RegisterAttribute>() ?? p.GetMethod?.GetCustomAttribute<RegisterAttribute>()).Where(a => a != null && a.Signature == null)
                     .Select(a => a.Name).Distinct().OrderBy(n => n, StringComparer.Ordinal).ToArray();
         }
 
