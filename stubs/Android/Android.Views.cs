@@ -15,7 +15,12 @@ namespace Android.Views
 
         public Context Context { get; }
         public int Id { get; set; }
-        public ViewStates Visibility { get; set; }
+        ViewStates visibility;
+        public ViewStates Visibility { get => visibility; set { visibility = value; if (value != ViewStates.Gone) Shown(); } }
+        // Not gone, nor inside a gone view: Android measures and lays out only such views.
+        internal bool IsLaidOut => visibility != ViewStates.Gone && (Parent == null || Parent.IsLaidOut);
+        // Lists inside that waited to be shown lay out their rows now.
+        internal virtual void Shown() { }
         public bool Enabled { get; set; } = true;
         public Java.Lang.Object Tag { get; set; }
         public ViewGroup Parent { get; internal set; }
@@ -241,16 +246,18 @@ namespace Android.Views
 
     public sealed class MotionEvent : Java.Lang.Object
     {
-        MotionEvent(MotionEventActions action, float x, float y) { ActionMasked = action; this.x = x; this.y = y; }
+        MotionEvent(long downTime, long eventTime, MotionEventActions action, float x, float y) { DownTime = downTime; EventTime = eventTime; ActionMasked = action; this.x = x; this.y = y; }
         float x, y;
+        public long DownTime { get; }
+        public long EventTime { get; }
         public MotionEventActions ActionMasked { get; private set; }
         public MotionEventActions Action { get => ActionMasked; set => ActionMasked = value; }
         public void Recycle() { }
         public float GetX() => x;
         public float GetY() => y;
         public void OffsetLocation(float deltaX, float deltaY) { x += deltaX; y += deltaY; }
-        public static MotionEvent Obtain(long downTime, long eventTime, MotionEventActions action, float x, float y, MetaKeyStates metaState) => new MotionEvent(action, x, y);
-        public static MotionEvent Obtain(MotionEvent other) => new MotionEvent(other.ActionMasked, other.x, other.y);
+        public static MotionEvent Obtain(long downTime, long eventTime, MotionEventActions action, float x, float y, MetaKeyStates metaState) => new MotionEvent(downTime, eventTime, action, x, y);
+        public static MotionEvent Obtain(MotionEvent other) => new MotionEvent(other.DownTime, other.EventTime, other.ActionMasked, other.x, other.y);
     }
 
     public enum MotionEventActions { Down = 0, Up = 1, Move = 2, Cancel = 3, Outside = 4, PointerDown = 5, PointerUp = 6 }
@@ -266,7 +273,15 @@ namespace Android.Views
 
     public class GestureDetector : Java.Lang.Object
     {
-        public interface IOnGestureListener : IJavaObject { }
+        public interface IOnGestureListener : IJavaObject
+        {
+            bool OnDown(MotionEvent e);
+            bool OnFling(MotionEvent e1, MotionEvent e2, float velocityX, float velocityY);
+            void OnLongPress(MotionEvent e);
+            bool OnScroll(MotionEvent e1, MotionEvent e2, float distanceX, float distanceY);
+            void OnShowPress(MotionEvent e);
+            bool OnSingleTapUp(MotionEvent e);
+        }
     }
 
     public abstract class OrientationEventListener : Java.Lang.Object
@@ -296,6 +311,7 @@ namespace Android.Views
         public virtual void RemoveView(View child) { children.Remove(child); child.Parent = null; }
         public virtual bool OnInterceptTouchEvent(MotionEvent ev) => false;
         public virtual void RemoveAllViews() { foreach (var c in children) c.Parent = null; children.Clear(); }
+        internal override void Shown() { foreach (var c in children.ToArray()) if (c.Visibility != ViewStates.Gone) c.Shown(); }
 
         internal View FindChild(Func<View, View> find)
         {

@@ -40,7 +40,8 @@ namespace Java.Interop
         public JniPeerMembers(string jniPeerTypeName, Type managedPeerType)
         {
             ManagedPeerType = managedPeerType;
-            JavaVM.Bindings.Add((jniPeerTypeName, managedPeerType));
+            lock (JavaVM.Bindings)
+                JavaVM.Bindings.Add((jniPeerTypeName, managedPeerType));
             InstanceMethods = new JniInstanceMethods(jniPeerTypeName);
             StaticMethods = new JniStaticMethods(jniPeerTypeName);
             StaticFields = new JniStaticFields(jniPeerTypeName);

@@ -28,20 +28,12 @@ namespace Torrobex.Tests
             AppStart.Launch();
             Host.Post(() => Host.Top.StartActivity(new Intent("b.w")));
             var welcome = Host.WaitFor<WelcomeActivity>();
-            // The tutorial fragment that WelcomeActivity puts in, through its lifecycle.
+            // The tutorial fragment that WelcomeActivity puts in; the host has run it into its container.
             var tutorial = (WelcomeFragment)welcome.FragmentManager.Fragments.Single();
-            View root = null;
-            Host.Post(() =>
-            {
-                tutorial.OnCreate(null);
-                root = tutorial.OnCreateView(LayoutInflater.From(welcome), welcome.FindViewById<ViewGroup>(Resource.Id.fragmentContainer), null);
-                tutorial.OnViewCreated(root, null);
-            });
-            Host.Idle();
             Assert.Equal(WelcomeResources.Welcome, ((TextView)tutorial.ViewPager.GetChildAt(0).FindViewById(2131362390)).Text);
 
             // Next opens each page; on the last it reads Finish, Skip is gone, and Next ends the tutorial with OK.
-            var next = root.FindViewById<TextView>(Resource.Id.nextButton);
+            var next = welcome.FindViewById<TextView>(Resource.Id.nextButton);
             for (int page = 1; page < 4; page++)
                 Host.Post(() => next.PerformClick());
             Host.Idle();
