@@ -70,11 +70,12 @@ namespace Android.App
             queue = null;
         }
 
-        // Runs the action on the main thread, after what is queued before it.
+        // Runs the action on the main thread, after what is queued before it; once the app is stopping it runs nothing more.
         public static void Post(Action action)
         {
-            if (queue == null || Thread.CurrentThread == main) Run(action);
-            else queue.Add(action);
+            var q = queue;
+            if (q == null || Thread.CurrentThread == main) Run(action);
+            else try { q.Add(action); } catch (InvalidOperationException) { }
         }
 
         // Waits until the main thread has run all that was queued (20 s at most).
