@@ -242,11 +242,7 @@ namespace Android.App
         public string ChannelId { get; set; }
         public string Title { get; set; }
         public string Text { get; set; }
-        public PendingIntent ContentIntent { get; set; }
         public int Icon { get; set; }
-        public Android.Graphics.Bitmap LargeIcon { get; set; }
-        public bool AutoCancel { get; set; }
-        public bool OnlyAlertOnce { get; set; }
         public string Category { get; set; }
         public int Priority { get; set; }
         public int Visibility { get; set; }
@@ -254,7 +250,6 @@ namespace Android.App
         public Android.Net.Uri Sound { get; set; }
         public int Number { get; set; }
         public long When { get; set; }
-        public int ProgressMax { get; set; }
         public int Progress { get; set; }
         public Java.Lang.Object Style { get; set; }
         public List<Java.Lang.Object> Actions { get; } = new List<Java.Lang.Object>();
@@ -274,11 +269,10 @@ namespace Android.App
         public NotificationImportance Importance { get; set; }
         public string Description { get; set; }
         public NotificationVisibility LockscreenVisibility { get; set; }
-        public bool ShowBadge { get; private set; } = true;
         public bool Lights { get; private set; }
         public bool Vibration { get; private set; }
         public Android.Net.Uri Sound { get; private set; }
-        public void SetShowBadge(bool showBadge) => ShowBadge = showBadge;
+        public void SetShowBadge(bool showBadge) { }
         public void EnableLights(bool lights) => Lights = lights;
         public void EnableVibration(bool vibration) => Vibration = vibration;
         public void SetSound(Android.Net.Uri sound, Android.Media.AudioAttributes audioAttributes) => Sound = sound;

@@ -436,8 +436,6 @@ namespace Android.Content.PM
     {
         public string Id { get; private set; }
         public Intent Intent { get; private set; }
-        public string ShortLabel { get; private set; }
-        public string LongLabel { get; private set; }
         public Android.Graphics.Drawables.Icon Icon { get; private set; }
 
         public class Builder : Java.Lang.Object
@@ -445,8 +443,8 @@ namespace Android.Content.PM
             readonly ShortcutInfo info = new ShortcutInfo();
             public Builder(Context context, string id) { info.Id = id; }
             public Builder SetIntent(Intent intent) { info.Intent = intent; return this; }
-            public Builder SetShortLabel(string shortLabel) { info.ShortLabel = shortLabel; return this; }
-            public Builder SetLongLabel(string longLabel) { info.LongLabel = longLabel; return this; }
+            public Builder SetShortLabel(string shortLabel) => this;
+            public Builder SetLongLabel(string longLabel) => this;
             public Builder SetIcon(Android.Graphics.Drawables.Icon icon) { info.Icon = icon; return this; }
             public ShortcutInfo Build() => info;
         }
@@ -480,8 +478,7 @@ namespace Android.Content.Res
 
     public class ColorStateList : Java.Lang.Object
     {
-        public int DefaultColor { get; private set; }
-        public static ColorStateList ValueOf(Android.Graphics.Color color) => new ColorStateList { DefaultColor = color.ToArgb() };
+        public static ColorStateList ValueOf(Android.Graphics.Color color) => new ColorStateList();
     }
 
     public class Resources : Java.Lang.Object

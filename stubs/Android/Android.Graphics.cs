@@ -23,10 +23,9 @@ namespace Android.Graphics
         public Config BitmapConfig { get; }
         // The encoded image it was decoded from, if any.
         public byte[] Data { get; }
-        public bool IsRecycled { get; private set; }
 
         public Config GetConfig() => BitmapConfig;
-        public void Recycle() => IsRecycled = true;
+        public void Recycle() { }
 
         public bool Compress(CompressFormat format, int quality, Stream stream)
         {
@@ -132,8 +131,7 @@ namespace Android.Graphics
         public bool AntiAlias { get; set; }
         public float TextSize { get; set; }
         public Align TextAlign { get; set; }
-        public Style PaintStyle { get; private set; }
-        public void SetStyle(Style style) => PaintStyle = style;
+        public void SetStyle(Style style) { }
     }
 
     public class Point : Java.Lang.Object { }
@@ -195,8 +193,7 @@ namespace Android.Graphics.Drawables
 {
     public abstract class Drawable : Java.Lang.Object
     {
-        public int FilterColor { get; private set; }
-        public void SetColorFilter(Color color, PorterDuff.Mode mode) => FilterColor = color.ToArgb();
+        public void SetColorFilter(Color color, PorterDuff.Mode mode) { }
     }
 
     // A drawable that stands for an app resource by its id.

@@ -30,13 +30,12 @@ namespace Android.Media
         public const string ActionHeadsetPlug = "android.intent.action.HEADSET_PLUG";
         public bool SpeakerphoneOn { get; set; }
         public bool BluetoothScoOn { get; set; }
-        public bool BluetoothScoStarted { get; private set; }
         public bool MicrophoneMute { get; set; }
         public Mode Mode { get; set; }
         public RingerMode RingerMode { get; set; } = RingerMode.Normal;
         public AudioFocus Focus { get; private set; }
-        public void StartBluetoothSco() => BluetoothScoStarted = true;
-        public void StopBluetoothSco() => BluetoothScoStarted = false;
+        public void StartBluetoothSco() { }
+        public void StopBluetoothSco() { }
         public AudioFocusRequest RequestAudioFocus(IOnAudioFocusChangeListener l, Stream streamType, AudioFocus durationHint) { Focus = durationHint; return AudioFocusRequest.Granted; }
         public AudioFocusRequest AbandonAudioFocus(IOnAudioFocusChangeListener l) { Focus = AudioFocus.None; return AudioFocusRequest.Granted; }
         // Connected audio devices, as the host sets them.
@@ -182,10 +181,9 @@ namespace Android.Media
         public void SetOutputFormat(OutputFormat format) => Format = format;
         public void SetAudioEncoder(AudioEncoder encoder) => Encoder = encoder;
         public bool Recording { get; private set; }
-        public string OutputFile { get; private set; }
         public MediaRecorder() { }
         public MediaRecorder(Android.Content.Context context) { }
-        public void SetOutputFile(string path) => OutputFile = path;
+        public void SetOutputFile(string path) { }
         public void Prepare() { }
         public void Start() => Recording = true;
         public void Stop() => Recording = false;

@@ -28,25 +28,19 @@ namespace Android.Views
 
         public int BackgroundColor { get; private set; }
         public void SetBackgroundColor(Android.Graphics.Color color) => BackgroundColor = color.ToArgb();
-        public int BackgroundResource { get; private set; }
-        public void SetBackgroundResource(int resid) => BackgroundResource = resid;
+        public void SetBackgroundResource(int resid) { }
         public ViewGroup.LayoutParams LayoutParameters { get; set; } = new ViewGroup.LayoutParams(-1, -2);
         public int ScrollY { get; set; }
         public bool Activated { get; set; }
         public float Elevation { get; set; }
         public Android.Graphics.Drawables.Drawable Background { get; set; }
-        public int PaddingLeft { get; private set; }
-        public int PaddingTop { get; private set; }
-        public int PaddingRight { get; private set; }
-        public int PaddingBottom { get; private set; }
-        public void SetPadding(int left, int top, int right, int bottom) { PaddingLeft = left; PaddingTop = top; PaddingRight = right; PaddingBottom = bottom; }
+        public void SetPadding(int left, int top, int right, int bottom) { }
         IOnClickListener clickListener;
         public void SetOnClickListener(IOnClickListener l) => clickListener = l;
         public float ScaleX { get; set; } = 1;
         public TextAlignment TextAlignment { get; set; }
-        public Animations.Animation CurrentAnimation { get; private set; }
-        public void StartAnimation(Animations.Animation animation) => CurrentAnimation = animation;
-        public void ClearAnimation() => CurrentAnimation = null;
+        public void StartAnimation(Animations.Animation animation) { }
+        public void ClearAnimation() { }
         public LayerType LayerType { get; private set; }
         public void SetLayerType(LayerType layerType, Android.Graphics.Paint paint) => LayerType = layerType;
         public float ScaleY { get; set; } = 1;
@@ -70,8 +64,7 @@ namespace Android.Views
         public void RequestLayout() { }
         public ViewPropertyAnimator Animate() => new ViewPropertyAnimator(this);
         public View FindViewWithTag(Java.Lang.Object tag) => Tag?.ToString() == tag?.ToString() ? this : (this as ViewGroup)?.FindChild(v => v.FindViewWithTag(tag));
-        public IOnSystemUiVisibilityChangeListener SystemUiVisibilityChangeListener { get; private set; }
-        public void SetOnSystemUiVisibilityChangeListener(IOnSystemUiVisibilityChangeListener l) => SystemUiVisibilityChangeListener = l;
+        public void SetOnSystemUiVisibilityChangeListener(IOnSystemUiVisibilityChangeListener l) { }
 
         public event EventHandler<TouchEventArgs> Touch;
 
@@ -426,26 +419,22 @@ namespace Android.Views
     public class Window : Java.Lang.Object
     {
         public WindowManagerFlags Flags { get; private set; }
-        public int StatusBarColor { get; private set; }
-        public int NavigationBarColor { get; private set; }
         public View DecorView { get; } = new View(null);
         public void AddFlags(WindowManagerFlags flags) => Flags |= flags;
         public void SetFlags(WindowManagerFlags flags, WindowManagerFlags mask) => Flags = (Flags & ~mask) | (flags & mask);
         public GravityFlags Gravity { get; private set; }
         public void SetGravity(GravityFlags gravity) => Gravity = gravity;
-        public Android.Graphics.Drawables.Drawable BackgroundDrawable { get; private set; }
         public WindowFeatures Features { get; private set; }
         public WindowManagerLayoutParams Attributes { get; } = new WindowManagerLayoutParams();
         public int Width { get; private set; } = -1;
         public int Height { get; private set; } = -2;
         public void SetLayout(int width, int height) { Width = width; Height = height; }
-        public int BackgroundDrawableResource { get; private set; }
-        public void SetBackgroundDrawableResource(int resId) => BackgroundDrawableResource = resId;
+        public void SetBackgroundDrawableResource(int resId) { }
         public bool RequestFeature(WindowFeatures featureId) { Features |= featureId; return true; }
-        public void SetBackgroundDrawable(Android.Graphics.Drawables.Drawable drawable) => BackgroundDrawable = drawable;
+        public void SetBackgroundDrawable(Android.Graphics.Drawables.Drawable drawable) { }
         public void ClearFlags(WindowManagerFlags flags) => Flags &= ~flags;
-        public void SetStatusBarColor(Android.Graphics.Color color) => StatusBarColor = color.ToArgb();
-        public void SetNavigationBarColor(Android.Graphics.Color color) => NavigationBarColor = color.ToArgb();
+        public void SetStatusBarColor(Android.Graphics.Color color) { }
+        public void SetNavigationBarColor(Android.Graphics.Color color) { }
     }
 
     public class ContextThemeWrapper : ContextWrapper
@@ -464,9 +453,8 @@ namespace Android.Views.InputMethods
     // Holds whether the soft keyboard is shown.
     public class InputMethodManager : Java.Lang.Object
     {
-        public bool KeyboardShown { get; private set; }
-        public bool HideSoftInputFromWindow(Android.OS.IBinder windowToken, HideSoftInputFlags flags) { KeyboardShown = false; return true; }
-        public bool ShowSoftInput(View view, ShowFlags flags) { KeyboardShown = true; return true; }
+        public bool HideSoftInputFromWindow(Android.OS.IBinder windowToken, HideSoftInputFlags flags) => true;
+        public bool ShowSoftInput(View view, ShowFlags flags) => true;
     }
 
     [System.Flags]

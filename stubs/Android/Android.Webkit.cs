@@ -12,10 +12,9 @@ namespace Android.Webkit
         public bool HorizontalScrollBarEnabled { get; set; } = true;
         public bool VerticalScrollBarEnabled { get; set; } = true;
         public WebViewClient Client { get; private set; }
-        public WebChromeClient ChromeClient { get; private set; }
         public string Data { get; private set; }
         public void SetWebViewClient(WebViewClient client) => Client = client;
-        public void SetWebChromeClient(WebChromeClient client) => ChromeClient = client;
+        public void SetWebChromeClient(WebChromeClient client) { }
         public void LoadDataWithBaseURL(string baseUrl, string data, string mimeType, string encoding, string historyUrl) => Data = data;
         // No script engine here: scripts give no value back.
         public void EvaluateJavascript(string script, IValueCallback resultCallback) => resultCallback?.OnReceiveValue(null);

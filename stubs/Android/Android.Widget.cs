@@ -55,18 +55,15 @@ namespace Android.Widget
         public Android.Text.Method.IMovementMethod MovementMethod { get; set; }
         public int TextColor { get; private set; }
         public void SetTextColor(Android.Graphics.Color color) => TextColor = color.ToArgb();
-        public Android.Graphics.Drawables.Drawable[] CompoundDrawables { get; private set; } = new Android.Graphics.Drawables.Drawable[4];
         public void SetCompoundDrawablesWithIntrinsicBounds(Android.Graphics.Drawables.Drawable left, Android.Graphics.Drawables.Drawable top, Android.Graphics.Drawables.Drawable right, Android.Graphics.Drawables.Drawable bottom)
-            => CompoundDrawables = new[] { left, top, right, bottom };
+        { }
         public Android.Views.GravityFlags Gravity { get; set; }
         public Android.Text.Util.MatchOptions AutoLinkMask { get; set; }
         public float TextSize { get; set; }
         public Android.Graphics.Typeface Typeface { get; set; }
         public int CompoundDrawablePadding { get; set; }
-        public bool AllCaps { get; private set; }
-        public void SetAllCaps(bool allCaps) => AllCaps = allCaps;
-        public int HintTextColor { get; private set; }
-        public void SetHintTextColor(Android.Graphics.Color color) => HintTextColor = color.ToArgb();
+        public void SetAllCaps(bool allCaps) { }
+        public void SetHintTextColor(Android.Graphics.Color color) { }
         public int Lines { get; private set; }
         public void SetLines(int lines) => Lines = lines;
         public event EventHandler<Android.Text.TextChangedEventArgs> TextChanged;
@@ -78,8 +75,7 @@ namespace Android.Widget
         protected EditText(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public EditText(Context context) : base(context) { }
         public EditText(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
-        public int SelectionStart { get; private set; }
-        public void SetSelection(int index) => SelectionStart = index;
+        public void SetSelection(int index) { }
     }
 
     public class Button : TextView
@@ -198,12 +194,11 @@ namespace Android.Widget
     {
         public VideoView(Context context) : base(context) { }
         public VideoView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
-        public Android.Net.Uri VideoUri { get; private set; }
         public bool IsPlaying { get; private set; }
         public MediaController MediaController { get; private set; }
         Android.Media.MediaPlayer.IOnCompletionListener completion;
         Android.Media.MediaPlayer.IOnPreparedListener prepared;
-        public void SetVideoURI(Android.Net.Uri uri) => VideoUri = uri;
+        public void SetVideoURI(Android.Net.Uri uri) { }
         public void SetMediaController(MediaController controller) => MediaController = controller;
         public void SetOnCompletionListener(Android.Media.MediaPlayer.IOnCompletionListener l) => completion = l;
         public void SetOnPreparedListener(Android.Media.MediaPlayer.IOnPreparedListener l) => prepared = l;
@@ -297,13 +292,8 @@ namespace Android.Widget
     public class RadioGroup : LinearLayout
     {
         public RadioGroup(Context context) : base(context) { }
-        public int CheckedRadioButtonId { get; private set; } = -1;
         public event EventHandler<CheckedChangeEventArgs> CheckedChange;
-        public void Check(int id)
-        {
-            CheckedRadioButtonId = id;
-            CheckedChange?.Invoke(this, new CheckedChangeEventArgs(this, id));
-        }
+        public void Check(int id) => CheckedChange?.Invoke(this, new CheckedChangeEventArgs(this, id));
 
         public class CheckedChangeEventArgs : EventArgs
         {

@@ -47,12 +47,9 @@ namespace AndroidX.AppCompat.App
 
     public class ActionBar : Java.Lang.Object
     {
-        public bool DisplayUseLogoEnabled { get; private set; }
-        public bool DisplayHomeAsUpEnabled { get; private set; }
-        public bool DisplayShowTitleEnabled { get; private set; }
-        public void SetDisplayUseLogoEnabled(bool useLogo) => DisplayUseLogoEnabled = useLogo;
-        public void SetDisplayHomeAsUpEnabled(bool showHomeAsUp) => DisplayHomeAsUpEnabled = showHomeAsUp;
-        public void SetDisplayShowTitleEnabled(bool showTitle) => DisplayShowTitleEnabled = showTitle;
+        public void SetDisplayUseLogoEnabled(bool useLogo) { }
+        public void SetDisplayHomeAsUpEnabled(bool showHomeAsUp) { }
+        public void SetDisplayShowTitleEnabled(bool showTitle) { }
     }
 }
 
@@ -133,8 +130,7 @@ namespace AndroidX.AppCompat.Widget
 
         sealed class MenuPopupHelper : Java.Lang.Object
         {
-            public bool ForceShowIcon { get; private set; }
-            public void SetForceShowIcon(bool forceShowIcon) => ForceShowIcon = forceShowIcon;
+            public void SetForceShowIcon(bool forceShowIcon) { }
         }
     }
 

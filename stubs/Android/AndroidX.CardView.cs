@@ -7,8 +7,7 @@ namespace AndroidX.CardView.Widget
     {
         public CardView(Context context) : base(context) { }
         public CardView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
-        public int CardBackgroundColor { get; private set; }
-        public void SetCardBackgroundColor(Android.Graphics.Color color) => CardBackgroundColor = color.ToArgb();
-        public void SetCardBackgroundColor(int color) => CardBackgroundColor = color;
+        public void SetCardBackgroundColor(Android.Graphics.Color color) { }
+        public void SetCardBackgroundColor(int color) { }
     }
 }

@@ -46,11 +46,11 @@ namespace AndroidX.Core.App
             Builder Set(System.Action<Notification> set) { set(notification); return this; }
             public Builder SetContentTitle(string title) => Set(n => n.Title = title);
             public Builder SetContentText(string text) => Set(n => n.Text = text);
-            public Builder SetContentIntent(PendingIntent intent) => Set(n => n.ContentIntent = intent);
+            public Builder SetContentIntent(PendingIntent intent) => this;
             public Builder SetSmallIcon(int icon) => Set(n => n.Icon = icon);
-            public Builder SetLargeIcon(Android.Graphics.Bitmap icon) => Set(n => n.LargeIcon = icon);
-            public Builder SetAutoCancel(bool autoCancel) => Set(n => n.AutoCancel = autoCancel);
-            public Builder SetOnlyAlertOnce(bool onlyAlertOnce) => Set(n => n.OnlyAlertOnce = onlyAlertOnce);
+            public Builder SetLargeIcon(Android.Graphics.Bitmap icon) => this;
+            public Builder SetAutoCancel(bool autoCancel) => this;
+            public Builder SetOnlyAlertOnce(bool onlyAlertOnce) => this;
             public Builder SetCategory(string category) => Set(n => n.Category = category);
             public Builder SetPriority(int priority) => Set(n => n.Priority = priority);
             public Builder SetVisibility(int visibility) => Set(n => n.Visibility = visibility);
@@ -58,7 +58,7 @@ namespace AndroidX.Core.App
             public Builder SetSound(Android.Net.Uri sound) => Set(n => n.Sound = sound);
             public Builder SetNumber(int number) => Set(n => n.Number = number);
             public Builder SetWhen(long when) => Set(n => n.When = when);
-            public Builder SetProgress(int max, int progress, bool indeterminate) => Set(n => { n.ProgressMax = max; n.Progress = progress; });
+            public Builder SetProgress(int max, int progress, bool indeterminate) => Set(n => n.Progress = progress);
             public Builder SetStyle(Style style) => Set(n => n.Style = style);
             public Builder AddAction(Action action) => Set(n => n.Actions.Add(action));
             public Notification Build() => notification;

@@ -243,8 +243,7 @@ namespace AndroidX.Activity.Result
         internal ActivityResultLauncher(Contract.ActivityResultContract contract, IActivityResultCallback callback) { Contract = contract; Callback = callback; }
         public Contract.ActivityResultContract Contract { get; }
         public IActivityResultCallback Callback { get; }
-        public Java.Lang.Object LastInput { get; private set; }
-        public void Launch(Java.Lang.Object input) => LastInput = input;
+        public void Launch(Java.Lang.Object input) { }
     }
 
     public sealed class PickVisualMediaRequest : Java.Lang.Object

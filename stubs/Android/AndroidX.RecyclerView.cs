@@ -68,12 +68,9 @@ namespace AndroidX.RecyclerView.Widget
         public void AddOnScrollListener(OnScrollListener listener) => scrollListeners.Add(listener);
         public void RemoveOnScrollListener(OnScrollListener listener) => scrollListeners.Remove(listener);
         public bool HasFixedSize { get; set; }
-        public int ItemViewCacheSize { get; private set; }
-        public void SetItemViewCacheSize(int size) => ItemViewCacheSize = size;
-        public ItemAnimator Animator { get; private set; }
-        public void SetItemAnimator(ItemAnimator animator) => Animator = animator;
-        public int ScrolledTo { get; private set; }
-        public void ScrollToPosition(int position) => ScrolledTo = position;
+        public void SetItemViewCacheSize(int size) { }
+        public void SetItemAnimator(ItemAnimator animator) { }
+        public void ScrollToPosition(int position) { }
         public View FindChildViewUnder(float x, float y)
         {
             for (var i = ChildCount - 1; i >= 0; i--)
@@ -163,8 +160,7 @@ namespace AndroidX.RecyclerView.Widget
     {
         public GridLayoutManager(Context context, int spanCount) : base(context) { SpanCount = spanCount; }
         public int SpanCount { get; set; }
-        public SpanSizeLookup SpanSizeLookupValue { get; private set; }
-        public void SetSpanSizeLookup(SpanSizeLookup spanSizeLookup) => SpanSizeLookupValue = spanSizeLookup;
+        public void SetSpanSizeLookup(SpanSizeLookup spanSizeLookup) { }
 
         public abstract class SpanSizeLookup : Java.Lang.Object
         {

@@ -1,4 +1,4 @@
-// Stand-in for the image cropper (TheArtOfDev.Edmodo.Cropper): a request holds its options; starting it starts the crop activity.
+// Stand-in for the image cropper (TheArtOfDev.Edmodo.Cropper): starting a request starts the crop activity.
 using Android.App;
 
 namespace TheArtOfDev.Edmodo.Cropper
@@ -24,19 +24,13 @@ namespace TheArtOfDev.Edmodo.Cropper
         {
             internal ActivityBuilder(Android.Net.Uri uri) { Uri = uri; }
             public Android.Net.Uri Uri { get; }
-            public int AspectRatioX { get; private set; }
-            public int AspectRatioY { get; private set; }
-            public bool FixAspectRatio { get; private set; }
-            public CropImageView.CropShape Shape { get; private set; }
-            public CropImageView.Guidelines Guidelines { get; private set; }
             public string Title { get; private set; }
-            public ActivityBuilder SetAspectRatio(int x, int y) { AspectRatioX = x; AspectRatioY = y; return this; }
-            public ActivityBuilder SetFixAspectRatio(bool fix) { FixAspectRatio = fix; return this; }
-            public ActivityBuilder SetCropShape(CropImageView.CropShape shape) { Shape = shape; return this; }
-            public ActivityBuilder SetGuidelines(CropImageView.Guidelines guidelines) { Guidelines = guidelines; return this; }
+            public ActivityBuilder SetAspectRatio(int x, int y) => this;
+            public ActivityBuilder SetFixAspectRatio(bool fix) => this;
+            public ActivityBuilder SetCropShape(CropImageView.CropShape shape) => this;
+            public ActivityBuilder SetGuidelines(CropImageView.Guidelines guidelines) => this;
             public ActivityBuilder SetActivityTitle(string title) { Title = title; return this; }
-            public float InitialCropWindowPaddingRatio { get; private set; } = 0.1f;
-            public ActivityBuilder SetInitialCropWindowPaddingRatio(float ratio) { InitialCropWindowPaddingRatio = ratio; return this; }
+            public ActivityBuilder SetInitialCropWindowPaddingRatio(float ratio) => this;
             public void Start(Activity activity) => activity.StartActivityForResult(new Android.Content.Intent("crop").SetData(Uri), 203);
         }
     }

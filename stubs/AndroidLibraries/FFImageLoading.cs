@@ -1,4 +1,4 @@
-// Stand-in for FFImageLoading, the image loading library: a task parameter holds its source and options,
+// Stand-in for FFImageLoading, the image loading library: a task parameter holds its source and transformations,
 // and loading it into an ImageView hands the view a drawable for that source.
 using System;
 using System.Collections.Generic;
@@ -42,18 +42,13 @@ namespace FFImageLoading.Work
         internal TaskParameter(string source) { Source = source; }
         public string Source { get; }
         public List<ITransformation> Transformations { get; } = new List<ITransformation>();
-        public int RetryCount { get; private set; }
-        public FFImageLoading.Cache.CacheType? CacheType { get; private set; }
-        public Tuple<int, int> DownSampleSize { get; private set; }
-        public bool? FadeAnimationEnabled { get; private set; }
-        public Action<Exception> OnError { get; private set; }
 
-        public TaskParameter Retry(int retryCount, int millisecondDelay) { RetryCount = retryCount; return this; }
-        public TaskParameter WithCache(FFImageLoading.Cache.CacheType cacheType) { CacheType = cacheType; return this; }
-        public TaskParameter DownSample(int width, int height, bool allowUpscale) { DownSampleSize = Tuple.Create(width, height); return this; }
+        public TaskParameter Retry(int retryCount, int millisecondDelay) => this;
+        public TaskParameter WithCache(FFImageLoading.Cache.CacheType cacheType) => this;
+        public TaskParameter DownSample(int width, int height, bool allowUpscale) => this;
         public TaskParameter Transform(ITransformation transformation) { Transformations.Add(transformation); return this; }
-        public TaskParameter FadeAnimation(bool enabled) { FadeAnimationEnabled = enabled; return this; }
-        public TaskParameter Error(Action<Exception> action) { OnError = action; return this; }
+        public TaskParameter FadeAnimation(bool enabled) => this;
+        public TaskParameter Error(Action<Exception> action) => this;
     }
 }
 

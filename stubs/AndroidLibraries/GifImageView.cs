@@ -1,4 +1,4 @@
-// Stand-in for GifImageView (Com.Felipecsl.Gifimageview.Library): the view holds the GIF bytes and whether it animates.
+// Stand-in for GifImageView (Com.Felipecsl.Gifimageview.Library): the view holds the GIF bytes.
 using System;
 using Android.Content;
 using Android.Runtime;
@@ -11,13 +11,12 @@ namespace Com.Felipecsl.Gifimageview.Library
         public GifImageView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
         public GifImageView(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public byte[] Bytes { get; private set; }
-        public bool IsAnimating { get; private set; }
         // The logical screen size from the GIF header.
         public int GifWidth => Bytes?.Length >= 10 ? Bytes[6] | (Bytes[7] << 8) : 0;
         public int GifHeight => Bytes?.Length >= 10 ? Bytes[8] | (Bytes[9] << 8) : 0;
         public void SetBytes(byte[] bytes) => Bytes = bytes;
-        public void StartAnimation() => IsAnimating = true;
-        public void StopAnimation() => IsAnimating = false;
-        public void Clear() { IsAnimating = false; Bytes = null; }
+        public void StartAnimation() { }
+        public void StopAnimation() { }
+        public void Clear() => Bytes = null;
     }
 }

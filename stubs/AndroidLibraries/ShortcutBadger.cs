@@ -1,13 +1,12 @@
-// Stand-in for ShortcutBadger (Leolin.Shortcutbadger), the launcher badge library: the count is held here.
+// Stand-in for ShortcutBadger (Leolin.Shortcutbadger), the launcher badge library: the launcher shows no badge here.
 using Android.Content;
 
 namespace Leolin.Shortcutbadger
 {
     public static class ShortcutBadger
     {
-        public static int Count { get; private set; }
         public static bool IsBadgeCounterSupported(Context context) => true;
-        public static bool ApplyCount(Context context, int badgeCount) { Count = badgeCount; return true; }
-        public static bool RemoveCount(Context context) { Count = 0; return true; }
+        public static bool ApplyCount(Context context, int badgeCount) => true;
+        public static bool RemoveCount(Context context) => true;
     }
 }

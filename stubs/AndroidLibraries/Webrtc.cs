@@ -371,13 +371,9 @@ namespace Org.Webrtc
     {
         internal const string Device = "0";
         public ICapturerObserver Observer { get; private set; }
-        public bool Capturing { get; private set; }
-        public int Width { get; private set; }
-        public int Height { get; private set; }
-        public int Framerate { get; private set; }
         public void Initialize(SurfaceTextureHelper surfaceTextureHelper, Context applicationContext, ICapturerObserver capturerObserver) => Observer = capturerObserver;
-        public void StartCapture(int width, int height, int framerate) { Width = width; Height = height; Framerate = framerate; Capturing = true; }
-        public void StopCapture() => Capturing = false;
+        public void StartCapture(int width, int height, int framerate) { }
+        public void StopCapture() { }
         // With one camera there is none to switch to, as WebRTC reports it.
         public void SwitchCamera(ICameraVideoCapturerCameraSwitchHandler switchEventsHandler) => switchEventsHandler?.OnCameraSwitchError("No camera to switch to.");
     }

@@ -11,14 +11,11 @@ namespace Com.Google.Zxing.Integration.Android
         public const int RequestCode = 0x0000c0de;
         readonly Activity activity;
         public IntentIntegrator(Activity activity) { this.activity = activity; }
-        public bool BeepEnabled { get; private set; } = true;
-        public bool OrientationLocked { get; private set; }
-        public ICollection<string> DesiredBarcodeFormats { get; private set; }
         public string Prompt { get; private set; }
         public Java.Lang.Class CaptureActivity { get; private set; }
-        public IntentIntegrator SetBeepEnabled(bool enabled) { BeepEnabled = enabled; return this; }
-        public IntentIntegrator SetOrientationLocked(bool locked) { OrientationLocked = locked; return this; }
-        public IntentIntegrator SetDesiredBarcodeFormats(ICollection<string> desiredBarcodeFormats) { DesiredBarcodeFormats = desiredBarcodeFormats; return this; }
+        public IntentIntegrator SetBeepEnabled(bool enabled) => this;
+        public IntentIntegrator SetOrientationLocked(bool locked) => this;
+        public IntentIntegrator SetDesiredBarcodeFormats(ICollection<string> desiredBarcodeFormats) => this;
         public IntentIntegrator SetPrompt(string prompt) { Prompt = prompt; return this; }
         public IntentIntegrator SetCaptureActivity(Java.Lang.Class captureActivity) { CaptureActivity = captureActivity; return this; }
         public void InitiateScan() => activity.StartActivityForResult(new Intent("com.google.zxing.client.android.SCAN").SetComponent(CaptureActivity == null ? null : new ComponentName(activity, CaptureActivity.Name)).PutExtra("PROMPT_MESSAGE", Prompt), RequestCode);
@@ -62,15 +59,14 @@ namespace Com.Journeyapps.Barcodescanner
             => global::Android.Graphics.Bitmap.CreateBitmap(matrix.Width, matrix.Height, global::Android.Graphics.Bitmap.Config.Argb8888);
     }
 
-    // The scanner view holds whether its torch is on; no camera runs here.
+    // The scanner view tells its torch listener when the torch goes on or off; no camera runs here.
     public class DecoratedBarcodeView : global::Android.Widget.FrameLayout
     {
         public DecoratedBarcodeView(Context context, global::Android.Util.IAttributeSet attrs) : base(context, attrs) { }
         ITorchListener torchListener;
-        public bool TorchOn { get; private set; }
         public void SetTorchListener(ITorchListener listener) => torchListener = listener;
-        public void SetTorchOn() { TorchOn = true; torchListener?.OnTorchOn(); }
-        public void SetTorchOff() { TorchOn = false; torchListener?.OnTorchOff(); }
+        public void SetTorchOn() => torchListener?.OnTorchOn();
+        public void SetTorchOff() => torchListener?.OnTorchOff();
         public bool OnKeyDown(global::Android.Views.Keycode keyCode, global::Android.Views.KeyEvent e) => false;
 
         public interface ITorchListener : global::Android.Runtime.IJavaObject
