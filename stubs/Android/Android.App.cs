@@ -89,7 +89,7 @@ namespace Android.App
         public void Dismiss() => IsShowing = false;
     }
 
-    public enum Result { Canceled = 0, Ok = -1, FirstUser = 1 }
+    public enum Result { Canceled = 0, Ok = -1 }
 
     public class Application : ContextWrapper
     {
@@ -227,16 +227,16 @@ namespace Android.App
     [Flags]
     public enum StopForegroundFlags { Remove = 1, Detach = 2 }
 
-    public enum StartCommandResult { StickyCompatibility = 0, Sticky = 1, NotSticky = 2, RedeliverIntent = 3 }
+    public enum StartCommandResult { Sticky = 1, NotSticky = 2 }
 
     [Flags]
-    public enum StartCommandFlags { Redelivery = 1, Retry = 2 }
+    public enum StartCommandFlags { Retry = 2 }
 
     // A notification holds what its builder set.
     public class Notification : Java.Lang.Object
     {
         public const string CATEGORY_SERVICE = "service";
-        public const int DEFAULT_LIGHTS = 4, DEFAULT_SOUND = 1, DEFAULT_VIBRATE = 2;
+        public const int DEFAULT_LIGHTS = 4, DEFAULT_VIBRATE = 2;
         public const int PRIORITY_HIGH = 1;
         public const int VISIBILITY_SECRET = -1;
         public string ChannelId { get; set; }
@@ -311,7 +311,7 @@ namespace Android.App
     }
 
     [Flags]
-    public enum PendingIntentFlags { OneShot = 0x40000000, NoCreate = 0x20000000, CancelCurrent = 0x10000000, UpdateCurrent = 0x08000000, Immutable = 0x04000000, Mutable = 0x02000000 }
+    public enum PendingIntentFlags { UpdateCurrent = 0x08000000, Immutable = 0x04000000, Mutable = 0x02000000 }
 
     [AttributeUsage(AttributeTargets.Class)]
     public sealed class ActivityAttribute : Attribute
@@ -376,7 +376,7 @@ namespace Android.App
         public void Cancel(PendingIntent operation) { lock (Alarms) Alarms.Remove(operation); }
     }
 
-    public enum AlarmType { Rtc = 1, RtcWakeup = 0, ElapsedRealtime = 3, ElapsedRealtimeWakeup = 2 }
+    public enum AlarmType { Rtc = 1, RtcWakeup = 0 }
 
     public class KeyguardManager : Java.Lang.Object
     {

@@ -21,6 +21,6 @@ namespace Android.Bluetooth
         public const string ActionConnectionStateChanged = "android.bluetooth.headset.profile.action.CONNECTION_STATE_CHANGED";
     }
 
-    public enum ProfileType { Headset = 1, A2dp = 2 }
-    public enum ProfileState { Disconnected = 0, Connecting = 1, Connected = 2, Disconnecting = 3 }
+    public enum ProfileType { Headset = 1 }
+    public enum ProfileState { Disconnected = 0, Connecting = 1, Connected = 2 }
 }

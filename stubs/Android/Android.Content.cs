@@ -94,7 +94,7 @@ namespace Android.Content
     }
 
     [Flags]
-    public enum FileCreationMode { Private = 0, WorldReadable = 1, WorldWriteable = 2, Append = 0x8000, MultiProcess = 4 }
+    public enum FileCreationMode { Private = 0, Append = 0x8000 }
 
     public class ContextWrapper : Context
     {
@@ -256,9 +256,9 @@ namespace Android.Content
     {
         NoHistory = 0x40000000, SingleTop = 0x20000000, NewTask = 0x10000000, MultipleTask = 0x08000000,
         ClearTop = 0x04000000, ForwardResult = 0x02000000, PreviousIsTop = 0x01000000, ExcludeFromRecents = 0x00800000,
-        BroughtToFront = 0x00400000, ResetTaskIfNeeded = 0x00200000, LaunchedFromHistory = 0x00100000,
-        ClearWhenTaskReset = 0x00080000, NewDocument = 0x00080000, NoUserAction = 0x00040000, ReorderToFront = 0x00020000,
-        NoAnimation = 0x00010000, ClearTask = 0x00008000, TaskOnHome = 0x00004000, GrantReadUriPermission = 1, GrantWriteUriPermission = 2,
+        ResetTaskIfNeeded = 0x00200000, LaunchedFromHistory = 0x00100000,
+        NewDocument = 0x00080000, NoUserAction = 0x00040000, ReorderToFront = 0x00020000,
+        ClearTask = 0x00008000, TaskOnHome = 0x00004000, GrantReadUriPermission = 1, GrantWriteUriPermission = 2,
     }
 
     public class IntentFilter : Java.Lang.Object
@@ -389,15 +389,15 @@ namespace Android.Content
 
 namespace Android.Content.PM
 {
-    public enum ScreenOrientation { Unspecified = -1, Landscape = 0, Portrait = 1, User = 2, Behind = 3, Sensor = 4, Nosensor = 5, FullSensor = 10 }
+    public enum ScreenOrientation { Unspecified = -1, Landscape = 0, Portrait = 1, User = 2, Behind = 3, Sensor = 4, FullSensor = 10 }
 
     [Flags]
-    public enum ConfigChanges { Orientation = 0x80, KeyboardHidden = 0x20, ScreenSize = 0x400, Keyboard = 0x10, ScreenLayout = 0x100, UiMode = 0x200, SmallestScreenSize = 0x800 }
+    public enum ConfigChanges { Orientation = 0x80, ScreenSize = 0x400, Keyboard = 0x10 }
 
-    public enum LaunchMode { Multiple = 0, SingleTop = 1, SingleTask = 2, SingleInstance = 3 }
+    public enum LaunchMode { Multiple = 0, SingleTop = 1, SingleTask = 2 }
 
     [Flags]
-    public enum ForegroundService { TypeNone = 0, TypeDataSync = 1, TypeMediaPlayback = 2, TypePhoneCall = 4, TypeLocation = 8, TypeCamera = 64, TypeMicrophone = 128 }
+    public enum ForegroundService { TypeLocation = 8 }
 
     public enum Permission { Denied = -1, Granted = 0 }
 
@@ -463,7 +463,6 @@ namespace Android.Content.PM
 
     public class PackageInfo : Java.Lang.Object
     {
-        public string VersionName { get; set; } = "1.0";
     }
 }
 

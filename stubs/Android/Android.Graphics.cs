@@ -124,7 +124,7 @@ namespace Android.Graphics
     public class Paint : Java.Lang.Object
     {
         public enum Align { Left, Center, Right }
-        public enum Style { Fill, Stroke, FillAndStroke }
+        public enum Style { Fill }
         public Color Color { get; set; }
         public int Alpha { get; set; } = 255;
         public float StrokeWidth { get; set; }
@@ -138,7 +138,7 @@ namespace Android.Graphics
 
     public static class PorterDuff
     {
-        public enum Mode { Clear, Src, Dst, SrcOver, DstOver, SrcIn, DstIn, SrcOut, DstOut, SrcAtop, DstAtop, Xor, Darken, Lighten, Multiply, Screen, Add, Overlay }
+        public enum Mode { Clear, Src, Dst, SrcIn, Screen, Add, Overlay }
     }
     public class RectF : Java.Lang.Object { }
     public class Typeface : Java.Lang.Object

@@ -51,14 +51,14 @@ namespace Android.Media
         public AudioDeviceType Type { get; }
     }
 
-    public enum AudioDeviceType { Unknown = 0, BuiltinEarpiece = 1, BuiltinSpeaker = 2, WiredHeadset = 3, WiredHeadphones = 4, BluetoothSco = 7, UsbDevice = 11 }
+    public enum AudioDeviceType { Unknown = 0, WiredHeadset = 3, UsbDevice = 11 }
 
     [Flags]
     public enum GetDevicesTargets { Inputs = 1, Outputs = 2, All = 3 }
 
     public enum RingerMode { Silent = 0, Vibrate = 1, Normal = 2 }
     public enum Stream { VoiceCall = 0, System = 1, Ring = 2, Music = 3, Alarm = 4, Notification = 5 }
-    public enum AudioFocus { None = 0, Gain = 1, GainTransient = 2, GainTransientMayDuck = 3 }
+    public enum AudioFocus { None = 0, GainTransient = 2 }
     public enum AudioFocusRequest { Failed = 0, Granted = 1 }
 
     public enum Mode { Current = -1, Normal = 0, Ringtone = 1, InCall = 2, InCommunication = 3 }
@@ -134,10 +134,10 @@ namespace Android.Media
     }
 
     [Flags]
-    public enum AudioFlags { None = 0, AudibilityEnforced = 1 }
+    public enum AudioFlags { None = 0 }
 
-    public enum AudioContentType { Unknown = 0, Speech = 1, Music = 2, Movie = 3, Sonification = 4 }
-    public enum AudioUsageKind { Unknown = 0, Media = 1, VoiceCommunication = 2, Alarm = 4, Notification = 5, NotificationRingtone = 6, NotificationEvent = 10 }
+    public enum AudioContentType { Unknown = 0, Music = 2, Sonification = 4 }
+    public enum AudioUsageKind { Unknown = 0, Media = 1, Alarm = 4, Notification = 5, NotificationEvent = 10 }
 
     // No EXIF data is read here: every image has normal orientation.
     public class ExifInterface : Java.Lang.Object
@@ -154,7 +154,7 @@ namespace Android.Media
         public string ExtractMetadata(MetadataKey keyCode) => null;
     }
 
-    public enum MetadataKey { Duration = 9, VideoWidth = 18, VideoHeight = 19, VideoRotation = 24 }
+    public enum MetadataKey { Duration = 9 }
 
     // No video frames here: no thumbnail is made.
     public class ThumbnailUtils : Java.Lang.Object
@@ -162,14 +162,14 @@ namespace Android.Media
         public static System.Threading.Tasks.Task<Android.Graphics.Bitmap> CreateVideoThumbnailAsync(string filePath, ThumbnailKind kind) => System.Threading.Tasks.Task.FromResult<Android.Graphics.Bitmap>(null);
     }
 
-    public enum ThumbnailKind { MiniKind = 1, FullScreenKind = 2, MicroKind = 3 }
+    public enum ThumbnailKind { FullScreenKind = 2 }
 }
 
 namespace Android.Media
 {
     public enum AudioSource { Default = 0, Mic = 1 }
-    public enum OutputFormat { Default = 0, ThreeGpp = 1, Mpeg4 = 2 }
-    public enum AudioEncoder { Default = 0, AmrNb = 1, Aac = 3 }
+    public enum OutputFormat { Default = 0, Mpeg4 = 2 }
+    public enum AudioEncoder { Default = 0, Aac = 3 }
 
     // A recorder holds its settings and whether it records; no sound is taken here.
     public class MediaRecorder : Java.Lang.Object

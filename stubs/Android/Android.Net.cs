@@ -23,16 +23,6 @@ namespace Android.Net
         public string Host => Parsed?.Host;
         public string Path => Parsed != null ? System.Uri.UnescapeDataString(Parsed.AbsolutePath) : text;
         public string LastPathSegment => Path?.TrimEnd('/').Split('/')[^1];
-        public string GetQueryParameter(string key)
-        {
-            var query = Parsed?.Query.TrimStart('?') ?? string.Empty;
-            foreach (var part in query.Split('&'))
-            {
-                var kv = part.Split('=', 2);
-                if (kv[0] == key) return kv.Length > 1 ? System.Uri.UnescapeDataString(kv[1]) : string.Empty;
-            }
-            return null;
-        }
         public override string ToString() => text;
     }
 }
@@ -67,7 +57,7 @@ namespace Android.Net.Wifi
 
 namespace Android.Net
 {
-    public enum WifiMode { Full = 1, ScanOnly = 2, FullHighPerf = 3, FullLowLatency = 4 }
+    public enum WifiMode { Full = 1, FullHighPerf = 3 }
 }
 
 namespace Android.Net
@@ -78,5 +68,5 @@ namespace Android.Net
         public RestrictBackgroundStatus RestrictBackgroundStatus { get; set; } = RestrictBackgroundStatus.Disabled;
     }
 
-    public enum RestrictBackgroundStatus { Disabled = 1, Whitelisted = 2, Enabled = 3 }
+    public enum RestrictBackgroundStatus { Disabled = 1, Enabled = 3 }
 }

@@ -43,7 +43,7 @@ namespace Android.OS
         public bool GetBoolean(string key, bool defaultValue = false) => Value(key) is bool b ? b : defaultValue;
     }
 
-    public enum BuildVersionCodes { Lollipop = 21, M = 23, N = 24, O = 26, P = 28, Q = 29, R = 30, S = 31, Tiramisu = 33 }
+    public enum BuildVersionCodes { M = 23, N = 24, O = 26, P = 28, Q = 29, R = 30, S = 31, Tiramisu = 33 }
 
     public static class Build
     {
@@ -96,7 +96,7 @@ namespace Android.OS
     }
 
     [Flags]
-    public enum WakeLockFlags { Partial = 1, Full = 26, ScreenBright = 10, ScreenDim = 6, AcquireCausesWakeup = 0x10000000, OnAfterRelease = 0x20000000, ProximityScreenOff = 32 }
+    public enum WakeLockFlags { Partial = 1, Full = 26, ProximityScreenOff = 32 }
 
     public static class Environment
     {

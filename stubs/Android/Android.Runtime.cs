@@ -9,8 +9,6 @@ namespace Android.Runtime
     {
         DoNotTransfer = 0,
         TransferLocalRef = 1,
-        TransferGlobalRef = 2,
-        DoNotRegister = 0x10,
     }
 
     public interface IJavaObject : IDisposable

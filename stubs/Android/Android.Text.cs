@@ -41,9 +41,9 @@ namespace Android.Text
     }
 
     [Flags]
-    public enum SpanTypes { ExclusiveExclusive = 33, ExclusiveInclusive = 34, InclusiveExclusive = 17, InclusiveInclusive = 18 }
+    public enum SpanTypes { ExclusiveExclusive = 33 }
 
-    public enum FromHtmlOptions { ModeLegacy = 0, ModeCompact = 63 }
+    public enum FromHtmlOptions { ModeLegacy = 0 }
 
     public interface ISpanned : Java.Lang.ICharSequence { }
 
@@ -104,5 +104,5 @@ namespace Android.Text.Style
 namespace Android.Text.Util
 {
     [Flags]
-    public enum MatchOptions { WebUrls = 1, EmailAddresses = 2, PhoneNumbers = 4, MapAddresses = 8, All = 15 }
+    public enum MatchOptions { WebUrls = 1, PhoneNumbers = 4, All = 15 }
 }

@@ -253,7 +253,7 @@ namespace Android.Views
         public static MotionEvent Obtain(MotionEvent other) => new MotionEvent(other.DownTime, other.EventTime, other.ActionMasked, other.x, other.y);
     }
 
-    public enum MotionEventActions { Down = 0, Up = 1, Move = 2, Cancel = 3, Outside = 4, PointerDown = 5, PointerUp = 6 }
+    public enum MotionEventActions { Down = 0, Up = 1, Move = 2, Cancel = 3, Outside = 4, PointerDown = 5 }
 
     [Flags]
     public enum MetaKeyStates { None = 0 }
@@ -262,7 +262,7 @@ namespace Android.Views
     {
     }
 
-    public enum Keycode { Back = 4, Menu = 82, VolumeUp = 24, VolumeDown = 25 }
+    public enum Keycode { Back = 4, Menu = 82 }
 
     public class GestureDetector : Java.Lang.Object
     {
@@ -398,7 +398,7 @@ namespace Android.Views
 
     public enum WindowFeatures { NoTitle = 1 }
     public enum LayerType { None = 0, Software = 1, Hardware = 2 }
-    public enum TextAlignment { Inherit = 0, Gravity = 1, TextStart = 2, TextEnd = 3, Center = 4, ViewStart = 5, ViewEnd = 6 }
+    public enum TextAlignment { Inherit = 0, Gravity = 1, Center = 4, ViewStart = 5 }
 
     public enum ViewStates { Visible = 0, Invisible = 4, Gone = 8 }
 
@@ -406,7 +406,7 @@ namespace Android.Views
     public enum StatusBarVisibility { Visible = 0, Hidden = 4 }
 
     [Flags]
-    public enum SystemUiFlags { Visible = 0, LowProfile = 1, HideNavigation = 2, Fullscreen = 4, LayoutStable = 256, LayoutHideNavigation = 512, LayoutFullscreen = 1024, Immersive = 2048, ImmersiveSticky = 4096, LightStatusBar = 8192, LightNavigationBar = 16 }
+    public enum SystemUiFlags { Visible = 0, HideNavigation = 2, Fullscreen = 4, LayoutStable = 256, LayoutHideNavigation = 512, LayoutFullscreen = 1024, Immersive = 2048, LightStatusBar = 8192, LightNavigationBar = 16 }
 
     [Flags]
     public enum WindowManagerFlags
@@ -458,7 +458,7 @@ namespace Android.Views.InputMethods
     }
 
     [System.Flags]
-    public enum HideSoftInputFlags { None = 0, ImplicitOnly = 1, NotAlways = 2 }
+    public enum HideSoftInputFlags { None = 0 }
 
     [System.Flags]
     public enum ShowFlags { Implicit = 1, Forced = 2 }

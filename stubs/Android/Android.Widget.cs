@@ -99,7 +99,7 @@ namespace Android.Widget
         ScaleType scaleType = ScaleType.FitCenter;
         public void SetScaleType(ScaleType scaleType) => this.scaleType = scaleType;
 
-        public enum ScaleType { Matrix, FitXy, FitStart, FitCenter, FitEnd, Center, CenterCrop, CenterInside }
+        public enum ScaleType { Matrix, FitCenter, Center, CenterCrop }
     }
 }
 

@@ -12,7 +12,7 @@ namespace AndroidX.RecyclerView.Widget
         public RecyclerView(Context context) : base(context) { }
         public RecyclerView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
 
-        public const int ScrollStateIdle = 0, ScrollStateDragging = 1, ScrollStateSettling = 2;
+        public const int ScrollStateIdle = 0, ScrollStateDragging = 1;
         public const int NoPosition = -1;
         Adapter adapter;
         readonly System.Collections.Generic.List<IOnItemTouchListener> touchListeners = new System.Collections.Generic.List<IOnItemTouchListener>();
@@ -134,10 +134,6 @@ namespace AndroidX.RecyclerView.Widget
         {
             public virtual void OnScrollStateChanged(RecyclerView recyclerView, int newState) { }
             public virtual void OnScrolled(RecyclerView recyclerView, int dx, int dy) { }
-        }
-
-        public abstract class ItemDecoration : Java.Lang.Object
-        {
         }
     }
 

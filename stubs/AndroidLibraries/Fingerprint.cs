@@ -5,7 +5,7 @@ using System.Threading.Tasks;
 
 namespace Plugin.Fingerprint.Abstractions
 {
-    public enum FingerprintAuthenticationResultStatus { Unknown, Succeeded, FallbackRequested, Failed, Canceled, TooManyAttempts, UnknownError, NotAvailable, Denied }
+    public enum FingerprintAuthenticationResultStatus { Unknown, Succeeded, Failed, Canceled, Denied }
 
     public class FingerprintAuthenticationResult
     {

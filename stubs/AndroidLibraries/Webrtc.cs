@@ -6,7 +6,7 @@ namespace Org.Webrtc
 {
     public static class Logging
     {
-        public enum Severity { LsVerbose, LsInfo, LsWarning, LsError, LsNone }
+        public enum Severity { LsNone }
         public static void EnableLogToDebugOutput(Severity severity) { }
     }
 
@@ -339,7 +339,7 @@ namespace Org.Webrtc
 
     public static class RendererCommon
     {
-        public enum ScalingType { ScaleAspectFit, ScaleAspectFill, ScaleAspectBalanced }
+        public enum ScalingType { ScaleAspectFit, ScaleAspectFill }
     }
 
     // The device has one camera, facing front; its capturer runs at the size asked for and its frames are blank (no picture).

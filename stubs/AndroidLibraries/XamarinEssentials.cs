@@ -28,7 +28,7 @@ namespace Xamarin.Essentials
         public static string VersionString { get; set; } = "1.0";
     }
 
-    public enum DeviceIdiom { Unknown, Phone, Tablet, Desktop, TV, Watch }
+    public enum DeviceIdiom { Unknown, Phone, Tablet, Desktop, Watch }
 
     public static class DeviceInfo
     {
@@ -61,8 +61,8 @@ namespace Xamarin.Essentials
         public static string CacheDirectory { get; set; } = System.IO.Path.GetTempPath();
     }
 
-    public enum NetworkAccess { Unknown, None, Local, ConstrainedInternet, Internet }
-    public enum ConnectionProfile { Unknown, Bluetooth, Cellular, Ethernet, WiFi }
+    public enum NetworkAccess { Unknown, None, Local, Internet }
+    public enum ConnectionProfile { Unknown, Bluetooth, Cellular, WiFi }
 
     public class ConnectivityChangedEventArgs : EventArgs
     {

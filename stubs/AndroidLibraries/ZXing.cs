@@ -24,7 +24,7 @@ namespace Com.Google.Zxing.Integration.Android
 
 namespace Com.Google.Zxing
 {
-    public enum EncodeHintType { ErrorCorrection, CharacterSet, Margin }
+    public enum EncodeHintType { ErrorCorrection, Margin }
     public enum BarcodeFormat { QrCode }
 
     // Encoding keeps the contents and size; no modules are computed here.
