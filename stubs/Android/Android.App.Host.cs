@@ -284,7 +284,6 @@ namespace Android.App
         internal void PerformDestroy()
         {
             if (destroyed) return;
-            IsFinishing = true;
             PerformPause();
             PerformStop();
             destroyed = true;

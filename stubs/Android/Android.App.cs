@@ -125,7 +125,6 @@ namespace Android.App
         protected Activity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
 
         public Intent Intent { get; set; } = new Intent();
-        public bool IsFinishing { get; private set; }
         public Window Window { get; } = new Window();
 
         protected virtual void OnCreate(Bundle savedInstanceState) { }
@@ -145,7 +144,7 @@ namespace Android.App
         public virtual void OnConfigurationChanged(Android.Content.Res.Configuration newConfig) { }
         public virtual bool OnKeyUp(Keycode keyCode, KeyEvent e) => false;
         public virtual bool OnKeyDown(Keycode keyCode, KeyEvent e) => false;
-        public virtual void Finish() { IsFinishing = true; Host.Finished(this); }
+        public virtual void Finish() => Host.Finished(this);
         public void SetResult(Result resultCode) => KeepResult(resultCode, null);
         public void SetResult(Result resultCode, Intent data) => KeepResult(resultCode, data);
 
@@ -215,10 +214,9 @@ namespace Android.App
         public virtual void OnDestroy() { }
         public virtual void OnLowMemory() { }
         public virtual void OnTaskRemoved(Intent rootIntent) { }
-        public Notification ForegroundNotification { get; private set; }
-        public void StartForeground(int id, Notification notification) => ForegroundNotification = notification;
-        public void StartForeground(int id, Notification notification, Android.Content.PM.ForegroundService foregroundServiceType) => ForegroundNotification = notification;
-        public void StopForeground(StopForegroundFlags flags) => ForegroundNotification = null;
+        public void StartForeground(int id, Notification notification) { }
+        public void StartForeground(int id, Notification notification, Android.Content.PM.ForegroundService foregroundServiceType) { }
+        public void StopForeground(StopForegroundFlags flags) { }
         public virtual IBinder OnBind(Intent intent) => null;
         public virtual StartCommandResult OnStartCommand(Intent intent, StartCommandFlags flags, int startId) => StartCommandResult.Sticky;
         public void StopSelf() => Host.Stopped(this);

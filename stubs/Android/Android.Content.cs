@@ -100,8 +100,7 @@ namespace Android.Content
     {
         public ContextWrapper() { }
         protected ContextWrapper(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
-        public ContextWrapper(Context context) { BaseContext = context; }
-        public Context BaseContext { get; }
+        public ContextWrapper(Context context) { }
     }
 
     public interface IDialogInterface : IJavaObject { }

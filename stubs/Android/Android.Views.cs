@@ -468,7 +468,6 @@ namespace Android.Views.InputMethods
 {
     public class EditorInfo : Java.Lang.Object
     {
-        public string[] ContentMimeTypes { get; set; }
     }
 
     public interface IInputConnection : Android.Runtime.IJavaObject { }
@@ -493,9 +492,7 @@ namespace Android.Views.Animations
 
     public class AlphaAnimation : Animation
     {
-        public AlphaAnimation(float fromAlpha, float toAlpha) { FromAlpha = fromAlpha; ToAlpha = toAlpha; }
-        public float FromAlpha { get; }
-        public float ToAlpha { get; }
+        public AlphaAnimation(float fromAlpha, float toAlpha) { }
     }
 
 }

@@ -66,21 +66,20 @@ namespace AndroidX.Core.App
 
         public abstract class Style : Java.Lang.Object
         {
-            public string SummaryText { get; protected set; }
         }
 
         public class BigTextStyle : Style
         {
             public string Text { get; private set; }
             public BigTextStyle BigText(string text) { Text = text; return this; }
-            public BigTextStyle SetSummaryText(string text) { SummaryText = text; return this; }
+            public BigTextStyle SetSummaryText(string text) => this;
         }
 
         public class InboxStyle : Style
         {
             public System.Collections.Generic.List<string> Lines { get; } = new System.Collections.Generic.List<string>();
             public InboxStyle AddLine(string line) { Lines.Add(line); return this; }
-            public InboxStyle SetSummaryText(string text) { SummaryText = text; return this; }
+            public InboxStyle SetSummaryText(string text) => this;
         }
 
         public class Action : Java.Lang.Object
@@ -226,7 +225,7 @@ namespace AndroidX.Core.View.InputMethod
 
     public static class EditorInfoCompat
     {
-        public static void SetContentMimeTypes(Android.Views.InputMethods.EditorInfo editorInfo, string[] contentMimeTypes) => editorInfo.ContentMimeTypes = contentMimeTypes;
+        public static void SetContentMimeTypes(Android.Views.InputMethods.EditorInfo editorInfo, string[] contentMimeTypes) { }
     }
 
     // Content committed by a keyboard: its URI and description.

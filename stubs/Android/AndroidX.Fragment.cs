@@ -282,8 +282,7 @@ namespace AndroidX.Activity.Result.Contract
 
         public class PickMultipleVisualMedia : ActivityResultContract
         {
-            public PickMultipleVisualMedia(int maxItems) { MaxItems = maxItems; }
-            public int MaxItems { get; }
+            public PickMultipleVisualMedia(int maxItems) { }
         }
     }
 }

@@ -52,10 +52,8 @@ namespace AndroidX.ViewPager.Widget
     {
         public class PageScrolledEventArgs : EventArgs
         {
-            public PageScrolledEventArgs(int position, float positionOffset, int positionOffsetPixels) { Position = position; PositionOffset = positionOffset; PositionOffsetPixels = positionOffsetPixels; }
+            public PageScrolledEventArgs(int position, float positionOffset, int positionOffsetPixels) { Position = position; }
             public int Position { get; }
-            public float PositionOffset { get; }
-            public int PositionOffsetPixels { get; }
         }
     }
 }
