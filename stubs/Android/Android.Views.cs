@@ -415,7 +415,7 @@ namespace Android.Views
         TranslucentStatus = 0x4000000, TranslucentNavigation = 0x8000000, DrawsSystemBarBackgrounds = unchecked((int)0x80000000), Secure = 0x2000,
     }
 
-    // A window holds its flags, bar colours and decor view.
+    // A window holds its flags and decor view.
     public class Window : Java.Lang.Object
     {
         public WindowManagerFlags Flags { get; private set; }

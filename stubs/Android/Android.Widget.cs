@@ -157,21 +157,6 @@ namespace Android.Widget
         public DateTime DateTime { get; set; } = DateTime.Today;
     }
 
-    // A popup menu holds its menu and whether it is shown.
-    public class PopupMenu : Java.Lang.Object
-    {
-        public PopupMenu(Context context, Android.Views.View anchor) { Anchor = anchor; }
-        public Android.Views.View Anchor { get; }
-        public Android.Views.IMenu Menu { get; } = new Android.Views.Menu();
-        public bool Shown { get; private set; }
-        IOnMenuItemClickListener listener;
-        public void Inflate(int menuRes) => Android.Views.MenuInflater.InflateMenu?.Invoke(menuRes, Menu);
-        public void SetOnMenuItemClickListener(IOnMenuItemClickListener listener) => this.listener = listener;
-        public void Show() => Shown = true;
-        public interface IOnMenuItemClickListener : IJavaObject { }
-    }
-
-    // A video view holds its source and whether it plays; nothing is decoded here.
     // A progress bar holds its progress and range.
     public class ProgressBar : View
     {
@@ -190,6 +175,7 @@ namespace Android.Widget
         public event EventHandler<ItemClickEventArgs> ItemClick;
     }
 
+    // A video view holds whether it plays; nothing is decoded here.
     public class VideoView : View, MediaController.IMediaPlayerControl
     {
         public VideoView(Context context) : base(context) { }

@@ -378,7 +378,7 @@ namespace Org.Webrtc
         public void SwitchCamera(ICameraVideoCapturerCameraSwitchHandler switchEventsHandler) => switchEventsHandler?.OnCameraSwitchError("No camera to switch to.");
     }
 
-    // A camera capturer holds whether it captures and at what size.
+    // A camera capturer holds its observer.
     public interface ICameraVideoCapturer : Android.Runtime.IJavaObject
     {
         void Initialize(SurfaceTextureHelper surfaceTextureHelper, Context applicationContext, ICapturerObserver capturerObserver);

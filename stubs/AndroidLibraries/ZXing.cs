@@ -1,4 +1,4 @@
-// Stand-in for ZXing's Android integration (Com.Google.Zxing.Integration.Android): a scan request holds its options;
+// Stand-in for ZXing's Android integration (Com.Google.Zxing.Integration.Android): a scan request holds its prompt and capture activity;
 // starting it starts the capture activity for a result.
 using System.Collections.Generic;
 using Android.App;

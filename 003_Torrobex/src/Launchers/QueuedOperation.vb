@@ -20,9 +20,7 @@ Namespace Launchers
 
   Public Class ClearScreenEventArgs : Inherits EventArgs
     Public Sub New(ByVal message As String)
-      Me.Message = message
     End Sub
-    Public ReadOnly Property Message As String
   End Class
 
   Public Class StatusEventArgs : Inherits EventArgs
@@ -34,50 +32,26 @@ Namespace Launchers
 
   Public Class DebugEventArgs : Inherits EventArgs
     Public Sub New(ByVal level As Integer, ByVal item As __n83891d7fe85c33e52c8b4e58.OperationItem, ByVal message As String)
-      Me.Level = level
-      Me.Item = item
-      Me.Message = message
     End Sub
-    Public ReadOnly Property Level As Integer
-    Public ReadOnly Property Item As __n83891d7fe85c33e52c8b4e58.OperationItem
-    Public ReadOnly Property Message As String
   End Class
 
   Public Class ClusterEventArgs : Inherits EventArgs
     Public Sub New(ByVal clusterStart As ULong, ByVal clusterEnd As ULong, ByVal color As ClusterColor)
-      Me.ClusterStart = clusterStart
-      Me.ClusterEnd = clusterEnd
-      Me.Color = color
     End Sub
-    Public ReadOnly Property ClusterStart As ULong
-    Public ReadOnly Property ClusterEnd As ULong
-    Public ReadOnly Property Color As ClusterColor
   End Class
 
   Public Class AnalyzeEventArgs : Inherits EventArgs
     Public Sub New(ByVal status As __n83891d7fe85c33e52c8b4e58.OperationStatus, ByVal item As __n83891d7fe85c33e52c8b4e58.OperationItem)
-      Me.Status = status
-      Me.Item = item
     End Sub
-    Public ReadOnly Property Status As __n83891d7fe85c33e52c8b4e58.OperationStatus
-    Public ReadOnly Property Item As __n83891d7fe85c33e52c8b4e58.OperationItem
   End Class
 
   Public Class MoveEventArgs : Inherits EventArgs
     Public Sub New(ByVal clusters As ULong, ByVal fromLocation As ULong, ByVal toLocation As ULong)
-      Me.Clusters = clusters
-      Me.FromLocation = fromLocation
-      Me.ToLocation = toLocation
     End Sub
-    Public ReadOnly Property Clusters As ULong
-    Public ReadOnly Property FromLocation As ULong
-    Public ReadOnly Property ToLocation As ULong
   End Class
 
   Public Class ItemEventArgs : Inherits EventArgs
     Public Sub New(ByVal job As QueuedOperation)
-      Me.Job = job
     End Sub
-    Public ReadOnly Property Job As QueuedOperation
   End Class
 End Namespace
