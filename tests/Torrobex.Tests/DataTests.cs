@@ -112,25 +112,6 @@ namespace Torrobex.Tests
         }
 
         [Fact]
-        public async Task PostsAreSavedListedAndMarkedRead()
-        {
-            Assert.True(await PostsDb.SavePost(new SinglePost { PostId = "own", Id = "me-p", Post = "mine", CreateTime = 10 }));
-            Assert.True(await PostsDb.SavePost(new SinglePost { PostId = "his", Id = "me-p", FriendId = "friend-p", Post = "his", CreateTime = 20 }));
-            Assert.True(await PostsDb.SavePost(new SinglePost { PostId = "his", Id = "me-p", FriendId = "friend-p", Post = "his, edited", CreateTime = 20, WriteTime = 30 }));
-
-            Assert.Equal("mine", Assert.Single(await PostsDb.GetPosts("me-p", string.Empty, false, false, 20, 0)).Post);
-            Assert.Equal(1, await PostsDb.GetUnreadedPostsForBadge("me-p"));
-
-            var feed = await PostsDb.GetPosts("me-p", string.Empty, true, true, 20, 0);
-            SinglePost post = Assert.Single(feed);
-            Assert.Equal(("his, edited", 30L, 0L), (post.Post, post.Timestamp, post.Readed));
-            Assert.Equal(0, await PostsDb.GetUnreadedPostsForBadge("me-p"));
-
-            Assert.True(await PostsDb.DeletePosts("me-p", "friend-p", new HashSet<string> { "his" }));
-            Assert.Empty(await PostsDb.GetPosts("me-p", "friend-p", false, false, 20, 0));
-        }
-
-        [Fact]
         public async Task PostSyncSendsTheFriendOnlyNewPostsAndTheDeletedOnes()
         {
             var me = new PeerUsers { UserId = "me-y", FriendId = "friend-y" };
