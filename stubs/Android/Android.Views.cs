@@ -424,13 +424,12 @@ namespace Android.Views
         public void SetFlags(WindowManagerFlags flags, WindowManagerFlags mask) => Flags = (Flags & ~mask) | (flags & mask);
         public GravityFlags Gravity { get; private set; }
         public void SetGravity(GravityFlags gravity) => Gravity = gravity;
-        public WindowFeatures Features { get; private set; }
         public WindowManagerLayoutParams Attributes { get; } = new WindowManagerLayoutParams();
         public int Width { get; private set; } = -1;
         public int Height { get; private set; } = -2;
         public void SetLayout(int width, int height) { Width = width; Height = height; }
         public void SetBackgroundDrawableResource(int resId) { }
-        public bool RequestFeature(WindowFeatures featureId) { Features |= featureId; return true; }
+        public bool RequestFeature(WindowFeatures featureId) => true;
         public void SetBackgroundDrawable(Android.Graphics.Drawables.Drawable drawable) { }
         public void ClearFlags(WindowManagerFlags flags) => Flags &= ~flags;
         public void SetStatusBarColor(Android.Graphics.Color color) { }

@@ -154,8 +154,7 @@ namespace AndroidX.RecyclerView.Widget
 {
     public class GridLayoutManager : LinearLayoutManager
     {
-        public GridLayoutManager(Context context, int spanCount) : base(context) { SpanCount = spanCount; }
-        public int SpanCount { get; set; }
+        public GridLayoutManager(Context context, int spanCount) : base(context) { }
         public void SetSpanSizeLookup(SpanSizeLookup spanSizeLookup) { }
 
         public abstract class SpanSizeLookup : Java.Lang.Object

@@ -14,11 +14,9 @@ namespace Com.Priletor.Slidingtutorial
 {
     public class PageOptions : Java.Lang.Object { }
 
-    // Indicator dots: their size, spacing and colours.
+    // Indicator dots: their colours.
     public class IndicatorOptions : Java.Lang.Object
     {
-        public int ElementSizeRes { get; private set; }
-        public int ElementSpacingRes { get; private set; }
         public int ElementColorRes { get; private set; }
         public int SelectedElementColor { get; private set; }
         public static Builder NewBuilder(Android.Content.Context context) => new Builder();
@@ -26,8 +24,8 @@ namespace Com.Priletor.Slidingtutorial
         public sealed class Builder : Java.Lang.Object
         {
             readonly IndicatorOptions options = new IndicatorOptions();
-            public Builder SetElementSizeRes(int res) { options.ElementSizeRes = res; return this; }
-            public Builder SetElementSpacingRes(int res) { options.ElementSpacingRes = res; return this; }
+            public Builder SetElementSizeRes(int res) => this;
+            public Builder SetElementSpacingRes(int res) => this;
             public Builder SetElementColorRes(int res) { options.ElementColorRes = res; return this; }
             public Builder SetSelectedElementColor(int color) { options.SelectedElementColor = color; return this; }
             public IndicatorOptions Build() => options;
@@ -43,14 +41,10 @@ namespace Com.Priletor.Slidingtutorial
         public override View OnCreateView(LayoutInflater inflater, ViewGroup container, Bundle savedInstanceState) => inflater.Inflate(LayoutResId, container, false);
     }
 
-    // A view of a page that moves while the pages slide.
+    // A view of a page that moves while the pages slide; the pager here does not move it.
     public class TransformItem : Java.Lang.Object
     {
-        public int ViewResId { get; private set; }
-        public Direction Direction { get; private set; }
-        public float ShiftCoefficient { get; private set; }
-        public static TransformItem Create(int viewResId, Direction direction, float shiftCoefficient)
-            => new TransformItem { ViewResId = viewResId, Direction = direction, ShiftCoefficient = shiftCoefficient };
+        public static TransformItem Create(int viewResId, Direction direction, float shiftCoefficient) => new TransformItem();
     }
 
     public sealed class Direction : Java.Lang.Enum
