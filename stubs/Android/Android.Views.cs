@@ -85,6 +85,12 @@ namespace Android.Views
             clickListener?.OnClick(this);
             return Click != null || clickListener != null;
         }
+        public bool PerformLongClick()
+        {
+            var args = new LongClickEventArgs(true);
+            LongClick?.Invoke(this, args);
+            return LongClick != null && args.Handled;
+        }
 
         public virtual View FindViewById(int id) => Id == id ? this : null;
         public bool Post(Action action) { action(); return true; }

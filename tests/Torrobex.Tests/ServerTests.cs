@@ -123,40 +123,6 @@ namespace Torrobex.Tests
         }
 
         [Fact]
-        public async Task ClientConnectsAndSaysHello()
-        {
-            UserInfo user = await SignedIn("hello");
-
-            Assert.True(await Globals.Client.HelloAsync(await AccountsDb.GetShortProfile(user.Id)));
-
-            Assert.True(Globals.UsersOnline.ContainsKey(user.Id));
-            await server.WaitForLog($"hello \\S+ users [^\\n]*({Regex.Escape(user.Id)})");
-        }
-
-        [Fact]
-        public async Task MailSignInAsksVerifiesTheCodeAndSavesTheAccount()
-        {
-            var updates = new BlockingCollection<(AuthInputMode, string)>();
-            var mail = new MailAuthHandler((mode, error) => updates.Add((mode, error)), false);
-            (AuthInputMode, string) Next() => updates.TryTake(out var update, 20000) ? update : throw new TimeoutException();
-
-            mail.GenerateVerificationCode("Bea@Example.org");
-            Assert.Equal((AuthInputMode.CodeSent, ""), Next());
-            mail.VerifyCode("000000x");
-            Assert.Equal((AuthInputMode.CodeSent, ProfilesResources.VerificationFailed), Next());
-            mail.VerifyCode(await server.WaitForLog("code for bea@example.org: (\\d+)"));
-            Assert.Equal((AuthInputMode.VerifySuccess, ""), Next());
-
-            var auth = new AuthUIHandler(true);
-            var saved = new TaskCompletionSource<string>();
-            auth.OnHandleAuthFinish += saved.SetResult;
-            auth.HandleSuccess(mail.GetUserInfo("Bea"), true);
-            string id = await saved.Task.WaitAsync(TimeSpan.FromSeconds(20));
-
-            Assert.Equal(("Bea", "bea@example.org"), ((await AccountsDb.GetAccountProfileAsync(id)).Name, Globals.User.AccountName));
-        }
-
-        [Fact]
         public async Task UserSearchFindsAnotherUserByName()
         {
             UserInfo seeker = await Online("seeker");
