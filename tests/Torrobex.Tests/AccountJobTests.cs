@@ -63,6 +63,7 @@ namespace Torrobex.Tests
             Assert.NotNull(Host.WaitFor<MainActivity>());
             Assert.Equal(("Bea", "bea@example.org"), (Globals.User.Name, Globals.User.AccountName));
             Assert.Equal("Bea", AccountsDb.GetAccountProfile(Globals.User.Id).Name);
+            await server.WaitForLog($"hello \\S+ users [^\\n]*({Globals.User.Id})");
             Assert.Empty(Host.Errors);
         }
 

@@ -19,10 +19,11 @@ namespace Torrobex.Tests
     /// </summary>
     internal static class AppStart
     {
-        // A new install: the app's database holds no rows and no user is loaded.
+        // A new install: the app's database holds no rows, no user is loaded and no connection is open.
         internal static void NewInstall()
         {
             Host.Stop();
+            Globals.Client.StopSignalingAsTask().Wait();
             var connection = DataManager.Instance.Connection;
             foreach (var table in connection.QueryScalars<string>("SELECT name FROM sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite_%'"))
                 connection.Execute($"DELETE FROM \"{table}\"");

@@ -68,8 +68,8 @@ namespace Torrobex.UI
         }
 
         /// <summary>
-        /// Results of the drawer's screens: the accounts screen may ask to add one, the invites
-        /// screen reports new friends.
+        /// Results of the drawer's screens: an added account, the accounts screen (which may ask to
+        /// add one), the invites screen reports new friends.
         /// </summary>
         protected override void OnActivityResult(int requestCode, Result resultCode, Intent data)
         {
@@ -80,6 +80,7 @@ namespace Torrobex.UI
                 case ActivityResults.HandleAccounts when data.GetBooleanExtra(ActivityConsts.ADDNEWACCOUNT, false):
                     drawer?.StartAddNewAccount();
                     break;
+                case ActivityResults.AddAccount:
                 case ActivityResults.HandleAccounts:
                     drawer?.ShowProfiles(true);
                     break;
