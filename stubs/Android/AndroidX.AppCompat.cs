@@ -12,7 +12,11 @@ namespace AndroidX.AppCompat.App
 
         public ActionBar SupportActionBar { get; private set; }
         public void SetSupportActionBar(AndroidX.AppCompat.Widget.Toolbar toolbar) => SupportActionBar = new ActionBar();
-        public AndroidX.AppCompat.View.ActionMode StartSupportActionMode(AndroidX.AppCompat.View.ActionMode.ICallback callback) => new AndroidX.AppCompat.View.ActionMode(callback);
+        public AndroidX.AppCompat.View.ActionMode StartSupportActionMode(AndroidX.AppCompat.View.ActionMode.ICallback callback)
+        {
+            var mode = new AndroidX.AppCompat.View.ActionMode(callback);
+            return mode.Start() ? mode : null;
+        }
     }
 
     // A dialog holds its title, message, buttons and view; Show marks it shown.
@@ -58,16 +62,34 @@ namespace AndroidX.AppCompat.App
 
 namespace AndroidX.AppCompat.View
 {
-    // An action mode holds its title and menu until it is finished.
+    // An action mode holds its title and menu, which its callback fills when it starts; finishing it tells the callback.
     public class ActionMode : Java.Lang.Object
     {
         readonly ICallback callback;
         public ActionMode(ICallback callback) { this.callback = callback; }
         public string Title { get; set; }
         public Android.Views.MenuInflater MenuInflater { get; } = new Android.Views.MenuInflater();
+        public Android.Views.IMenu Menu { get; } = new Android.Views.Menu();
         public bool Finished { get; private set; }
-        public void Finish() => Finished = true;
-        public interface ICallback : IJavaObject { }
+        internal bool Start()
+        {
+            if (!callback.OnCreateActionMode(this, Menu)) return false;
+            callback.OnPrepareActionMode(this, Menu);
+            return true;
+        }
+        public void Finish()
+        {
+            if (Finished) return;
+            Finished = true;
+            callback.OnDestroyActionMode(this);
+        }
+        public interface ICallback : IJavaObject
+        {
+            bool OnActionItemClicked(ActionMode mode, Android.Views.IMenuItem item);
+            bool OnCreateActionMode(ActionMode mode, Android.Views.IMenu menu);
+            void OnDestroyActionMode(ActionMode mode);
+            bool OnPrepareActionMode(ActionMode mode, Android.Views.IMenu menu);
+        }
     }
 }
 

@@ -1,11 +1,14 @@
 using System;
 using System.IO;
+using System.Collections.Generic;
 using System.Linq;
 using System.Text.RegularExpressions;
 using System.Threading.Tasks;
 using Acr.UserDialogs;
 using Android.App;
 using Android.Views;
+using AndroidX.Preference;
+using AndroidX.RecyclerView.Widget;
 using Android.Widget;
 using Torrobex.Data;
 using Torrobex.Resources.Strings;
@@ -39,7 +42,7 @@ namespace Torrobex.Tests
             AppStart.Click(Resource.Id.mailButton);
             AppStart.Type(Resource.Id.edtMail, mail);
             AppStart.Click(Resource.Id.btnMailAction);
-            Assert.True(AppStart.Until(() => Text(Resource.Id.lblMailState) == string.Format(ProfilesResources.EMailCodeSent, mail.ToLower())));
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblMailState) == string.Format(ProfilesResources.EMailCodeSent, mail.ToLower())), Text(Resource.Id.lblMailError));
             if (wrongCode != null)
             {
                 AppStart.Type(Resource.Id.edtMailCode, wrongCode);
@@ -51,6 +54,48 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => AppStart.Find(Resource.Id.inputMailCode).Visibility == ViewStates.Gone));
             AppStart.Type(Resource.Id.edtMailName, name);
             AppStart.Click(Resource.Id.btnMailAction);
+        }
+
+        // The main screen of a new install, signed in anonymously and connected.
+        private async Task<MainActivity> SignedIn(string name)
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously(name);
+            var main = Host.WaitFor<MainActivity>();
+            Assert.NotNull(main);
+            await server.WaitForLog($"hello \\S+ users [^\\n]*({Globals.User.Id})");
+            return main;
+        }
+
+        // The drawer's settings, a section of them, and in it the preference that starts the action.
+        private static void OpenFromSettings(string section, string action = null)
+        {
+            AppStart.Click(Resource.Id.ctSettings);
+            var settings = Host.WaitFor<SettingsActivity>();
+            Host.Post(() => Shown(settings).First(p => p.Fragment == section).PerformClick());
+            Assert.True(AppStart.Until(() => Shown(settings).Any(p => p.Fragment == null)));
+            if (action != null)
+                Host.Post(() => Shown(settings).First(p => p.Intent?.Action == action).PerformClick());
+        }
+
+        // The preferences of the settings fragment shown.
+        private static IEnumerable<Preference> Shown(SettingsActivity settings)
+        {
+            var screen = settings.SupportFragmentManager.Fragments.OfType<PreferenceFragmentCompat>().LastOrDefault()?.PreferenceScreen;
+            for (int i = 0; i < (screen?.PreferenceCount ?? 0); i++)
+                yield return screen.GetPreference(i);
+        }
+
+        // A press on a row of the list: a tap, or held for a long press.
+        private static void Press(RecyclerView list, int position, bool hold)
+        {
+            float y = position * RecyclerView.RowHeight + 1;
+            Host.Post(() =>
+            {
+                list.DispatchTouchEvent(MotionEvent.Obtain(0, 0, MotionEventActions.Down, 1, y, 0));
+                list.DispatchTouchEvent(MotionEvent.Obtain(0, hold ? 1000 : 10, MotionEventActions.Up, 1, y, 0));
+            });
         }
 
         [Fact]
@@ -96,6 +141,42 @@ namespace Torrobex.Tests
             {
                 File.Delete(demo);
             }
+        }
+
+        // The drawer's add-account opens the launcher in add-account mode; the drawer then switches and the accounts screen deletes.
+        [Fact]
+        public async Task AccountAddedFromTheDrawerIsSwitchedAndDeleted()
+        {
+            var main = await SignedIn("Ann");
+            string ann = Globals.User.Id;
+            AppStart.Click(Resource.Id.imgAdd);
+            Assert.NotNull(Host.WaitFor<AuthActivity>());
+            await SignInByMail("Cid@example.org", "Cid");
+            Assert.Same(main, Host.WaitFor<MainActivity>());
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblName) == "Cid (Mail)"));
+            Assert.NotEqual(ann, Globals.User.Id);
+
+            AppStart.Click(Resource.Id.imgProfileOne);
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblName) == "Ann (Anonymous)"));
+            Assert.Equal(ann, Globals.User.Id);
+            Assert.Equal(ann, SettingsDb.GetGlobalStringValue(SettingsDb.CURRENTACCOUNT));
+
+            AppStart.Click(Resource.Id.imgEdit);
+            var accounts = Host.WaitFor<AccountActivity>();
+            int cid = accounts.Adapter is AccountAdapter a ? a.Accounts.FindIndex(u => u.Id != ann) : -1;
+            Press(accounts.List, cid, hold: true);
+            Assert.True(AppStart.Until(() => accounts.ActionMode != null));
+            int shown = UserDialogs.Shown.Count;
+            Host.Post(() => accounts.OnActionItemClicked(accounts.ActionMode, accounts.ActionMode.Menu.FindItem(Resource.Id.action_delete)));
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<ConfirmConfig>().Any()));
+            Host.Post(() => UserDialogs.Shown.Skip(shown).OfType<ConfirmConfig>().First().OnAction(true));
+            Assert.True(AppStart.Until(() => accounts.Adapter.ItemCount == 1));
+            Host.Post(() => accounts.OnBackPressedDispatcher.OnBackPressed());
+
+            Assert.Same(main, Host.WaitFor<MainActivity>());
+            Assert.True(AppStart.Until(() => AppStart.Find(Resource.Id.imgProfileOne).Visibility == ViewStates.Gone));
+            Assert.Equal(ann, Assert.Single(await AccountsDb.GetAccounts()).Id);
+            Assert.Empty(Host.Errors);
         }
     }
 }
