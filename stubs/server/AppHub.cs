@@ -267,7 +267,8 @@ public class AppHub : Hub
     private Validation? ConnectDesktop(string? user, string? hash)
     {
         if (user == null || hash == null || !Owns(user)) return null;
-        var code = RandomNumberGenerator.GetInt32(1000000).ToString("D6");
+        // Six digits with no leading zero: the app keeps the code as a number (Desktop.Code).
+        var code = RandomNumberGenerator.GetInt32(100000, 1000000).ToString();
         pairings[code] = (user, hash, DateTime.UtcNow.Ticks);
         Log.Line($"desktop code for {user}: {code}");
         return new(code, pairings[code].Valid);

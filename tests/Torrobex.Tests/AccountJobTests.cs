@@ -5,6 +5,7 @@ using System.Linq;
 using System.Text.RegularExpressions;
 using System.Threading.Tasks;
 using Acr.UserDialogs;
+using Plugin.Fingerprint;
 using Android.App;
 using Android.Views;
 using AndroidX.Preference;
@@ -68,16 +69,18 @@ namespace Torrobex.Tests
             return main;
         }
 
-        // The drawer's settings, a section of them, and in it the preference that starts the action.
-        private static void OpenFromSettings(string section, string action = null)
+        // The drawer's settings, opened at one of their sections.
+        private static SettingsActivity Settings(string section)
         {
             AppStart.Click(Resource.Id.ctSettings);
             var settings = Host.WaitFor<SettingsActivity>();
-            Host.Post(() => Shown(settings).First(p => p.Fragment == section).PerformClick());
-            Assert.True(AppStart.Until(() => Shown(settings).Any(p => p.Fragment == null)));
-            if (action != null)
-                Host.Post(() => Shown(settings).First(p => p.Intent?.Action == action).PerformClick());
+            Assert.NotNull(settings);
+            Tap(settings, p => p.Fragment == section);
+            Assert.True(AppStart.Until(() => Shown(settings).Any() && Shown(settings).All(p => p.Fragment == null)));
+            return settings;
         }
+
+        private static void Tap(SettingsActivity settings, Func<Preference, bool> match) => Host.Post(() => Shown(settings).First(match).PerformClick());
 
         // The preferences of the settings fragment shown.
         private static IEnumerable<Preference> Shown(SettingsActivity settings)
@@ -176,6 +179,89 @@ namespace Torrobex.Tests
             Assert.Same(main, Host.WaitFor<MainActivity>());
             Assert.True(AppStart.Until(() => AppStart.Find(Resource.Id.imgProfileOne).Visibility == ViewStates.Gone));
             Assert.Equal(ann, Assert.Single(await AccountsDb.GetAccounts()).Id);
+            Assert.Empty(Host.Errors);
+        }
+
+        // Switched on in the security settings, the lock asks for the fingerprint at the next start.
+        [Fact]
+        public async Task AppLockAsksForTheFingerprintAtTheNextStartAndTryAgainOpens()
+        {
+            await SignedIn("Lia");
+            var settings = Settings("SecurityFragment");
+            Tap(settings, p => p.Key == SettingsDb.LOCKAPP);
+            Assert.True(AppStart.Until(() => Shown(settings).OfType<SwitchPreference>().Single().Checked));
+            Assert.True(await SettingsDb.GetGlobalBoolValueAsync(SettingsDb.LOCKAPP, false));
+
+            Host.Stop();
+            CrossFingerprint.Accepts = false;
+            try
+            {
+                AppStart.Launch();
+                Assert.True(AppStart.Shows(Resource.Id.lockContainer));
+                Assert.Equal(GlobalResources.TryAgain + "...", Text(Resource.Id.lblTryAgain));
+                CrossFingerprint.Accepts = true;
+                AppStart.Click(Resource.Id.lblTryAgain);
+                Assert.NotNull(Host.WaitFor<MainActivity>());
+            }
+            finally
+            {
+                CrossFingerprint.Accepts = true;
+            }
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public async Task FeedbackFromTheHelpSettingsReachesTheServer()
+        {
+            await SignedIn("Gus");
+            var settings = Settings("HelpFragment");
+            Tap(settings, p => p.Intent?.Action == "c.c");
+            Assert.NotNull(Host.WaitFor<FeedbackActivity>());
+            AppStart.Type(Resource.Id.edtEmail, "gus");
+            AppStart.Click(Resource.Id.btnSend);
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblMessage) == ProfilesResources.InvalidMail));
+
+            AppStart.Type(Resource.Id.edtEmail, "gus@example.org");
+            AppStart.Type(Resource.Id.edtFeedback, "The app <b>works</b>.");
+            AppStart.Click(Resource.Id.btnSend);
+
+            Assert.Equal("The app works.", (await server.WaitForLog("feedback from gus@example.org \\(.*\\): (.*)")).TrimEnd());
+            Assert.Same(settings, Host.WaitFor<SettingsActivity>());
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public async Task AboutFromTheHelpSettingsShowsTheVersionAndTheConnection()
+        {
+            await SignedIn("Ida");
+            Tap(Settings("HelpFragment"), p => p.Intent?.Action == "a.n");
+            Assert.NotNull(Host.WaitFor<AboutActivity>());
+
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblAccounts) == $"{GlobalResources.UsersOnline}: 1"));
+            Assert.Equal($"{GlobalResources.Version} {PlatformHelper.Version}", Text(Resource.Id.lblVersion));
+            Assert.StartsWith($"{GlobalResources.Connected}: {GlobalResources.Yes}", Text(Resource.Id.lblConnected));
+            AppStart.Click(Resource.Id.edtShowLicense);
+            Assert.True(AppStart.Shows(Resource.Id.LicenseLayout));
+            Assert.Empty(Host.Errors);
+        }
+
+        // An anonymous user's desktops screen (Security settings) asks the server for a pairing code with a password.
+        [Fact]
+        public async Task DesktopPairingFromTheSecuritySettingsShowsTheServersCode()
+        {
+            await SignedIn("Dan");
+            Tap(Settings("SecurityFragment"), p => p.Intent?.Action == "c.a");
+            var desktops = Host.WaitFor<DesktopActivity>();
+            int shown = UserDialogs.Shown.Count;
+            Host.Post(() => desktops.OnOptionsItemSelected(desktops.OptionsMenu.FindItem(Resource.Id.action_add)));
+            Host.Idle();
+            var password = desktops.SupportFragmentManager.Fragments.OfType<PasswordFragment>().Single().Dialog;
+            Host.Post(() => password.FindViewById<TextView>(Resource.Id.edtPassword).Text = "desk secret");
+            Host.Post(() => password.FindViewById<View>(Resource.Id.btnConnect).PerformClick());
+
+            string code = await server.WaitForLog($"desktop code for {Globals.User.Id}: (\\d+)");
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().Any(a => a.Message == string.Format(GlobalResources.TheCodeIs, code))));
+            Assert.Contains($"Code: {code},", desktops.List.GetChildAt(0).FindViewById<TextView>(Resource.Id.timestamp).Text);
             Assert.Empty(Host.Errors);
         }
     }

@@ -157,26 +157,6 @@ namespace Torrobex.Tests
         }
 
         [Fact]
-        public async Task FeedbackReachesTheServer()
-        {
-            Assert.True(await Globals.Client.SendFeedback("fb@example.org", "The app works."));
-
-            Assert.StartsWith("The app works.", await server.WaitForLog("feedback from fb@example.org \\(.*\\): (.*)"));
-        }
-
-        [Fact]
-        public async Task DesktopPairingGivesACodeThatIsKeptAsADesktop()
-        {
-            Globals.User = await Online("desk");
-
-            Validation validation = await Globals.Client.CreateAnonymousValidation("secret");
-
-            Assert.Equal(validation.Code, await server.WaitForLog($"desktop code for {Regex.Escape(Globals.User.Id)}: (\\d+)"));
-            Desktop desktop = Assert.Single(await ClientsDb.Instance.GetClients());
-            Assert.Equal((int.Parse(validation.Code), false), (desktop.Code, desktop.Active));
-        }
-
-        [Fact]
         public async Task MessageGoesFromOneSignedInUserToAnother()
         {
             UserInfo ann = await Online("sender");
