@@ -81,7 +81,9 @@ namespace Android.App
         public void SetContentView(int layoutResID) => ContentView = Activity.Inflate?.Invoke(Context, layoutResID);
         public void SetContentView(View view) => ContentView = view;
         public T FindViewById<T>(int id) where T : View => ContentView?.FindViewById(id) as T;
-        public void Show() => IsShowing = true;
+        // The dialogs shown, in order, for the host or a test to answer.
+        public static List<Dialog> Shown { get; } = new List<Dialog>();
+        public void Show() { IsShowing = true; lock (Shown) Shown.Add(this); }
         public void Dismiss() => IsShowing = false;
     }
 
@@ -296,8 +298,7 @@ namespace Android.App
     public sealed class PendingIntent : Java.Lang.Object
     {
         public Intent Intent { get; private set; }
-        Context context;
-        public static PendingIntent GetActivity(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent, context = context };
+        public static PendingIntent GetActivity(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
 
         // As in Android, a broadcast of the same request code, action and target is the same pending intent, now with this intent.
         static readonly List<(int requestCode, PendingIntent pending)> broadcasts = new List<(int, PendingIntent)>();
@@ -308,18 +309,8 @@ namespace Android.App
                 var (_, pending) = broadcasts.Find(b => b.requestCode == requestCode && b.pending.Intent.Action == intent.Action && b.pending.Intent.Component?.ClassName == intent.Component?.ClassName);
                 if (pending == null) broadcasts.Add((requestCode, pending = new PendingIntent()));
                 pending.Intent = intent;
-                pending.context = context;
                 return pending;
             }
-        }
-
-        // A broadcast goes to the receiver class its intent names (OnReceive); an activity is started.
-        public void Send()
-        {
-            if (!broadcasts.Exists(b => b.pending == this)) { context.StartActivity(Intent); return; }
-            foreach (var asm in AppDomain.CurrentDomain.GetAssemblies())
-                if (Intent.Component?.ClassName is string name && asm.GetType(name) is Type type && type.IsSubclassOf(typeof(BroadcastReceiver)))
-                    ((BroadcastReceiver)Activator.CreateInstance(type, true)).OnReceive(context, Intent);
         }
     }
 

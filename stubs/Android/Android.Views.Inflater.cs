@@ -8,7 +8,7 @@ using Android.Content;
 namespace Android.Views
 {
     // Activity.Inflate's default: the layout id is named by the app's Resource.Layout, its file Resources/layout/<name>.xml
-    // gives the views (element names as in Android), android:id by Resource.Id, android:text with @string/ from values/strings.xml.
+    // gives the views (element names as in Android), android:id by Resource.Id, android:visibility, android:text with @string/ from values/strings.xml.
     public static class LayoutXml
     {
         static readonly XNamespace android = "http://schemas.android.com/apk/res/android";

@@ -23,6 +23,7 @@ namespace AndroidX.Preference
         public Android.Graphics.Drawables.Drawable Icon { get; set; }
         public IOnPreferenceChangeListener OnPreferenceChangeListener { get; set; }
 
+
         public event EventHandler<PreferenceClickEventArgs> PreferenceClick;
         public event EventHandler<PreferenceChangeEventArgs> PreferenceChange;
         public virtual void OnBindViewHolder(PreferenceViewHolder holder)
