@@ -1,0 +1,268 @@
+using System;
+using System.IO;
+using System.Collections.Generic;
+using System.Linq;
+using System.Text.RegularExpressions;
+using System.Threading.Tasks;
+using Acr.UserDialogs;
+using Plugin.Fingerprint;
+using Android.App;
+using Android.Views;
+using AndroidX.Preference;
+using AndroidX.RecyclerView.Widget;
+using Android.Widget;
+using Torrobex.Data;
+using Torrobex.Resources.Strings;
+using Torrobex.Shared;
+using Torrobex.UI;
+using Xunit;
+
+namespace Torrobex.Tests
+{
+    /// <summary>
+    /// The account jobs from the app's start: sign-in by mail, app lock, accounts, demo mode, search,
+    /// desktops, feedback and about.
+    /// </summary>
+    [Collection("server")]
+    public class AccountJobTests
+    {
+        private readonly ServerFixture server;
+
+        public AccountJobTests(ServerFixture server)
+        {
+            this.server = server;
+        }
+
+        private static string Text(int id) => ((TextView)AppStart.Find(id)).Text;
+
+        // The launcher's mail sign-in: the address, the code from the server's log, the profile name.
+        private async Task SignInByMail(string mail, string name, string wrongCode = null)
+        {
+            Assert.True(AppStart.Shows(Resource.Id.buttonContainer));
+            AppStart.Click(Resource.Id.lblMore);
+            AppStart.Click(Resource.Id.mailButton);
+            AppStart.Type(Resource.Id.edtMail, mail);
+            AppStart.Click(Resource.Id.btnMailAction);
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblMailState) == string.Format(ProfilesResources.EMailCodeSent, mail.ToLower())), Text(Resource.Id.lblMailError));
+            if (wrongCode != null)
+            {
+                AppStart.Type(Resource.Id.edtMailCode, wrongCode);
+                AppStart.Click(Resource.Id.btnMailAction);
+                Assert.True(AppStart.Until(() => Text(Resource.Id.lblMailError) == ProfilesResources.VerificationFailed));
+            }
+            AppStart.Type(Resource.Id.edtMailCode, await server.WaitForLog($"code for {Regex.Escape(mail.ToLower())}: (\\d+)"));
+            AppStart.Click(Resource.Id.btnMailAction);
+            Assert.True(AppStart.Until(() => AppStart.Find(Resource.Id.inputMailCode).Visibility == ViewStates.Gone));
+            AppStart.Type(Resource.Id.edtMailName, name);
+            AppStart.Click(Resource.Id.btnMailAction);
+        }
+
+        // The main screen of a new install, signed in anonymously and connected.
+        private async Task<MainActivity> SignedIn(string name)
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously(name);
+            var main = Host.WaitFor<MainActivity>();
+            Assert.NotNull(main);
+            await server.WaitForLog($"hello \\S+ users [^\\n]*({Globals.User.Id})");
+            return main;
+        }
+
+        // The drawer's settings, opened at one of their sections.
+        private static SettingsActivity Settings(string section)
+        {
+            AppStart.Click(Resource.Id.ctSettings);
+            var settings = Host.WaitFor<SettingsActivity>();
+            Assert.NotNull(settings);
+            Tap(settings, p => p.Fragment == section);
+            Assert.True(AppStart.Until(() => Shown(settings).Any() && Shown(settings).All(p => p.Fragment == null)));
+            return settings;
+        }
+
+        private static void Tap(SettingsActivity settings, Func<Preference, bool> match) => Host.Post(() => Shown(settings).First(match).PerformClick());
+
+        // The preferences of the settings fragment shown.
+        private static IEnumerable<Preference> Shown(SettingsActivity settings)
+        {
+            var screen = settings.SupportFragmentManager.Fragments.OfType<PreferenceFragmentCompat>().LastOrDefault()?.PreferenceScreen;
+            for (int i = 0; i < (screen?.PreferenceCount ?? 0); i++)
+                yield return screen.GetPreference(i);
+        }
+
+        // A press on a row of the list: a tap, or held for a long press.
+        private static void Press(RecyclerView list, int position, bool hold)
+        {
+            float y = position * RecyclerView.RowHeight + 1;
+            Host.Post(() =>
+            {
+                list.DispatchTouchEvent(MotionEvent.Obtain(0, 0, MotionEventActions.Down, 1, y, 0));
+                list.DispatchTouchEvent(MotionEvent.Obtain(0, hold ? 1000 : 10, MotionEventActions.Up, 1, y, 0));
+            });
+        }
+
+        [Fact]
+        public async Task MailSignInWithTheCodeFromTheServerOpensTheMainScreen()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            await SignInByMail("Bea@Example.org", "Bea", wrongCode: "000000x");
+
+            Assert.NotNull(Host.WaitFor<MainActivity>());
+            Assert.Equal(("Bea", "bea@example.org"), (Globals.User.Name, Globals.User.AccountName));
+            Assert.Equal("Bea", AccountsDb.GetAccountProfile(Globals.User.Id).Name);
+            await server.WaitForLog($"hello \\S+ users [^\\n]*({Globals.User.Id})");
+            Assert.Empty(Host.Errors);
+        }
+
+        // The logo's long press asks for the demo password; DataManager.SwitchDemoDatabase decides.
+        [Fact]
+        public void DemoPasswordOnTheLogosLongPressWritesTheDemoDatabase()
+        {
+            string demo = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "348deidufake");
+            AppStart.NewInstall();
+            AppStart.Launch();
+            string Answer(string password)
+            {
+                int shown = UserDialogs.Shown.Count;
+                Host.Post(() => AppStart.Find(Resource.Id.imgLogo).PerformLongClick());
+                Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<PromptConfig>().Any()));
+                Host.Post(() => UserDialogs.Shown.Skip(shown).OfType<PromptConfig>().First().OnAction(new PromptResult(true, password)));
+                Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().Any()));
+                return UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().First().Message;
+            }
+            try
+            {
+                Assert.StartsWith(GlobalResources.ShowDemoModeOff, Answer("not the password"));
+                Assert.False(File.Exists(demo));
+
+                Assert.StartsWith(GlobalResources.ShowDemoModeOn, Answer("DEMO_PASSWORD_PLACEHOLDER"));
+                Assert.True(File.Exists(demo));
+                Assert.Empty(Host.Errors);
+            }
+            finally
+            {
+                File.Delete(demo);
+            }
+        }
+
+        // The drawer's add-account opens the launcher in add-account mode; the drawer then switches and the accounts screen deletes.
+        [Fact]
+        public async Task AccountAddedFromTheDrawerIsSwitchedAndDeleted()
+        {
+            var main = await SignedIn("Ann");
+            string ann = Globals.User.Id;
+            AppStart.Click(Resource.Id.imgAdd);
+            Assert.NotNull(Host.WaitFor<AuthActivity>());
+            await SignInByMail("Cid@example.org", "Cid");
+            Assert.Same(main, Host.WaitFor<MainActivity>());
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblName) == "Cid (Mail)"));
+            Assert.NotEqual(ann, Globals.User.Id);
+
+            AppStart.Click(Resource.Id.imgProfileOne);
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblName) == "Ann (Anonymous)"));
+            Assert.Equal(ann, Globals.User.Id);
+            Assert.Equal(ann, SettingsDb.GetGlobalStringValue(SettingsDb.CURRENTACCOUNT));
+
+            AppStart.Click(Resource.Id.imgEdit);
+            var accounts = Host.WaitFor<AccountActivity>();
+            int cid = accounts.Adapter is AccountAdapter a ? a.Accounts.FindIndex(u => u.Id != ann) : -1;
+            Press(accounts.List, cid, hold: true);
+            Assert.True(AppStart.Until(() => accounts.ActionMode != null));
+            int shown = UserDialogs.Shown.Count;
+            Host.Post(() => accounts.OnActionItemClicked(accounts.ActionMode, accounts.ActionMode.Menu.FindItem(Resource.Id.action_delete)));
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<ConfirmConfig>().Any()));
+            Host.Post(() => UserDialogs.Shown.Skip(shown).OfType<ConfirmConfig>().First().OnAction(true));
+            Assert.True(AppStart.Until(() => accounts.Adapter.ItemCount == 1));
+            Host.Post(() => accounts.OnBackPressedDispatcher.OnBackPressed());
+
+            Assert.Same(main, Host.WaitFor<MainActivity>());
+            Assert.True(AppStart.Until(() => AppStart.Find(Resource.Id.imgProfileOne).Visibility == ViewStates.Gone));
+            Assert.Equal(ann, Assert.Single(await AccountsDb.GetAccounts()).Id);
+            Assert.Empty(Host.Errors);
+        }
+
+        // Switched on in the security settings, the lock asks for the fingerprint at the next start.
+        [Fact]
+        public async Task AppLockAsksForTheFingerprintAtTheNextStartAndTryAgainOpens()
+        {
+            await SignedIn("Lia");
+            var settings = Settings("SecurityFragment");
+            Tap(settings, p => p.Key == SettingsDb.LOCKAPP);
+            Assert.True(AppStart.Until(() => Shown(settings).OfType<SwitchPreference>().Single().Checked));
+            Assert.True(await SettingsDb.GetGlobalBoolValueAsync(SettingsDb.LOCKAPP, false));
+
+            Host.Stop();
+            CrossFingerprint.Accepts = false;
+            try
+            {
+                AppStart.Launch();
+                Assert.True(AppStart.Shows(Resource.Id.lockContainer));
+                Assert.Equal(GlobalResources.TryAgain + "...", Text(Resource.Id.lblTryAgain));
+                CrossFingerprint.Accepts = true;
+                AppStart.Click(Resource.Id.lblTryAgain);
+                Assert.NotNull(Host.WaitFor<MainActivity>());
+            }
+            finally
+            {
+                CrossFingerprint.Accepts = true;
+            }
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public async Task FeedbackFromTheHelpSettingsReachesTheServer()
+        {
+            await SignedIn("Gus");
+            var settings = Settings("HelpFragment");
+            Tap(settings, p => p.Intent?.Action == "c.c");
+            Assert.NotNull(Host.WaitFor<FeedbackActivity>());
+            AppStart.Type(Resource.Id.edtEmail, "gus");
+            AppStart.Click(Resource.Id.btnSend);
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblMessage) == ProfilesResources.InvalidMail));
+
+            AppStart.Type(Resource.Id.edtEmail, "gus@example.org");
+            AppStart.Type(Resource.Id.edtFeedback, "The app <b>works</b>.");
+            AppStart.Click(Resource.Id.btnSend);
+
+            Assert.Equal("The app works.", (await server.WaitForLog("feedback from gus@example.org \\(.*\\): (.*)")).TrimEnd());
+            Assert.Same(settings, Host.WaitFor<SettingsActivity>());
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public async Task AboutFromTheHelpSettingsShowsTheVersionAndTheConnection()
+        {
+            await SignedIn("Ida");
+            Tap(Settings("HelpFragment"), p => p.Intent?.Action == "a.n");
+            Assert.NotNull(Host.WaitFor<AboutActivity>());
+
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblAccounts) == $"{GlobalResources.UsersOnline}: 1"));
+            Assert.Equal($"{GlobalResources.Version} {PlatformHelper.Version}", Text(Resource.Id.lblVersion));
+            Assert.StartsWith($"{GlobalResources.Connected}: {GlobalResources.Yes}", Text(Resource.Id.lblConnected));
+            AppStart.Click(Resource.Id.edtShowLicense);
+            Assert.True(AppStart.Shows(Resource.Id.LicenseLayout));
+            Assert.Empty(Host.Errors);
+        }
+
+        // An anonymous user's desktops screen (Security settings) asks the server for a pairing code with a password.
+        [Fact]
+        public async Task DesktopPairingFromTheSecuritySettingsShowsTheServersCode()
+        {
+            await SignedIn("Dan");
+            Tap(Settings("SecurityFragment"), p => p.Intent?.Action == "c.a");
+            var desktops = Host.WaitFor<DesktopActivity>();
+            int shown = UserDialogs.Shown.Count;
+            Host.Post(() => desktops.OnOptionsItemSelected(desktops.OptionsMenu.FindItem(Resource.Id.action_add)));
+            Host.Idle();
+            var password = desktops.SupportFragmentManager.Fragments.OfType<PasswordFragment>().Single().Dialog;
+            Host.Post(() => password.FindViewById<TextView>(Resource.Id.edtPassword).Text = "desk secret");
+            Host.Post(() => password.FindViewById<View>(Resource.Id.btnConnect).PerformClick());
+
+            string code = await server.WaitForLog($"desktop code for {Globals.User.Id}: (\\d+)");
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().Any(a => a.Message == string.Format(GlobalResources.TheCodeIs, code))));
+            Assert.Contains($"Code: {code},", desktops.List.GetChildAt(0).FindViewById<TextView>(Resource.Id.timestamp).Text);
+            Assert.Empty(Host.Errors);
+        }
+    }
+}
