@@ -209,21 +209,5 @@ namespace Torrobex.Tests
             Desktop desktop = Assert.Single(await ClientsDb.Instance.GetClients());
             Assert.Equal((int.Parse(validation.Code), false), (desktop.Code, desktop.Active));
         }
-
-        [Fact]
-        public async Task MessageGoesFromOneSignedInUserToAnother()
-        {
-            UserInfo ann = await Online("sender");
-            UserInfo ben = await Online("receiver");
-            // Friends both ways, as an accepted invite leaves them.
-            await FriendsDb.InsertFriends(ann.Id, new() { new InviteProfile { Id = ben.Id, Name = "receiver", Picture = "-" } }, true);
-            await FriendsDb.InsertFriends(ben.Id, new() { new InviteProfile { Id = ann.Id, Name = "sender", Picture = "-" } }, true);
-
-            string text = JsonHelper.ConvertToJson(new TextMessage { Text = "hi Ben", Links = new() }, false, false);
-            await new PeerHelper(ann.Id, new ShortProfile { Id = ben.Id }).SendMessageTask(text, MessageType.Text, null, 0, 0, true, 0, 1, 1, false);
-
-            DetailChat received = await Until(async () => (await MessagesDb.GetChatMessages(new ShortProfile { Id = ben.Id }, new ShortProfile { Id = ann.Id }, false, false)).SingleOrDefault());
-            Assert.Equal(("hi Ben", false), (ConversationHelper.GetMessage(received.Message).Text, received.IsSender));
-        }
     }
 }

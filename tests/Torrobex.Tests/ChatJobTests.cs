@@ -1,0 +1,136 @@
+using System;
+using System.Linq;
+using System.Net;
+using System.Net.Http;
+using System.Net.Sockets;
+using System.Text;
+using System.Threading.Tasks;
+using Android.App;
+using Android.Content;
+using Android.Widget;
+using Torrobex.Auth;
+using Torrobex.Communication;
+using Torrobex.Data;
+using Torrobex.Shared;
+using Torrobex.UI;
+using Xunit;
+
+namespace Torrobex.Tests
+{
+    /// <summary>
+    /// The chat jobs from the app's start: two accounts of the one client write to each other.
+    /// </summary>
+    [Collection("server")]
+    public class ChatJobTests
+    {
+        private readonly ServerFixture server;
+
+        public ChatJobTests(ServerFixture server)
+        {
+            this.server = server;
+        }
+
+        // Ben signs in on a new install and the client says Hello for him; Ann, a further mail account of the device, is
+        // saved and announced as AuthUIHandler saves and FinishAuth announces one, and is the current user. An accepted
+        // invite leaves them friends both ways.
+        private (string ann, string ben) TwoFriends()
+        {
+            AppStart.NewInstall();
+            // The client of an earlier run goes, as with the process that ran it.
+            Globals.Client.StopAll();
+            Assert.True(AppStart.Until(() => !Globals.Client.SignalingStarted));
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Ben");
+            Assert.NotNull(Host.WaitFor<MainActivity>());
+            string ben = Globals.User.Id;
+            server.WaitForLog($"hello \\S+ users [^\\n]*({ben})").Wait();
+
+            UserInfo ann = new AuthHandlerFunctions().GetUserInfo("Ann", "ann@example.org", "ann@example.org", AuthProviders.Mail);
+            Assert.True(AccountsDb.InsertOrUpdateAccount(ann, Globals.DeviceId, true, true).Result);
+            Globals.User = ann;
+            Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(ann.Id).Result).Result);
+            Task.WaitAll(FriendsDb.InsertFriends(ann.Id, new() { new InviteProfile { Id = ben, Name = "Ben", Picture = "-" } }, true),
+                FriendsDb.InsertFriends(ben, new() { new InviteProfile { Id = ann.Id, Name = "Ann", Picture = "-" } }, true));
+            return (ann.Id, ben);
+        }
+
+        // The chat with the friend opened as the chats tab's row does it.
+        private static ChatActivity OpenChat(string friendId)
+        {
+            Host.Post(() => new CommonFunctions(Host.Top).StartChat(Globals.User.Id, friendId));
+            return Host.WaitFor<ChatActivity>();
+        }
+
+        // The messages of the user's chat with the friend, as the user's store holds them.
+        private static System.Collections.Generic.List<DetailChat> Stored(string userId, string friendId) =>
+            MessagesDb.GetChatMessages(new ShortProfile { Id = userId }, new ShortProfile { Id = friendId }, false, false).Result;
+
+        [Fact]
+        public void MessageTypedInTheChatIsStoredByTheFriend()
+        {
+            var (ann, ben) = TwoFriends();
+            OpenChat(ben);
+
+            AppStart.Type(Resource.Id.edt_chat, "hi Ben");
+            AppStart.Click(Resource.Id.btn_send);
+
+            DetailChat received = null;
+            Assert.True(AppStart.Until(() => (received = Stored(ben, ann).FirstOrDefault()) != null));
+            Assert.Equal(("hi Ben", false), (ConversationHelper.GetMessage(received.Message).Text, received.IsSender));
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void LinkInAMessageCarriesThePreviewOfItsPage()
+        {
+            var (ann, ben) = TwoFriends();
+            OpenChat(ben);
+
+            using (Page("<html><head><title>plain</title><meta property=\"og:title\" content=\"A page\"><meta property=\"og:description\" content=\"Served here\"><meta property=\"og:url\" content=\"http://pages.example/a\"></head><body></body></html>"))
+            {
+                AppStart.Type(Resource.Id.edt_chat, "look http://preview.example/a");
+                AppStart.Click(Resource.Id.btn_send);
+                DetailChat received = null;
+                Assert.True(AppStart.Until(() => (received = Stored(ben, ann).FirstOrDefault()) != null));
+                OGDatas link = Assert.Single(ConversationHelper.GetMessage(received.Message).Links);
+                Assert.Equal(("http://preview.example/a", "pages.example", "A page", "Served here"), (link.Url, link.Host, link.Title, link.Description));
+            }
+            Assert.Empty(Host.Errors);
+        }
+
+        // A page served on this machine: the machine's proxy setting points at a listener on a loopback port that
+        // answers every request with the page (the link parser leaves a port out of a link, so the page's own
+        // address can't name one).
+        private static IDisposable Page(string html)
+        {
+            var listener = new TcpListener(IPAddress.Loopback, 0);
+            listener.Start();
+            _ = Task.Run(async () =>
+            {
+                while (true)
+                {
+                    using var client = await listener.AcceptTcpClientAsync();
+                    var stream = client.GetStream();
+                    var request = new StringBuilder();
+                    var buffer = new byte[4096];
+                    while (!request.ToString().Contains("\r\n\r\n"))
+                        request.Append(Encoding.ASCII.GetString(buffer, 0, await stream.ReadAsync(buffer)));
+                    byte[] body = Encoding.UTF8.GetBytes(html);
+                    await stream.WriteAsync(Encoding.ASCII.GetBytes($"HTTP/1.1 200 OK\r\nContent-Type: text/html; charset=utf-8\r\nContent-Length: {body.Length}\r\nConnection: close\r\n\r\n"));
+                    if (!request.ToString().StartsWith("HEAD"))
+                        await stream.WriteAsync(body);
+                }
+            });
+            var proxy = HttpClient.DefaultProxy;
+            HttpClient.DefaultProxy = new WebProxy($"http://127.0.0.1:{((IPEndPoint)listener.LocalEndpoint).Port}", true);
+            return new Closing(() => { HttpClient.DefaultProxy = proxy; listener.Stop(); });
+        }
+
+        private sealed class Closing : IDisposable
+        {
+            private readonly Action close;
+            internal Closing(Action close) => this.close = close;
+            public void Dispose() => close();
+        }
+    }
+}
