@@ -7,6 +7,8 @@ using System.Text;
 using System.Threading.Tasks;
 using Android.App;
 using Android.Content;
+using Android.OS;
+using AndroidX.Core.App;
 using Android.Widget;
 using Torrobex.Auth;
 using Torrobex.Communication;
@@ -43,7 +45,7 @@ namespace Torrobex.Tests
             AppStart.SignInAnonymously("Ben");
             Assert.NotNull(Host.WaitFor<MainActivity>());
             string ben = Globals.User.Id;
-            server.WaitForLog($"hello \\S+ users [^\\n]*({ben})").Wait();
+            Assert.True(AppStart.Until(() => Globals.Client.SignalingStarted && Globals.UsersOnline.ContainsKey(ben)));
 
             UserInfo ann = new AuthHandlerFunctions().GetUserInfo("Ann", "ann@example.org", "ann@example.org", AuthProviders.Mail);
             Assert.True(AccountsDb.InsertOrUpdateAccount(ann, Globals.DeviceId, true, true).Result);
@@ -96,6 +98,34 @@ namespace Torrobex.Tests
                 Assert.Equal(("http://preview.example/a", "pages.example", "A page", "Served here"), (link.Url, link.Host, link.Title, link.Description));
             }
             Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void MessageToAnAccountWhoseChatIsClosedIsNotifiedAndTheInlineReplyGoesBack()
+        {
+            var (ann, ben) = TwoFriends();
+            OpenChat(ben);
+            AppStart.Type(Resource.Id.edt_chat, "are you there?");
+            AppStart.Click(Resource.Id.btn_send);
+
+            var notes = NotificationManagerCompat.From(Host.Application);
+            NotificationCompat.Action reply = null;
+            Assert.True(AppStart.Until(() => (reply = Shown(notes).Where(n => n.Title == "Ann").SelectMany(n => n.Actions.OfType<NotificationCompat.Action>())
+                .FirstOrDefault(a => a.RemoteInput != null && a.Intent.Intent.GetStringExtra(ActivityConsts.USERID) == ben)) != null));
+            // The system puts the typed answer into the reply's intent and sends its broadcast.
+            var answer = new Bundle();
+            answer.PutString(reply.RemoteInput.ResultKey, "yes, here");
+            Host.SendBroadcast(reply.Intent.Intent.PutExtra("android.remoteinput.resultsData", answer));
+
+            DetailChat received = null;
+            Assert.True(AppStart.Until(() => (received = Stored(ann, ben).FirstOrDefault(m => !m.IsSender)) != null));
+            Assert.Equal("yes, here", ConversationHelper.GetMessage(received.Message).Text);
+            Assert.Empty(Host.Errors);
+        }
+
+        private static Notification[] Shown(NotificationManagerCompat notes)
+        {
+            lock (notes.Shown) return notes.Shown.Values.ToArray();
         }
 
         // A page served on this machine: the machine's proxy setting points at a listener on a loopback port that
