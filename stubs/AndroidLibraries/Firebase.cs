@@ -1,5 +1,7 @@
 // Stand-in for Firebase messaging and installations and the Play services base (Android.Gms): Play services are reported available.
 using System.Collections.Generic;
+using System.Linq;
+using Android.App;
 using Android.Content;
 
 namespace Firebase.Messaging
@@ -8,6 +10,14 @@ namespace Firebase.Messaging
     {
         public virtual void OnNewToken(string token) { }
         public virtual void OnMessageReceived(RemoteMessage message) { }
+
+        // Firebase hands each push to the service as a MESSAGING_EVENT intent whose extras are the message's data.
+        public override StartCommandResult OnStartCommand(Intent intent, StartCommandFlags flags, int startId)
+        {
+            if (intent?.Action == "com.google.firebase.MESSAGING_EVENT")
+                OnMessageReceived(new RemoteMessage(intent.Extras.KeySet().ToDictionary(k => k, k => intent.Extras.GetString(k))));
+            return StartCommandResult.NotSticky;
+        }
     }
 
     public sealed class RemoteMessage : Java.Lang.Object

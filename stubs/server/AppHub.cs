@@ -71,6 +71,9 @@ public class AppHub : Hub
     private static readonly Dictionary<string, HashSet<string>> connectionsOf = new();  // user id -> connections
     private static readonly Dictionary<string, JObject> profiles = new();               // every user that said Hello
     private static readonly Dictionary<string, string> wakeIds = new();                 // user id -> MessageId for wake-ups
+    private static readonly Dictionary<string, string> agents = new();                  // user id -> its app's agent (Client header)
+    // The key of what the server sends the app encrypted (the app's Crypt.DecryptStringCom).
+    private static readonly byte[] comKey = SHA256.HashData(System.Text.Encoding.UTF8.GetBytes("Torrobex.Security.Crypt.Com"));
     private static readonly Dictionary<string, HashSet<string>> mustConnects = new();   // user id -> friends that tried
     private static readonly Dictionary<string, Dictionary<string, (JObject Invite, bool Acked)>> invites = new(); // to -> from
     private static readonly Dictionary<string, JObject> links = new();                  // link id -> inviting user
@@ -164,6 +167,7 @@ public class AppHub : Hub
             Add(usersOf, Context.ConnectionId, id);
             Add(connectionsOf, id, Context.ConnectionId);
             wakeIds[id] = Str(p, "MessageId") ?? "";
+            agents[id] = Context.GetHttpContext()?.Request.Headers["Client"].ToString().Split('/')[0] ?? "";
             accepted.Add(new(id, false));
             if (mustConnects.Remove(id, out var friends)) mustConnect[id] = friends;
             var waiting = invites.GetValueOrDefault(id)?.Values.Where(i => !i.Acked).Select(i => i.Invite).ToList();
@@ -232,7 +236,9 @@ public class AppHub : Hub
         {
             if (!mustConnects.ContainsKey(to)) mustConnects[to] = new();
             mustConnects[to].Add(from);
-            Log.Line($"wake-up for {to} (MessageId {wakeIds.GetValueOrDefault(to)}) from {from}");
+            // The push's data (FirebaseCloudMessageService reads it): a friend (WakeUpType 2) wants the user.
+            var push = new Dictionary<string, string> { ["user"] = Com(to), ["friend"] = Com(from), ["client"] = Com(agents.GetValueOrDefault(to) ?? ""), ["hello"] = "2" };
+            Log.Line($"wake-up for {to} (MessageId {wakeIds.GetValueOrDefault(to)}) from {from}, push {JsonConvert.SerializeObject(push)}");
             return failed;
         }
         pushes.Add((targets, ResponseType.InvokeRtcMessage, data));
@@ -271,6 +277,14 @@ public class AppHub : Hub
         pairings[code] = (user, hash, DateTime.UtcNow.Ticks);
         Log.Line($"desktop code for {user}: {code}");
         return new(code, pairings[code].Valid);
+    }
+
+    // Base64 of a random IV and the AES-CBC cipher text.
+    private static string Com(string text)
+    {
+        using var aes = Aes.Create();
+        aes.Key = comKey;
+        return Convert.ToBase64String(aes.IV.Concat(aes.EncryptCbc(System.Text.Encoding.UTF8.GetBytes(text), aes.IV)).ToArray());
     }
 
     private bool Owns(string userId) => usersOf.GetValueOrDefault(Context.ConnectionId)?.Contains(userId) == true;

@@ -8,6 +8,8 @@ using System.Threading.Tasks;
 using Android.App;
 using Android.Content;
 using Android.OS;
+using Microsoft.AspNetCore.SignalR.Client;
+using Newtonsoft.Json;
 using AndroidX.Core.App;
 using Android.Widget;
 using Torrobex.Auth;
@@ -120,6 +122,33 @@ namespace Torrobex.Tests
             DetailChat received = null;
             Assert.True(AppStart.Until(() => (received = Stored(ann, ben).FirstOrDefault(m => !m.IsSender)) != null));
             Assert.Equal("yes, here", ConversationHelper.GetMessage(received.Message).Text);
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void PushOfAFriendsWakeUpConnectsTheClient()
+        {
+            var (ann, ben) = TwoFriends();
+            // The device goes off the net: its client stops, and the server can't reach Ben.
+            Globals.Client.StopAll();
+            Assert.True(AppStart.Until(() => !Globals.Client.SignalingStarted));
+            server.WaitForLog($"hello (\\S+) users [^\\n]*{ben}[\\s\\S]*disconnect \\1").Wait();
+
+            // Ann writes to Ben from another device of hers; the server sends Ben's device a wake-up push.
+            var device = new HubConnectionBuilder().WithUrl(System.Environment.GetEnvironmentVariable("TORROBEX_SIGNAL_URL")).Build();
+            device.StartAsync().Wait();
+            device.InvokeAsync("ReceiveMessage", JsonConvert.SerializeObject(new { Type = "Hello", Parameters = new { Ids = new[] { new { Id = ann, Name = "Ann" } } } })).Wait();
+            device.InvokeAsync("ReceiveMessage", JsonConvert.SerializeObject(new { Type = "TransferMessage", Parameters = new { Data = new { UserId = ben, FriendId = ann } } })).Wait();
+            var push = JsonConvert.DeserializeObject<System.Collections.Generic.Dictionary<string, string>>(server.WaitForLog($"wake-up for {ben} .*, push (.*)").Result);
+            device.DisposeAsync().AsTask().Wait();
+
+            // Firebase hands the push to the app's messaging service.
+            var intent = new Intent("com.google.firebase.MESSAGING_EVENT").SetComponent(new ComponentName(Host.Application, typeof(Torrobex.Services.FirebaseCloudMessageService).FullName));
+            foreach (var (key, value) in push)
+                intent.PutExtra(key, value);
+            Host.Application.StartService(intent);
+
+            Assert.True(AppStart.Until(() => Globals.Client.SignalingStarted && Globals.UsersOnline.ContainsKey(ben)));
             Assert.Empty(Host.Errors);
         }
 
