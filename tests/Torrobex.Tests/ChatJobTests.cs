@@ -11,7 +11,10 @@ using Android.OS;
 using Microsoft.AspNetCore.SignalR.Client;
 using Newtonsoft.Json;
 using AndroidX.Core.App;
+using Android.Views;
 using Android.Widget;
+using AndroidX.RecyclerView.Widget;
+using AndroidX.ViewPager.Widget;
 using Torrobex.Auth;
 using Torrobex.Communication;
 using Torrobex.Data;
@@ -45,24 +48,40 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => !Globals.Client.SignalingStarted));
             AppStart.Launch();
             AppStart.SignInAnonymously("Ben");
-            Assert.NotNull(Host.WaitFor<MainActivity>());
+            var main = Host.WaitFor<MainActivity>();
             string ben = Globals.User.Id;
             Assert.True(AppStart.Until(() => Globals.Client.SignalingStarted && Globals.UsersOnline.ContainsKey(ben)));
 
             UserInfo ann = new AuthHandlerFunctions().GetUserInfo("Ann", "ann@example.org", "ann@example.org", AuthProviders.Mail);
             Assert.True(AccountsDb.InsertOrUpdateAccount(ann, Globals.DeviceId, true, true).Result);
-            Globals.User = ann;
             Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(ann.Id).Result).Result);
             Task.WaitAll(FriendsDb.InsertFriends(ann.Id, new() { new InviteProfile { Id = ben, Name = "Ben", Picture = "-" } }, true),
                 FriendsDb.InsertFriends(ben, new() { new InviteProfile { Id = ann.Id, Name = "Ann", Picture = "-" } }, true));
+            // The drawer's account switch makes Ann the current user and loads her lists.
+            Host.Post(() => main.ProfileChanged(ann));
+            Assert.True(AppStart.Until(() => Globals.User?.Id == ann.Id));
             return (ann.Id, ben);
         }
 
-        // The chat with the friend opened as the chats tab's row does it.
+        // The chat opened from the friend: the friends tab's row, then the chat button of the profile it shows.
         private static ChatActivity OpenChat(string friendId)
         {
-            Host.Post(() => new CommonFunctions(Host.Top).StartChat(Globals.User.Id, friendId));
+            var main = Host.WaitFor<MainActivity>();
+            Host.Post(() => main.FindViewById<ViewPager>(Resource.Id.viewPager).CurrentItem = 1);
+            var friends = main.SupportFragmentManager.Fragments.OfType<FriendsFragment>().Single();
+            View row = null;
+            Assert.True(AppStart.Until(() => (row = RowOf(friends.List, friendId)) != null));
+            Host.Post(() => row.FindViewById(Resource.Id.listItemLayout).PerformClick());
+            ProfileFragment profile = null;
+            Assert.True(AppStart.Until(() => (profile = main.SupportFragmentManager.Fragments.OfType<ProfileFragment>().LastOrDefault()) != null));
+            Host.Post(() => profile.Dialog.FindViewById<View>(Resource.Id.cmdProfileChat).PerformClick());
             return Host.WaitFor<ChatActivity>();
+        }
+
+        private static View RowOf(RecyclerView list, string friendId)
+        {
+            int position = (list?.GetAdapter() as FriendsAdapter)?.Friends.FindIndex(f => f.Id == friendId) ?? -1;
+            return position < 0 ? null : list.GetChildAt(position);
         }
 
         // The messages of the user's chat with the friend, as the user's store holds them.
