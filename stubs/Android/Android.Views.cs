@@ -163,6 +163,7 @@ namespace Android.Views
         IMenuItem SetTitle(Java.Lang.ICharSequence title);
         Android.Graphics.Drawables.Drawable Icon { get; }
         IMenuItem SetVisible(bool visible);
+        bool IsVisible { get; }
     }
 
     public interface IMenu : IJavaObject
@@ -216,6 +217,7 @@ namespace Android.Views
             public IMenuItem SetIntent(Android.Content.Intent intent) { Intent = intent; return this; }
             public IMenuItem SetTitle(string title) { Title = title; return this; }
             public IMenuItem SetVisible(bool visible) { Visible = visible; return this; }
+            public bool IsVisible => Visible;
             public View ActionView { get; set; }
             public bool Expanded { get; private set; }
             public bool ExpandActionView() { Expanded = true; return true; }

@@ -128,8 +128,16 @@ namespace AndroidX.AppCompat.Widget
         IOnMenuItemClickListener listener;
         public void Inflate(int menuRes) => Android.Views.MenuInflater.InflateMenu?.Invoke(menuRes, Menu);
         public void SetOnMenuItemClickListener(IOnMenuItemClickListener listener) => this.listener = listener;
-        public void Show() => Shown = true;
-        public interface IOnMenuItemClickListener : IJavaObject { }
+        // The popup shown last, as the user sees it on the screen.
+        public static PopupMenu Showing { get; private set; }
+        public void Show() { Shown = true; Showing = this; }
+        // The user's tap on a shown item: the listener gets it and the popup closes.
+        public bool PerformItemClick(int id)
+        {
+            Shown = false;
+            return Menu.FindItem(id) is Android.Views.IMenuItem item && item.IsVisible && (listener?.OnMenuItemClick(item) ?? false);
+        }
+        public interface IOnMenuItemClickListener : IJavaObject { bool OnMenuItemClick(Android.Views.IMenuItem item); }
 
         sealed class MenuPopupHelper : Java.Lang.Object
         {

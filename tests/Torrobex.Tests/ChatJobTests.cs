@@ -104,6 +104,58 @@ namespace Torrobex.Tests
         }
 
         [Fact]
+        public void QuoteFromTheMessagePopupGoesWithTheNextMessage()
+        {
+            var (ann, ben) = TwoFriends();
+            var chat = OpenChat(ben);
+            Send("first");
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 1));
+
+            Popup(chat, "first").PerformItemClick(Resource.Id.action_quote);
+            Send("second");
+
+            DetailChat received = null;
+            Assert.True(AppStart.Until(() => (received = Stored(ben, ann).FirstOrDefault(m => m.Quote != null)) != null));
+            Assert.Equal(("second", "first", false), (ConversationHelper.GetMessage(received.Message).Text, ConversationHelper.GetMessage(received.Quote.Message).Text, received.Quote.IsSender));
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void MessageEditedFromThePopupIsChangedAtTheFriend()
+        {
+            var (ann, ben) = TwoFriends();
+            var chat = OpenChat(ben);
+            Send("helo");
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 1));
+
+            Popup(chat, "helo").PerformItemClick(Resource.Id.action_edit);
+            Assert.Equal("helo", ((TextView)AppStart.Find(Resource.Id.edt_chat)).Text);
+            Send("hello");
+
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Select(m => ConversationHelper.GetMessage(m.Message).Text).SequenceEqual(new[] { "hello" })));
+            Assert.Empty(Host.Errors);
+        }
+
+        private static void Send(string text)
+        {
+            AppStart.Type(Resource.Id.edt_chat, text);
+            AppStart.Click(Resource.Id.btn_send);
+        }
+
+        // The popup of the shown message with the text, opened by its row's context icon.
+        private static AndroidX.AppCompat.Widget.PopupMenu Popup(ChatActivity chat, string text)
+        {
+            var list = chat.FindViewById<RecyclerView>(Resource.Id.chat_recyclerview);
+            View row = null;
+            Assert.True(AppStart.Until(() => (row = Enumerable.Range(0, list.ChildCount).Select(list.GetChildAt)
+                .FirstOrDefault(r => r.FindViewById<TextView>(Resource.Id.message)?.Text == text)) != null));
+            Host.Post(() => row.FindViewById(Resource.Id.contextIcon).PerformClick());
+            Host.Idle();
+            Assert.True(AndroidX.AppCompat.Widget.PopupMenu.Showing.Shown);
+            return AndroidX.AppCompat.Widget.PopupMenu.Showing;
+        }
+
+        [Fact]
         public void LinkInAMessageCarriesThePreviewOfItsPage()
         {
             var (ann, ben) = TwoFriends();
