@@ -84,8 +84,9 @@ namespace Torrobex.UI
         }
 
         /// <summary>
-        /// Results of the drawer's screens: the accounts screen may ask to add one, the invites
-        /// screen reports new friends. A new group from the chats tab's menu opens its chat.
+        /// Results of the drawer's screens: an added account, the accounts screen (which may ask to
+        /// add one), the invites screen reports new friends. A new group from the chats tab's menu
+        /// opens its chat.
         /// </summary>
         protected override void OnActivityResult(int requestCode, Result resultCode, Intent data)
         {
@@ -96,6 +97,7 @@ namespace Torrobex.UI
                 case ActivityResults.HandleAccounts when data.GetBooleanExtra(ActivityConsts.ADDNEWACCOUNT, false):
                     drawer?.StartAddNewAccount();
                     break;
+                case ActivityResults.AddAccount:
                 case ActivityResults.HandleAccounts:
                     drawer?.ShowProfiles(true);
                     break;

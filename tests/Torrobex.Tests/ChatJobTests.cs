@@ -1,0 +1,266 @@
+using System;
+using System.Linq;
+using System.Net;
+using System.Net.Http;
+using System.Net.Sockets;
+using System.Text;
+using System.Threading.Tasks;
+using Android.App;
+using Android.Content;
+using Android.OS;
+using Microsoft.AspNetCore.SignalR.Client;
+using Newtonsoft.Json;
+using AndroidX.Core.App;
+using Android.Views;
+using Android.Widget;
+using AndroidX.RecyclerView.Widget;
+using AndroidX.ViewPager.Widget;
+using Torrobex.Auth;
+using Torrobex.Communication;
+using Torrobex.Data;
+using Torrobex.Shared;
+using Torrobex.UI;
+using Xunit;
+
+namespace Torrobex.Tests
+{
+    /// <summary>
+    /// The chat jobs from the app's start: two accounts of the one client write to each other.
+    /// </summary>
+    [Collection("server")]
+    public class ChatJobTests
+    {
+        private readonly ServerFixture server;
+
+        public ChatJobTests(ServerFixture server)
+        {
+            this.server = server;
+        }
+
+        // Ben signs in on a new install and the client says Hello for him; Ann, a further mail account of the device, is
+        // saved and announced as AuthUIHandler saves and FinishAuth announces one, and is the current user. An accepted
+        // invite leaves them friends both ways.
+        private (string ann, string ben) TwoFriends()
+        {
+            AppStart.NewInstall();
+            // The client of an earlier run goes, as with the process that ran it.
+            Globals.Client.StopAll();
+            Assert.True(AppStart.Until(() => !Globals.Client.SignalingStarted));
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Ben");
+            var main = Host.WaitFor<MainActivity>();
+            string ben = Globals.User.Id;
+            Assert.True(AppStart.Until(() => Globals.Client.SignalingStarted && Globals.UsersOnline.ContainsKey(ben)));
+
+            UserInfo ann = new AuthHandlerFunctions().GetUserInfo("Ann", "ann@example.org", "ann@example.org", AuthProviders.Mail);
+            Assert.True(AccountsDb.InsertOrUpdateAccount(ann, Globals.DeviceId, true, true).Result);
+            Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(ann.Id).Result).Result);
+            Task.WaitAll(FriendsDb.InsertFriends(ann.Id, new() { new InviteProfile { Id = ben, Name = "Ben", Picture = "-" } }, true),
+                FriendsDb.InsertFriends(ben, new() { new InviteProfile { Id = ann.Id, Name = "Ann", Picture = "-" } }, true));
+            // The drawer's account switch makes Ann the current user and loads her lists.
+            Host.Post(() => main.ProfileChanged(ann));
+            Assert.True(AppStart.Until(() => Globals.User?.Id == ann.Id));
+            return (ann.Id, ben);
+        }
+
+        // The chat opened from the friend: the friends tab's row, then the chat button of the profile it shows.
+        private static ChatActivity OpenChat(string friendId)
+        {
+            var main = Host.WaitFor<MainActivity>();
+            Host.Post(() => main.FindViewById<ViewPager>(Resource.Id.viewPager).CurrentItem = 1);
+            var friends = main.SupportFragmentManager.Fragments.OfType<FriendsFragment>().Single();
+            View row = null;
+            Assert.True(AppStart.Until(() => (row = RowOf(friends.List, friendId)) != null));
+            Host.Post(() => row.FindViewById(Resource.Id.listItemLayout).PerformClick());
+            ProfileFragment profile = null;
+            Assert.True(AppStart.Until(() => (profile = main.SupportFragmentManager.Fragments.OfType<ProfileFragment>().LastOrDefault()) != null));
+            Host.Post(() => profile.Dialog.FindViewById<View>(Resource.Id.cmdProfileChat).PerformClick());
+            return Host.WaitFor<ChatActivity>();
+        }
+
+        private static View RowOf(RecyclerView list, string friendId)
+        {
+            int position = (list?.GetAdapter() as FriendsAdapter)?.Friends.FindIndex(f => f.Id == friendId) ?? -1;
+            return position < 0 ? null : list.GetChildAt(position);
+        }
+
+        // The messages of the user's chat with the friend, as the user's store holds them.
+        private static System.Collections.Generic.List<DetailChat> Stored(string userId, string friendId) =>
+            MessagesDb.GetChatMessages(new ShortProfile { Id = userId }, new ShortProfile { Id = friendId }, false, false).Result;
+
+        [Fact]
+        public void MessageTypedInTheChatIsStoredByTheFriend()
+        {
+            var (ann, ben) = TwoFriends();
+            OpenChat(ben);
+
+            AppStart.Type(Resource.Id.edt_chat, "hi Ben");
+            AppStart.Click(Resource.Id.btn_send);
+
+            DetailChat received = null;
+            Assert.True(AppStart.Until(() => (received = Stored(ben, ann).FirstOrDefault()) != null));
+            Assert.Equal(("hi Ben", false), (ConversationHelper.GetMessage(received.Message).Text, received.IsSender));
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void QuoteFromTheMessagePopupGoesWithTheNextMessage()
+        {
+            var (ann, ben) = TwoFriends();
+            var chat = OpenChat(ben);
+            Send("first");
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 1));
+
+            Popup(chat, "first").PerformItemClick(Resource.Id.action_quote);
+            Send("second");
+
+            DetailChat received = null;
+            Assert.True(AppStart.Until(() => (received = Stored(ben, ann).FirstOrDefault(m => m.Quote != null)) != null));
+            Assert.Equal(("second", "first", false), (ConversationHelper.GetMessage(received.Message).Text, ConversationHelper.GetMessage(received.Quote.Message).Text, received.Quote.IsSender));
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void MessageEditedFromThePopupIsChangedAtTheFriend()
+        {
+            var (ann, ben) = TwoFriends();
+            var chat = OpenChat(ben);
+            Send("helo");
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 1));
+
+            Popup(chat, "helo").PerformItemClick(Resource.Id.action_edit);
+            Assert.Equal("helo", ((TextView)AppStart.Find(Resource.Id.edt_chat)).Text);
+            Send("hello");
+
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Select(m => ConversationHelper.GetMessage(m.Message).Text).SequenceEqual(new[] { "hello" })));
+            Assert.Empty(Host.Errors);
+        }
+
+        private static void Send(string text)
+        {
+            AppStart.Type(Resource.Id.edt_chat, text);
+            AppStart.Click(Resource.Id.btn_send);
+        }
+
+        // The popup of the shown message with the text, opened by its row's context icon.
+        private static AndroidX.AppCompat.Widget.PopupMenu Popup(ChatActivity chat, string text)
+        {
+            var list = chat.FindViewById<RecyclerView>(Resource.Id.chat_recyclerview);
+            View row = null;
+            Assert.True(AppStart.Until(() => (row = Enumerable.Range(0, list.ChildCount).Select(list.GetChildAt)
+                .FirstOrDefault(r => r.FindViewById<TextView>(Resource.Id.message)?.Text == text)) != null));
+            Host.Post(() => row.FindViewById(Resource.Id.contextIcon).PerformClick());
+            Host.Idle();
+            Assert.True(AndroidX.AppCompat.Widget.PopupMenu.Showing.Shown);
+            return AndroidX.AppCompat.Widget.PopupMenu.Showing;
+        }
+
+        [Fact]
+        public void LinkInAMessageCarriesThePreviewOfItsPage()
+        {
+            var (ann, ben) = TwoFriends();
+            OpenChat(ben);
+
+            using (Page("<html><head><title>plain</title><meta property=\"og:title\" content=\"A page\"><meta property=\"og:description\" content=\"Served here\"><meta property=\"og:url\" content=\"http://pages.example/a\"></head><body></body></html>"))
+            {
+                AppStart.Type(Resource.Id.edt_chat, "look http://preview.example/a");
+                AppStart.Click(Resource.Id.btn_send);
+                DetailChat received = null;
+                Assert.True(AppStart.Until(() => (received = Stored(ben, ann).FirstOrDefault()) != null));
+                OGDatas link = Assert.Single(ConversationHelper.GetMessage(received.Message).Links);
+                Assert.Equal(("http://preview.example/a", "pages.example", "A page", "Served here"), (link.Url, link.Host, link.Title, link.Description));
+            }
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void MessageToAnAccountWhoseChatIsClosedIsNotifiedAndTheInlineReplyGoesBack()
+        {
+            var (ann, ben) = TwoFriends();
+            OpenChat(ben);
+            AppStart.Type(Resource.Id.edt_chat, "are you there?");
+            AppStart.Click(Resource.Id.btn_send);
+
+            var notes = NotificationManagerCompat.From(Host.Application);
+            NotificationCompat.Action reply = null;
+            Assert.True(AppStart.Until(() => (reply = Shown(notes).Where(n => n.Title == "Ann").SelectMany(n => n.Actions.OfType<NotificationCompat.Action>())
+                .FirstOrDefault(a => a.RemoteInput != null && a.Intent.Intent.GetStringExtra(ActivityConsts.USERID) == ben)) != null));
+            // The system puts the typed answer into the reply's intent and sends its broadcast.
+            var answer = new Bundle();
+            answer.PutString(reply.RemoteInput.ResultKey, "yes, here");
+            Host.SendBroadcast(reply.Intent.Intent.PutExtra("android.remoteinput.resultsData", answer));
+
+            DetailChat received = null;
+            Assert.True(AppStart.Until(() => (received = Stored(ann, ben).FirstOrDefault(m => !m.IsSender)) != null));
+            Assert.Equal("yes, here", ConversationHelper.GetMessage(received.Message).Text);
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void PushOfAFriendsWakeUpConnectsTheClient()
+        {
+            var (ann, ben) = TwoFriends();
+            // The device goes off the net: its client stops, and the server can't reach Ben.
+            Globals.Client.StopAll();
+            Assert.True(AppStart.Until(() => !Globals.Client.SignalingStarted));
+            server.WaitForLog($"hello (\\S+) users [^\\n]*{ben}[\\s\\S]*disconnect \\1").Wait();
+
+            // Ann writes to Ben from another device of hers; the server sends Ben's device a wake-up push.
+            var device = new HubConnectionBuilder().WithUrl(System.Environment.GetEnvironmentVariable("TORROBEX_SIGNAL_URL")).Build();
+            device.StartAsync().Wait();
+            device.InvokeAsync("ReceiveMessage", JsonConvert.SerializeObject(new { Type = "Hello", Parameters = new { Ids = new[] { new { Id = ann, Name = "Ann" } } } })).Wait();
+            device.InvokeAsync("ReceiveMessage", JsonConvert.SerializeObject(new { Type = "TransferMessage", Parameters = new { Data = new { UserId = ben, FriendId = ann } } })).Wait();
+            var push = JsonConvert.DeserializeObject<System.Collections.Generic.Dictionary<string, string>>(server.WaitForLog($"wake-up for {ben} .*, push (.*)").Result);
+            device.DisposeAsync().AsTask().Wait();
+
+            // Firebase hands the push to the app's messaging service.
+            var intent = new Intent("com.google.firebase.MESSAGING_EVENT").SetComponent(new ComponentName(Host.Application, typeof(Torrobex.Services.FirebaseCloudMessageService).FullName));
+            foreach (var (key, value) in push)
+                intent.PutExtra(key, value);
+            Host.Application.StartService(intent);
+
+            Assert.True(AppStart.Until(() => Globals.Client.SignalingStarted && Globals.UsersOnline.ContainsKey(ben)));
+            Assert.Empty(Host.Errors);
+        }
+
+        private static Notification[] Shown(NotificationManagerCompat notes)
+        {
+            lock (notes.Shown) return notes.Shown.Values.ToArray();
+        }
+
+        // A page served on this machine: the machine's proxy setting points at a listener on a loopback port that
+        // answers every request with the page (the link parser leaves a port out of a link, so the page's own
+        // address can't name one).
+        private static IDisposable Page(string html)
+        {
+            var listener = new TcpListener(IPAddress.Loopback, 0);
+            listener.Start();
+            _ = Task.Run(async () =>
+            {
+                while (true)
+                {
+                    using var client = await listener.AcceptTcpClientAsync();
+                    var stream = client.GetStream();
+                    var request = new StringBuilder();
+                    var buffer = new byte[4096];
+                    while (!request.ToString().Contains("\r\n\r\n"))
+                        request.Append(Encoding.ASCII.GetString(buffer, 0, await stream.ReadAsync(buffer)));
+                    byte[] body = Encoding.UTF8.GetBytes(html);
+                    await stream.WriteAsync(Encoding.ASCII.GetBytes($"HTTP/1.1 200 OK\r\nContent-Type: text/html; charset=utf-8\r\nContent-Length: {body.Length}\r\nConnection: close\r\n\r\n"));
+                    if (!request.ToString().StartsWith("HEAD"))
+                        await stream.WriteAsync(body);
+                }
+            });
+            var proxy = HttpClient.DefaultProxy;
+            HttpClient.DefaultProxy = new WebProxy($"http://127.0.0.1:{((IPEndPoint)listener.LocalEndpoint).Port}", true);
+            return new Closing(() => { HttpClient.DefaultProxy = proxy; listener.Stop(); });
+        }
+
+        private sealed class Closing : IDisposable
+        {
+            private readonly Action close;
+            internal Closing(Action close) => this.close = close;
+            public void Dispose() => close();
+        }
+    }
+}
