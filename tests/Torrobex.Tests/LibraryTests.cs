@@ -54,11 +54,11 @@ namespace Torrobex.Tests
             AppStart.SignInAnonymously("Cleo");
             var main = Host.WaitFor<MainActivity>();
             UserInfo cleo = Globals.User;
-            // A friend signed in on this device too (the app allows several accounts); both announced to the server.
+            // The start announces Cleo; a friend signed in on this device too (the app allows several accounts) is announced as well.
+            Assert.True(AppStart.Until(() => Globals.Client.SignalingStarted && Globals.UsersOnline.ContainsKey(cleo.Id)));
             UserInfo dan = new AuthHandlerFunctions().GetUserInfo("dan", "dan@example.org", "dan@example.org", AuthProviders.Mail);
             Assert.True(AccountsDb.InsertOrUpdateAccount(dan, Globals.DeviceId, true, false).Result);
-            foreach (var user in new[] { cleo, dan })
-                Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(user.Id).Result).Result);
+            Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(dan.Id).Result).Result);
             FriendsDb.InsertFriends(cleo.Id, new() { new InviteProfile { Id = dan.Id, Name = "dan", Picture = "-" } }, true).Wait();
             FriendsDb.InsertFriends(dan.Id, new() { new InviteProfile { Id = cleo.Id, Name = "Cleo", Picture = "-" } }, true).Wait();
 
