@@ -29,14 +29,14 @@ namespace Torrobex.UI
             ifUIHelper = new ImageFileUIHelper(activity);
         }
 
-        /// <summary>
-        /// Locations has no default here and must be set before the list is bound.
-        /// </summary>
         public override int ItemCount => Locations.Count;
 
         internal bool CanSetDistance { get; set; }
 
-        internal List<ExtendedLocation> Locations { get; set; }
+        /// <summary>
+        /// Empty until GetLocations fills it.
+        /// </summary>
+        internal List<ExtendedLocation> Locations { get; set; } = new List<ExtendedLocation>();
 
         public override RecyclerView.ViewHolder OnCreateViewHolder(ViewGroup parent, int viewType)
         {
