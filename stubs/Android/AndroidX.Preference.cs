@@ -49,6 +49,7 @@ namespace AndroidX.Preference
         // A change the user makes goes through the change handler first, which may refuse it.
         protected bool CallChangeListener(Java.Lang.Object newValue)
         {
+            if (OnPreferenceChangeListener != null) return OnPreferenceChangeListener.OnPreferenceChange(this, newValue);
             var e = new PreferenceChangeEventArgs(true, this, newValue);
             PreferenceChange?.Invoke(this, e);
             return e.Handled;
@@ -96,7 +97,10 @@ namespace AndroidX.Preference
             public Java.Lang.Object NewValue { get; }
         }
 
-        public interface IOnPreferenceChangeListener : Android.Runtime.IJavaObject { }
+        public interface IOnPreferenceChangeListener : Android.Runtime.IJavaObject
+        {
+            bool OnPreferenceChange(Preference preference, Java.Lang.Object newValue);
+        }
     }
 
     public class PreferenceViewHolder : AndroidX.RecyclerView.Widget.RecyclerView.ViewHolder

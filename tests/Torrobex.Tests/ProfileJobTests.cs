@@ -96,6 +96,7 @@ namespace Torrobex.Tests
         {
             T section = null;
             Assert.True(AppStart.Until(() => (section = (Host.Top as SettingsActivity)?.SupportFragmentManager.Fragments.OfType<T>().LastOrDefault(f => f.IsVisible)) != null));
+            Host.Idle();
             return section;
         }
 
@@ -133,7 +134,7 @@ namespace Torrobex.Tests
             AppStart.Click(Resource.Id.ctSettings);
             Host.Post(() => Section<HeadersFragment>().PreferenceScreen.GetPreference(0).PerformClick());
             var profile = Section<ProfileSettingsFragment>();
-            var name = (AndroidX.Preference.EditTextPreference)profile.FindPreference(Data.SettingsDb.PROFILENAME);
+            var name = (AndroidX.Preference.EditTextPreference)profile.FindPreference(SettingsDb.PROFILENAME);
             Assert.Equal("Anna", name.Summary);
 
             EnterText(name, "Anna Maria");
@@ -144,6 +145,110 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => Host.Top is MainActivity));
             Assert.Equal("Anna Maria", Globals.User.Name);
             Assert.True(AppStart.Until(() => AsFriendSeesAnna(beaId)?.Name == "Anna Maria"));
+            Assert.Empty(Host.Errors);
+        }
+    
+        // The item of that text in the bottom sheet shown last, tapped.
+        private static void ChooseInSheet(string text)
+        {
+            Assert.True(AppStart.Until(() => Dialog.Shown.OfType<BottomSheet>().LastOrDefault()?.IsShowing == true));
+            var items = Dialog.Shown.OfType<BottomSheet>().Last().FindViewById<ViewGroup>(Resource.Id.main);
+            Host.Post(() => Enumerable.Range(0, items.ChildCount).Select(items.GetChildAt).OfType<TextView>().Single(b => b.Text == text).PerformClick());
+        }
+
+        [Fact]
+        public async System.Threading.Tasks.Task StatusSetOnTheStatusScreenReachesAFriend()
+        {
+            string calId = await AnnaAndAFriendOnline("Cal");
+            var main = Host.WaitFor<MainActivity>();
+            var friends = ((MainAdapter)main.FindViewById<ViewPager>(Resource.Id.viewPager).Adapter).GetItem(1);
+            var menu = new Menu();
+            Host.Post(() =>
+            {
+                friends.OnCreateOptionsMenu(menu, main.MenuInflater);
+                friends.OnOptionsItemSelected(menu.FindItem(Resource.Id.menu_more));
+            });
+            ChooseInSheet(Torrobex.Resources.Strings.GlobalResources.State);
+            var status = Host.WaitFor<StatusActivity>();
+            Assert.NotNull(status);
+
+            AppStart.Type(Resource.Id.edtInput, "  On holiday ");
+            AppStart.Click(Resource.Id.btnAdd);
+            var list = status.FindViewById<RecyclerView>(Resource.Id.lstStates);
+            int row = -1;
+            Assert.True(AppStart.Until(() => (row = Enumerable.Range(0, list.ChildCount).FirstOrDefault(i => Texts(list.GetChildAt(i)).Contains("On holiday"), -1)) >= 0));
+            Tap(list, row);
+            Assert.True(AppStart.Until(() => AccountsDb.GetUserStates(Globals.User.Id).Result.Item2 == "On holiday"));
+            Back();
+
+            Assert.True(AppStart.Until(() => Host.Top is MainActivity));
+            Assert.True(AppStart.Until(() => AsFriendSeesAnna(calId)?.Status == "On holiday"));
+            Assert.Empty(Host.Errors);
+        }
+    
+        // The header of that section on the settings' first page, tapped; the section shown then.
+        private static T OpenSection<T>(string fragment) where T : AndroidX.Preference.PreferenceFragmentCompat
+        {
+            var headers = Section<HeadersFragment>().PreferenceScreen;
+            Host.Post(() => Enumerable.Range(0, headers.PreferenceCount).Select(headers.GetPreference).Single(p => p.Fragment == fragment).PerformClick());
+            return Section<T>();
+        }
+
+        private static void Tap(AndroidX.Preference.Preference preference) => Host.Post(() => preference.PerformClick());
+
+        [Fact]
+        public void EachSettingsSectionShowsTheStoredValueAndWritesAChange()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Anna");
+            var main = Host.WaitFor<MainActivity>();
+            SettingsDb.SetGlobalBoolValue(SettingsDb.SAVERECORDEDTOALBUM, true);
+            SettingsDb.SetGlobalBoolValue(SettingsDb.KEEPALIVEENABLED, false);
+            SettingsDb.SetGlobalStringValue(SettingsDb.TONECALLRINGTONE, "content://media/internal/audio/media/Bells");
+            Host.Post(() => main.FindViewById<ViewPager>(Resource.Id.viewPager).CurrentItem = 3);
+            AppStart.Click(Resource.Id.ctSettings);
+
+            var profile = OpenSection<ProfileSettingsFragment>("ProfileSettingsFragment");
+            Assert.Equal("Anna", profile.FindPreference(SettingsDb.PROFILENAME).Summary);
+            Back();
+            var common = OpenSection<CommonFragment>("CommonFragment");
+            var keepAlive = (AndroidX.Preference.SwitchPreference)common.FindPreference(SettingsDb.KEEPALIVEENABLED);
+            Assert.False(keepAlive.Checked);
+            Tap(keepAlive);
+            Assert.True(AppStart.Until(() => SettingsDb.GetGlobalBoolValue(SettingsDb.KEEPALIVEENABLED, false)));
+            Assert.False(common.FindPreference(SettingsDb.SENDLIFEMINUTES).Enabled);
+            Back();
+            var conversations = OpenSection<ConversationsFragment>("ConversationsFragment");
+            var saveRecorded = (AndroidX.Preference.SwitchPreference)conversations.FindPreference(SettingsDb.SAVERECORDEDTOALBUM);
+            Assert.True(saveRecorded.Checked);
+            Tap(saveRecorded);
+            Assert.True(AppStart.Until(() => !SettingsDb.GetGlobalBoolValue(SettingsDb.SAVERECORDEDTOALBUM, true) && !saveRecorded.Checked));
+            Back();
+            var notifications = OpenSection<NotificationsFragment>("NotificationsFragment");
+            Assert.NotNull(notifications.FindPreference("MESSAGENOTIFICATIONSETTINGS"));
+            Back();
+            var calls = OpenSection<CallsFragment>("CallsFragment");
+            Assert.Equal("Bells", calls.FindPreference(SettingsDb.TONECALLRINGTONE).Summary);
+            Back();
+            var security = OpenSection<SecurityFragment>("SecurityFragment");
+            var lockApp = (AndroidX.Preference.SwitchPreference)security.FindPreference(SettingsDb.LOCKAPP);
+            Assert.False(lockApp.Checked);
+            // The lock is turned on only by a finger the sensor accepts.
+            Plugin.Fingerprint.CrossFingerprint.Accepts = false;
+            Tap(lockApp);
+            Host.Idle();
+            Plugin.Fingerprint.CrossFingerprint.Accepts = true;
+            Assert.False(lockApp.Checked);
+            Tap(lockApp);
+            Assert.True(AppStart.Until(() => SettingsDb.GetGlobalBoolValue(SettingsDb.LOCKAPP, false) && lockApp.Checked));
+            Back();
+            var help = OpenSection<HelpFragment>("HelpFragment");
+            Assert.NotNull(help.FindPreference("CHECKUPDATE"));
+            Back();
+            Back();
+
+            Assert.True(AppStart.Until(() => Host.Top is MainActivity));
             Assert.Empty(Host.Errors);
         }
     }
