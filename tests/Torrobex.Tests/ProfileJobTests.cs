@@ -251,5 +251,30 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => Host.Top is MainActivity));
             Assert.Empty(Host.Errors);
         }
+    
+        [Fact]
+        public async System.Threading.Tasks.Task FriendsLocationIsAskedAndShownOnTheMap()
+        {
+            string danId = await AnnaAndAFriendOnline("Dan");
+            string annaId = Globals.User.Id;
+            // Dan lets Anna see where he is (his friend screen's toggle) and tells her device so.
+            Assert.True(await FriendsDb.AllowLoactionFriend(new PeerUsers { UserId = danId, FriendId = annaId }, true));
+            await AccountsDb.MarkAsUpdated(danId);
+            Globals.Client.SendSynchronize(danId, new() { annaId });
+            Assert.True(AppStart.Until(() => FriendsDb.AllowedMeLocation(new PeerUsers { UserId = annaId, FriendId = danId }).Result));
+            // Dan's device knows its place.
+            AndroidX.Core.Content.ContextCompat.Granted.Add(Android.Manifest.Permission.AccessFineLocation);
+            Xamarin.Essentials.Geolocation.Current = new Xamarin.Essentials.Location(52.52, 13.405);
+
+            Host.Post(() => new CommonFunctions(Host.Top).StartFriendActivity(danId));
+            var friend = Host.WaitFor<FriendActivity>();
+            Assert.NotNull(friend);
+            Host.Post(() => friend.FindViewById<ViewPager>(Resource.Id.viewpager).CurrentItem = 1);
+
+            var map = Page(friend.FindViewById<ViewPager>(Resource.Id.viewpager), 1).FindViewById<Android.Webkit.WebView>(Resource.Id.location);
+            Assert.True(AppStart.Until(() => map.Visibility == ViewStates.Visible));
+            Assert.Contains("LoadMap(52.52,13.405, 'Dan'", map.Data);
+            Assert.Empty(Host.Errors);
+        }
     }
 }
