@@ -14,9 +14,11 @@ namespace Android.App
         protected Fragment(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         public Activity Activity { get; set; }
         internal View View { get; set; }
-        public virtual void OnCreate(Bundle savedInstanceState) { }
-        public virtual View OnCreateView(LayoutInflater inflater, ViewGroup container, Bundle savedInstanceState) => null;
-        public virtual void OnViewCreated(View view, Bundle savedInstanceState) { }
+        // A library fragment's Java class (a binding's) runs its own lifecycle bodies.
+        public virtual void OnCreate(Bundle savedInstanceState) => Java.Interop.JavaVM.Super(this, "onCreate", savedInstanceState);
+        public virtual View OnCreateView(LayoutInflater inflater, ViewGroup container, Bundle savedInstanceState)
+            => (View)Java.Interop.JavaVM.Super(this, "onCreateView", inflater, container, savedInstanceState);
+        public virtual void OnViewCreated(View view, Bundle savedInstanceState) => Java.Interop.JavaVM.Super(this, "onViewCreated", view, savedInstanceState);
     }
 
     // Holds the platform fragments that were put in; once its activity has started each one is created and its view
@@ -298,8 +300,7 @@ namespace Android.App
     public sealed class PendingIntent : Java.Lang.Object
     {
         public Intent Intent { get; private set; }
-        Context context;
-        public static PendingIntent GetActivity(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent, context = context };
+        public static PendingIntent GetActivity(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
 
         // As in Android, a broadcast of the same request code, action and target is the same pending intent, now with this intent.
         static readonly List<(int requestCode, PendingIntent pending)> broadcasts = new List<(int, PendingIntent)>();
@@ -310,18 +311,8 @@ namespace Android.App
                 var (_, pending) = broadcasts.Find(b => b.requestCode == requestCode && b.pending.Intent.Action == intent.Action && b.pending.Intent.Component?.ClassName == intent.Component?.ClassName);
                 if (pending == null) broadcasts.Add((requestCode, pending = new PendingIntent()));
                 pending.Intent = intent;
-                pending.context = context;
                 return pending;
             }
-        }
-
-        // A broadcast goes to the receiver class its intent names (OnReceive); an activity is started.
-        public void Send()
-        {
-            if (!broadcasts.Exists(b => b.pending == this)) { context.StartActivity(Intent); return; }
-            foreach (var asm in AppDomain.CurrentDomain.GetAssemblies())
-                if (Intent.Component?.ClassName is string name && asm.GetType(name) is Type type && type.IsSubclassOf(typeof(BroadcastReceiver)))
-                    ((BroadcastReceiver)Activator.CreateInstance(type, true)).OnReceive(context, Intent);
         }
     }
 

@@ -15,7 +15,12 @@ namespace Android.Views
 
         public Context Context { get; }
         public int Id { get; set; }
-        public ViewStates Visibility { get; set; }
+        ViewStates visibility;
+        public ViewStates Visibility { get => visibility; set { visibility = value; if (value != ViewStates.Gone) Shown(); } }
+        // Not gone, nor inside a gone view: Android measures and lays out only such views.
+        internal bool IsLaidOut => visibility != ViewStates.Gone && (Parent == null || Parent.IsLaidOut);
+        // Lists inside that waited to be shown lay out their rows now.
+        internal virtual void Shown() { }
         public bool Enabled { get; set; } = true;
         public Java.Lang.Object Tag { get; set; }
         public ViewGroup Parent { get; internal set; }
@@ -306,6 +311,7 @@ namespace Android.Views
         public virtual void RemoveView(View child) { children.Remove(child); child.Parent = null; }
         public virtual bool OnInterceptTouchEvent(MotionEvent ev) => false;
         public virtual void RemoveAllViews() { foreach (var c in children) c.Parent = null; children.Clear(); }
+        internal override void Shown() { foreach (var c in children.ToArray()) if (c.Visibility != ViewStates.Gone) c.Shown(); }
 
         internal View FindChild(Func<View, View> find)
         {
@@ -346,34 +352,23 @@ namespace Android.Views
     [Flags]
     public enum GravityFlags { NoGravity = 0, CenterHorizontal = 1, CenterVertical = 16, Center = 17, Top = 48, Bottom = 80, Left = 3, Right = 5, Start = 8388611, End = 8388613 }
 
-    // The device's screen, as big as its display metrics.
     public class Display : Java.Lang.Object
     {
-        internal Android.Util.DisplayMetrics Metrics { get; } = new Android.Util.DisplayMetrics();
         public SurfaceOrientation Rotation { get; set; }
-        public void GetMetrics(Android.Util.DisplayMetrics outMetrics) { outMetrics.WidthPixels = Metrics.WidthPixels; outMetrics.HeightPixels = Metrics.HeightPixels; outMetrics.Density = Metrics.Density; }
-    }
-
-    // The "window" service: the one display, its window spanning the screen with no system bars.
-    public class WindowManager : Java.Lang.Object, IWindowManager
-    {
-        public Display DefaultDisplay { get; } = new Display();
-        public WindowMetrics CurrentWindowMetrics
-        {
-            get
-            {
-                var metrics = new WindowMetrics();
-                metrics.Bounds.Right = DefaultDisplay.Metrics.WidthPixels;
-                metrics.Bounds.Bottom = DefaultDisplay.Metrics.HeightPixels;
-                return metrics;
-            }
-        }
+        public void GetMetrics(Android.Util.DisplayMetrics outMetrics) { }
     }
 
     public interface IWindowManager : IJavaObject
     {
         Display DefaultDisplay { get; }
         WindowMetrics CurrentWindowMetrics { get; }
+    }
+
+    // The "window" service: one portrait phone screen of 1080 x 2400 pixels.
+    public class WindowManager : Java.Lang.Object, IWindowManager
+    {
+        public Display DefaultDisplay { get; } = new Display();
+        public WindowMetrics CurrentWindowMetrics { get; } = new WindowMetrics { Bounds = { Right = 1080, Bottom = 2400 } };
     }
 
     public sealed class WindowMetrics : Java.Lang.Object

@@ -24,11 +24,16 @@ namespace AndroidX.RecyclerView.Widget
             BindAll();
         }
 
-        // Every row the adapter offers is created and bound and held as a child, laid out one under another, RowHeight high.
+        // Every row the adapter offers is created and bound and held as a child, laid out one under another, RowHeight high;
+        // as in Android, only once the list is shown (neither it nor a parent gone).
         public const int RowHeight = 100;
         readonly System.Collections.Generic.List<ViewHolder> holders = new System.Collections.Generic.List<ViewHolder>();
+        bool layoutPending;
+        internal override void Shown() { if (layoutPending) BindAll(); else base.Shown(); }
         internal void BindAll()
         {
+            layoutPending = !IsLaidOut;
+            if (layoutPending) return;
             RemoveAllViews();
             holders.Clear();
             for (var i = 0; i < (adapter?.ItemCount ?? 0); i++)
