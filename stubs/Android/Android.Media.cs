@@ -87,8 +87,8 @@ namespace Android.Media
         public void Release() => Reset();
         // Plays to the end at once, as a finished playback would.
         public void Complete() { IsPlaying = false; CurrentPosition = Duration; Completion?.Invoke(this, EventArgs.Empty); }
-        public interface IOnCompletionListener : Android.Runtime.IJavaObject { }
-        public interface IOnPreparedListener : Android.Runtime.IJavaObject { }
+        public interface IOnCompletionListener : Android.Runtime.IJavaObject { void OnCompletion(MediaPlayer mp); }
+        public interface IOnPreparedListener : Android.Runtime.IJavaObject { void OnPrepared(MediaPlayer mp); }
     }
 
     public class RingtoneManager : Java.Lang.Object

@@ -203,7 +203,12 @@ namespace Android.Widget
         public MediaController MediaController { get; private set; }
         Android.Media.MediaPlayer.IOnCompletionListener completion;
         Android.Media.MediaPlayer.IOnPreparedListener prepared;
-        public void SetVideoURI(Android.Net.Uri uri) => VideoUri = uri;
+        // A video file that is there is prepared at once (its player told the prepared listener); no picture is drawn.
+        public void SetVideoURI(Android.Net.Uri uri)
+        {
+            VideoUri = uri;
+            if (uri != null && System.IO.File.Exists(uri.Path)) prepared?.OnPrepared(Android.Media.MediaPlayer.Create(Context, uri));
+        }
         public void SetMediaController(MediaController controller) => MediaController = controller;
         public void SetOnCompletionListener(Android.Media.MediaPlayer.IOnCompletionListener l) => completion = l;
         public void SetOnPreparedListener(Android.Media.MediaPlayer.IOnPreparedListener l) => prepared = l;
@@ -211,10 +216,10 @@ namespace Android.Widget
         public void StopPlayback() => IsPlaying = false;
     }
 
-    // A media controller holds its anchor, player and whether it is shown.
+    // A media controller holds its anchor, player and whether it is shown; it is the content of its own window (a frame).
     public class MediaController : FrameLayout
     {
-        public MediaController(Context context) : base(context) { }
+        public MediaController(Context context) : base(context) { LayoutParameters = new FrameLayout.LayoutParams(-1, -1); }
         public bool IsShowing { get; private set; }
         public View Anchor { get; private set; }
         public IMediaPlayerControl Player { get; private set; }

@@ -276,5 +276,55 @@ namespace Torrobex.Tests
             Assert.Contains("LoadMap(52.52,13.405, 'Dan'", map.Data);
             Assert.Empty(Host.Errors);
         }
+    
+        // A picture or video from the friend, its file in the public folder of its kind, as a received one is kept.
+        private static async System.Threading.Tasks.Task ReceivedMedia(string friendId, MessageType type, string folder, string name)
+        {
+            string path = System.IO.Path.Combine(Android.OS.Environment.GetExternalStoragePublicDirectory(folder).AbsolutePath, System.Guid.NewGuid().ToString("N"), name);
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(path));
+            System.IO.File.WriteAllBytes(path, new byte[] { 1, 2, 3 });
+            string media = Json.JsonHelper.ConvertToJson(new MediaItem { Filename = path, Original = name }, false, false);
+            Assert.True(await MessagesDb.SaveMessage(new ChatMessage { UserId = Globals.User.Id, FriendId = friendId, Message = media, Type = type, TimeTicks = System.DateTime.UtcNow.Ticks }, true, true, false));
+        }
+
+        [Fact]
+        public async System.Threading.Tasks.Task ChatsMediaAreListedShownInTheGalleryAndTheVideoPlays()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Anna");
+            var main = Host.WaitFor<MainActivity>();
+            string eveId = await FriendWithAMessage("Eve", "look");
+            await ReceivedMedia(eveId, MessageType.Picture, Android.OS.Environment.DirectoryPictures, "beach.jpg");
+            await ReceivedMedia(eveId, MessageType.Video, Android.OS.Environment.DirectoryMovies, "waves.mp4");
+
+            Host.Post(() => new CommonFunctions(main).StartChat(Globals.User.Id, eveId));
+            var chat = Host.WaitFor<ChatActivity>();
+            Host.Post(() => chat.OnOptionsItemSelected(chat.OptionsMenu.FindItem(Resource.Id.action_galerry)));
+            var list = Host.WaitFor<MediaListActivity>();
+            Assert.NotNull(list);
+            var tabs = list.FindViewById<ViewPager>(Resource.Id.vwpMedias);
+            Assert.True(AppStart.Until(() => tabs.Adapter?.Count == 2));
+            var pictures = (MediaListFragment)((AndroidX.Fragment.App.FragmentPagerAdapter)tabs.Adapter).GetItem(0);
+            int row = -1;
+            Assert.True(AppStart.Until(() => (row = pictures.Adapter?.Items.FindIndex(i => (i as GalleryItem)?.Media != null) ?? -1) >= 0));
+            Tap(pictures.List, row);
+
+            var gallery = Host.WaitFor<GalleryActivity>();
+            Assert.NotNull(gallery);
+            var pages = gallery.FindViewById<ViewPager>(Resource.Id.viewpager);
+            GalleryItem Shown() => (GalleryItem)((GalleryAdapter)pages.Adapter).Medias[pages.CurrentItem];
+            Assert.True(AppStart.Until(() => pages.Adapter?.Count == 2 && Shown().Media.Original == "beach.jpg"));
+            Host.Post(() => pages.CurrentItem = pages.CurrentItem == 0 ? 1 : 0);
+            Assert.True(AppStart.Until(() => Shown().Media.Original == "waves.mp4"));
+            Host.Post(() => pages.FindViewWithTag($"{GalleryAdapter.VIEWNAME}{pages.CurrentItem}").FindViewById(Resource.Id.btnPlay).PerformClick());
+
+            var player = Host.WaitFor<VideoActivity>();
+            Assert.NotNull(player);
+            var video = player.FindViewById<VideoView>(Resource.Id.playerView);
+            Assert.True(AppStart.Until(() => video.IsPlaying));
+            Assert.EndsWith("waves.mp4", video.VideoUri.Path);
+            Assert.Empty(Host.Errors);
+        }
     }
 }

@@ -144,7 +144,7 @@ namespace Torrobex.UI
 
 			// Redirects List and Adapter to the visible tab so touch handling works on that tab's
 			// grid.
-			currentFragment = (MediaListFragment)(viewPager!.Adapter as FragmentStatePagerAdapter)!.GetItem(viewPager.CurrentItem);
+			currentFragment = (MediaListFragment)(viewPager!.Adapter as FragmentPagerAdapter)!.GetItem(viewPager.CurrentItem);
 
 			// Returns false for an empty tab, and in that case touches are ignored.
 			if (currentFragment != null && currentFragment.Adapter.ItemCount > 0)
