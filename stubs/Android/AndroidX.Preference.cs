@@ -23,7 +23,6 @@ namespace AndroidX.Preference
         public Android.Graphics.Drawables.Drawable Icon { get; set; }
         public IOnPreferenceChangeListener OnPreferenceChangeListener { get; set; }
 
-
         public event EventHandler<PreferenceClickEventArgs> PreferenceClick;
         public event EventHandler<PreferenceChangeEventArgs> PreferenceChange;
         public virtual void OnBindViewHolder(PreferenceViewHolder holder)
@@ -50,7 +49,7 @@ namespace AndroidX.Preference
         // A change the user makes goes through the change handler first, which may refuse it.
         protected bool CallChangeListener(Java.Lang.Object newValue)
         {
-            if (OnPreferenceChangeListener != null && !OnPreferenceChangeListener.OnPreferenceChange(this, newValue)) return false;
+            if (OnPreferenceChangeListener != null) return OnPreferenceChangeListener.OnPreferenceChange(this, newValue);
             var e = new PreferenceChangeEventArgs(true, this, newValue);
             PreferenceChange?.Invoke(this, e);
             return e.Handled;

@@ -1,0 +1,330 @@
+using System.Collections.Generic;
+using System.Linq;
+using Android.App;
+using Android.Views;
+using Android.Widget;
+using AndroidX.RecyclerView.Widget;
+using AndroidX.ViewPager.Widget;
+using Torrobex.Communication;
+using Torrobex.Data;
+using Torrobex.Shared;
+using Torrobex.UI;
+using Xunit;
+
+namespace Torrobex.Tests
+{
+    /// <summary>
+    /// The main screen's tabs, the profile, the media screens, locations and the settings, from the app's start.
+    /// </summary>
+    [Collection("server")]
+    public class ProfileJobTests
+    {
+        private readonly ServerFixture server;
+
+        public ProfileJobTests(ServerFixture server)
+        {
+            this.server = server;
+        }
+
+        // Every text shown under a view.
+        private static List<string> Texts(View view)
+        {
+            var texts = new List<string>();
+            if (view is TextView text && !string.IsNullOrEmpty(text.Text)) texts.Add(text.Text);
+            if (view is ViewGroup group)
+                for (int i = 0; i < group.ChildCount; i++) texts.AddRange(Texts(group.GetChildAt(i)));
+            return texts;
+        }
+
+        // The pager's page that shows this tab's fragment.
+        private static View Page(ViewPager pager, int position)
+        {
+            var fragment = ((AndroidX.Fragment.App.FragmentPagerAdapter)pager.Adapter).GetItem(position);
+            return Enumerable.Range(0, pager.ChildCount).Select(pager.GetChildAt).SingleOrDefault(v => pager.Adapter.IsViewFromObject(v, fragment));
+        }
+
+        // A tap on a list's row, as the touch reaches the list.
+        internal static void Tap(RecyclerView list, int row)
+        {
+            foreach (var action in new[] { MotionEventActions.Down, MotionEventActions.Up })
+                Host.Post(() => list.DispatchTouchEvent(MotionEvent.Obtain(0, 0, action, 10, row * RecyclerView.RowHeight + 10, 0)));
+        }
+
+        // A friend of the signed-in user, both ways, as an accepted invite leaves them, with one message from the friend;
+        // signed in on this device as a further account.
+        private static async System.Threading.Tasks.Task<string> FriendWithAMessage(string name, string text)
+        {
+            var friend = new Auth.AuthHandlerFunctions().GetUserInfo(name, name + "@example.org", name + "@example.org", AuthProviders.Mail);
+            Assert.True(await AccountsDb.InsertOrUpdateAccount(friend, Globals.DeviceId, false, true));
+            await FriendsDb.InsertFriends(Globals.User.Id, new() { new InviteProfile { Id = friend.Id, Name = name, Picture = "-" } }, true);
+            await FriendsDb.InsertFriends(friend.Id, new() { new InviteProfile { Id = Globals.User.Id, Name = Globals.User.Name, Picture = "-" } }, true);
+            string message = Json.JsonHelper.ConvertToJson(new TextMessage { Text = text, Links = new() }, false, false);
+            Assert.True(await MessagesDb.SaveMessage(new ChatMessage { UserId = Globals.User.Id, FriendId = friend.Id, Message = message, Type = MessageType.Text, TimeTicks = System.DateTime.UtcNow.Ticks }, false, true, false));
+            return friend.Id;
+        }
+
+        [Fact]
+        public async System.Threading.Tasks.Task MainScreenShowsItsFourTabsThroughThePager()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Anna");
+            Assert.NotNull(Host.WaitFor<MainActivity>());
+            string friendId = await FriendWithAMessage("Ben", "hello Anna");
+            Host.Stop();
+            AppStart.Launch();
+
+            var pager = Host.WaitFor<MainActivity>().FindViewById<ViewPager>(Resource.Id.viewPager);
+            Assert.True(AppStart.Until(() => Enumerable.Range(0, 4).All(i => Page(pager, i) != null)));
+            Assert.True(AppStart.Until(() => Page(pager, 0).FindViewById(Resource.Id.layoutNoMedia).Visibility == ViewStates.Visible));
+            Assert.True(AppStart.Until(() => Texts(Page(pager, 1)).Contains("Ben")));
+            Assert.True(AppStart.Until(() => Texts(Page(pager, 2)).Contains("hello Anna")));
+            Assert.True(AppStart.Until(() => Texts(Page(pager, 3)).Any(t => t.StartsWith("Anna"))));
+
+            // A tap on the chats tab's row opens that chat.
+            Host.Post(() => pager.CurrentItem = 2);
+            Tap(Page(pager, 2).FindViewById<RecyclerView>(Resource.Id.rclPosts), 0);
+            Assert.Equal(friendId, Host.WaitFor<ChatActivity>()?.Intent.GetStringExtra(ActivityConsts.FRIENDID));
+            Assert.Empty(Host.Errors);
+        }
+    
+        // The screen's back button.
+        internal static void Back() => Host.Post(() => ((AndroidX.Activity.ComponentActivity)Host.Top).OnBackPressedDispatcher.OnBackPressed());
+
+        // The settings section (or header page) shown now.
+        private static T Section<T>() where T : AndroidX.Preference.PreferenceFragmentCompat
+        {
+            T section = null;
+            Assert.True(AppStart.Until(() => (section = (Host.Top as SettingsActivity)?.SupportFragmentManager.Fragments.OfType<T>().LastOrDefault(f => f.IsVisible)) != null));
+            Host.Idle();
+            return section;
+        }
+
+        // A text preference's dialog answered with OK: the change handler is asked, then the value is kept.
+        private static void EnterText(AndroidX.Preference.EditTextPreference preference, string text) => Host.Post(() =>
+        {
+            var ask = typeof(AndroidX.Preference.Preference).GetMethod("CallChangeListener", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance);
+            if ((bool)ask.Invoke(preference, new object[] { new Java.Lang.String(text) })) preference.Text = text;
+        });
+
+        // Anna signed in with a friend, another account of the device, both online (announced as each sign-in does it).
+        private static async System.Threading.Tasks.Task<string> AnnaAndAFriendOnline(string friend)
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Anna");
+            Assert.NotNull(Host.WaitFor<MainActivity>());
+            string friendId = await FriendWithAMessage(friend, "hello Anna");
+            foreach (var id in new[] { Globals.User.Id, friendId })
+                await Globals.Client.HelloAsync(await AccountsDb.GetShortProfile(id));
+            Assert.True(Globals.UsersOnline.ContainsKey(Globals.User.Id) && Globals.UsersOnline.ContainsKey(friendId));
+            return friendId;
+        }
+
+        // Anna's name and status as her friend's side holds them.
+        private static FriendsOverview AsFriendSeesAnna(string friendId) =>
+            FriendsDb.GetFriendsOverview(friendId, true, false).Result.SingleOrDefault(f => f.Id == Globals.User.Id);
+
+        [Fact]
+        public async System.Threading.Tasks.Task ProfileNameChangedInTheSettingsReachesAFriend()
+        {
+            string beaId = await AnnaAndAFriendOnline("Bea");
+            var pager = Host.WaitFor<MainActivity>().FindViewById<ViewPager>(Resource.Id.viewPager);
+            Host.Post(() => pager.CurrentItem = 3);
+            AppStart.Click(Resource.Id.ctSettings);
+            Host.Post(() => Section<HeadersFragment>().PreferenceScreen.GetPreference(0).PerformClick());
+            var profile = Section<ProfileSettingsFragment>();
+            var name = (AndroidX.Preference.EditTextPreference)profile.FindPreference(SettingsDb.PROFILENAME);
+            Assert.Equal("Anna", name.Summary);
+
+            EnterText(name, "Anna Maria");
+            Assert.True(AppStart.Until(() => name.Summary == "Anna Maria"));
+            Back();
+            Back();
+
+            Assert.True(AppStart.Until(() => Host.Top is MainActivity));
+            Assert.Equal("Anna Maria", Globals.User.Name);
+            Assert.True(AppStart.Until(() => AsFriendSeesAnna(beaId)?.Name == "Anna Maria"));
+            Assert.Empty(Host.Errors);
+        }
+    
+        // The item of that text in the bottom sheet shown last, tapped.
+        private static void ChooseInSheet(string text)
+        {
+            Assert.True(AppStart.Until(() => Dialog.Shown.OfType<BottomSheet>().LastOrDefault()?.IsShowing == true));
+            var items = Dialog.Shown.OfType<BottomSheet>().Last().FindViewById<ViewGroup>(Resource.Id.main);
+            Host.Post(() => Enumerable.Range(0, items.ChildCount).Select(items.GetChildAt).OfType<TextView>().Single(b => b.Text == text).PerformClick());
+        }
+
+        [Fact]
+        public async System.Threading.Tasks.Task StatusSetOnTheStatusScreenReachesAFriend()
+        {
+            string calId = await AnnaAndAFriendOnline("Cal");
+            var main = Host.WaitFor<MainActivity>();
+            var friends = ((MainAdapter)main.FindViewById<ViewPager>(Resource.Id.viewPager).Adapter).GetItem(1);
+            var menu = new Menu();
+            Host.Post(() =>
+            {
+                friends.OnCreateOptionsMenu(menu, main.MenuInflater);
+                friends.OnOptionsItemSelected(menu.FindItem(Resource.Id.menu_more));
+            });
+            ChooseInSheet(Torrobex.Resources.Strings.GlobalResources.State);
+            var status = Host.WaitFor<StatusActivity>();
+            Assert.NotNull(status);
+
+            AppStart.Type(Resource.Id.edtInput, "  On holiday ");
+            AppStart.Click(Resource.Id.btnAdd);
+            var list = status.FindViewById<RecyclerView>(Resource.Id.lstStates);
+            int row = -1;
+            Assert.True(AppStart.Until(() => (row = Enumerable.Range(0, list.ChildCount).FirstOrDefault(i => Texts(list.GetChildAt(i)).Contains("On holiday"), -1)) >= 0));
+            Tap(list, row);
+            Assert.True(AppStart.Until(() => AccountsDb.GetUserStates(Globals.User.Id).Result.Item2 == "On holiday"));
+            Back();
+
+            Assert.True(AppStart.Until(() => Host.Top is MainActivity));
+            Assert.True(AppStart.Until(() => AsFriendSeesAnna(calId)?.Status == "On holiday"));
+            Assert.Empty(Host.Errors);
+        }
+    
+        // The header of that section on the settings' first page, tapped; the section shown then.
+        private static T OpenSection<T>(string fragment) where T : AndroidX.Preference.PreferenceFragmentCompat
+        {
+            var headers = Section<HeadersFragment>().PreferenceScreen;
+            Host.Post(() => Enumerable.Range(0, headers.PreferenceCount).Select(headers.GetPreference).Single(p => p.Fragment == fragment).PerformClick());
+            return Section<T>();
+        }
+
+        private static void Tap(AndroidX.Preference.Preference preference) => Host.Post(() => preference.PerformClick());
+
+        [Fact]
+        public void EachSettingsSectionShowsTheStoredValueAndWritesAChange()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Anna");
+            var main = Host.WaitFor<MainActivity>();
+            SettingsDb.SetGlobalBoolValue(SettingsDb.SAVERECORDEDTOALBUM, true);
+            SettingsDb.SetGlobalBoolValue(SettingsDb.KEEPALIVEENABLED, false);
+            SettingsDb.SetGlobalStringValue(SettingsDb.TONECALLRINGTONE, "content://media/internal/audio/media/Bells");
+            Host.Post(() => main.FindViewById<ViewPager>(Resource.Id.viewPager).CurrentItem = 3);
+            AppStart.Click(Resource.Id.ctSettings);
+
+            var profile = OpenSection<ProfileSettingsFragment>("ProfileSettingsFragment");
+            Assert.Equal("Anna", profile.FindPreference(SettingsDb.PROFILENAME).Summary);
+            Back();
+            var common = OpenSection<CommonFragment>("CommonFragment");
+            var keepAlive = (AndroidX.Preference.SwitchPreference)common.FindPreference(SettingsDb.KEEPALIVEENABLED);
+            Assert.False(keepAlive.Checked);
+            Tap(keepAlive);
+            Assert.True(AppStart.Until(() => SettingsDb.GetGlobalBoolValue(SettingsDb.KEEPALIVEENABLED, false)));
+            Assert.False(common.FindPreference(SettingsDb.SENDLIFEMINUTES).Enabled);
+            Back();
+            var conversations = OpenSection<ConversationsFragment>("ConversationsFragment");
+            var saveRecorded = (AndroidX.Preference.SwitchPreference)conversations.FindPreference(SettingsDb.SAVERECORDEDTOALBUM);
+            Assert.True(saveRecorded.Checked);
+            Tap(saveRecorded);
+            Assert.True(AppStart.Until(() => !SettingsDb.GetGlobalBoolValue(SettingsDb.SAVERECORDEDTOALBUM, true) && !saveRecorded.Checked));
+            Back();
+            var notifications = OpenSection<NotificationsFragment>("NotificationsFragment");
+            Assert.NotNull(notifications.FindPreference("MESSAGENOTIFICATIONSETTINGS"));
+            Back();
+            var calls = OpenSection<CallsFragment>("CallsFragment");
+            Assert.Equal("Bells", calls.FindPreference(SettingsDb.TONECALLRINGTONE).Summary);
+            Back();
+            var security = OpenSection<SecurityFragment>("SecurityFragment");
+            var lockApp = (AndroidX.Preference.SwitchPreference)security.FindPreference(SettingsDb.LOCKAPP);
+            Assert.False(lockApp.Checked);
+            // The lock is turned on only by a finger the sensor accepts.
+            Plugin.Fingerprint.CrossFingerprint.Accepts = false;
+            Tap(lockApp);
+            Host.Idle();
+            Plugin.Fingerprint.CrossFingerprint.Accepts = true;
+            Assert.False(lockApp.Checked);
+            Tap(lockApp);
+            Assert.True(AppStart.Until(() => SettingsDb.GetGlobalBoolValue(SettingsDb.LOCKAPP, false) && lockApp.Checked));
+            Back();
+            var help = OpenSection<HelpFragment>("HelpFragment");
+            Assert.NotNull(help.FindPreference("CHECKUPDATE"));
+            Back();
+            Back();
+
+            Assert.True(AppStart.Until(() => Host.Top is MainActivity));
+            Assert.Empty(Host.Errors);
+        }
+    
+        [Fact]
+        public async System.Threading.Tasks.Task FriendsLocationIsAskedAndShownOnTheMap()
+        {
+            string danId = await AnnaAndAFriendOnline("Dan");
+            string annaId = Globals.User.Id;
+            // Dan lets Anna see where he is (his friend screen's toggle) and tells her device so.
+            Assert.True(await FriendsDb.AllowLoactionFriend(new PeerUsers { UserId = danId, FriendId = annaId }, true));
+            await AccountsDb.MarkAsUpdated(danId);
+            Globals.Client.SendSynchronize(danId, new() { annaId });
+            Assert.True(AppStart.Until(() => FriendsDb.AllowedMeLocation(new PeerUsers { UserId = annaId, FriendId = danId }).Result));
+            // Dan's device knows its place.
+            AndroidX.Core.Content.ContextCompat.Granted.Add(Android.Manifest.Permission.AccessFineLocation);
+            Xamarin.Essentials.Geolocation.Current = new Xamarin.Essentials.Location(52.52, 13.405);
+
+            Host.Post(() => new CommonFunctions(Host.Top).StartFriendActivity(danId));
+            var friend = Host.WaitFor<FriendActivity>();
+            Assert.NotNull(friend);
+            Host.Post(() => friend.FindViewById<ViewPager>(Resource.Id.viewpager).CurrentItem = 1);
+
+            var map = Page(friend.FindViewById<ViewPager>(Resource.Id.viewpager), 1).FindViewById<Android.Webkit.WebView>(Resource.Id.location);
+            Assert.True(AppStart.Until(() => map.Visibility == ViewStates.Visible));
+            Assert.Contains("LoadMap(52.52,13.405, 'Dan'", map.Data);
+            Assert.Empty(Host.Errors);
+        }
+    
+        // A picture or video from the friend, its file in the public folder of its kind, as a received one is kept.
+        private static async System.Threading.Tasks.Task ReceivedMedia(string friendId, MessageType type, string folder, string name)
+        {
+            string path = System.IO.Path.Combine(Android.OS.Environment.GetExternalStoragePublicDirectory(folder).AbsolutePath, System.Guid.NewGuid().ToString("N"), name);
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(path));
+            System.IO.File.WriteAllBytes(path, new byte[] { 1, 2, 3 });
+            string media = Json.JsonHelper.ConvertToJson(new MediaItem { Filename = path, Original = name }, false, false);
+            Assert.True(await MessagesDb.SaveMessage(new ChatMessage { UserId = Globals.User.Id, FriendId = friendId, Message = media, Type = type, TimeTicks = System.DateTime.UtcNow.Ticks }, true, true, false));
+        }
+
+        [Fact]
+        public async System.Threading.Tasks.Task ChatsMediaAreListedShownInTheGalleryAndTheVideoPlays()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Anna");
+            var main = Host.WaitFor<MainActivity>();
+            string eveId = await FriendWithAMessage("Eve", "look");
+            await ReceivedMedia(eveId, MessageType.Picture, Android.OS.Environment.DirectoryPictures, "beach.jpg");
+            await ReceivedMedia(eveId, MessageType.Video, Android.OS.Environment.DirectoryMovies, "waves.mp4");
+
+            Host.Post(() => new CommonFunctions(main).StartChat(Globals.User.Id, eveId));
+            var chat = Host.WaitFor<ChatActivity>();
+            Host.Post(() => chat.OnOptionsItemSelected(chat.OptionsMenu.FindItem(Resource.Id.action_galerry)));
+            var list = Host.WaitFor<MediaListActivity>();
+            Assert.NotNull(list);
+            var tabs = list.FindViewById<ViewPager>(Resource.Id.vwpMedias);
+            Assert.True(AppStart.Until(() => tabs.Adapter?.Count == 2));
+            var pictures = (MediaListFragment)((AndroidX.Fragment.App.FragmentPagerAdapter)tabs.Adapter).GetItem(0);
+            int row = -1;
+            Assert.True(AppStart.Until(() => (row = pictures.Adapter?.Items.FindIndex(i => (i as GalleryItem)?.Media != null) ?? -1) >= 0));
+            Tap(pictures.List, row);
+
+            var gallery = Host.WaitFor<GalleryActivity>();
+            Assert.NotNull(gallery);
+            var pages = gallery.FindViewById<ViewPager>(Resource.Id.viewpager);
+            GalleryItem Shown() => (GalleryItem)((GalleryAdapter)pages.Adapter).Medias[pages.CurrentItem];
+            Assert.True(AppStart.Until(() => pages.Adapter?.Count == 2 && Shown().Media.Original == "beach.jpg"));
+            Host.Post(() => pages.CurrentItem = pages.CurrentItem == 0 ? 1 : 0);
+            Assert.True(AppStart.Until(() => Shown().Media.Original == "waves.mp4"));
+            Host.Post(() => pages.FindViewWithTag($"{GalleryAdapter.VIEWNAME}{pages.CurrentItem}").FindViewById(Resource.Id.btnPlay).PerformClick());
+
+            var player = Host.WaitFor<VideoActivity>();
+            Assert.NotNull(player);
+            var video = player.FindViewById<VideoView>(Resource.Id.playerView);
+            Assert.True(AppStart.Until(() => video.IsPlaying));
+            Assert.EndsWith("waves.mp4", video.VideoUri.Path);
+            Assert.Empty(Host.Errors);
+        }
+    }
+}
