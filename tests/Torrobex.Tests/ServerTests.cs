@@ -155,6 +155,5 @@ namespace Torrobex.Tests
             Assert.True(await Until(() => FriendsDb.IsFriend(ben.Id, ann.Id, true)));
             Assert.True(await FriendsDb.IsFriend(ann.Id, ben.Id, true));
         }
-
     }
 }
