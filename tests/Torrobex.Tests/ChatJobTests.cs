@@ -40,29 +40,6 @@ namespace Torrobex.Tests
         // Ben signs in on a new install and the client says Hello for him; Ann, a further mail account of the device, is
         // saved and announced as AuthUIHandler saves and FinishAuth announces one, and is the current user. An accepted
         // invite leaves them friends both ways.
-        private (string ann, string ben) TwoFriends()
-        {
-            AppStart.NewInstall();
-            // The client of an earlier run goes, as with the process that ran it.
-            Globals.Client.StopAll();
-            Assert.True(AppStart.Until(() => !Globals.Client.SignalingStarted));
-            AppStart.Launch();
-            AppStart.SignInAnonymously("Ben");
-            var main = Host.WaitFor<MainActivity>();
-            string ben = Globals.User.Id;
-            Assert.True(AppStart.Until(() => Globals.Client.SignalingStarted && Globals.UsersOnline.ContainsKey(ben)));
-
-            UserInfo ann = new AuthHandlerFunctions().GetUserInfo("Ann", "ann@example.org", "ann@example.org", AuthProviders.Mail);
-            Assert.True(AccountsDb.InsertOrUpdateAccount(ann, Globals.DeviceId, true, true).Result);
-            Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(ann.Id).Result).Result);
-            Task.WaitAll(FriendsDb.InsertFriends(ann.Id, new() { new InviteProfile { Id = ben, Name = "Ben", Picture = "-" } }, true),
-                FriendsDb.InsertFriends(ben, new() { new InviteProfile { Id = ann.Id, Name = "Ann", Picture = "-" } }, true));
-            // The drawer's account switch makes Ann the current user and loads her lists.
-            Host.Post(() => main.ProfileChanged(ann));
-            Assert.True(AppStart.Until(() => Globals.User?.Id == ann.Id));
-            return (ann.Id, ben);
-        }
-
         // The chat opened from the friend: the friends tab's row, then the chat button of the profile it shows.
         private static ChatActivity OpenChat(string friendId)
         {
@@ -91,7 +68,7 @@ namespace Torrobex.Tests
         [Fact]
         public void MessageTypedInTheChatIsStoredByTheFriend()
         {
-            var (ann, ben) = TwoFriends();
+            var (ann, ben) = AppStart.TwoFriends();
             OpenChat(ben);
 
             AppStart.Type(Resource.Id.edt_chat, "hi Ben");
@@ -106,7 +83,7 @@ namespace Torrobex.Tests
         [Fact]
         public void QuoteFromTheMessagePopupGoesWithTheNextMessage()
         {
-            var (ann, ben) = TwoFriends();
+            var (ann, ben) = AppStart.TwoFriends();
             var chat = OpenChat(ben);
             Send("first");
             Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 1));
@@ -123,7 +100,7 @@ namespace Torrobex.Tests
         [Fact]
         public void MessageEditedFromThePopupIsChangedAtTheFriend()
         {
-            var (ann, ben) = TwoFriends();
+            var (ann, ben) = AppStart.TwoFriends();
             var chat = OpenChat(ben);
             Send("helo");
             Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 1));
@@ -158,7 +135,7 @@ namespace Torrobex.Tests
         [Fact]
         public void LinkInAMessageCarriesThePreviewOfItsPage()
         {
-            var (ann, ben) = TwoFriends();
+            var (ann, ben) = AppStart.TwoFriends();
             OpenChat(ben);
 
             using (Page("<html><head><title>plain</title><meta property=\"og:title\" content=\"A page\"><meta property=\"og:description\" content=\"Served here\"><meta property=\"og:url\" content=\"http://pages.example/a\"></head><body></body></html>"))
@@ -176,7 +153,7 @@ namespace Torrobex.Tests
         [Fact]
         public void MessageToAnAccountWhoseChatIsClosedIsNotifiedAndTheInlineReplyGoesBack()
         {
-            var (ann, ben) = TwoFriends();
+            var (ann, ben) = AppStart.TwoFriends();
             OpenChat(ben);
             AppStart.Type(Resource.Id.edt_chat, "are you there?");
             AppStart.Click(Resource.Id.btn_send);
@@ -199,7 +176,7 @@ namespace Torrobex.Tests
         [Fact]
         public void PushOfAFriendsWakeUpConnectsTheClient()
         {
-            var (ann, ben) = TwoFriends();
+            var (ann, ben) = AppStart.TwoFriends();
             // The device goes off the net: its client stops, and the server can't reach Ben.
             Globals.Client.StopAll();
             Assert.True(AppStart.Until(() => !Globals.Client.SignalingStarted));

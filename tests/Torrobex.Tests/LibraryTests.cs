@@ -49,20 +49,10 @@ namespace Torrobex.Tests
         [Fact]
         public void SelfDestructTimeSetOnTheSeekBarGoesWithTheMessage()
         {
-            AppStart.NewInstall();
-            AppStart.Launch();
-            AppStart.SignInAnonymously("Cleo");
+            var (ann, ben) = AppStart.TwoFriends();
             var main = Host.WaitFor<MainActivity>();
-            UserInfo cleo = Globals.User;
-            // A friend signed in on this device too (the app allows several accounts); both announced to the server.
-            UserInfo dan = new AuthHandlerFunctions().GetUserInfo("dan", "dan@example.org", "dan@example.org", AuthProviders.Mail);
-            Assert.True(AccountsDb.InsertOrUpdateAccount(dan, Globals.DeviceId, true, false).Result);
-            foreach (var user in new[] { cleo, dan })
-                Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(user.Id).Result).Result);
-            FriendsDb.InsertFriends(cleo.Id, new() { new InviteProfile { Id = dan.Id, Name = "dan", Picture = "-" } }, true).Wait();
-            FriendsDb.InsertFriends(dan.Id, new() { new InviteProfile { Id = cleo.Id, Name = "Cleo", Picture = "-" } }, true).Wait();
 
-            Host.Post(() => new CommonFunctions(main).StartChat(cleo.Id, dan.Id));
+            Host.Post(() => new CommonFunctions(main).StartChat(ann, ben));
             var chat = Host.WaitFor<ChatActivity>();
             Host.Post(() =>
             {
@@ -72,7 +62,7 @@ namespace Torrobex.Tests
             });
 
             DetailChat received = null;
-            Assert.True(AppStart.Until(() => (received = MessagesDb.GetChatMessages(new ShortProfile { Id = dan.Id }, new ShortProfile { Id = cleo.Id }, false, false).Result.SingleOrDefault()) != null));
+            Assert.True(AppStart.Until(() => (received = MessagesDb.GetChatMessages(new ShortProfile { Id = ben }, new ShortProfile { Id = ann }, false, false).Result.SingleOrDefault()) != null));
             Assert.Equal(("gone in 30", 30), (ConversationHelper.GetMessage(received.Message).Text, received.Lifetime));
             Assert.Empty(Host.Errors);
         }

@@ -6,6 +6,8 @@ using Android.App;
 using Android.Views;
 using Android.Widget;
 using AndroidX.ViewPager.Widget;
+using Torrobex.Auth;
+using Torrobex.Communication;
 using Torrobex.Data;
 using Torrobex.Resources.Strings;
 using Torrobex.Shared;
@@ -22,8 +24,13 @@ namespace Torrobex.Tests
         // A new install: the app's database holds no rows, no user is loaded and no connection is open.
         internal static void NewInstall()
         {
+            // The app's async void work (some of it loops for good) runs free of the test's context, as on a device:
+            // xunit would wait for each such method that the test thread starts.
+            SynchronizationContext.SetSynchronizationContext(null);
             Host.Stop();
             Globals.Client.StopSignalingAsTask().Wait();
+            // What the app still delivers (a message for an account) ends before its rows go.
+            Thread.Sleep(500);
             var connection = DataManager.Instance.Connection;
             foreach (var table in connection.QueryScalars<string>("SELECT name FROM sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite_%'"))
                 connection.Execute($"DELETE FROM \"{table}\"");
@@ -49,6 +56,30 @@ namespace Torrobex.Tests
         }
 
         internal static bool Shows(int id) => Until(() => Find(id)?.Visibility == ViewStates.Visible);
+
+        // Ben signs in on a new install; Ann, a further account of the device, is his friend and the current user.
+        internal static (string ann, string ben) TwoFriends()
+        {
+            AppStart.NewInstall();
+            // The client of an earlier run goes, as with the process that ran it.
+            Globals.Client.StopAll();
+            Assert.True(AppStart.Until(() => !Globals.Client.SignalingStarted));
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Ben");
+            var main = Host.WaitFor<MainActivity>();
+            string ben = Globals.User.Id;
+            Assert.True(AppStart.Until(() => Globals.Client.SignalingStarted && Globals.UsersOnline.ContainsKey(ben)));
+
+            UserInfo ann = new AuthHandlerFunctions().GetUserInfo("Ann", "ann@example.org", "ann@example.org", AuthProviders.Mail);
+            Assert.True(AccountsDb.InsertOrUpdateAccount(ann, Globals.DeviceId, true, true).Result);
+            Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(ann.Id).Result).Result);
+            System.Threading.Tasks.Task.WaitAll(FriendsDb.InsertFriends(ann.Id, new() { new InviteProfile { Id = ben, Name = "Ben", Picture = "-" } }, true),
+                FriendsDb.InsertFriends(ben, new() { new InviteProfile { Id = ann.Id, Name = "Ann", Picture = "-" } }, true));
+            // The drawer's account switch makes Ann the current user and loads her lists.
+            Host.Post(() => main.ProfileChanged(ann));
+            Assert.True(AppStart.Until(() => Globals.User?.Id == ann.Id));
+            return (ann.Id, ben);
+        }
 
         // The launcher's anonymous sign-in: its button, the backup warning, a password, then the profile name.
         internal static void SignInAnonymously(string name)
