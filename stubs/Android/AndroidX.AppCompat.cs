@@ -122,7 +122,7 @@ namespace AndroidX.AppCompat.Widget
         {
             Query = query;
             listener?.OnQueryTextChange(query);
-            if (submit) listener?.OnQueryTextSubmit(query);
+            if (submit && !string.IsNullOrEmpty(query)) listener?.OnQueryTextSubmit(query);
         }
 
         public interface IOnQueryTextListener : IJavaObject

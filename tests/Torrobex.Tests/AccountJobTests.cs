@@ -8,9 +8,13 @@ using Acr.UserDialogs;
 using Plugin.Fingerprint;
 using Android.App;
 using Android.Views;
+using AndroidX.AppCompat.Widget;
 using AndroidX.Preference;
+using AndroidX.ViewPager.Widget;
 using AndroidX.RecyclerView.Widget;
 using Android.Widget;
+using Torrobex.Auth;
+using Torrobex.Communication;
 using Torrobex.Data;
 using Torrobex.Resources.Strings;
 using Torrobex.Shared;
@@ -89,6 +93,10 @@ namespace Torrobex.Tests
             for (int i = 0; i < (screen?.PreferenceCount ?? 0); i++)
                 yield return screen.GetPreference(i);
         }
+
+        // The dialog of the screen's dialog fragment of type T, once shown.
+        private static Dialog Dialog<T>(AndroidX.Fragment.App.FragmentActivity activity) where T : AndroidX.Fragment.App.DialogFragment
+            => activity.SupportFragmentManager.Fragments.OfType<T>().SingleOrDefault()?.Dialog;
 
         // A press on a row of the list: a tap, or held for a long press.
         private static void Press(RecyclerView list, int position, bool hold)
@@ -254,14 +262,45 @@ namespace Torrobex.Tests
             var desktops = Host.WaitFor<DesktopActivity>();
             int shown = UserDialogs.Shown.Count;
             Host.Post(() => desktops.OnOptionsItemSelected(desktops.OptionsMenu.FindItem(Resource.Id.action_add)));
-            Host.Idle();
-            var password = desktops.SupportFragmentManager.Fragments.OfType<PasswordFragment>().Single().Dialog;
-            Host.Post(() => password.FindViewById<TextView>(Resource.Id.edtPassword).Text = "desk secret");
-            Host.Post(() => password.FindViewById<View>(Resource.Id.btnConnect).PerformClick());
+            Assert.True(AppStart.Until(() => Dialog<PasswordFragment>(desktops)?.FindViewById<View>(Resource.Id.btnConnect) != null));
+            Host.Post(() => Dialog<PasswordFragment>(desktops).FindViewById<TextView>(Resource.Id.edtPassword).Text = "desk secret");
+            Host.Post(() => Dialog<PasswordFragment>(desktops).FindViewById<View>(Resource.Id.btnConnect).PerformClick());
 
             string code = await server.WaitForLog($"desktop code for {Globals.User.Id}: (\\d+)");
             Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().Any(a => a.Message == string.Format(GlobalResources.TheCodeIs, code))));
             Assert.Contains($"Code: {code},", desktops.List.GetChildAt(0).FindViewById<TextView>(Resource.Id.timestamp).Text);
+            Assert.Empty(Host.Errors);
+        }
+
+        // The friends tab's search finds another user by name; the profile shown asks for friendship.
+        [Fact]
+        public async Task UserFoundBySearchGetsAFriendRequest()
+        {
+            // Finn, who signed in on another phone: known to the server.
+            await SignedIn("Finn");
+            string finn = Globals.User.Id;
+            var main = await SignedIn("Dora");
+
+            var friends = (FriendsFragment)((MainAdapter)main.FindViewById<ViewPager>(Resource.Id.viewPager).Adapter).GetItem(1);
+            var menu = new Menu();
+            Host.Post(() => friends.OnCreateOptionsMenu(menu, main.MenuInflater));
+            Host.Post(() => friends.OnOptionsItemSelected(menu.FindItem(Resource.Id.action_search)));
+            var search = Host.WaitFor<SearchActivity>();
+            var query = (SearchView)search.OptionsMenu.FindItem(Resource.Id.action_search).ActionView;
+            int shown = UserDialogs.Shown.Count;
+            Host.Post(() => query.SetQuery("fi", true));
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<ToastConfig>().Any()));
+            Host.Post(() => query.SetQuery("FINN", true));
+            var users = search.FindViewById<RecyclerView>(Resource.Id.lstUsers);
+            Assert.True(AppStart.Until(() => users.ChildCount == 1));
+            Assert.Equal("Finn", users.GetChildAt(0).FindViewById<TextView>(Resource.Id.lblName).Text);
+
+            Host.Post(() => users.GetChildAt(0).PerformClick());
+            Assert.True(AppStart.Until(() => Dialog<ProfileFragment>(search)?.FindViewById<View>(Resource.Id.cmdProfileInvite) != null));
+            Host.Post(() => Dialog<ProfileFragment>(search).FindViewById<View>(Resource.Id.cmdProfileInvite).PerformClick());
+
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().Any(d => d.Message == ProfilesResources.InviteSended)));
+            Assert.True(await FriendsDb.IsFriend(Globals.User.Id, finn, false));
             Assert.Empty(Host.Errors);
         }
     }

@@ -123,19 +123,6 @@ namespace Torrobex.Tests
         }
 
         [Fact]
-        public async Task UserSearchFindsAnotherUserByName()
-        {
-            UserInfo seeker = await Online("seeker");
-            UserInfo found = await Online("findme");
-            Globals.User = seeker;
-
-            var result = await Globals.Client.SearchUser("FINDME");
-
-            Assert.Equal(found.Id, Assert.Single(result).Id);
-            Assert.Empty(await Globals.Client.SearchUser("seeker"));
-        }
-
-        [Fact]
         public async Task InviteLinkLeadsToAnInviteThatIsSavedAndAccepted()
         {
             UserInfo ann = await Online("inviter");

@@ -24,6 +24,7 @@ namespace Torrobex.Tests
         {
             Host.Stop();
             Globals.Client.StopSignalingAsTask().Wait();
+            Until(() => !Globals.Client.SignalingStarted);
             var connection = DataManager.Instance.Connection;
             foreach (var table in connection.QueryScalars<string>("SELECT name FROM sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite_%'"))
                 connection.Execute($"DELETE FROM \"{table}\"");

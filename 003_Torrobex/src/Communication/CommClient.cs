@@ -396,7 +396,8 @@ namespace Torrobex.Communication
                     await Task.Delay(1000).ConfigureAwait(false);
                 }
 
-                foreach (var userId in acceptedUsers)
+                // A copy: a Hello answer refills the set while this loop waits.
+                foreach (var userId in new List<string>(acceptedUsers))
                 {
                     var friendIds = await FriendsDb.GetMustConnectFriends(userId, false).ConfigureAwait(false);
                     foreach (var friendId in friendIds)
