@@ -396,7 +396,6 @@ namespace Torrobex.Communication
                     await Task.Delay(1000).ConfigureAwait(false);
                 }
 
-                // A copy: a Hello answer refills the set while this loop waits.
                 foreach (var userId in new List<string>(acceptedUsers))
                 {
                     var friendIds = await FriendsDb.GetMustConnectFriends(userId, false).ConfigureAwait(false);
