@@ -29,6 +29,7 @@ namespace Torrobex.Tests
             SynchronizationContext.SetSynchronizationContext(null);
             Host.Stop();
             Globals.Client.StopSignalingAsTask().Wait();
+            Until(() => !Globals.Client.SignalingStarted);
             // What the app still delivers (a message for an account) ends before its rows go.
             Thread.Sleep(500);
             var connection = DataManager.Instance.Connection;
