@@ -95,8 +95,12 @@ namespace Torrobex.Tests
         private static T Section<T>() where T : AndroidX.Preference.PreferenceFragmentCompat
         {
             T section = null;
-            Assert.True(AppStart.Until(() => (section = (Host.Top as SettingsActivity)?.SupportFragmentManager.Fragments.OfType<T>().LastOrDefault(f => f.IsVisible)) != null));
-            Host.Idle();
+            // Read on the main thread, which changes the fragments.
+            Assert.True(AppStart.Until(() =>
+            {
+                Host.Post(() => section = (Host.Top as SettingsActivity)?.SupportFragmentManager.Fragments.OfType<T>().LastOrDefault(f => f.IsVisible));
+                return Host.Idle() && section != null;
+            }));
             return section;
         }
 
@@ -117,7 +121,7 @@ namespace Torrobex.Tests
             string friendId = await FriendWithAMessage(friend, "hello Anna");
             foreach (var id in new[] { Globals.User.Id, friendId })
                 await Globals.Client.HelloAsync(await AccountsDb.GetShortProfile(id));
-            Assert.True(Globals.UsersOnline.ContainsKey(Globals.User.Id) && Globals.UsersOnline.ContainsKey(friendId));
+            Assert.True(AppStart.Until(() => Globals.UsersOnline.ContainsKey(Globals.User.Id) && Globals.UsersOnline.ContainsKey(friendId)));
             return friendId;
         }
 
@@ -325,6 +329,38 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => video.IsPlaying));
             Assert.EndsWith("waves.mp4", video.VideoUri.Path);
             Assert.Empty(Host.Errors);
+        }
+    
+        [Fact]
+        public async System.Threading.Tasks.Task LocationOfAFriendWhoDidNotAllowItIsNotAsked()
+        {
+            string finId = await AnnaAndAFriendOnline("Fin");
+            Xamarin.Essentials.Geolocation.Current = new Xamarin.Essentials.Location(52.52, 13.405);
+
+            Host.Post(() => new CommonFunctions(Host.Top).StartFriendActivity(finId));
+            var friend = Host.WaitFor<FriendActivity>();
+            var pager = friend.FindViewById<ViewPager>(Resource.Id.viewpager);
+            Host.Post(() => pager.CurrentItem = 1);
+
+            string refused = string.Format(Torrobex.Resources.Strings.ProfilesResources.LocationNotAllowed, "Fin");
+            Assert.True(AppStart.Until(() => Texts(friend.FindViewById(Resource.Id.messagebar)).Contains(refused)));
+            Assert.Equal(ViewStates.Gone, Page(pager, 1).FindViewById(Resource.Id.location).Visibility);
+        }
+
+        [Fact]
+        public void BlankProfileNameIsNotTaken()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Anna");
+            Host.Post(() => new CommonFunctions(Host.WaitFor<MainActivity>()).StartSettings(Host.Top, "ProfileSettingsFragment"));
+            var name = (AndroidX.Preference.EditTextPreference)Section<ProfileSettingsFragment>().FindPreference(SettingsDb.PROFILENAME);
+
+            EnterText(name, "   ");
+            Host.Idle();
+
+            Assert.Equal("Anna", name.Summary);
+            Assert.Equal("Anna", AccountsDb.GetAccountProfile(Globals.User.Id).Name);
         }
     }
 }
