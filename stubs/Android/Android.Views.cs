@@ -90,6 +90,12 @@ namespace Android.Views
             clickListener?.OnClick(this);
             return Click != null || clickListener != null;
         }
+        public bool PerformLongClick()
+        {
+            var args = new LongClickEventArgs(true);
+            LongClick?.Invoke(this, args);
+            return LongClick != null && args.Handled;
+        }
 
         public virtual View FindViewById(int id) => Id == id ? this : null;
         public bool Post(Action action) { action(); return true; }
@@ -163,6 +169,7 @@ namespace Android.Views
         IMenuItem SetTitle(Java.Lang.ICharSequence title);
         Android.Graphics.Drawables.Drawable Icon { get; }
         IMenuItem SetVisible(bool visible);
+        bool IsVisible { get; }
     }
 
     public interface IMenu : IJavaObject
@@ -216,6 +223,7 @@ namespace Android.Views
             public IMenuItem SetIntent(Android.Content.Intent intent) { Intent = intent; return this; }
             public IMenuItem SetTitle(string title) { Title = title; return this; }
             public IMenuItem SetVisible(bool visible) { Visible = visible; return this; }
+            public bool IsVisible => Visible;
             public View ActionView { get; set; }
             public bool Expanded { get; private set; }
             public bool ExpandActionView() { Expanded = true; return true; }

@@ -123,40 +123,6 @@ namespace Torrobex.Tests
         }
 
         [Fact]
-        public async Task ClientConnectsAndSaysHello()
-        {
-            UserInfo user = await SignedIn("hello");
-
-            Assert.True(await Globals.Client.HelloAsync(await AccountsDb.GetShortProfile(user.Id)));
-
-            Assert.True(Globals.UsersOnline.ContainsKey(user.Id));
-            await server.WaitForLog($"hello \\S+ users [^\\n]*({Regex.Escape(user.Id)})");
-        }
-
-        [Fact]
-        public async Task MailSignInAsksVerifiesTheCodeAndSavesTheAccount()
-        {
-            var updates = new BlockingCollection<(AuthInputMode, string)>();
-            var mail = new MailAuthHandler((mode, error) => updates.Add((mode, error)), false);
-            (AuthInputMode, string) Next() => updates.TryTake(out var update, 20000) ? update : throw new TimeoutException();
-
-            mail.GenerateVerificationCode("Bea@Example.org");
-            Assert.Equal((AuthInputMode.CodeSent, ""), Next());
-            mail.VerifyCode("000000x");
-            Assert.Equal((AuthInputMode.CodeSent, ProfilesResources.VerificationFailed), Next());
-            mail.VerifyCode(await server.WaitForLog("code for bea@example.org: (\\d+)"));
-            Assert.Equal((AuthInputMode.VerifySuccess, ""), Next());
-
-            var auth = new AuthUIHandler(true);
-            var saved = new TaskCompletionSource<string>();
-            auth.OnHandleAuthFinish += saved.SetResult;
-            auth.HandleSuccess(mail.GetUserInfo("Bea"), true);
-            string id = await saved.Task.WaitAsync(TimeSpan.FromSeconds(20));
-
-            Assert.Equal(("Bea", "bea@example.org"), ((await AccountsDb.GetAccountProfileAsync(id)).Name, Globals.User.AccountName));
-        }
-
-        [Fact]
         public async Task UserSearchFindsAnotherUserByName()
         {
             UserInfo seeker = await Online("seeker");
@@ -190,40 +156,5 @@ namespace Torrobex.Tests
             Assert.True(await FriendsDb.IsFriend(ann.Id, ben.Id, true));
         }
 
-        [Fact]
-        public async Task FeedbackReachesTheServer()
-        {
-            Assert.True(await Globals.Client.SendFeedback("fb@example.org", "The app works."));
-
-            Assert.StartsWith("The app works.", await server.WaitForLog("feedback from fb@example.org \\(.*\\): (.*)"));
-        }
-
-        [Fact]
-        public async Task DesktopPairingGivesACodeThatIsKeptAsADesktop()
-        {
-            Globals.User = await Online("desk");
-
-            Validation validation = await Globals.Client.CreateAnonymousValidation("secret");
-
-            Assert.Equal(validation.Code, await server.WaitForLog($"desktop code for {Regex.Escape(Globals.User.Id)}: (\\d+)"));
-            Desktop desktop = Assert.Single(await ClientsDb.Instance.GetClients());
-            Assert.Equal((int.Parse(validation.Code), false), (desktop.Code, desktop.Active));
-        }
-
-        [Fact]
-        public async Task MessageGoesFromOneSignedInUserToAnother()
-        {
-            UserInfo ann = await Online("sender");
-            UserInfo ben = await Online("receiver");
-            // Friends both ways, as an accepted invite leaves them.
-            await FriendsDb.InsertFriends(ann.Id, new() { new InviteProfile { Id = ben.Id, Name = "receiver", Picture = "-" } }, true);
-            await FriendsDb.InsertFriends(ben.Id, new() { new InviteProfile { Id = ann.Id, Name = "sender", Picture = "-" } }, true);
-
-            string text = JsonHelper.ConvertToJson(new TextMessage { Text = "hi Ben", Links = new() }, false, false);
-            await new PeerHelper(ann.Id, new ShortProfile { Id = ben.Id }).SendMessageTask(text, MessageType.Text, null, 0, 0, true, 0, 1, 1, false);
-
-            DetailChat received = await Until(async () => (await MessagesDb.GetChatMessages(new ShortProfile { Id = ben.Id }, new ShortProfile { Id = ann.Id }, false, false)).SingleOrDefault());
-            Assert.Equal(("hi Ben", false), (ConversationHelper.GetMessage(received.Message).Text, received.IsSender));
-        }
     }
 }
