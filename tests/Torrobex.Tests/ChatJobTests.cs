@@ -28,13 +28,21 @@ namespace Torrobex.Tests
     /// The chat jobs from the app's start: two accounts of the one client write to each other.
     /// </summary>
     [Collection("server")]
-    public class ChatJobTests
+    public class ChatJobTests : IDisposable
     {
         private readonly ServerFixture server;
 
         public ChatJobTests(ServerFixture server)
         {
             this.server = server;
+        }
+
+        // The app stops and its client goes with its peers, so that no late receipt of this test reaches the next one.
+        public void Dispose()
+        {
+            Host.Stop();
+            Globals.Client.StopAll();
+            Globals.Client.StopSignalingAsTask().Wait();
         }
 
         // Ben signs in on a new install and the client says Hello for him; Ann, a further mail account of the device, is
