@@ -93,8 +93,8 @@ namespace Torrobex.Tests
         }
 
         // The messages of the user's chat with the friend, as the user's store holds them.
-        private static System.Collections.Generic.List<DetailChat> Stored(string userId, string friendId) =>
-            MessagesDb.GetChatMessages(new ShortProfile { Id = userId }, new ShortProfile { Id = friendId }, false, false).Result;
+        private static System.Collections.Generic.List<DetailChat> Stored(string userId, string friendId, bool group = false) =>
+            MessagesDb.GetChatMessages(new ShortProfile { Id = userId }, new ShortProfile { Id = friendId, IsGroup = group }, false, false).Result;
 
         [Fact]
         public void MessageTypedInTheChatIsStoredByTheFriend()
@@ -161,6 +161,45 @@ namespace Torrobex.Tests
             Host.Idle();
             Assert.True(AndroidX.AppCompat.Widget.PopupMenu.Showing.Shown);
             return AndroidX.AppCompat.Widget.PopupMenu.Showing;
+        }
+
+        [Fact]
+        public void MessagesToAGroupReachItsMembersAndABroadcastComesAsTheSendersOwn()
+        {
+            var (ann, ben) = TwoFriends();
+            // A group has two members at least: Cid, a further account of the device, is Ann's friend too.
+            UserInfo cid = new AuthHandlerFunctions().GetUserInfo("Cid", "cid@example.org", "cid@example.org", AuthProviders.Mail);
+            Assert.True(AccountsDb.InsertOrUpdateAccount(cid, Globals.DeviceId, false, true).Result);
+            Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(cid.Id).Result).Result);
+            Task.WaitAll(FriendsDb.InsertFriends(ann, new() { new InviteProfile { Id = cid.Id, Name = "Cid", Picture = "-" } }, true),
+                FriendsDb.InsertFriends(cid.Id, new() { new InviteProfile { Id = ann, Name = "Ann", Picture = "-" } }, true));
+            string team = MakeGroup("Team", false);
+            Send("hi team");
+            // Back to the main screen.
+            Host.Post(() => Host.Top.Finish());
+            MakeGroup("News", true);
+            Send("news for all");
+
+            DetailChat inGroup = null, broadcast = null;
+            Assert.True(AppStart.Until(() => (inGroup = Stored(ben, team, true).FirstOrDefault(m => m.Type == MessageType.Text)) != null));
+            Assert.True(AppStart.Until(() => Stored(cid.Id, team, true).Any(m => m.Type == MessageType.Text)));
+            Assert.True(AppStart.Until(() => (broadcast = Stored(ben, ann).FirstOrDefault(m => m.Type == MessageType.Text)) != null));
+            Assert.Equal(("hi team", "news for all"), (ConversationHelper.GetMessage(inGroup.Message).Text, ConversationHelper.GetMessage(broadcast.Message).Text));
+            Assert.Empty(Host.Errors);
+        }
+
+        // A group (or broadcast) of the current user with the one friend, made on the group screen; its chat opens.
+        private static string MakeGroup(string name, bool broadcast)
+        {
+            var main = Host.WaitFor<MainActivity>();
+            Host.Post(() => new CommonFunctions(main).StartAddNewGroup(main, broadcast));
+            var group = Host.WaitFor<GroupActivity>();
+            AppStart.Type(Resource.Id.edtGroupname, name);
+            Assert.True(AppStart.Until(() => group.FindViewById<RecyclerView>(Resource.Id.List).GetAdapter()?.ItemCount == 2));
+            Host.Post(() => { group.OnClick(null, 0); group.OnClick(null, 1); });
+            AppStart.Click(Resource.Id.btnAddGroup);
+            var chat = Host.WaitFor<ChatActivity>(); Assert.True(chat != null, Host.Top + string.Join("|", Host.Errors));
+            return chat.Intent.GetStringExtra(ActivityConsts.FRIENDID);
         }
 
         [Fact]

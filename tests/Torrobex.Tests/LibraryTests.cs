@@ -57,8 +57,10 @@ namespace Torrobex.Tests
             // A friend signed in on this device too (the app allows several accounts); both announced to the server.
             UserInfo dan = new AuthHandlerFunctions().GetUserInfo("dan", "dan@example.org", "dan@example.org", AuthProviders.Mail);
             Assert.True(AccountsDb.InsertOrUpdateAccount(dan, Globals.DeviceId, true, false).Result);
-            foreach (var user in new[] { cleo, dan })
-                Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(user.Id).Result).Result);
+            // The client's own Hello (the service's) may already hold both; dan's is said when the client is up.
+            Assert.True(AppStart.Until(() => Globals.Client.SignalingStarted && Globals.UsersOnline.ContainsKey(cleo.Id)));
+            Globals.Client.HelloAsync(AccountsDb.GetShortProfile(dan.Id).Result).Wait();
+            Assert.True(Globals.UsersOnline.ContainsKey(dan.Id));
             FriendsDb.InsertFriends(cleo.Id, new() { new InviteProfile { Id = dan.Id, Name = "dan", Picture = "-" } }, true).Wait();
             FriendsDb.InsertFriends(dan.Id, new() { new InviteProfile { Id = cleo.Id, Name = "Cleo", Picture = "-" } }, true).Wait();
 
