@@ -147,23 +147,27 @@ namespace Torrobex.Tests
             Assert.Equal((48.1, 11.5), (place.Lat, place.Long));
         }
 
-        [Fact]
-        public async Task CallBetweenTwoUsersConnects()
+        [Theory]
+        [InlineData(false)]
+        [InlineData(true)]
+        public async Task CallBetweenTwoUsersConnects(bool video)
         {
             var main = await MainScreen("Uma");
             UserInfo uma = Globals.User;
             UserInfo vic = await Friend("vic");
             AndroidX.Core.Content.ContextCompat.Granted.Add(Android.Manifest.Permission.RecordAudio);
+            AndroidX.Core.Content.ContextCompat.Granted.Add(Android.Manifest.Permission.Camera);
 
-            // Uma calls; Vic, signed in on the same device, takes the call in the popup.
-            Host.Post(() => new CommonFunctions(main).StartCall(uma.Id, vic.Id, false));
+            // Uma calls (an audio or a video call); Vic, signed in on the same device, takes the call in the popup.
+            Host.Post(() => new CommonFunctions(main).StartCall(uma.Id, vic.Id, video));
             Assert.NotNull(Host.WaitFor<CallPopup>());
             AppStart.Click(Resource.Id.btnGetCall);
 
-            // Vic's call screen shows the call's running time once connected.
             var answer = Host.WaitFor<MediaActivity>(m => m.Intent.GetStringExtra(ActivityConsts.USERID) == vic.Id);
             Assert.NotNull(answer);
-            Assert.True(AppStart.Until(() => Regex.IsMatch(answer.FindViewById<TextView>(Resource.Id.lblCallState).Text ?? "", @"^\d\d:\d\d:\d\d$")));
+            // Once connected an audio call shows its running time; a video call hides the call layout for the friend's picture.
+            Assert.True(AppStart.Until(() => video ? answer.FindViewById(Resource.Id.layout_call).Visibility == ViewStates.Gone
+                : Regex.IsMatch(answer.FindViewById<TextView>(Resource.Id.lblCallState).Text ?? "", @"^\d\d:\d\d:\d\d$")));
             Assert.Empty(Host.Errors);
         }
 
