@@ -60,20 +60,8 @@ namespace Torrobex.Tests
             return friend;
         }
 
-        private static async Task<T> Until<T>(Func<Task<T>> probe)
-        {
-            for (int i = 0; i < 200; i++)
-            {
-                T value = await probe();
-                if (!Equals(value, default(T)))
-                    return value;
-                await Task.Delay(100);
-            }
-            throw new TimeoutException();
-        }
-
         private static Task<DetailChat> Received(UserInfo to, string fromId, MessageType type) =>
-            Until(async () => (await MessagesDb.GetChatMessages(new ShortProfile { Id = to.Id }, new ShortProfile { Id = fromId }, false, false)).FirstOrDefault(m => m.Type == type));
+            ServerTests.Until(async () => (await MessagesDb.GetChatMessages(new ShortProfile { Id = to.Id }, new ShortProfile { Id = fromId }, false, false)).FirstOrDefault(m => m.Type == type));
 
         // The button of the last bottom sheet shown whose text is given.
         private static void ChooseInSheet(string text)
@@ -124,7 +112,7 @@ namespace Torrobex.Tests
 
             Assert.NotNull(Host.WaitFor<HomeActivity>());
             Assert.Contains("Hello followers", (await PostsDb.GetPosts(hal.Id, string.Empty, false, false, 10, 0)).Select(p => p.Post));
-            Assert.True(await Until(async () => (await PostsDb.GetPosts(ivy.Id, hal.Id, false, false, 10, 0)).Any(p => p.Post == "Hello followers")));
+            Assert.True(await ServerTests.Until(async () => (await PostsDb.GetPosts(ivy.Id, hal.Id, false, false, 10, 0)).Any(p => p.Post == "Hello followers")));
         }
 
         [Fact]
@@ -299,7 +287,7 @@ namespace Torrobex.Tests
             });
 
             var invites = new InvitesHelper(null);
-            InviteProfile accepted = await Until(async () => (await invites.GetInvitesToHandle(sam.Id)).AcceptedInvites.SingleOrDefault());
+            InviteProfile accepted = await ServerTests.Until(async () => (await invites.GetInvitesToHandle(sam.Id)).AcceptedInvites.SingleOrDefault());
             Assert.Equal(rex.Id, accepted.Id);
         }
     }

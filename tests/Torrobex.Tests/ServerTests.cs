@@ -110,7 +110,7 @@ namespace Torrobex.Tests
         }
 
         // What arrives later (pushes from the server): polled for up to 20 s.
-        private static async Task<T> Until<T>(Func<Task<T>> probe)
+        internal static async Task<T> Until<T>(Func<Task<T>> probe)
         {
             for (int i = 0; i < 200; i++)
             {
