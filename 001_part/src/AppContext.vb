@@ -67,7 +67,7 @@ End Class
 ''' Logs to the program's log file and asks or tells the user through message boxes.
 ''' </summary>
 Public Class ErrorLogger
-    ''' <summary>Shows a message box; tests put an answer in its place.</summary>
+    ''' <summary>Shows a message box and gives the user's answer.</summary>
     Public Shared Prompt As Func(Of String, MessageBoxButtons, MessageBoxIcon, DialogResult) =
         Function(text, buttons, icon) MessageBox.Show(text, Application.ProductName, buttons, icon)
 
@@ -170,7 +170,7 @@ Public Class AppState
     End Sub
 End Class
 
-''' <summary>The program's pictures are not in the first commit: each is a blank placeholder.</summary>
+''' <summary>Each of the program's pictures is a blank placeholder.</summary>
 Public Class ImageLoader
     Public Shared Function Load(ByVal name As String) As Image
         Return New Bitmap(16, 16)

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The licence and trial check. The key check of the first commit is not in it: no key is made,
-''' every key is refused, and the trial counts from the first start, kept in the program's settings.
+''' The licence and trial check: every key is refused, and the trial counts from the first start,
+''' kept in the program's settings.
 ''' </summary>
 Public Class AppStartup
     Public Const TrialDays As Integer = 30

@@ -1,5 +1,3 @@
-Imports EnhanceMyVista.Interfaces
-
 ''' <summary>
 ''' The panel of one command: a caption over its tweak nodes, docked in the main window.
 ''' </summary>

@@ -1,8 +1,5 @@
-Imports EnhanceMyVista.Interfaces
-
 ''' <summary>
-''' The tweaks that TweakBuilder names and the first commit does not hold. Their texts and their
-''' effect on the system are not in the first commit: each shows its class name and holds its value.
+''' The tweaks that TweakBuilder names: each shows its class name and holds its value.
 ''' </summary>
 Public MustInherit Class BooleanTweak
     Inherits F.__n5feceb66ffc86f38d952786c

@@ -1,8 +1,5 @@
-Imports EnhanceMyVista.Interfaces
-
 ''' <summary>
-''' The select tweak: one of its options (SelectTweaker.Transparency.vb) is chosen. Like the other tweaks,
-''' what an option does to the system is not in the first commit: the tweak holds the option chosen.
+''' The select tweak: one of its options (SelectTweaker.Transparency.vb) is chosen, and the tweak holds it.
 ''' </summary>
 Partial Public Class SelectTweaker
     Private ReadOnly _options As SelectionBase() = {New PlainSelection(), New AlternateSelection(), New SecondarySelection(), New ExtendedSelection(), New FullSelection()}
@@ -56,7 +53,7 @@ Public MustInherit Class TweakBase
 End Class
 
 Namespace EnhanceMyVista.General
-    ''' <summary>The select tweak's option labels. Their texts are not in the first commit: each is empty.</summary>
+    ''' <summary>The select tweak's option labels: each is empty.</summary>
     Public Class Common
         Public Shared ReadOnly Property Description_All As String = ""
         Public Shared ReadOnly Property Description_Default As String = ""

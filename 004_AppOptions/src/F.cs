@@ -17,7 +17,7 @@ namespace F
 }
 
 /// <summary>
-/// The hidden-string table: its texts are not in the first commit, and none is written here.
+/// The hidden-string table: each text is empty.
 /// </summary>
 public static class js
 {

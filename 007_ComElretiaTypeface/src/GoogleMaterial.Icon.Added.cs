@@ -1,4 +1,4 @@
-// Added: Icon's constructor and the icons the app uses from this binding's missing slices, in the slices' generated form.
+// Icon's constructor and the icons the app uses, in the binding's generated form.
 using System;
 using Android.Runtime;
 

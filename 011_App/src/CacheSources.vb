@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>A folder whose files CachePanel lists: the temporary files and the internet cache.</summary>
 Public Class ItemSource
     Private ReadOnly _folder As String

@@ -1,6 +1,3 @@
-Imports DevExpress.XtraEditors
-Imports EnhanceMyVista.Interfaces
-
 ''' <summary>
 ''' A page of rows (ItemNode), each with its own items, over a list that shows the items of the rows
 ''' loaded. The primary button loads every checked row; a row's start button loads that row; the
@@ -34,7 +31,7 @@ Public MustInherit Class ItemBrowserBase(Of TItem)
     Protected MustOverride Function GetCaption() As String
     Protected MustOverride Function GetPrimaryButton() As SimpleButton
     Protected MustOverride Function GetSecondaryButton() As SimpleButton
-    ''' <summary>The page's file patterns; nothing in the first commit says what reads them.</summary>
+    ''' <summary>The page's file patterns.</summary>
     Protected MustOverride Function GetFileExtensions() As String()
     Protected MustOverride Function AllowsMultiSelect() As Boolean
     Protected MustOverride Sub ReloadData()

@@ -1,5 +1,3 @@
-Imports EnhanceMyVista.Interfaces
-
 ''' <summary>An item of the Common Problems page: a switch with its name in three parts.</summary>
 Public Class SetupItem
     Implements IBooleanTweaker
@@ -40,8 +38,8 @@ Public Class SetupItem
 End Class
 
 ''' <summary>
-''' A fix of the Common Problems page. What it changes on the system is not in the first commit (as
-''' with the tweaks): its one item is its own switch, named after its class, which holds its value.
+''' A fix of the Common Problems page: its one item is its own switch, named after its class, which
+''' holds its value.
 ''' </summary>
 Public MustInherit Class StepHandler
     Inherits ItemLoader(Of SetupItem)

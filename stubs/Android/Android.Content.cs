@@ -449,12 +449,10 @@ namespace Android.Content.PM
         }
     }
 
-    // Holds the shortcuts pinned to the launcher.
     public class ShortcutManager : Java.Lang.Object
     {
-        public List<ShortcutInfo> Pinned { get; } = new List<ShortcutInfo>();
         public bool IsRequestPinShortcutSupported => true;
-        public bool RequestPinShortcut(ShortcutInfo shortcut, Android.Content.IntentSender resultIntent) { Pinned.Add(shortcut); return true; }
+        public bool RequestPinShortcut(ShortcutInfo shortcut, Android.Content.IntentSender resultIntent) => true;
     }
 
     [Flags]

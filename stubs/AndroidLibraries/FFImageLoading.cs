@@ -57,20 +57,13 @@ namespace FFImageLoading
     using FFImageLoading.Drawables;
     using FFImageLoading.Work;
 
-    public interface IScheduledWork
-    {
-        bool IsCancelled { get; }
-        bool IsCompleted { get; }
-        void Cancel();
-    }
+    public interface IScheduledWork { }
 
     public class ImageService
     {
         public static ImageService Instance { get; } = new ImageService();
-        public FFImageLoading.Config.Configuration Config { get; private set; }
-        public void Initialize(FFImageLoading.Config.Configuration configuration) { Config = configuration; }
-        public bool Paused { get; private set; }
-        public void SetPauseWork(bool pauseWork) => Paused = pauseWork;
+        public void Initialize(FFImageLoading.Config.Configuration configuration) { }
+        public void SetPauseWork(bool pauseWork) { }
         public TaskParameter LoadUrl(string url) => new TaskParameter(url);
         public TaskParameter LoadFile(string filepath) => new TaskParameter(filepath);
         public TaskParameter LoadBase64String(string data) => new TaskParameter(data);
@@ -85,12 +78,7 @@ namespace FFImageLoading
             return new Done();
         }
 
-        sealed class Done : IScheduledWork
-        {
-            public bool IsCancelled => false;
-            public bool IsCompleted => true;
-            public void Cancel() { }
-        }
+        sealed class Done : IScheduledWork { }
         public static Task IntoAsync(this TaskParameter parameters, ImageView imageView) { parameters.Into(imageView); return Task.CompletedTask; }
         public static Task<SelfDisposingBitmapDrawable> AsBitmapDrawableAsync(this TaskParameter parameters) => Task.FromResult(new SelfDisposingBitmapDrawable(parameters.Source));
     }

@@ -40,15 +40,12 @@ namespace Xamarin.Google.Android.Play.Core.Install.Model
 {
     public static class AppUpdateType
     {
-        public const int Flexible = 0;
         public const int Immediate = 1;
     }
 
     public static class UpdateAvailability
     {
-        public const int Unknown = 0;
         public const int UpdateNotAvailable = 1;
         public const int UpdateAvailable = 2;
-        public const int DeveloperTriggeredUpdateInProgress = 3;
     }
 }

@@ -120,7 +120,6 @@ namespace Org.Webrtc
         readonly string id = System.Guid.NewGuid().ToString("N");
         readonly IObserver observer;
         readonly List<DataChannel> channels = new List<DataChannel>();
-        readonly List<IceCandidate> remoteCandidates = new List<IceCandidate>();
         readonly List<MediaStream> streams = new List<MediaStream>();
         PeerConnection remote;
 
@@ -183,11 +182,7 @@ namespace Org.Webrtc
             }
         });
 
-        public bool AddIceCandidate(IceCandidate candidate)
-        {
-            remoteCandidates.Add(candidate);
-            return true;
-        }
+        public bool AddIceCandidate(IceCandidate candidate) => true;
 
         public void Close()
         {
@@ -350,12 +345,9 @@ namespace Org.Webrtc
         ICameraVideoCapturer CreateCapturer(string deviceName, Java.Lang.Object eventsHandler);
     }
 
-    public class Camera1Enumerator : Java.Lang.Object, ICameraEnumerator
+    public class Camera1Enumerator : Camera2Enumerator
     {
-        public Camera1Enumerator(bool captureToTexture) { }
-        public string[] GetDeviceNames() => new[] { CameraCapturer.Device };
-        public bool IsFrontFacing(string deviceName) => deviceName == CameraCapturer.Device;
-        public ICameraVideoCapturer CreateCapturer(string deviceName, Java.Lang.Object eventsHandler) => deviceName == CameraCapturer.Device ? new CameraCapturer() : null;
+        public Camera1Enumerator(bool captureToTexture) : base(null) { }
     }
 
     public class Camera2Enumerator : Java.Lang.Object, ICameraEnumerator
@@ -370,8 +362,7 @@ namespace Org.Webrtc
     sealed class CameraCapturer : Java.Lang.Object, ICameraVideoCapturer
     {
         internal const string Device = "0";
-        public ICapturerObserver Observer { get; private set; }
-        public void Initialize(SurfaceTextureHelper surfaceTextureHelper, Context applicationContext, ICapturerObserver capturerObserver) => Observer = capturerObserver;
+        public void Initialize(SurfaceTextureHelper surfaceTextureHelper, Context applicationContext, ICapturerObserver capturerObserver) { }
         public void StartCapture(int width, int height, int framerate) { }
         public void StopCapture() { }
         // With one camera there is none to switch to, as WebRTC reports it.

@@ -150,16 +150,12 @@ namespace Xamarin.Essentials
 
     public static class Share
     {
-        // Share requests made, in order, for the host to act on.
-        public static List<ShareTextRequest> Requested { get; } = new List<ShareTextRequest>();
-        public static Task RequestAsync(ShareTextRequest request) { Requested.Add(request); return Task.CompletedTask; }
+        public static Task RequestAsync(ShareTextRequest request) => Task.CompletedTask;
     }
 
     public static class Launcher
     {
-        // Opened files, in order, for the host to act on.
-        public static List<OpenFileRequest> Opened { get; } = new List<OpenFileRequest>();
-        public static Task OpenAsync(OpenFileRequest request) { Opened.Add(request); return Task.CompletedTask; }
+        public static Task OpenAsync(OpenFileRequest request) => Task.CompletedTask;
     }
 
     public enum DistanceUnits { Kilometers, Miles }

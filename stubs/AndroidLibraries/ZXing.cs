@@ -80,12 +80,11 @@ namespace Com.Journeyapps.Barcodescanner
     public class CaptureManager : Java.Lang.Object
     {
         public CaptureManager(Activity activity, DecoratedBarcodeView barcodeView) { }
-        public bool Decoding { get; private set; }
         public void InitializeFromIntent(Intent intent, global::Android.OS.Bundle savedInstanceState) { }
-        public void Decode() => Decoding = true;
+        public void Decode() { }
         public void OnResume() { }
         public void OnPause() { }
-        public void OnDestroy() => Decoding = false;
+        public void OnDestroy() { }
         public void OnSaveInstanceState(global::Android.OS.Bundle outState) { }
     }
 }

@@ -2,7 +2,6 @@
 // full number, read with libphonenumber as the Java library does; country names from .NET's region data.
 using System.Globalization;
 using Android.Content;
-using Android.Util;
 using Java.Interop;
 using PhoneNumbers;
 
@@ -17,8 +16,6 @@ namespace JavaSide.com.teldaro
         ulong carrierNumber;
 
         public CountryCodePicker(Context context) { }
-        public CountryCodePicker(Context context, IAttributeSet attrs) { }
-        public CountryCodePicker(Context context, IAttributeSet attrs, int defStyleAttr) { }
 
         public void setCountryForNameCode(string countryNameCode)
         {
@@ -26,17 +23,10 @@ namespace JavaSide.com.teldaro
                 nameCode = countryNameCode.ToUpperInvariant();
         }
 
-        public void setCountryForPhoneCode(int countryCode)
-        {
-            if (phones.GetRegionCodeForCountryCode(countryCode) is string region && region != "ZZ")
-                nameCode = region;
-        }
-
         public string getSelectedCountryNameCode() => nameCode;
         public string getSelectedCountryCode() => nameCode == null ? null : phones.GetCountryCodeForRegion(nameCode).ToString(CultureInfo.InvariantCulture);
         public string getSelectedCountryCodeWithPlus() => "+" + getSelectedCountryCode();
         public int getSelectedCountryCodeAsInt() => nameCode == null ? 0 : phones.GetCountryCodeForRegion(nameCode);
-        public string getSelectedCountryName() => nameCode == null ? null : new RegionInfo(nameCode).DisplayName;
         public string getSelectedCountryEnglishName() => nameCode == null ? null : new RegionInfo(nameCode).EnglishName;
 
         // A number with its country code selects that country; the rest is the carrier number.
@@ -48,8 +38,6 @@ namespace JavaSide.com.teldaro
         }
 
         PhoneNumber Number => new PhoneNumber.Builder { CountryCode = getSelectedCountryCodeAsInt(), NationalNumber = carrierNumber }.Build();
-        public string getFullNumber() => getSelectedCountryCode() + carrierNumber.ToString(CultureInfo.InvariantCulture);
-        public string getFullNumberWithPlus() => "+" + getFullNumber();
         public string getFormattedFullNumber() => phones.Format(Number, PhoneNumberFormat.INTERNATIONAL);
         public bool isValidFullNumber() => phones.IsValidNumber(Number);
     }

@@ -73,19 +73,13 @@ namespace JavaSide.com.bellaren.pdfium
     [JavaClass("com/bellaren/pdfium/PdfiumCore")]
     public class PdfiumCore
     {
-        readonly int dpi;
-
-        public PdfiumCore(Context context) { dpi = (int)(160 * (context?.Resources?.DisplayMetrics?.Density ?? 1f)); }
+        public PdfiumCore(Context context) { }
 
         public PdfDocument newDocument(byte[] data) => PdfDocument.Read(data);
-        public PdfDocument newDocument(byte[] data, string password) => PdfDocument.Read(data);
         public int getPageCount(PdfDocument doc) => Open(doc).Pages.Count;
         public long openPage(PdfDocument doc, int pageIndex) => Page(doc, pageIndex) == null ? 0 : pageIndex + 1;
         public int getPageWidthPoint(PdfDocument doc, int index) => Page(doc, index).Width;
         public int getPageHeightPoint(PdfDocument doc, int index) => Page(doc, index).Height;
-        public int getPageWidth(PdfDocument doc, int index) => Page(doc, index).Width * dpi / 72;
-        public int getPageHeight(PdfDocument doc, int index) => Page(doc, index).Height * dpi / 72;
-        public Com.Bellaren.Pdfium.Util.Size getPageSize(PdfDocument doc, int index) => Page(doc, index);
         public void renderPageBitmap(PdfDocument doc, Android.Graphics.Bitmap bitmap, int pageIndex, int startX, int startY, int drawSizeX, int drawSizeY) => Page(doc, pageIndex);
         public void closeDocument(PdfDocument doc) => Open(doc).Closed = true;
 

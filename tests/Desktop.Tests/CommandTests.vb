@@ -1,7 +1,3 @@
-Imports DevExpress.XtraBars
-Imports DevExpress.XtraBars.Ribbon
-Imports EnhanceMyVista.Interfaces
-
 Public Class CommandTests
     Inherits DesktopTest
 

@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports System.Threading
-
 Public Class LauncherTests
     Inherits DesktopTest
 
@@ -27,7 +23,7 @@ Public Class LauncherTests
         Dim until As Date = Date.Now.AddSeconds(20)
         While Not done() AndAlso Date.Now < until
             Application.DoEvents()
-            Thread.Sleep(20)
+            Threading.Thread.Sleep(20)
         End While
         Assert.True(done())
     End Sub
@@ -95,7 +91,7 @@ Public Class LauncherTests
     Public Sub StopEndsTheJobAtHandAndSkipsTheRestOfTheQueue()
         Dim runner As Launchers.DefragmentationRunner = Launchers.DefragmentationRunner.GetInstance()
         Dim analysed, finished As Integer
-        Dim completed As New ManualResetEvent(False)
+        Dim completed As New Threading.ManualResetEvent(False)
         Dim stopAtOnce As EventHandler(Of Launchers.ItemEventArgs) = Sub(sender, e) runner.Stop(False)
         Dim analyse As EventHandler(Of Launchers.AnalyzeEventArgs) = Sub(sender, e) analysed += 1
         Dim after As EventHandler(Of Launchers.ItemEventArgs) = Sub(sender, e) finished += 1

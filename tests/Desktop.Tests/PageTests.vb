@@ -1,9 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-Imports Microsoft.Win32
-Imports App.RegistryScan
-Imports EnhanceMyVista.UIComponents.TweakComponents.DailyTools.Base
-
 Public Class PageTests
     Inherits DesktopTest
 

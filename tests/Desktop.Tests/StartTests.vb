@@ -1,5 +1,3 @@
-Imports DevExpress.XtraBars.Ribbon
-
 Public Class StartTests
     Inherits DesktopTest
 

@@ -154,7 +154,7 @@ namespace Torrobex.Communication
         [ObfuscationAttribute(Exclude = true)]
         ConnectDesktop = 22,
 
-        // The same requests under the names the callers use; the server takes either.
+        // The requests above under the names their callers use.
         GetInvite = 17,
         GetInviteLinkAndText = 18,
         InvokeRemoveInvites = 4,

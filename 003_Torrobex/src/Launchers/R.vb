@@ -298,7 +298,7 @@ Namespace Launchers
 
         ''' <summary>
         ''' The system folder the lists look in: Windows' own. It is empty under Mono on Linux, where the
-        ''' lists find nothing; a test points it at a folder that it makes.
+        ''' lists find nothing.
         ''' </summary>
         Friend Shared SystemFolder As String = Environment.SystemDirectory
 

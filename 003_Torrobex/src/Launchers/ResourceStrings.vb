@@ -1,5 +1,5 @@
 ''' <summary>
-''' The launchers' texts and file names. Their values are not in the first commit: each text is empty. A
+''' The launchers' texts and file names: each text is empty. A
 ''' file name (a key ending in File, and NativeToolLauncher) is its key's own name instead, since a blank
 ''' would make a list look for the folder itself and start nothing; the lists append a file name to a
 ''' folder as it is, so it starts with a separator.

@@ -1,2 +1,1 @@
-// The tests reach the app's internal classes (the Db helpers, JsonHelper, Crypt).
 [assembly: System.Runtime.CompilerServices.InternalsVisibleTo("Torrobex.Tests")]

@@ -225,7 +225,7 @@ namespace Torrobex.Shared
 
         /// <summary>
         /// The developer server uses plain http on a LAN address, while normal builds use https on
-        /// the public host. TORROBEX_SIGNAL_URL (e.g. http://127.0.0.1:5050/AppHub) overrides both on this machine.
+        /// the public host. TORROBEX_SIGNAL_URL, when set (e.g. http://127.0.0.1:5050/AppHub), overrides both.
         /// </summary>
         internal static string SignalUrl => System.Environment.GetEnvironmentVariable("TORROBEX_SIGNAL_URL") is { Length: > 0 } signalUrl ? signalUrl
             : "http" + (Globals.DeveloperServer ? string.Empty : "s") + "://" + (Globals.DeveloperServer ? "192.168.1.2" : "www.chatapp.example") + "/AppHub";

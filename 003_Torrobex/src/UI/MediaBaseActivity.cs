@@ -26,8 +26,7 @@ namespace Torrobex.UI
 		protected bool canShowFile = true;
 		protected bool canShowAudio = true;
 		protected bool canOpenGallery = true;
-		// Set by screens that show the device's own media; MediaFolderActivity asks for the
-		// storage permission before them.
+		// Set by MediaSelectActivity, which shows the device's own media.
 		protected bool needDiskAccess;
 
 		protected MediaLists? medias;

@@ -15,16 +15,12 @@ namespace Torrobex.UI
 
         internal bool ShowCircles { get; set; }
 
-        internal bool Running { get; private set; }
-
         internal void Start()
         {
-            Running = true;
         }
 
         internal void Stop()
         {
-            Running = false;
         }
     }
 }

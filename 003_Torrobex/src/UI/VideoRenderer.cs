@@ -40,8 +40,7 @@ namespace Torrobex.UI
     }
 
     /// <summary>
-    /// A small renderer over the call screen; it keeps the screen size and the navigation bar
-    /// side so that it can be placed clear of the bar.
+    /// A small renderer over the call screen.
     /// </summary>
     internal class SmallRenderer : VideoRenderer
     {
@@ -49,14 +48,8 @@ namespace Torrobex.UI
         {
         }
 
-        internal Common.NavigationBarPositions Orientation { get; private set; }
-
-        internal Common.Dimension Display { get; private set; }
-
         internal void SetScreenDimensions(Common.NavigationBarPositions orientation, Common.Dimension display)
         {
-            Orientation = orientation;
-            Display = display;
         }
     }
 }

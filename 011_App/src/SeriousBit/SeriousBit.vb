@@ -1,5 +1,3 @@
-Imports System.Runtime.Serialization.Formatters.Binary
-
 Namespace SeriousBit
     ''' <summary>The program's folders.</summary>
     Public Class Str

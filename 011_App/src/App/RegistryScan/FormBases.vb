@@ -54,7 +54,7 @@ Partial Public Class BaseForm
     End Sub
 End Class
 
-''' <summary>What the program puts into the address of BrowserForm's page: not in the first commit.</summary>
+''' <summary>What the program puts into the address of BrowserForm's page: nothing.</summary>
 Public Class AppInfo
     Public Shared ReadOnly UrlParameter As String = String.Empty
 End Class
@@ -62,7 +62,7 @@ End Class
 Namespace u
     ''' <summary>
     ''' The dialog base of DetailsForm: a caption line with its icon and four caption buttons over the
-    ''' form's own controls. The buttons hold their place; what they did is not in the first commit.
+    ''' form's own controls. The buttons hold their place and do nothing.
     ''' </summary>
     Public Class BaseForm
         Inherits Form

@@ -1,11 +1,10 @@
 Namespace App.RegistryScan
 
 ''' <summary>
-''' The texts of the registry scanners and their forms. Their values are not in the first commit:
-''' each is empty, and none is written here. Four stand where a blank would break a job:
-''' the key path separator is the registry's own (a blank would join two key names into one), the
-''' two grid columns of DetailsForm bear their keys' own names (the table's columns and the grid's
-''' FieldName must match), and the lost page address of BrowserForm is the blank page (New Uri
+''' The texts of the registry scanners and their forms: each is empty. Five stand where a blank would
+''' break a job: the two key path separators are the registry's own (a blank would join two key names
+''' into one), the two grid columns of DetailsForm bear their keys' own names (the table's columns and
+''' the grid's FieldName must match), and the page address of BrowserForm is the blank page (New Uri
 ''' refuses an empty address).
 ''' </summary>
 Friend Module ScanStrings

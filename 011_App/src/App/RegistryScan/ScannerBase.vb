@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 Namespace App.RegistryScan
 
 ''' <summary>
