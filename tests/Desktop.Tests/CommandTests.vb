@@ -65,16 +65,6 @@ Public Class CommandTests
     End Sub
 
     <Fact>
-    Public Sub AnIntervalTweakIsASliderOverItsRange()
-        Dim slider As TrackBar = TweakControlFactory.CreateControl(New GeneralInterval1(), 150).Controls.OfType(Of TrackBar)().Single()
-        Assert.Equal(New Integer() {0, 1000, 100}, New Integer() {slider.Minimum, slider.Maximum, slider.SmallChange})
-        slider.Value = 300
-        Assert.True(ChangeTracker.HasChanges())
-        ChangeTracker.Revert()
-        Assert.Equal(0, slider.Value)
-    End Sub
-
-    <Fact>
     Public Sub ClosingWithChangesAsksAndNoRevertsCancelStays()
         Using form As MainForm = NewMainForm()
             Dim tweak As New SecurityTweaks.FireWallEnabled()

@@ -36,11 +36,39 @@ Public MustInherit Class DesktopTest
         Return form
     End Function
 
+    ''' <summary>The main window shown on the screen, with no reminder at its exit.</summary>
+    Protected Shared Function ShowMainForm() As MainForm
+        SettingsStore.SetValue("_showExitReminder", Boolean.FalseString)
+        Dim form As MainForm = NewMainForm()
+        form.Show()
+        Return form
+    End Function
+
     Protected Shared Function Field(Of T)(ByVal target As Object, ByVal name As String) As T
         ' A WithEvents field is a property over a field named with an underscore.
         Dim member = target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
         If member Is Nothing Then member = target.GetType().GetField("_" & name, BindingFlags.NonPublic Or BindingFlags.Instance)
         Return CType(member.GetValue(target), T)
+    End Function
+
+    Protected Shared Function Find(Of T As Control)(ByVal root As Control) As List(Of T)
+        Dim found As New List(Of T)
+        For Each child As Control In root.Controls
+            If TypeOf child Is T Then found.Add(DirectCast(child, T))
+            found.AddRange(Find(Of T)(child))
+        Next
+        Return found
+    End Function
+
+    ''' <summary>Runs the ribbon command whose panel holds a T, as its button does, and gives that T as docked.</summary>
+    Protected Shared Function OpenCommand(Of T As Control)(ByVal form As MainForm) As T
+        For Each page As CommandPage In Field(Of RibbonControl)(form, "appMenuToolBar").Pages
+            Dim command As CommandDefinition = page.Commands.FirstOrDefault(Function(c) Find(Of T)(c.GetInstance()).Count > 0)
+            If command Is Nothing Then Continue For
+            page.RunCommand(command)
+            Return Find(Of T)(Field(Of Panel)(form, "panel1")).Single()
+        Next
+        Return Nothing
     End Function
 
     ''' <summary>Calls a handler of the main window, as its ribbon item or event does.</summary>
