@@ -20,6 +20,8 @@ namespace Android.App
         static BlockingCollection<Action> queue;
         static Thread main;
         static Assembly appAssembly;
+        // What the message that runs now posts for right after it (a redraw's work, as the options menu's re-creation).
+        static readonly Queue<Action> next = new Queue<Action>();
         static readonly List<Activity> stack = new List<Activity>();
         static readonly Dictionary<Type, Service> services = new Dictionary<Type, Service>();
 
@@ -39,7 +41,11 @@ namespace Android.App
             Stop();
             appAssembly = app;
             queue = new BlockingCollection<Action>();
-            main = new Thread(() => { foreach (var action in queue.GetConsumingEnumerable()) Run(action); }) { IsBackground = true, Name = "main" };
+            main = new Thread(() =>
+            {
+                foreach (var action in queue.GetConsumingEnumerable())
+                    for (Run(action); next.Count > 0;) Run(next.Dequeue());
+            }) { IsBackground = true, Name = "main" };
             main.Start();
             var type = app.GetTypes().Single(t => t.IsSubclassOf(typeof(Application)));
             Post(() =>
@@ -67,6 +73,7 @@ namespace Android.App
             lock (stack) stack.Clear();
             lock (services) services.Clear();
             lock (Context.Started) Context.Started.Clear();
+            next.Clear();
             queue = null;
         }
 
@@ -76,6 +83,13 @@ namespace Android.App
             var q = queue;
             if (q == null || Thread.CurrentThread == main) Run(action);
             else Add(q, action);
+        }
+
+        // On the main thread, runs the action once the message that runs now is done, before the next one.
+        internal static void PostNext(Action action)
+        {
+            if (Thread.CurrentThread == main) next.Enqueue(action);
+            else Post(action);
         }
 
         // What is posted while the app stops is dropped, as Android drops it with the process.
@@ -114,14 +128,16 @@ namespace Android.App
 
         static void Report(string step) => Step?.Invoke(step);
 
-        // The class an intent names, or the activity whose intent filter takes its action (with the DEFAULT category) and data.
+        // The class an intent names, or the activity whose intent filter takes its action, its categories (an activity's with
+        // DEFAULT, as a link tapped in a browser carries BROWSABLE) and its data (scheme, host, path prefix).
         internal static Type Resolve(Intent intent, Type kind, bool needsDefault = true)
         {
             var types = (appAssembly?.GetTypes() ?? new Type[0]).Concat(AppDomain.CurrentDomain.GetAssemblies().SelectMany(a => a.GetTypes())).Where(t => t.IsSubclassOf(kind) && !t.IsAbstract);
             if (intent.Component != null)
                 return types.FirstOrDefault(t => t.FullName == intent.Component.ClassName || t.Name == intent.Component.ClassName);
+            var categories = needsDefault ? intent.Categories.Append(Intent.CategoryDefault) : intent.Categories;
             return types.FirstOrDefault(t => t.GetCustomAttributes<IntentFilterAttribute>().Any(f => f.Actions.Contains(intent.Action)
-                && (!needsDefault || (f.Categories?.Contains(Intent.CategoryDefault) ?? false))
+                && categories.All(c => f.Categories?.Contains(c) ?? false)
                 && (f.DataScheme == null ? intent.Data == null : intent.Data?.Scheme == f.DataScheme
                     && (f.DataHost == null || intent.Data.Host == f.DataHost) && (f.DataPathPrefix == null || (intent.Data.Path ?? "").StartsWith(f.DataPathPrefix)))));
         }
@@ -241,8 +257,31 @@ namespace Android.App
         public bool Resumed { get; private set; }
         bool stopped, destroyed;
 
-        // The options menu, as the host made it when the activity started (OnCreateOptionsMenu, OnPrepareOptionsMenu).
-        public IMenu OptionsMenu { get; private set; }
+        // The options menu, as the host made it when the activity started and again after each invalidation: the activity's
+        // OnCreateOptionsMenu, then its fragments', then OnPrepareOptionsMenu. A tapped item (PerformIdentifierAction) goes to
+        // OnOptionsItemSelected, then to the fragments'.
+        public IMenu OptionsMenu => optionsMenu;
+        Menu optionsMenu;
+        bool menuInvalid;
+
+        void CreateOptionsMenu()
+        {
+            optionsMenu ??= new Menu { Selected = item => OnOptionsItemSelected(item) || FragmentsItemSelected(item) };
+            optionsMenu.Clear();
+            if (OnCreateOptionsMenu(optionsMenu) | CreateFragmentsMenu(optionsMenu))
+                OnPrepareOptionsMenu(optionsMenu);
+        }
+
+        internal virtual bool CreateFragmentsMenu(IMenu menu) => false;
+        internal virtual bool FragmentsItemSelected(IMenuItem item) => false;
+
+        // The menu is made anew once the message that runs now is done.
+        public void InvalidateOptionsMenu()
+        {
+            if (optionsMenu == null || menuInvalid) return;
+            menuInvalid = true;
+            Host.PostNext(() => { menuInvalid = false; if (!destroyed) CreateOptionsMenu(); });
+        }
 
         internal void PerformCreate()
         {
@@ -252,9 +291,7 @@ namespace Android.App
             Host.Started(this);
             OnPostCreate(null);
             PerformResume();
-            OptionsMenu = new Menu();
-            if (OnCreateOptionsMenu(OptionsMenu))
-                OnPrepareOptionsMenu(OptionsMenu);
+            CreateOptionsMenu();
         }
 
         void PerformResume() { OnResume(); Resumed = true; Host.Resumed(this); }

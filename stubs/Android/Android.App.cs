@@ -145,6 +145,8 @@ namespace Android.App
         public virtual bool OnKeyUp(Keycode keyCode, KeyEvent e) => false;
         public virtual bool OnKeyDown(Keycode keyCode, KeyEvent e) => false;
         public virtual void Finish() => Host.Finished(this);
+        // The system's back press: the activity finishes.
+        public virtual void OnBackPressed() => Finish();
         public void SetResult(Result resultCode) => KeepResult(resultCode, null);
         public void SetResult(Result resultCode, Intent data) => KeepResult(resultCode, data);
 

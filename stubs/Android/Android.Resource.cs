@@ -46,6 +46,9 @@ namespace Android
             public const int Summary = 16908304;
             public const int Title = 16908310;
             public const int SwitchWidget = 16908352;
+            public const int Edit = 16908291;
+            public const int Button1 = 16908313;
+            public const int Button2 = 16908314;
         }
     }
 

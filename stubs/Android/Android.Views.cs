@@ -77,7 +77,7 @@ namespace Android.Views
 
         public event EventHandler Click;
         public event EventHandler<LongClickEventArgs> LongClick;
-        public bool PerformClick()
+        public virtual bool PerformClick()
         {
             Click?.Invoke(this, EventArgs.Empty);
             clickListener?.OnClick(this);
@@ -172,7 +172,11 @@ namespace Android.Views
         IMenuItem FindItem(int id);
         IMenuItem GetItem(int index);
         int Size();
+        bool PerformIdentifierAction(int id, MenuPerformFlags flags);
     }
+
+    [Flags]
+    public enum MenuPerformFlags { None = 0 }
 
     public interface ISubMenu : IMenu { }
 
@@ -195,6 +199,9 @@ namespace Android.Views
         }
         public IMenuItem GetItem(int index) => items[index];
         public int Size() => items.Count;
+        // A tap on a shown item, also one of a sub menu: its owner (the activity of an options menu) is told.
+        internal Func<IMenuItem, bool> Selected { get; set; }
+        public bool PerformIdentifierAction(int id, MenuPerformFlags flags) => FindItem(id) is IMenuItem item && item.IsVisible && (Selected?.Invoke(item) ?? false);
 
         sealed class Item : Java.Lang.Object, IMenuItem
         {

@@ -49,14 +49,27 @@ namespace Android.Widget
         public TextView(Context context) : base(context) { }
         public TextView(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
 
-        public virtual string Text { get; set; } = string.Empty;
+        string text = string.Empty;
+        // Setting the text tells its listeners (the text watchers of TextChanged), as Android's setText does.
+        public virtual string Text
+        {
+            get => text;
+            set
+            {
+                int before = text?.Length ?? 0;
+                text = value;
+                TextChanged?.Invoke(this, new Android.Text.TextChangedEventArgs(new Java.Lang.String(value ?? string.Empty), 0, before, value?.Length ?? 0));
+            }
+        }
         public string Hint { get; set; }
         public Java.Lang.ICharSequence TextFormatted { get => new Java.Lang.String(Text); set => Text = value?.ToString(); }
         public Android.Text.Method.IMovementMethod MovementMethod { get; set; }
         public int TextColor { get; private set; }
         public void SetTextColor(Android.Graphics.Color color) => TextColor = color.ToArgb();
+        Android.Graphics.Drawables.Drawable[] compoundDrawables = new Android.Graphics.Drawables.Drawable[4];
         public void SetCompoundDrawablesWithIntrinsicBounds(Android.Graphics.Drawables.Drawable left, Android.Graphics.Drawables.Drawable top, Android.Graphics.Drawables.Drawable right, Android.Graphics.Drawables.Drawable bottom)
-        { }
+            => compoundDrawables = new[] { left, top, right, bottom };
+        public Android.Graphics.Drawables.Drawable[] GetCompoundDrawables() => (Android.Graphics.Drawables.Drawable[])compoundDrawables.Clone();
         public Android.Views.GravityFlags Gravity { get; set; }
         public Android.Text.Util.MatchOptions AutoLinkMask { get; set; }
         public float TextSize { get; set; }
@@ -124,6 +137,9 @@ namespace Android.Widget
             set { if (isChecked == value) return; isChecked = value; CheckedChange?.Invoke(this, new CheckedChangeEventArgs(value)); }
         }
         public event EventHandler<CheckedChangeEventArgs> CheckedChange;
+        public virtual void Toggle() => Checked = !Checked;
+        // A tap turns it over before its click listeners hear of it.
+        public override bool PerformClick() { Toggle(); return base.PerformClick(); }
 
         public class CheckedChangeEventArgs : EventArgs
         {
@@ -278,6 +294,8 @@ namespace Android.Widget
     public class RadioButton : CompoundButton
     {
         public RadioButton(Context context) : base(context) { }
+        // A tap checks it; it never unchecks itself.
+        public override void Toggle() { if (!Checked) base.Toggle(); }
     }
 
     // A radio group checks one button at a time and tells which one.

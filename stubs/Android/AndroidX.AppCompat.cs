@@ -19,7 +19,8 @@ namespace AndroidX.AppCompat.App
         }
     }
 
-    // A dialog holds its title, message, buttons and view; Show marks it shown.
+    // A dialog holds its title, message, buttons and view; its content is its view and a button for each answer
+    // (android:id/button1 positive, button2 negative), whose tap tells the handler and closes the dialog.
     public class AlertDialog : Android.App.Dialog
     {
         public AlertDialog(Context context) : base(context) { }
@@ -27,10 +28,21 @@ namespace AndroidX.AppCompat.App
         public string Message { get; internal set; }
         public bool Cancelable { get; internal set; } = true;
         public Android.Views.View View { get; internal set; }
-        public bool Showing { get; private set; }
         public System.Collections.Generic.Dictionary<int, (string text, EventHandler<Android.Content.DialogClickEventArgs> handler)> Buttons { get; } = new System.Collections.Generic.Dictionary<int, (string, EventHandler<Android.Content.DialogClickEventArgs>)>();
-        public void Show() => Showing = true;
-        public void Dismiss() => Showing = false;
+
+        internal AlertDialog Build()
+        {
+            var content = new Android.Widget.LinearLayout(Context);
+            if (View != null) content.AddView(View);
+            foreach (var (which, (text, handler)) in Buttons)
+            {
+                var button = new Android.Widget.Button(Context) { Id = Android.Resource.Id.Button1 - 1 - which, Text = text };
+                button.Click += (s, e) => { handler?.Invoke(this, new Android.Content.DialogClickEventArgs(which)); Dismiss(); };
+                content.AddView(button);
+            }
+            SetContentView(content);
+            return this;
+        }
 
         public class Builder : Java.Lang.Object
         {
@@ -44,8 +56,8 @@ namespace AndroidX.AppCompat.App
             public Builder SetView(Android.Views.View view, int left, int top, int right, int bottom) { dialog.View = view; return this; }
             public Builder SetPositiveButton(string text, EventHandler<Android.Content.DialogClickEventArgs> handler) { dialog.Buttons[-1] = (text, handler); return this; }
             public Builder SetNegativeButton(string text, EventHandler<Android.Content.DialogClickEventArgs> handler) { dialog.Buttons[-2] = (text, handler); return this; }
-            public AlertDialog Create() => dialog;
-            public AlertDialog Show() { dialog.Show(); return dialog; }
+            public AlertDialog Create() => dialog.Build();
+            public AlertDialog Show() { Create().Show(); return dialog; }
         }
     }
 

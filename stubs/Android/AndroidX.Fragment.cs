@@ -6,7 +6,10 @@ namespace AndroidX.Activity
 {
     public class ComponentActivity : Android.App.Activity
     {
-        public OnBackPressedDispatcher OnBackPressedDispatcher { get; } = new OnBackPressedDispatcher();
+        // A back press that no callback takes goes to the activity's own OnBackPressed, which finishes it.
+        public OnBackPressedDispatcher OnBackPressedDispatcher => dispatcher ??= new OnBackPressedDispatcher(base.OnBackPressed);
+        OnBackPressedDispatcher dispatcher;
+        public override void OnBackPressed() => OnBackPressedDispatcher.OnBackPressed();
         public Result.ActivityResultLauncher RegisterForActivityResult(Result.Contract.ActivityResultContract contract, Result.IActivityResultCallback callback) => new Result.ActivityResultLauncher(contract, callback);
         public ComponentActivity() { }
         protected ComponentActivity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
@@ -15,16 +18,19 @@ namespace AndroidX.Activity
 
 namespace AndroidX.Activity
 {
-    // Holds the back callbacks; the last enabled one takes a back press.
+    // Holds the back callbacks; the last enabled one takes a back press, else the fallback (the activity's own) does.
     public sealed class OnBackPressedDispatcher : Java.Lang.Object
     {
         readonly System.Collections.Generic.List<OnBackPressedCallback> callbacks = new System.Collections.Generic.List<OnBackPressedCallback>();
+        readonly Action fallback;
+        public OnBackPressedDispatcher(Action fallback) { this.fallback = fallback; }
         public void AddCallback(AndroidX.Lifecycle.ILifecycleOwner owner, OnBackPressedCallback callback) => callbacks.Add(callback);
         public void AddCallback(Java.Lang.Object owner, OnBackPressedCallback callback) => callbacks.Add(callback);
         public void OnBackPressed()
         {
             for (var i = callbacks.Count - 1; i >= 0; i--)
                 if (callbacks[i].Enabled) { callbacks[i].HandleOnBackPressed(); return; }
+            fallback?.Invoke();
         }
     }
 
@@ -46,7 +52,15 @@ namespace AndroidX.Fragment.App
         public bool IsVisible { get; set; }
         public AndroidX.Fragment.App.FragmentActivity Activity { get; set; }
         public Android.Content.Context Context => Activity;
-        public bool HasOptionsMenu { get; set; }
+        // Its menu items join its activity's options menu while it is added and its menu visible (a pager's current page);
+        // a change makes the menu anew.
+        public bool HasOptionsMenu { get => hasOptionsMenu; set { if (hasOptionsMenu != value) { hasOptionsMenu = value; MenuChanged(); } } }
+        public bool IsMenuVisible { get; private set; } = true;
+        public void SetMenuVisibility(bool menuVisible) { if (IsMenuVisible != menuVisible) { IsMenuVisible = menuVisible; if (hasOptionsMenu) MenuChanged(); } }
+        bool hasOptionsMenu;
+        internal bool IsAdded => Manager?.Fragments.Contains(this) ?? false;
+        internal bool ShowsMenu => hasOptionsMenu && IsMenuVisible && IsAdded && State >= Created;
+        void MenuChanged() { if (IsAdded) Activity?.InvalidateOptionsMenu(); }
         public Android.Content.Res.Resources Resources => Activity?.Resources;
         public void StartActivity(Android.Content.Intent intent) => Activity.StartActivity(intent);
         public void StartActivityForResult(Android.Content.Intent intent, int requestCode) => Activity.StartActivityForResult(intent, requestCode);
@@ -102,13 +116,26 @@ namespace AndroidX.Fragment.App
         }
     }
 
-    // Pages are their fragments, added to the pager (the container) at once.
+    // Pages are their fragments, added to the pager (the container) at once; only the current page's menu shows.
     public abstract class FragmentPagerAdapter : AndroidX.ViewPager.Widget.PagerAdapter
     {
         protected FragmentPagerAdapter(FragmentManager fm) { FragmentManager = fm; }
         public FragmentManager FragmentManager { get; }
         public abstract Fragment GetItem(int position);
-        public override Java.Lang.Object InstantiateItem(Android.Views.ViewGroup container, int position) => FragmentManager.Put(container, GetItem(position));
+        Fragment primary;
+        public override Java.Lang.Object InstantiateItem(Android.Views.ViewGroup container, int position)
+        {
+            var fragment = GetItem(position);
+            if (fragment != primary) fragment.SetMenuVisibility(false);
+            return FragmentManager.Put(container, fragment);
+        }
+        public override void SetPrimaryItem(Android.Views.ViewGroup container, int position, Java.Lang.Object @object)
+        {
+            if (@object == primary) return;
+            primary?.SetMenuVisibility(false);
+            primary = (Fragment)@object;
+            primary.SetMenuVisibility(true);
+        }
         public override bool IsViewFromObject(Android.Views.View view, Java.Lang.Object @object) => ((Fragment)@object).CreatedView == view;
     }
 
@@ -130,6 +157,15 @@ namespace AndroidX.Fragment.App
         protected FragmentActivity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         protected override void OnStart() { base.OnStart(); SupportFragmentManager.MoveTo(Fragment.ViewCreated); }
         protected override void OnResume() { base.OnResume(); SupportFragmentManager.MoveTo(Fragment.Resumed); }
+
+        System.Collections.Generic.IEnumerable<Fragment> MenuFragments() => System.Linq.Enumerable.ToArray(System.Linq.Enumerable.Where(SupportFragmentManager.Fragments, f => f.ShowsMenu));
+        internal override bool CreateFragmentsMenu(Android.Views.IMenu menu)
+        {
+            bool show = false;
+            foreach (var f in MenuFragments()) { f.OnCreateOptionsMenu(menu, MenuInflater); show = true; }
+            return show;
+        }
+        internal override bool FragmentsItemSelected(Android.Views.IMenuItem item) => System.Linq.Enumerable.Any(MenuFragments(), f => f.OnOptionsItemSelected(item));
     }
 
     // Holds the fragments that were added and the back stack of transactions; takes fragments through their lifecycle
@@ -177,6 +213,7 @@ namespace AndroidX.Fragment.App
             f.IsVisible = true;
             Fragments.Add(f);
             Bring(f);
+            if (f.ShowsMenu) activity.InvalidateOptionsMenu();
         }
 
         void Bring(Fragment f)
@@ -194,6 +231,7 @@ namespace AndroidX.Fragment.App
         // Out of its container; destroyed unless the back stack keeps it.
         internal void Remove(Fragment f, bool destroy)
         {
+            if (f.ShowsMenu) activity.InvalidateOptionsMenu();
             Fragments.Remove(f);
             f.IsVisible = false;
             if (f.State == Fragment.Resumed) f.OnPause();

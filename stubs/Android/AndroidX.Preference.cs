@@ -47,7 +47,7 @@ namespace AndroidX.Preference
         protected virtual void OnClick() { }
 
         // A change the user makes goes through the change handler first, which may refuse it.
-        protected bool CallChangeListener(Java.Lang.Object newValue)
+        public bool CallChangeListener(Java.Lang.Object newValue)
         {
             if (OnPreferenceChangeListener != null) return OnPreferenceChangeListener.OnPreferenceChange(this, newValue);
             var e = new PreferenceChangeEventArgs(true, this, newValue);
@@ -176,6 +176,27 @@ namespace AndroidX.Preference
         string text;
         public string Text { get => text; set { text = value; Persist(e => e.PutString(Key, value)); } }
         internal override void OnSetInitialValue(ISharedPreferences store) => text = store.GetString(Key, text);
+        // A tap opens its dialog over its fragment's screen.
+        protected override void OnClick() => new EditTextPreferenceDialogFragmentCompat(this).Show(PreferenceManager.Fragment.Manager, null);
+    }
+
+    // An EditTextPreference's dialog: a text field (android:id/edit) holding the text, OK and Cancel; OK asks the
+    // preference's change handler, then keeps the text.
+    public class EditTextPreferenceDialogFragmentCompat : AndroidX.Fragment.App.DialogFragment
+    {
+        readonly EditTextPreference preference;
+        internal EditTextPreferenceDialogFragmentCompat(EditTextPreference preference) { this.preference = preference; }
+        public override Android.App.Dialog OnCreateDialog(Android.OS.Bundle savedInstanceState)
+        {
+            var edit = new Android.Widget.EditText(Activity) { Id = Android.Resource.Id.Edit, Text = preference.Text };
+            return new AndroidX.AppCompat.App.AlertDialog.Builder(Activity).SetTitle(preference.DialogTitle ?? preference.Title).SetMessage(preference.DialogMessage).SetView(edit)
+                .SetPositiveButton("OK", (s, e) =>
+                {
+                    if (preference.CallChangeListener(new Java.Lang.String(edit.Text))) preference.Text = edit.Text;
+                    Dismiss();
+                })
+                .SetNegativeButton("Cancel", (s, e) => Dismiss()).Create();
+        }
     }
 
     public class SwitchPreference : Preference

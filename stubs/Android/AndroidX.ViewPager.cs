@@ -23,6 +23,7 @@ namespace AndroidX.ViewPager.Widget
             if (adapter == null) return;
             for (var i = Math.Max(0, currentItem - OffscreenPageLimit); i <= Math.Min(adapter.Count - 1, currentItem + OffscreenPageLimit); i++)
                 if (!pages.ContainsKey(i)) pages[i] = adapter.InstantiateItem(this, i);
+            if (pages.TryGetValue(currentItem, out var current)) adapter.SetPrimaryItem(this, currentItem, current);
         }
 
         public void SetCurrentItem(int item, bool smoothScroll)
@@ -68,6 +69,8 @@ namespace AndroidX.ViewPager.Widget
         public virtual Java.Lang.Object InstantiateItem(Android.Views.ViewGroup container, int position) => null;
         public abstract bool IsViewFromObject(Android.Views.View view, Java.Lang.Object @object);
         public virtual void DestroyItem(Android.Views.ViewGroup container, int position, Java.Lang.Object @object) { }
+        // The page shown now, as the pager tells its adapter.
+        public virtual void SetPrimaryItem(Android.Views.ViewGroup container, int position, Java.Lang.Object @object) { }
         public virtual Java.Lang.ICharSequence GetPageTitleFormatted(int position) => null;
         public int Changes { get; private set; }
         public void NotifyDataSetChanged() => Changes++;

@@ -250,6 +250,9 @@ namespace Torrobex.Tests
             Assert.StartsWith($"{GlobalResources.Connected}: {GlobalResources.Yes}", Text(Resource.Id.lblConnected));
             AppStart.Click(Resource.Id.edtShowLicense);
             Assert.True(AppStart.Shows(Resource.Id.LicenseLayout));
+            // Back leaves it for the settings.
+            Host.Post(() => Host.Top.OnBackPressed());
+            Assert.NotNull(Host.WaitFor<SettingsActivity>());
             Assert.Empty(Host.Errors);
         }
 
@@ -261,7 +264,7 @@ namespace Torrobex.Tests
             Tap(Settings("SecurityFragment"), p => p.Intent?.Action == "c.a");
             var desktops = Host.WaitFor<DesktopActivity>();
             int shown = UserDialogs.Shown.Count;
-            Host.Post(() => desktops.OnOptionsItemSelected(desktops.OptionsMenu.FindItem(Resource.Id.action_add)));
+            AppStart.Menu(Resource.Id.action_add);
             Assert.True(AppStart.Until(() => Dialog<PasswordFragment>(desktops)?.FindViewById<View>(Resource.Id.btnConnect) != null));
             Host.Post(() => Dialog<PasswordFragment>(desktops).FindViewById<TextView>(Resource.Id.edtPassword).Text = "desk secret");
             Host.Post(() => Dialog<PasswordFragment>(desktops).FindViewById<View>(Resource.Id.btnConnect).PerformClick());
@@ -281,10 +284,9 @@ namespace Torrobex.Tests
             string finn = Globals.User.Id;
             var main = await SignedIn("Dora");
 
-            var friends = (FriendsFragment)((MainAdapter)main.FindViewById<ViewPager>(Resource.Id.viewPager).Adapter).GetItem(1);
-            var menu = new Menu();
-            Host.Post(() => friends.OnCreateOptionsMenu(menu, main.MenuInflater));
-            Host.Post(() => friends.OnOptionsItemSelected(menu.FindItem(Resource.Id.action_search)));
+            // The friends tab, then its search item in the main screen's menu.
+            Host.Post(() => main.FindViewById<ViewPager>(Resource.Id.viewPager).CurrentItem = 1);
+            AppStart.Menu(Resource.Id.action_search);
             var search = Host.WaitFor<SearchActivity>();
             var query = (SearchView)search.OptionsMenu.FindItem(Resource.Id.action_search).ActionView;
             int shown = UserDialogs.Shown.Count;

@@ -73,13 +73,38 @@ namespace Torrobex.Tests
         private static System.Collections.Generic.List<DetailChat> Stored(string userId, string friendId, bool group = false) =>
             MessagesDb.GetChatMessages(new ShortProfile { Id = userId }, new ShortProfile { Id = friendId, IsGroup = group }, false, false).Result;
 
+        // Ben's chat with Ann, open: what it hears of her writing.
+        private sealed class BensChat : IChatListner, ICommListner
+        {
+            internal System.Collections.Generic.List<string> Heard { get; } = new();
+            public bool IsActive => true;
+            public ShortProfile User { get; init; }
+            public ShortProfile Friend { get; init; }
+            public void OnStartWriting(string friendId) { lock (Heard) Heard.Add("writing " + friendId); }
+            public void OnStopWriting() { lock (Heard) Heard.Add("stopped"); }
+            public void OnNewMessage(bool playNotification) { }
+            public void OnMessageStateChanged(MessageState state, bool playNotification) { }
+            public void OnProgress(MessageType type, long timeTicks, bool isSender) { }
+            public void OnDesktop() { }
+            public bool IsReaded() => false;
+            public void OnConnectionChanged() { }
+            public void OnProfileReceived(ShortProfile profile) { }
+        }
+
         [Fact]
         public void MessageTypedInTheChatIsStoredByTheFriend()
         {
             var (ann, ben) = AppStart.TwoFriends();
-            OpenChat(ben);
+            var bensChat = new BensChat { User = new ShortProfile { Id = ben }, Friend = new ShortProfile { Id = ann } };
+            CommHelper.Register(bensChat);
+            var chat = OpenChat(ben);
 
+            // Typing turns the send button from the microphone to send, and Ben's chat hears Ann writing, then stop.
             AppStart.Type(Resource.Id.edt_chat, "hi Ben");
+            char Icon() => (chat.FindViewById<ImageView>(Resource.Id.btn_send).Drawable as Com.Elretia.Iconics.IconicsDrawable)?.Character ?? '\0';
+            Assert.True(AppStart.Until(() => Icon() == new Com.Elretia.Iconics.IconicsDrawable(chat, Com.Elretia.Typeface.GoogleMaterial.Icon.GmdSend).Character));
+            Assert.True(AppStart.Until(() => { lock (bensChat.Heard) return bensChat.Heard.SequenceEqual(new[] { "writing " + ann, "stopped" }); }));
+            CommHelper.Unregister(bensChat);
             AppStart.Click(Resource.Id.btn_send);
 
             DetailChat received = null;

@@ -104,12 +104,16 @@ namespace Torrobex.Tests
             return section;
         }
 
-        // A text preference's dialog answered with OK: the change handler is asked, then the value is kept.
-        private static void EnterText(AndroidX.Preference.EditTextPreference preference, string text) => Host.Post(() =>
+        // A text preference's row tapped, and the dialog it opens answered: the text typed, then OK.
+        private static void EnterText(AndroidX.Preference.EditTextPreference preference, string text)
         {
-            var ask = typeof(AndroidX.Preference.Preference).GetMethod("CallChangeListener", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance);
-            if ((bool)ask.Invoke(preference, new object[] { new Java.Lang.String(text) })) preference.Text = text;
-        });
+            int shown = Dialog.Shown.Count;
+            Tap(preference);
+            Dialog dialog = null;
+            Assert.True(AppStart.Until(() => (dialog = Dialog.Shown.Skip(shown).LastOrDefault(d => d.IsShowing)) != null));
+            Host.Post(() => dialog.FindViewById<EditText>(Android.Resource.Id.Edit).Text = text);
+            Host.Post(() => dialog.FindViewById<Button>(Android.Resource.Id.Button1).PerformClick());
+        }
 
         // Anna signed in with a friend, another account of the device, both online (announced as each sign-in does it).
         private static async System.Threading.Tasks.Task<string> AnnaAndAFriendOnline(string friend)
@@ -165,13 +169,8 @@ namespace Torrobex.Tests
         {
             string calId = await AnnaAndAFriendOnline("Cal");
             var main = Host.WaitFor<MainActivity>();
-            var friends = ((MainAdapter)main.FindViewById<ViewPager>(Resource.Id.viewPager).Adapter).GetItem(1);
-            var menu = new Menu();
-            Host.Post(() =>
-            {
-                friends.OnCreateOptionsMenu(menu, main.MenuInflater);
-                friends.OnOptionsItemSelected(menu.FindItem(Resource.Id.menu_more));
-            });
+            Host.Post(() => main.FindViewById<ViewPager>(Resource.Id.viewPager).CurrentItem = 1);
+            AppStart.Menu(Resource.Id.menu_more);
             ChooseInSheet(Torrobex.Resources.Strings.GlobalResources.State);
             var status = Host.WaitFor<StatusActivity>();
             Assert.NotNull(status);
@@ -304,7 +303,7 @@ namespace Torrobex.Tests
 
             Host.Post(() => new CommonFunctions(main).StartChat(Globals.User.Id, eveId));
             var chat = Host.WaitFor<ChatActivity>();
-            Host.Post(() => chat.OnOptionsItemSelected(chat.OptionsMenu.FindItem(Resource.Id.action_galerry)));
+            AppStart.Menu(Resource.Id.action_galerry);
             var list = Host.WaitFor<MediaListActivity>();
             Assert.NotNull(list);
             var tabs = list.FindViewById<ViewPager>(Resource.Id.vwpMedias);

@@ -232,17 +232,9 @@ namespace Torrobex.Tests
             UserInfo ola = Globals.User;
             await Friend("pia");
             await Friend("quin");
-            var chats = Assert.IsType<ChatsFragment>(((MainAdapter)main.FindViewById<ViewPager>(Resource.Id.viewPager).Adapter).GetItem(2));
-            var menu = new Menu();
-            Host.Post(() =>
-            {
-                chats.Activity ??= main;
-                chats.OnCreate(null);
-                chats.OnCreateView(LayoutInflater.From(main), null, null);
-                chats.OnViewStateRestored(null);
-                chats.OnCreateOptionsMenu(menu, main.MenuInflater);
-                chats.OnOptionsItemSelected(menu.FindItem(Resource.Id.menu_more));
-            });
+            // The chats tab, then its more item in the main screen's menu.
+            Host.Post(() => main.FindViewById<ViewPager>(Resource.Id.viewPager).CurrentItem = 2);
+            AppStart.Menu(Resource.Id.menu_more);
             ChooseInSheet(MenuResources.NewGroup);
 
             var group = Host.WaitFor<GroupActivity>();
@@ -268,23 +260,15 @@ namespace Torrobex.Tests
             Assert.True(await Globals.Client.HelloAsync(await AccountsDb.GetShortProfile(sam.Id)));
             InviteLink link = await Globals.Client.GetInviteLinkIDAndText(sam);
 
-            // The link opens the app: the launcher hands it on to the main screen.
+            // The link, tapped in a browser, opens the app: the launcher, which hands it on to the main screen.
             Host.Stop();
             Host.Start(typeof(ChaosApp).Assembly, new Intent(Intent.ActionView, Android.Net.Uri.Parse(link.LinkText.Substring(link.LinkText.IndexOf("https://"))))
-            {
-                Component = new ComponentName("", typeof(AuthActivity).FullName)
-            });
+                .AddCategory(Intent.CategoryBrowsable));
             var main = Host.WaitFor<MainActivity>();
             Assert.NotNull(main);
             InviteFragment invite = null;
-            Assert.True(AppStart.Until(() => (invite = main.SupportFragmentManager.Fragments.OfType<InviteFragment>().FirstOrDefault()) != null));
-            Host.Post(() =>
-            {
-                invite.Activity ??= main;
-                var view = invite.OnCreateView(LayoutInflater.From(main), null, null);
-                invite.OnViewCreated(view, null);
-                view.FindViewById<AppCompatButton>(Resource.Id.btnInvite).PerformClick();
-            });
+            Assert.True(AppStart.Until(() => (invite = main.SupportFragmentManager.Fragments.OfType<InviteFragment>().FirstOrDefault())?.Dialog?.IsShowing == true));
+            Host.Post(() => invite.Dialog.FindViewById<AppCompatButton>(Resource.Id.btnInvite).PerformClick());
 
             var invites = new InvitesHelper(null);
             InviteProfile accepted = await ServerTests.Until(async () => (await invites.GetInvitesToHandle(sam.Id)).AcceptedInvites.SingleOrDefault());

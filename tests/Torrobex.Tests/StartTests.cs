@@ -48,6 +48,13 @@ namespace Torrobex.Tests
         internal static View Find(int id) => Host.Top?.FindViewById(id);
         internal static void Click(int id) => Host.Post(() => Find(id).PerformClick());
         internal static void Type(int id, string text) => Host.Post(() => ((TextView)Find(id)).Text = text);
+        // A tap on an item of the options menu of the screen on top (its sub menus' too).
+        internal static void Menu(int id)
+        {
+            bool taken = false;
+            Host.Post(() => taken = Host.Top.OptionsMenu.PerformIdentifierAction(id, MenuPerformFlags.None));
+            Assert.True(Host.Idle() && taken);
+        }
 
         // Waits for what the app does in the background (20 s at most).
         internal static bool Until(Func<bool> condition)

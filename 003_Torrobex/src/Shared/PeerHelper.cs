@@ -49,7 +49,7 @@ namespace Torrobex.Shared
         {
             List<MultiCallResult> result = new List<MultiCallResult>();
             // The payload depends on the type: ticks by default, a sync object for read receipts,
-            // the group id for ending or rejecting a call.
+            // the group id for ending or rejecting a call and for the writing signals.
             object message = ticks;
             switch (dataType)
             {
@@ -58,6 +58,8 @@ namespace Torrobex.Shared
                     break;
                 case RtcDataType.StopCall:
                 case RtcDataType.RejectCall:
+                case RtcDataType.StartWriting:
+                case RtcDataType.StopWriting:
                     message = groupId;
                     break;
                 case RtcDataType.NoLongerInGroup:

@@ -24,7 +24,7 @@ namespace Torrobex.UI
 {
     [Activity(Label = "@string/my_name", MainLauncher = true, Exported = true, ScreenOrientation = Android.Content.PM.ScreenOrientation.Portrait)]
     [IntentFilter(new[] { Intent.ActionMain })]
-    [IntentFilter(new[] { Intent.ActionView }, Categories = new[] { Intent.CategoryDefault, Intent.CategoryBrowsable }, DataScheme = "https", DataPathPrefix = "/invite", DataHost = "www.invite-host.example", AutoVerify = true)]
+    [IntentFilter(new[] { Intent.ActionView }, Categories = new[] { Intent.CategoryDefault, Intent.CategoryBrowsable }, DataScheme = "https", DataPathPrefix = "/invite", DataHost = "www.invites.example", AutoVerify = true)]
     internal class AuthActivity : BaseActivity
     {
         private readonly string TAG = "AuthActivity";
