@@ -92,16 +92,15 @@ Public Class TweakCategory
 
     Public Sub New(ByVal caption As String, ByVal controls As Control())
         _group.Text = caption
+        AddHandler _flow.SizeChanged, AddressOf FitGroup
         _flow.Controls.AddRange(controls)
         _group.Controls.Add(_flow)
         Me.Controls.Add(_group)
-        FitGroup()
     End Sub
 
-    ''' <summary>The group takes the size of what it holds.</summary>
+    ''' <summary>The group takes the size of what it holds, again whenever that changes.</summary>
     Private Sub FitGroup()
-        Dim content As Size = _flow.GetPreferredSize(_flow.MaximumSize)
-        _group.Size = New Size(Math.Max(600, content.Width + 12), content.Height + 26)
+        _group.Size = New Size(Math.Max(600, _flow.Width + 12), _flow.Height + 26)
     End Sub
 
     Public Sub New(ByVal caption As String, ByVal control As Control)
@@ -113,8 +112,7 @@ Public Class TweakCategory
         Me.New(caption, controls)
         _flow.FlowDirection = FlowDirection.LeftToRight
         _flow.WrapContents = True
-        _flow.MaximumSize = New Size(Math.Max(columnWidth, 4 * (columnWidth + 6)), 0)
-        FitGroup()
+        _flow.MaximumSize = New Size(Math.Max(columnWidth, 4 * (columnWidth + 12)), 0)
     End Sub
 End Class
 
@@ -139,7 +137,7 @@ Public Class TweakControlFactory
         Dim range As Object = tweak
         Dim bar As New TrackBar() With {.Minimum = range.MinVal, .Maximum = range.MaxVal, .SmallChange = range.Step,
             .LargeChange = range.Step, .TickFrequency = range.Step, .Width = width}
-        Dim panel As New FlowLayoutPanel() With {.AutoSize = True, .FlowDirection = FlowDirection.TopDown, .Width = width}
+        Dim panel As New FlowLayoutPanel() With {.AutoSize = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False, .Width = width}
         panel.Controls.Add(New Label() With {.Text = range.Name, .AutoSize = True})
         panel.Controls.Add(bar)
         Dim last As Integer = bar.Value
