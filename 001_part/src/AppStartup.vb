@@ -26,10 +26,10 @@ Public Class AppStartup
             started = Date.Today.Ticks
             SettingsStore.SetValue(TrialStartKey, started.ToString())
             SettingsStore.Save()
-        ElseIf Not Long.TryParse(SettingsStore.GetString(TrialStartKey), started) Then
+        ElseIf Not Long.TryParse(SettingsStore.GetString(TrialStartKey), started) OrElse started < 0 OrElse started > Date.Now.Ticks Then
             Return 0
         End If
-        Return Math.Max(0, Math.Min(TrialDays, TrialDays - (Date.Today - New Date(started)).Days))
+        Return Math.Max(0, TrialDays - (Date.Today - New Date(started)).Days)
     End Function
 
     ''' <summary>Stores the key and tells the program, if the key is valid.</summary>

@@ -159,7 +159,11 @@ Public Class CommandTests
             Dim names = settings.Controls.OfType(Of DataGridView)().Single().Rows.Cast(Of DataGridViewRow)().Select(Function(row) CStr(row.Cells(0).Value))
             Assert.Empty(names.Intersect({"TrialStart", "RegistrationName", "RegistrationKey"}))
         End Using
-        Assert.Equal(AppStartup.TrialDays, AppStartup.TrialDaysLeft())
+        For Each start As String In {Date.Today.AddDays(100).Ticks.ToString(), "-5", Long.MaxValue.ToString()}
+            SettingsStore.SetValue("TrialStart", start)
+            Assert.Equal(0, AppStartup.TrialDaysLeft())
+        Next
+        SettingsStore.SetValue("TrialStart", Date.Today.Ticks.ToString())
     End Sub
 
     <Fact>
