@@ -50,7 +50,7 @@ namespace Android.App
                 Report($"{type.Name} created");
             });
             var launcher = app.GetTypes().Single(t => t.GetCustomAttribute<ActivityAttribute>()?.MainLauncher == true);
-            StartActivity(null, launch ?? new Intent(Intent.ActionMain) { Component = new ComponentName("", launcher.FullName) }, -1);
+            StartActivity(launch ?? new Intent(Intent.ActionMain) { Component = new ComponentName("", launcher.FullName) }, null);
             Idle();
             return Application;
         }
@@ -76,6 +76,13 @@ namespace Android.App
             var q = queue;
             if (q == null || Thread.CurrentThread == main) Run(action);
             else Add(q, action);
+        }
+
+        // Runs the action on the main thread after what it does now, as an answer from the system comes later.
+        internal static void Later(Action action)
+        {
+            if (queue is BlockingCollection<Action> q) Add(q, action);
+            else Run(action);
         }
 
         // What is posted while the app stops is dropped, as Android drops it with the process.
@@ -126,7 +133,11 @@ namespace Android.App
                     && (f.DataHost == null || intent.Data.Host == f.DataHost) && (f.DataPathPrefix == null || (intent.Data.Path ?? "").StartsWith(f.DataPathPrefix)))));
         }
 
-        internal static bool StartActivity(Activity from, Intent intent, int requestCode)
+        // Starts an activity; its result (if one is asked for) goes to the callback when it finishes, as Android hands it to
+        // the activity, fragment or library that started it for a result.
+        public static bool StartActivityForResult(Intent intent, Action<Result, Intent> result) => StartActivity(intent, result);
+
+        internal static bool StartActivity(Intent intent, Action<Result, Intent> resultTo)
         {
             if (queue == null || Resolve(intent, typeof(Activity)) is not Type type) return false;
             Post(() =>
@@ -144,8 +155,7 @@ namespace Android.App
                 }
                 var activity = (Activity)Activator.CreateInstance(type, true);
                 activity.Intent = intent;
-                activity.ResultTo = requestCode >= 0 ? from : null;
-                activity.RequestCode = requestCode;
+                activity.ResultTo = resultTo;
                 var below = Top;
                 below?.PerformPause();
                 lock (stack) stack.Add(activity);
@@ -166,8 +176,7 @@ namespace Android.App
                 bool wasTop = Top == activity;
                 activity.PerformDestroy();
                 Report($"{activity.GetType().Name} finished");
-                if (activity.ResultTo is Activity to)
-                    to.PerformResult(activity.RequestCode, activity.ResultCode, activity.ResultData);
+                activity.ResultTo?.Invoke(activity.ResultCode, activity.ResultData);
                 if (wasTop) Top?.PerformRestart();
             });
         }
@@ -234,8 +243,7 @@ namespace Android.App
 
     public partial class Activity
     {
-        internal Activity ResultTo { get; set; }
-        internal int RequestCode { get; set; }
+        internal Action<Result, Intent> ResultTo { get; set; }
         public Result ResultCode { get; private set; } = Result.Canceled;
         public Intent ResultData { get; private set; }
         public bool Resumed { get; private set; }

@@ -174,7 +174,7 @@ namespace Android.App
         public FragmentManager FragmentManager => fragmentManager ??= new FragmentManager(this);
         public void SetTaskDescription(ActivityManager.TaskDescription taskDescription) => TaskDescription = taskDescription;
         protected virtual void OnPostCreate(Bundle savedInstanceState) { }
-        public virtual void StartActivityForResult(Intent intent, int requestCode) { lock (Started) Started.Add(intent); Host.StartActivity(this, intent, requestCode); }
+        public virtual void StartActivityForResult(Intent intent, int requestCode) { lock (Started) Started.Add(intent); Host.StartActivity(intent, requestCode < 0 ? null : (result, data) => PerformResult(requestCode, result, data)); }
         public void StartActivityForResult(Type activityType, int requestCode) => StartActivityForResult(new Intent(this, activityType), requestCode);
     }
 

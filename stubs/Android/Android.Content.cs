@@ -42,7 +42,7 @@ namespace Android.Content
         public virtual ContentResolver ContentResolver { get; } = new ContentResolver();
         public virtual Android.Content.PM.PackageManager PackageManager { get; } = new Android.Content.PM.PackageManager();
 
-        public virtual void StartActivity(Intent intent) { lock (Started) Started.Add(intent); Android.App.Host.StartActivity(this as Android.App.Activity, intent, -1); }
+        public virtual void StartActivity(Intent intent) { lock (Started) Started.Add(intent); Android.App.Host.StartActivity(intent, null); }
         public virtual ComponentName StartService(Intent service) { lock (Started) Started.Add(service); Android.App.Host.StartService(service); return new ComponentName(this, service.Component?.ClassName); }
         public virtual Intent RegisterReceiver(BroadcastReceiver receiver, IntentFilter filter) => null;
         public virtual void UnregisterReceiver(BroadcastReceiver receiver) { }
@@ -141,6 +141,7 @@ namespace Android.Content
         public Item GetItemAt(int index) => items[index];
         public static ClipData NewPlainText(string label, string text) { var c = new ClipData { Label = label }; c.items.Add(new Item(text)); return c; }
         public static ClipData NewRawUri(string label, Android.Net.Uri uri) { var c = new ClipData { Label = label }; c.items.Add(new Item(uri)); return c; }
+        public void AddItem(Item item) => items.Add(item);
 
         public class Item : Java.Lang.Object
         {
@@ -296,9 +297,11 @@ namespace Android.Content
                 return Android.Net.Uri.Parse(url + "/" + Inserted.Count);
             }
         }
-        // MIME types of content URIs, as the host registers them.
+        // MIME types of content URIs, as the host registers them; a document that the system's pickers hand out is a file,
+        // of the type its extension names.
         public Dictionary<string, string> Types { get; } = new Dictionary<string, string>();
-        public string GetType(Android.Net.Uri url) => url != null && Types.TryGetValue(url.ToString(), out var t) ? t : null;
+        public string GetType(Android.Net.Uri url) => url == null ? null : Types.TryGetValue(url.ToString(), out var t) ? t
+            : url.Host == Android.App.SystemActivity.Documents ? Android.Webkit.MimeTypeMap.Singleton.GetMimeTypeFromExtension(Android.Webkit.MimeTypeMap.GetFileExtensionFromUrl(url.Path)) : null;
         public Android.Database.ICursor Query(Android.Net.Uri uri, string[] projection, string selection, string[] selectionArgs, string sortOrder) => null;
         public System.IO.Stream OpenInputStream(Android.Net.Uri uri) => System.IO.File.OpenRead(uri.Path);
         public System.IO.Stream OpenOutputStream(Android.Net.Uri uri) => System.IO.File.Create(uri.Path);

@@ -63,9 +63,11 @@ namespace Android.Media
 
     public enum Mode { Current = -1, Normal = 0, Ringtone = 1, InCall = 2, InCommunication = 3 }
 
-    // A player holds its source, position and whether it plays; no sound is decoded here.
+    // A player holds its source, position and whether it plays; no sound is decoded here. Started, it completes (on the
+    // main thread) after its length, which only an MPEG-4 file's header gives, unless it loops.
     public class MediaPlayer : Java.Lang.Object
     {
+        int plays;
         public string DataSource { get; private set; }
         public bool IsPlaying { get; private set; }
         public bool Looping { get; set; }
@@ -74,11 +76,17 @@ namespace Android.Media
         public AudioAttributes Attributes { get; private set; }
         public event EventHandler Completion;
         public static MediaPlayer Create(Android.Content.Context context, Android.Net.Uri uri) => new MediaPlayer { DataSource = uri?.ToString() };
-        public void SetDataSource(string path) => DataSource = path;
+        public void SetDataSource(string path) { DataSource = path; Duration = (int)(Mpeg4.Duration(path) ?? 0); }
         public void SetDataSource(Android.Content.Context context, Android.Net.Uri uri) => DataSource = uri?.ToString();
         public void SetAudioAttributes(AudioAttributes attributes) => Attributes = attributes;
         public void Prepare() { }
-        public void Start() => IsPlaying = true;
+        public void Start()
+        {
+            IsPlaying = true;
+            int play = ++plays;
+            if (!Looping)
+                System.Threading.Tasks.Task.Delay(Math.Max(0, Duration - CurrentPosition)).ContinueWith(_ => Android.App.Host.Post(() => { if (IsPlaying && play == plays) Complete(); }));
+        }
         public void Pause() => IsPlaying = false;
         public void Stop() { IsPlaying = false; CurrentPosition = 0; }
         public void SeekTo(int msec) => CurrentPosition = msec;
@@ -147,11 +155,54 @@ namespace Android.Media
         public int GetAttributeInt(string tag, int defaultValue) => defaultValue;
     }
 
-    // No media is parsed here: no metadata is found.
+    // Reads the length (ms) from an MPEG-4 file's header; no other media is parsed here.
     public class MediaMetadataRetriever : Java.Lang.Object
     {
-        public void SetDataSource(string path) { }
-        public string ExtractMetadata(MetadataKey keyCode) => null;
+        string path;
+        public void SetDataSource(string path) => this.path = path;
+        public string ExtractMetadata(MetadataKey keyCode) => keyCode == MetadataKey.Duration ? Mpeg4.Duration(path)?.ToString() : null;
+    }
+
+    // An MPEG-4 file with its header only (ftyp, then moov with the movie header mvhd: time scale and length) and no
+    // samples: the recorder's silent sound and the camera's blank video.
+    internal static class Mpeg4
+    {
+        internal static void Write(string path, long milliseconds)
+        {
+            using var file = new System.IO.BinaryWriter(System.IO.File.Create(path));
+            void Box(string type, int size) { file.Write(System.Buffers.Binary.BinaryPrimitives.ReverseEndianness(size)); file.Write(System.Text.Encoding.ASCII.GetBytes(type)); }
+            void Int(uint value) => file.Write(System.Buffers.Binary.BinaryPrimitives.ReverseEndianness(value));
+            Box("ftyp", 24);
+            file.Write(System.Text.Encoding.ASCII.GetBytes("isom"));
+            Int(0x200);
+            file.Write(System.Text.Encoding.ASCII.GetBytes("isommp41"));
+            Box("moov", 116);
+            Box("mvhd", 108);
+            foreach (var value in new uint[] { 0, 0, 0, 1000, (uint)milliseconds, 0x10000 }) Int(value);
+            file.Write(new byte[] { 1, 0 });
+            file.Write(new byte[10]);
+            foreach (var value in new uint[] { 0x10000, 0, 0, 0, 0x10000, 0, 0, 0, 0x40000000 }) Int(value);
+            file.Write(new byte[24]);
+            Int(1);
+        }
+
+        // The length in ms from the movie header, or null for a file that is not MPEG-4.
+        internal static long? Duration(string path)
+        {
+            if (!System.IO.File.Exists(path)) return null;
+            var bytes = System.IO.File.ReadAllBytes(path);
+            uint At(int i) => System.Buffers.Binary.BinaryPrimitives.ReadUInt32BigEndian(bytes.AsSpan(i));
+            for (int box = 0; box + 8 <= bytes.Length && At(box) >= 8;)
+            {
+                var type = System.Text.Encoding.ASCII.GetString(bytes, box + 4, 4);
+                if (type == "moov") { box += 8; continue; }
+                if (type == "mvhd" && box + 40 <= bytes.Length)
+                    return bytes[box + 8] == 1 ? (long)(System.Buffers.Binary.BinaryPrimitives.ReadUInt64BigEndian(bytes.AsSpan(box + 32)) * 1000 / At(box + 28))
+                        : At(box + 24) * 1000L / At(box + 20);
+                box += (int)At(box);
+            }
+            return null;
+        }
     }
 
     public enum MetadataKey { Duration = 9 }
@@ -171,9 +222,12 @@ namespace Android.Media
     public enum OutputFormat { Default = 0, Mpeg4 = 2 }
     public enum AudioEncoder { Default = 0, Aac = 3 }
 
-    // A recorder holds its settings and whether it records; no sound is taken here.
+    // A recorder holds its settings and whether it records; no sound is taken here: stopped, it leaves a silent MPEG-4 file
+    // of the recorded length at its output.
     public class MediaRecorder : Java.Lang.Object
     {
+        string output;
+        DateTime started;
         public AudioSource Source { get; private set; }
         public OutputFormat Format { get; private set; }
         public AudioEncoder Encoder { get; private set; }
@@ -183,10 +237,14 @@ namespace Android.Media
         public bool Recording { get; private set; }
         public MediaRecorder() { }
         public MediaRecorder(Android.Content.Context context) { }
-        public void SetOutputFile(string path) { }
+        public void SetOutputFile(string path) => output = path;
         public void Prepare() { }
-        public void Start() => Recording = true;
-        public void Stop() => Recording = false;
+        public void Start() { Recording = true; started = DateTime.UtcNow; }
+        public void Stop()
+        {
+            if (Recording) Mpeg4.Write(output, (long)(DateTime.UtcNow - started).TotalMilliseconds);
+            Recording = false;
+        }
         public void Reset() => Recording = false;
         public void Release() => Recording = false;
     }

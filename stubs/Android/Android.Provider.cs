@@ -30,6 +30,11 @@ namespace Android.Provider
 
     public static class MediaStore
     {
+        public const string ActionImageCapture = "android.media.action.IMAGE_CAPTURE";
+        public const string ActionVideoCapture = "android.media.action.VIDEO_CAPTURE";
+        public const string ActionPickImages = "android.provider.action.PICK_IMAGES";
+        public const string ExtraOutput = "output";
+        public const string ExtraPickImagesMax = "android.provider.extra.PICK_IMAGES_MAX";
         public static class Images
         {
             public static class Media

@@ -95,6 +95,15 @@ namespace Android.Runtime
         public static IntPtr ToLocalJniHandle(IList<T> items) => IntPtr.Zero;
     }
 
+    // A Java list peer (java.util.ArrayList) of Java objects, as a Java method's list result comes.
+    public class JavaList : Java.Lang.Object, System.Collections.IEnumerable
+    {
+        readonly List<Java.Lang.Object> items = new List<Java.Lang.Object>();
+        public int Count => items.Count;
+        public int Add(Java.Lang.Object item) { items.Add(item); return items.Count - 1; }
+        public System.Collections.IEnumerator GetEnumerator() => items.GetEnumerator();
+    }
+
     // A Java map peer; here a plain managed dictionary.
     public class JavaDictionary<K, V> : Dictionary<K, V>
     {

@@ -123,22 +123,13 @@ namespace Android.Views
                 foreach (var child in e.Elements())
                 {
                     var v = Build(context, child);
-                    v.LayoutParameters = Params(group.GetType(), Size((string)child.Attribute(android + "layout_width")), Size((string)child.Attribute(android + "layout_height")));
+                    v.LayoutParameters = new ViewGroup.LayoutParams(Size((string)child.Attribute(android + "layout_width")), Size((string)child.Attribute(android + "layout_height")));
                     group.AddView(v);
                 }
             return view;
         }
 
         static int Size(string value) => value == "match_parent" || value == "fill_parent" ? ViewGroup.LayoutParams.MatchParent : ViewGroup.LayoutParams.WrapContent;
-
-        // The parent's own LayoutParams class, as Android's generateLayoutParams gives it.
-        static ViewGroup.LayoutParams Params(Type parent, int width, int height)
-        {
-            for (var t = parent; t != null; t = t.BaseType)
-                if (t.GetNestedType("LayoutParams")?.GetConstructor(new[] { typeof(int), typeof(int) }) is ConstructorInfo c)
-                    return (ViewGroup.LayoutParams)c.Invoke(new object[] { width, height });
-            return new ViewGroup.LayoutParams(width, height);
-        }
 
         // Short names are platform widgets; full names (androidx.*, com.google.android.material.*, the app's own views) match
         // the C# type of the same name, case aside.

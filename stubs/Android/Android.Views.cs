@@ -68,6 +68,14 @@ namespace Android.Views
 
         public event EventHandler<TouchEventArgs> Touch;
 
+        // A touch goes to the touch listeners; one they leave unhandled ends, when released, in a click.
+        public virtual bool DispatchTouchEvent(MotionEvent e)
+        {
+            var args = new TouchEventArgs(true, e);
+            Touch?.Invoke(this, args);
+            return Touch != null && args.Handled || e.ActionMasked == MotionEventActions.Up && PerformClick();
+        }
+
         public class TouchEventArgs : EventArgs
         {
             public TouchEventArgs(bool handled, MotionEvent e) { Handled = handled; Event = e; }
@@ -304,8 +312,21 @@ namespace Android.Views
 
         public int ChildCount => children.Count;
         public View GetChildAt(int index) => index >= 0 && index < children.Count ? children[index] : null;
-        public virtual void AddView(View child) { children.Add(child); child.Parent = this; }
-        public void AddView(View child, int index) { if (index < 0 || index > children.Count) index = children.Count; children.Insert(index, child); child.Parent = this; }
+        public virtual void AddView(View child) => AddView(child, -1);
+        public void AddView(View child, int index) { if (index < 0 || index > children.Count) index = children.Count; children.Insert(index, child); child.Parent = this; child.LayoutParameters = Fit(child.LayoutParameters); }
+        // The child's LayoutParams in this group's own kind, as Android's generateLayoutParams makes them when they don't fit.
+        LayoutParams Fit(LayoutParams p)
+        {
+            for (var t = GetType(); t != null; t = t.BaseType)
+                if (t.GetNestedType("LayoutParams")?.GetConstructor(new[] { typeof(int), typeof(int) }) is System.Reflection.ConstructorInfo c)
+                {
+                    if (c.DeclaringType.IsInstanceOfType(p)) return p;
+                    var fit = (LayoutParams)c.Invoke(new object[] { p.Width, p.Height });
+                    if (p is MarginLayoutParams m && fit is MarginLayoutParams f) f.SetMargins(m.LeftMargin, m.TopMargin, m.RightMargin, m.BottomMargin);
+                    return fit;
+                }
+            return p;
+        }
         public void AddView(View child, LayoutParams @params) { child.LayoutParameters = @params; AddView(child); }
         public void AddView(View child, int width, int height) => AddView(child, new LayoutParams(width, height));
         public void AddView(View child, int index, LayoutParams @params) { child.LayoutParameters = @params; AddView(child, index); }

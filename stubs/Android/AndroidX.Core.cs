@@ -29,9 +29,24 @@ namespace AndroidX.Core.App
 {
     public class ActivityCompat : AndroidX.Core.Content.ContextCompat
     {
-        // Permission requests made, in order, for the host to answer through OnRequestPermissionsResult.
+        // Permission requests made, in order. The user answers each after the request (a test may have the user refuse some):
+        // the granted ones are the app's from then on, and the answer goes to the requester with its request code.
         public static List<string[]> Requested { get; } = new List<string[]>();
-        public static void RequestPermissions(Android.App.Activity activity, string[] permissions, int requestCode) { lock (Requested) Requested.Add(permissions); }
+        public static HashSet<string> Refused { get; } = new HashSet<string>();
+        public static void RequestPermissions(Android.App.Activity activity, string[] permissions, int requestCode)
+            => Ask(permissions, granted => activity.OnRequestPermissionsResult(requestCode, permissions, granted));
+
+        internal static void Ask(string[] permissions, System.Action<Android.Content.PM.Permission[]> answer)
+        {
+            lock (Requested) Requested.Add(permissions);
+            Host.Later(() =>
+            {
+                var granted = System.Array.ConvertAll(permissions, p => Refused.Contains(p) ? Android.Content.PM.Permission.Denied : Android.Content.PM.Permission.Granted);
+                for (int i = 0; i < permissions.Length; i++)
+                    if (granted[i] == Android.Content.PM.Permission.Granted) Granted.Add(permissions[i]);
+                answer(granted);
+            });
+        }
         public static bool ShouldShowRequestPermissionRationale(Android.App.Activity activity, string permission) => false;
     }
 

@@ -7,7 +7,7 @@ namespace AndroidX.Activity
     public class ComponentActivity : Android.App.Activity
     {
         public OnBackPressedDispatcher OnBackPressedDispatcher { get; } = new OnBackPressedDispatcher();
-        public Result.ActivityResultLauncher RegisterForActivityResult(Result.Contract.ActivityResultContract contract, Result.IActivityResultCallback callback) => new Result.ActivityResultLauncher(contract, callback);
+        public Result.ActivityResultLauncher RegisterForActivityResult(Result.Contract.ActivityResultContract contract, Result.IActivityResultCallback callback) => new Result.ActivityResultLauncher(this, contract, callback);
         public ComponentActivity() { }
         protected ComponentActivity(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
     }
@@ -49,8 +49,13 @@ namespace AndroidX.Fragment.App
         public bool HasOptionsMenu { get; set; }
         public Android.Content.Res.Resources Resources => Activity?.Resources;
         public void StartActivity(Android.Content.Intent intent) => Activity.StartActivity(intent);
-        public void StartActivityForResult(Android.Content.Intent intent, int requestCode) => Activity.StartActivityForResult(intent, requestCode);
-        public void RequestPermissions(string[] permissions, int requestCode) => AndroidX.Core.App.ActivityCompat.RequestPermissions(Activity, permissions, requestCode);
+        // A result or a permission's answer comes back to the fragment that asked.
+        public void StartActivityForResult(Android.Content.Intent intent, int requestCode)
+        {
+            lock (Android.Content.Context.Started) Android.Content.Context.Started.Add(intent);
+            Android.App.Host.StartActivityForResult(intent, (result, data) => OnActivityResult(requestCode, (int)result, data));
+        }
+        public void RequestPermissions(string[] permissions, int requestCode) => AndroidX.Core.App.ActivityCompat.Ask(permissions, granted => OnRequestPermissionsResult(requestCode, permissions, granted));
         public virtual void OnCreate(Android.OS.Bundle savedInstanceState) { }
         public virtual Android.Views.View OnCreateView(Android.Views.LayoutInflater inflater, Android.Views.ViewGroup container, Android.OS.Bundle savedInstanceState) => null;
         public virtual void OnViewStateRestored(Android.OS.Bundle savedInstanceState) { }
@@ -237,13 +242,15 @@ namespace AndroidX.Activity.Result
         void OnActivityResult(Java.Lang.Object result);
     }
 
-    // Launching hands the input to the contract's intent and starts it for a result.
+    // Launching hands the input to the contract's intent and starts it for a result, which the contract reads for the callback.
     public class ActivityResultLauncher : Java.Lang.Object
     {
-        internal ActivityResultLauncher(Contract.ActivityResultContract contract, IActivityResultCallback callback) { Contract = contract; Callback = callback; }
+        readonly Android.Content.Context context;
+        internal ActivityResultLauncher(Android.Content.Context context, Contract.ActivityResultContract contract, IActivityResultCallback callback) { this.context = context; Contract = contract; Callback = callback; }
         public Contract.ActivityResultContract Contract { get; }
         public IActivityResultCallback Callback { get; }
-        public void Launch(Java.Lang.Object input) { }
+        public void Launch(Java.Lang.Object input) =>
+            Android.App.Host.StartActivityForResult(Contract.CreateIntent(context, input), (result, data) => Callback.OnActivityResult(Contract.ParseResult((int)result, data)));
     }
 
     public sealed class PickVisualMediaRequest : Java.Lang.Object
@@ -261,11 +268,16 @@ namespace AndroidX.Activity.Result
 
 namespace AndroidX.Activity.Result.Contract
 {
-    public abstract class ActivityResultContract : Java.Lang.Object { }
+    public abstract class ActivityResultContract : Java.Lang.Object
+    {
+        public abstract Android.Content.Intent CreateIntent(Android.Content.Context context, Java.Lang.Object input);
+        public abstract Java.Lang.Object ParseResult(int resultCode, Android.Content.Intent intent);
+    }
 
     public sealed class ActivityResultContracts : Java.Lang.Object
     {
-        public class PickVisualMedia : ActivityResultContract
+        // Only its media types are used here.
+        public class PickVisualMedia : Java.Lang.Object
         {
             public interface IVisualMediaType : Android.Runtime.IJavaObject { }
 
@@ -280,9 +292,22 @@ namespace AndroidX.Activity.Result.Contract
             }
         }
 
+        // The system's photo picker, for pictures or videos, up to maxItems; it gives the list of the items' URIs (empty when left).
         public class PickMultipleVisualMedia : ActivityResultContract
         {
-            public PickMultipleVisualMedia(int maxItems) { }
+            readonly int maxItems;
+            public PickMultipleVisualMedia(int maxItems) { this.maxItems = maxItems; }
+            public override Android.Content.Intent CreateIntent(Android.Content.Context context, Java.Lang.Object input)
+                => new Android.Content.Intent(Android.Provider.MediaStore.ActionPickImages).SetType(((PickVisualMediaRequest)input).MediaType is PickVisualMedia.VideoOnly ? "video/*" : "image/*")
+                    .PutExtra(Android.Provider.MediaStore.ExtraPickImagesMax, maxItems);
+            public override Java.Lang.Object ParseResult(int resultCode, Android.Content.Intent intent)
+            {
+                var uris = new Android.Runtime.JavaList();
+                if (resultCode == (int)Android.App.Result.Ok && intent?.ClipData is Android.Content.ClipData clip)
+                    for (int i = 0; i < clip.ItemCount; i++) uris.Add(clip.GetItemAt(i).Uri);
+                else if (resultCode == (int)Android.App.Result.Ok && intent?.Data != null) uris.Add(intent.Data);
+                return uris;
+            }
         }
     }
 }

@@ -80,7 +80,7 @@ namespace AndroidX.RecyclerView.Widget
         public int GetChildAdapterPosition(View child) => holders.Find(h => h.ItemView == child)?.AdapterPosition ?? NoPosition;
 
         // A touch goes to the item touch listeners first, as Android's dispatch does; the one that intercepts it gets it.
-        public bool DispatchTouchEvent(MotionEvent e)
+        public override bool DispatchTouchEvent(MotionEvent e)
         {
             foreach (var l in touchListeners.ToArray())
                 if (l.OnInterceptTouchEvent(this, e)) { l.OnTouchEvent(this, e); return true; }

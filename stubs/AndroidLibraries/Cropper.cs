@@ -1,4 +1,4 @@
-// Stand-in for the image cropper (TheArtOfDev.Edmodo.Cropper): starting a request starts the crop activity.
+// Stand-in for the image cropper (TheArtOfDev.Edmodo.Cropper): starting a request starts its crop screen.
 using Android.App;
 
 namespace TheArtOfDev.Edmodo.Cropper
@@ -6,7 +6,7 @@ namespace TheArtOfDev.Edmodo.Cropper
     public static class CropImage
     {
         public const int CropImageActivityRequestCode = 203;
-        const string ExtraResult = "CROP_IMAGE_EXTRA_RESULT";
+        internal const string ExtraResult = "CROP_IMAGE_EXTRA_RESULT";
 
         // The cropped image comes back in the result intent as a URI.
         public static ActivityResult GetActivityResult(Android.Content.Intent data)
@@ -31,7 +31,20 @@ namespace TheArtOfDev.Edmodo.Cropper
             public ActivityBuilder SetGuidelines(CropImageView.Guidelines guidelines) => this;
             public ActivityBuilder SetActivityTitle(string title) { Title = title; return this; }
             public ActivityBuilder SetInitialCropWindowPaddingRatio(float ratio) => this;
-            public void Start(Activity activity) => activity.StartActivityForResult(new Android.Content.Intent("crop").SetData(Uri), 203);
+            public void Start(Activity activity) => activity.StartActivityForResult(new Android.Content.Intent(activity, typeof(CropImageActivity)).SetData(Uri), CropImageActivityRequestCode);
+        }
+    }
+
+    // The crop screen shows the picture (the intent's data) until a user crops it or leaves. No pixels are cut here: the
+    // cropped picture is the whole one, in a file of its own in the cache, whose URI goes back.
+    public class CropImageActivity : Activity
+    {
+        public void Crop()
+        {
+            var cropped = System.IO.Path.Combine(CacheDir.AbsolutePath, "cropped" + System.Guid.NewGuid().ToString("N") + System.IO.Path.GetExtension(Intent.Data.Path));
+            System.IO.File.Copy(Intent.Data.Path, cropped);
+            SetResult(Result.Ok, new Android.Content.Intent().PutExtra(CropImage.ExtraResult, Android.Net.Uri.FromFile(new Java.IO.File(cropped)).ToString()));
+            Finish();
         }
     }
 

@@ -1,8 +1,12 @@
 // Stand-in for Xamarin.Essentials' Android API (the served package's netstandard build has none of it):
-// plain values that the host or a test sets, and pickers that pick nothing.
+// plain values that the host or a test sets; the pickers and the camera start the system's screens through the host.
 using System;
 using System.Collections.Generic;
+using System.Linq;
 using System.Threading.Tasks;
+using Android.App;
+using Android.Content;
+using Android.Provider;
 
 namespace Xamarin.Essentials
 {
@@ -166,8 +170,10 @@ namespace Xamarin.Essentials
 
     public class FilePickerFileType
     {
-        public static FilePickerFileType Images { get; } = new FilePickerFileType();
-        public static FilePickerFileType Videos { get; } = new FilePickerFileType();
+        FilePickerFileType(string mimeType) { MimeType = mimeType; }
+        internal string MimeType { get; }
+        public static FilePickerFileType Images { get; } = new FilePickerFileType("image/*");
+        public static FilePickerFileType Videos { get; } = new FilePickerFileType("video/*");
     }
 
     public class PickOptions
@@ -175,19 +181,40 @@ namespace Xamarin.Essentials
         public FilePickerFileType FileTypes { get; set; }
     }
 
-    // No file browser here: nothing is picked.
+    // The system's document picker, behind a chooser: the documents picked (by their content URI), or null when the user leaves it.
     public static class FilePicker
     {
-        public static Task<FileResult> PickAsync(PickOptions options = null) => Task.FromResult<FileResult>(null);
-        public static Task<IEnumerable<FileResult>> PickMultipleAsync(PickOptions options = null) => Task.FromResult<IEnumerable<FileResult>>(null);
+        public static async Task<FileResult> PickAsync(PickOptions options = null) => (await Pick(options?.FileTypes?.MimeType ?? "*/*", false))?.FirstOrDefault();
+        public static Task<IEnumerable<FileResult>> PickMultipleAsync(PickOptions options = null) => Pick(options?.FileTypes?.MimeType ?? "*/*", true);
+
+        internal static Task<IEnumerable<FileResult>> Pick(string mimeType, bool multiple)
+        {
+            var picked = new TaskCompletionSource<IEnumerable<FileResult>>();
+            var intent = new Intent(Intent.ActionGetContent).SetType(mimeType).AddCategory(Intent.CategoryOpenable).PutExtra(Intent.ExtraAllowMultiple, multiple);
+            if (!Host.StartActivityForResult(Intent.CreateChooser(intent, null), (result, data) => picked.SetResult(result != Result.Ok ? null
+                : data.ClipData == null ? new[] { new FileResult(data.Data.ToString()) } : Enumerable.Range(0, data.ClipData.ItemCount).Select(i => new FileResult(data.ClipData.GetItemAt(i).Uri.ToString())).ToArray())))
+                picked.SetResult(null);
+            return picked.Task;
+        }
     }
 
-    // No camera or gallery here: nothing is captured or picked.
+    // The device's camera app (the system's camera screen) writes the picture or video to a file in the cache; the
+    // gallery is the document picker for pictures. Null when the user leaves.
     public static class MediaPicker
     {
-        public static bool IsCaptureSupported => false;
-        public static Task<FileResult> CapturePhotoAsync() => Task.FromResult<FileResult>(null);
-        public static Task<FileResult> CaptureVideoAsync() => Task.FromResult<FileResult>(null);
-        public static Task<FileResult> PickPhotoAsync() => Task.FromResult<FileResult>(null);
+        public static bool IsCaptureSupported => true;
+        public static Task<FileResult> CapturePhotoAsync() => Capture(MediaStore.ActionImageCapture, ".png");
+        public static Task<FileResult> CaptureVideoAsync() => Capture(MediaStore.ActionVideoCapture, ".mp4");
+        public static async Task<FileResult> PickPhotoAsync() => (await FilePicker.Pick("image/*", false))?.FirstOrDefault();
+
+        static Task<FileResult> Capture(string action, string extension)
+        {
+            var path = System.IO.Path.Combine(FileSystem.CacheDirectory, Guid.NewGuid().ToString("N") + extension);
+            var taken = new TaskCompletionSource<FileResult>();
+            var intent = new Intent(action).PutExtra(MediaStore.ExtraOutput, Android.Net.Uri.FromFile(new Java.IO.File(path)));
+            if (!Host.StartActivityForResult(intent, (result, data) => taken.SetResult(result == Result.Ok ? new FileResult(path) : null)))
+                taken.SetResult(null);
+            return taken.Task;
+        }
     }
 }

@@ -969,9 +969,18 @@ namespace Torrobex.UI
 		{
 		}
 
-		public void OnActivityResult(Java.Lang.Object p0)
+		public async void OnActivityResult(Java.Lang.Object p0)
 		{
-
+			if (p0 is JavaList picked)
+			{
+				bool refresh = false;
+				int oldImageCount = convHelper.MediasToSend.Count;
+				foreach (Uri uri in picked)
+				{
+					refresh = await mediaQueue.AddUriToMedias(uri, string.Empty, ifUIHelper.GetMediaType(ContentResolver.GetType(uri)), false, refresh, false);
+				}
+				UpdateGallery(refresh, convHelper.MediasToSend.Count > oldImageCount);
+			}
 		}
 
 		private async void CreateOptionsMenu(IMenu menu)
