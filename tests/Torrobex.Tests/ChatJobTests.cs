@@ -18,6 +18,7 @@ using AndroidX.ViewPager.Widget;
 using Torrobex.Auth;
 using Torrobex.Communication;
 using Torrobex.Data;
+using Torrobex.Resources.Strings;
 using Torrobex.Shared;
 using Torrobex.UI;
 using Xunit;
@@ -119,6 +120,92 @@ namespace Torrobex.Tests
 
             Assert.True(AppStart.Until(() => Stored(ben, ann).Select(m => ConversationHelper.GetMessage(m.Message).Text).SequenceEqual(new[] { "hello" })));
             Assert.Empty(Host.Errors);
+        }
+
+        // A picture, an audio file and a file that the user picks from the system's pickers, and the camera's video and
+        // photo (through the crop screen), sent from the attachment menu.
+        [Theory]
+        [InlineData(MessageType.Picture, "beach.png", nameof(MenuResources.Gallery), nameof(MenuResources.Images))]
+        [InlineData(MessageType.Audio, "song.mp3", nameof(MenuResources.Gallery), nameof(MenuResources.Audio))]
+        [InlineData(MessageType.File, "notes.pdf", nameof(MenuResources.File))]
+        [InlineData(MessageType.Video, null, nameof(MenuResources.RecordVideo))]
+        [InlineData(MessageType.Picture, null, nameof(MenuResources.RecordPicture))]
+        public void MediaSentFromTheAttachmentMenuArriveAtTheFriend(MessageType type, string file, params string[] menu)
+        {
+            var (ann, ben) = AppStart.TwoFriends();
+            var chat = OpenChat(ben);
+            string made = file == null ? null : System.IO.Path.Combine(System.IO.Directory.CreateTempSubdirectory().FullName, file);
+            if (made != null) System.IO.File.WriteAllBytes(made, new byte[] { 1, 2, 3 });
+
+            AppStart.Click(Resource.Id.btn_attachment);
+            foreach (var item in menu)
+                ScreenJobTests.ChooseInSheet((string)typeof(MenuResources).GetProperty(item).GetValue(null));
+            var picker = Host.WaitFor<SystemActivity>();
+            Assert.NotNull(picker);
+            Host.Post(() => picker.Answer(made == null ? new string[0] : new[] { made }));
+            if (file == null && type == MessageType.Picture)
+            {
+                var crop = Host.WaitFor<TheArtOfDev.Edmodo.Cropper.CropImageActivity>();
+                Host.Post(() => crop.Crop());
+            }
+            Assert.True(AppStart.Until(() => Host.Top == chat && Queued(chat) > 0));
+            AppStart.Click(Resource.Id.btn_send);
+
+            DetailChat received = null;
+            Assert.True(AppStart.Until(() => (received = Stored(ben, ann).FirstOrDefault()) != null));
+            // The file came with it: the camera's, or the picked one with its name and bytes.
+            var media = JsonConvert.DeserializeObject<MediaItem>(received.Message);
+            string arrived = System.IO.Path.Combine(ConversationHelper.GetConversationFolder(false), media.Filename);
+            Assert.Equal((type, file ?? media.Original), (received.Type, media.Original));
+            Assert.True(AppStart.Until(() => System.IO.File.Exists(arrived)));
+            if (made != null) Assert.Equal(System.IO.File.ReadAllBytes(made), System.IO.File.ReadAllBytes(arrived));
+            Assert.Empty(Host.Errors);
+        }
+
+        // The tiles of the chat's gallery of media to send (with the tile that adds more).
+        private static int Queued(ChatActivity chat) => (chat.FindViewById<GridView>(Resource.Id.galeria).Adapter as BaseAdapter)?.Count ?? 0;
+
+        // A finger on the view, or lifted from it.
+        private static void Touch(View view, MotionEventActions action) => Host.Post(() => view.DispatchTouchEvent(MotionEvent.Obtain(0, 0, action, 0, 0, 0)));
+
+        [Fact]
+        public void RecordedAudioMessageArrivesAndItsRowShowsInBothChats()
+        {
+            var (ann, ben) = AppStart.TwoFriends();
+            var chat = OpenChat(ben);
+            var send = chat.FindViewById(Resource.Id.btn_send);
+            // The first press asks for the microphone; held again, the button records until it is released.
+            Touch(send, MotionEventActions.Down);
+            Touch(send, MotionEventActions.Up);
+            Assert.True(AppStart.Until(() => AndroidX.Core.Content.ContextCompat.Granted.Contains(Android.Manifest.Permission.RecordAudio)));
+            Touch(send, MotionEventActions.Down);
+            Assert.True(AppStart.Until(() => chat.FindViewById<TextView>(Resource.Id.text_recording_time).Text != ""));
+            System.Threading.Thread.Sleep(1500);
+            Touch(send, MotionEventActions.Up);
+            Assert.True(AppStart.Until(() => Queued(chat) > 0));
+            AppStart.Click(Resource.Id.btn_send);
+
+            DetailChat received = null;
+            Assert.True(AppStart.Until(() => (received = Stored(ben, ann).FirstOrDefault(m => m.Type == MessageType.Audio)) != null));
+            var audio = JsonConvert.DeserializeObject<MediaItem>(received.Message);
+            Assert.True(audio.Recorded && audio.Length >= 1500, received.Message);
+            Assert.True(AppStart.Until(() => ShowsPlayer(chat)));
+
+            // Ben, the drawer's other account, opens his chat with Ann.
+            Host.Post(() => Host.Top.Finish());
+            var main = Host.WaitFor<MainActivity>();
+            Host.Post(() => main.ProfileChanged(AccountsDb.GetAccountProfile(ben)));
+            Assert.True(AppStart.Until(() => Globals.User?.Id == ben));
+            var benChat = OpenChat(ann);
+            Assert.True(AppStart.Until(() => ShowsPlayer(benChat)));
+            Assert.Empty(Host.Errors);
+        }
+
+        // A row of the chat's list holds an audio message's player.
+        private static bool ShowsPlayer(ChatActivity chat)
+        {
+            var list = chat.FindViewById<RecyclerView>(Resource.Id.chat_recyclerview);
+            return Enumerable.Range(0, list.ChildCount).Select(list.GetChildAt).Any(r => r.FindViewById<LinearLayout>(Resource.Id.playerFileContainer)?.GetChildAt(0) is MicroPlayer);
         }
 
         private static void Send(string text)

@@ -230,7 +230,12 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => !SettingsDb.GetGlobalBoolValue(SettingsDb.SAVERECORDEDTOALBUM, true) && !saveRecorded.Checked));
             Back();
             var notifications = OpenSection<NotificationsFragment>("NotificationsFragment");
-            Assert.NotNull(notifications.FindPreference("MESSAGENOTIFICATIONSETTINGS"));
+            // A channel's row opens its page in the system's settings.
+            Tap(notifications.FindPreference("MESSAGENOTIFICATIONSETTINGS"));
+            var page = Host.WaitFor<SystemActivity>();
+            Assert.Equal(("android.settings.CHANNEL_NOTIFICATION_SETTINGS", Torrobex.Services.NotificationHelper.GetStandardChannelId(NotificationType.MESSAGE)),
+                (page?.Intent.Action, page.Intent.GetStringExtra("android.provider.extra.CHANNEL_ID")));
+            Host.Post(() => page.Finish());
             Back();
             var calls = OpenSection<CallsFragment>("CallsFragment");
             Assert.Equal("Bells", calls.FindPreference(SettingsDb.TONECALLRINGTONE).Summary);
@@ -256,6 +261,28 @@ namespace Torrobex.Tests
             Assert.Empty(Host.Errors);
         }
     
+        [Fact]
+        public void RingtonePickedInTheSystemsPickerIsStored()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Anna");
+            Host.Post(() => Host.WaitFor<MainActivity>().FindViewById<ViewPager>(Resource.Id.viewPager).CurrentItem = 3);
+            AppStart.Click(Resource.Id.ctSettings);
+            var tone = OpenSection<CallsFragment>("CallsFragment").FindPreference(SettingsDb.TONECALLRINGTONE);
+            string chimes = System.IO.Path.Combine(System.IO.Directory.CreateTempSubdirectory().FullName, "Chimes.ogg");
+            System.IO.File.WriteAllBytes(chimes, new byte[] { 1, 2, 3 });
+
+            Tap(tone);
+            var picker = Host.WaitFor<SystemActivity>();
+            Assert.Equal(Android.Media.RingtoneManager.ActionRingtonePicker, picker?.Request.Action);
+            Host.Post(() => picker.Answer(chimes));
+
+            Assert.True(AppStart.Until(() => Host.Top is SettingsActivity && tone.Summary == "Chimes.ogg"));
+            Assert.EndsWith(chimes, SettingsDb.GetGlobalStringValue(SettingsDb.TONECALLRINGTONE, string.Empty));
+            Assert.Empty(Host.Errors);
+        }
+
         [Fact]
         public async System.Threading.Tasks.Task FriendsLocationIsAskedAndShownOnTheMap()
         {

@@ -63,12 +63,12 @@ namespace Torrobex.Tests
         private static Task<DetailChat> Received(UserInfo to, string fromId, MessageType type) =>
             ServerTests.Until(async () => (await MessagesDb.GetChatMessages(new ShortProfile { Id = to.Id }, new ShortProfile { Id = fromId }, false, false)).FirstOrDefault(m => m.Type == type));
 
-        // The button of the last bottom sheet shown whose text is given.
-        private static void ChooseInSheet(string text)
+        // The button whose text is given, once the last bottom sheet shown holds it.
+        internal static void ChooseInSheet(string text)
         {
-            Assert.True(AppStart.Until(() => Dialog.Shown.OfType<BottomSheet>().LastOrDefault()?.IsShowing == true));
-            var main = Dialog.Shown.OfType<BottomSheet>().Last().FindViewById<ViewGroup>(Resource.Id.main);
-            var button = Enumerable.Range(0, main.ChildCount).Select(main.GetChildAt).OfType<AppCompatButton>().Single(b => b.Text == text);
+            AppCompatButton button = null;
+            Assert.True(AppStart.Until(() => Dialog.Shown.OfType<BottomSheet>().LastOrDefault() is { IsShowing: true } sheet && sheet.FindViewById<ViewGroup>(Resource.Id.main) is ViewGroup main
+                && (button = Enumerable.Range(0, main.ChildCount).Select(main.GetChildAt).OfType<AppCompatButton>().SingleOrDefault(b => b.Text == text)) != null));
             Host.Post(() => button.PerformClick());
         }
 
