@@ -134,6 +134,9 @@ namespace Torrobex.Tests
         {
             var (ann, ben) = AppStart.TwoFriends();
             var chat = OpenChat(ben);
+            // A greeting first connects their devices, which tell each other what media they take.
+            Send("look");
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 1));
             string made = file == null ? null : System.IO.Path.Combine(System.IO.Directory.CreateTempSubdirectory().FullName, file);
             if (made != null) System.IO.File.WriteAllBytes(made, new byte[] { 1, 2, 3 });
 
@@ -152,7 +155,7 @@ namespace Torrobex.Tests
             AppStart.Click(Resource.Id.btn_send);
 
             DetailChat received = null;
-            Assert.True(AppStart.Until(() => (received = Stored(ben, ann).FirstOrDefault()) != null));
+            Assert.True(AppStart.Until(() => (received = Stored(ben, ann).FirstOrDefault(m => m.Type != MessageType.Text)) != null));
             // The file came with it: the camera's, or the picked one with its name and bytes.
             var media = JsonConvert.DeserializeObject<MediaItem>(received.Message);
             string arrived = System.IO.Path.Combine(ConversationHelper.GetConversationFolder(false), media.Filename);
@@ -173,6 +176,8 @@ namespace Torrobex.Tests
         {
             var (ann, ben) = AppStart.TwoFriends();
             var chat = OpenChat(ben);
+            Send("listen");
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 1));
             var send = chat.FindViewById(Resource.Id.btn_send);
             // The first press asks for the microphone; held again, the button records until it is released.
             Touch(send, MotionEventActions.Down);
