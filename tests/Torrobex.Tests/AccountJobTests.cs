@@ -25,7 +25,7 @@ namespace Torrobex.Tests
 {
     /// <summary>
     /// The account jobs from the app's start: sign-in by mail, app lock, accounts, demo mode, search,
-    /// desktops, feedback and about.
+    /// desktops, feedback, about and the update check.
     /// </summary>
     [Collection("server")]
     public class AccountJobTests
@@ -253,6 +253,23 @@ namespace Torrobex.Tests
             // Back leaves it for the settings.
             Host.Post(() => Host.Top.OnBackPressed());
             Assert.NotNull(Host.WaitFor<SettingsActivity>());
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public async Task UpdateCheckOfEachStartAndOfTheHelpSettingsRecordsItsTimeAndReportsNoUpdate()
+        {
+            long before = DateTime.UtcNow.Ticks;
+            int shown = UserDialogs.Shown.Count;
+            await SignedIn("Ned");
+
+            // Each screen's start checks once a day, silently.
+            Assert.InRange(await SettingsDb.GetGlobalLongValueAsync(SettingsDb.LASTUPDATECHECK), before, DateTime.UtcNow.Ticks);
+            Assert.DoesNotContain(UserDialogs.Shown.Skip(shown).OfType<AlertConfig>(), a => a.Message == GlobalResources.NoUpdateAvailable);
+
+            // Asked by hand: Help's update row.
+            Tap(Settings("HelpFragment"), p => p.Key == "CHECKUPDATE");
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().Any(a => a.Message == GlobalResources.NoUpdateAvailable)));
             Assert.Empty(Host.Errors);
         }
 

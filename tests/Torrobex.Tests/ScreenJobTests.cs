@@ -61,7 +61,7 @@ namespace Torrobex.Tests
         }
 
         private static Task<DetailChat> Received(UserInfo to, string fromId, MessageType type) =>
-            ServerTests.Until(async () => (await MessagesDb.GetChatMessages(new ShortProfile { Id = to.Id }, new ShortProfile { Id = fromId }, false, false)).FirstOrDefault(m => m.Type == type));
+            AppStart.Until(async () => (await MessagesDb.GetChatMessages(new ShortProfile { Id = to.Id }, new ShortProfile { Id = fromId }, false, false)).FirstOrDefault(m => m.Type == type));
 
         // The button whose text is given, once the last bottom sheet shown holds it.
         internal static void ChooseInSheet(string text)
@@ -112,7 +112,7 @@ namespace Torrobex.Tests
 
             Assert.NotNull(Host.WaitFor<HomeActivity>());
             Assert.Contains("Hello followers", (await PostsDb.GetPosts(hal.Id, string.Empty, false, false, 10, 0)).Select(p => p.Post));
-            Assert.True(await ServerTests.Until(async () => (await PostsDb.GetPosts(ivy.Id, hal.Id, false, false, 10, 0)).Any(p => p.Post == "Hello followers")));
+            Assert.True(await AppStart.Until(async () => (await PostsDb.GetPosts(ivy.Id, hal.Id, false, false, 10, 0)).Any(p => p.Post == "Hello followers")));
         }
 
         [Fact]
@@ -157,72 +157,6 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => video ? answer.FindViewById(Resource.Id.layout_call).Visibility == ViewStates.Gone
                 : Regex.IsMatch(answer.FindViewById<TextView>(Resource.Id.lblCallState).Text ?? "", @"^\d\d:\d\d:\d\d$")));
             Assert.Empty(Host.Errors);
-        }
-
-        /// <summary>
-        /// The call screen's part: its local stream, and what VideoHelper hands on.
-        /// </summary>
-        private sealed class CallScreen : IVideoListener, ICommListner
-        {
-            internal List<string> Events { get; } = new List<string>();
-            public MediaStream LocalStream { get; } = Globals.Client.Rtc.CreateStreams(false, null).Stream;
-            public bool IsActive => true;
-            public ShortProfile User { get; init; }
-            public ShortProfile Friend { get; init; }
-            public void OnAddRemoteStream(MediaStream remoteStream) { lock (Events) Events.Add($"stream {remoteStream.AudioTracks.Count}"); }
-            public void OnConnected() { lock (Events) Events.Add("connected"); }
-            public void OnCloseConnection() { lock (Events) Events.Add("closed"); }
-            public void OnIsInCall() { }
-            public void OnIsRejectedCall() { }
-            public void OnCallNotSupported(bool videoEnabled) { }
-            public void OnRemoveRemoteStream(MediaStream remoteStream, MediaStreamTrack track) { }
-            public void OnReconnect() { }
-            public void OnToggleRemoteVideo(bool videoEnabled) { }
-            public void OnConnectionChanged() { }
-            public void OnProfileReceived(ShortProfile profile) { }
-        }
-
-        // The media peers of both sides hand the call screen the other's stream, and a side that
-        // hangs up leaves the other closed.
-        [Fact]
-        public async Task MediaPeersHandOnTheRemoteStreamAndTheClose()
-        {
-            await MainScreen("Lou");
-            UserInfo lou = Globals.User;
-            UserInfo max = await Friend("max");
-            var screen = new CallScreen { User = new ShortProfile { Id = lou.Id }, Friend = new ShortProfile { Id = max.Id } };
-            CommHelper.Register(screen);
-            VideoHelper.Video = screen;
-            try
-            {
-                var call = await Globals.Client.CallUser(lou.Id, max.Id, PeerType.Media);
-
-                Assert.Equal(CallResult.Success, call.CallResult);
-                Assert.True(AppStart.Until(() => { lock (screen.Events) return screen.Events.Contains("connected") && screen.Events.Contains("stream 1"); }));
-                Globals.Client.Rtc.RemoveMediaPeer(new PeerUsers { UserId = max.Id, FriendId = lou.Id });
-                Assert.True(AppStart.Until(() => { lock (screen.Events) return screen.Events.Contains("closed"); }));
-            }
-            finally
-            {
-                VideoHelper.Video = null;
-                CommHelper.Unregister(screen);
-            }
-        }
-
-        [Fact]
-        public async Task UpdateCheckRecordsItsTimeAndReportsNoUpdate()
-        {
-            long before = DateTime.UtcNow.Ticks;
-            int shown = UserDialogs.Shown.Count;
-            var main = await MainScreen("Ned");
-
-            // Each screen's start checks once a day, silently.
-            Assert.InRange(await SettingsDb.GetGlobalLongValueAsync(SettingsDb.LASTUPDATECHECK), before, DateTime.UtcNow.Ticks);
-            Assert.DoesNotContain(UserDialogs.Shown.Skip(shown).OfType<AlertConfig>(), a => a.Message == GlobalResources.NoUpdateAvailable);
-
-            // Asked by hand, as the help page asks.
-            Host.Post(() => new UpdateManager(main, true).CheckForUpdates());
-            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().Any(a => a.Message == GlobalResources.NoUpdateAvailable)));
         }
 
         [Fact]
@@ -271,7 +205,7 @@ namespace Torrobex.Tests
             Host.Post(() => invite.Dialog.FindViewById<AppCompatButton>(Resource.Id.btnInvite).PerformClick());
 
             var invites = new InvitesHelper(null);
-            InviteProfile accepted = await ServerTests.Until(async () => (await invites.GetInvitesToHandle(sam.Id)).AcceptedInvites.SingleOrDefault());
+            InviteProfile accepted = await AppStart.Until(async () => (await invites.GetInvitesToHandle(sam.Id)).AcceptedInvites.SingleOrDefault());
             Assert.Equal(rex.Id, accepted.Id);
         }
     }

@@ -63,6 +63,19 @@ namespace Torrobex.Tests
             return condition();
         }
 
+        // What arrives later (pushes from the server): polled for up to 20 s.
+        internal static async System.Threading.Tasks.Task<T> Until<T>(Func<System.Threading.Tasks.Task<T>> probe)
+        {
+            for (int i = 0; i < 200; i++)
+            {
+                T value = await probe();
+                if (!Equals(value, default(T)))
+                    return value;
+                await System.Threading.Tasks.Task.Delay(100);
+            }
+            throw new TimeoutException();
+        }
+
         internal static bool Shows(int id) => Until(() => Find(id)?.Visibility == ViewStates.Visible);
 
         // Ben signs in on a new install; Ann, a further account of the device, is his friend and the current user.
