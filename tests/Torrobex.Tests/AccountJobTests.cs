@@ -73,27 +73,6 @@ namespace Torrobex.Tests
             return main;
         }
 
-        // The drawer's settings, opened at one of their sections.
-        private static SettingsActivity Settings(string section)
-        {
-            AppStart.Click(Resource.Id.ctSettings);
-            var settings = Host.WaitFor<SettingsActivity>();
-            Assert.NotNull(settings);
-            Tap(settings, p => p.Fragment == section);
-            Assert.True(AppStart.Until(() => Shown(settings).Any() && Shown(settings).All(p => p.Fragment == null)));
-            return settings;
-        }
-
-        private static void Tap(SettingsActivity settings, Func<Preference, bool> match) => Host.Post(() => Shown(settings).First(match).PerformClick());
-
-        // The preferences of the settings fragment shown.
-        private static IEnumerable<Preference> Shown(SettingsActivity settings)
-        {
-            var screen = settings.SupportFragmentManager.Fragments.OfType<PreferenceFragmentCompat>().LastOrDefault()?.PreferenceScreen;
-            for (int i = 0; i < (screen?.PreferenceCount ?? 0); i++)
-                yield return screen.GetPreference(i);
-        }
-
         // The dialog of the screen's dialog fragment of type T, once shown.
         private static Dialog Dialog<T>(AndroidX.Fragment.App.FragmentActivity activity) where T : AndroidX.Fragment.App.DialogFragment
             => activity.SupportFragmentManager.Fragments.OfType<T>().SingleOrDefault()?.Dialog;
@@ -195,9 +174,9 @@ namespace Torrobex.Tests
         public async Task AppLockAsksForTheFingerprintAtTheNextStartAndTryAgainOpens()
         {
             await SignedIn("Lia");
-            var settings = Settings("SecurityFragment");
-            Tap(settings, p => p.Key == SettingsDb.LOCKAPP);
-            Assert.True(AppStart.Until(() => Shown(settings).OfType<SwitchPreference>().Single().Checked));
+            var settings = AppStart.Settings("SecurityFragment");
+            AppStart.Tap(settings, p => p.Key == SettingsDb.LOCKAPP);
+            Assert.True(AppStart.Until(() => AppStart.Shown(settings).OfType<SwitchPreference>().Single().Checked));
             Assert.True(await SettingsDb.GetGlobalBoolValueAsync(SettingsDb.LOCKAPP, false));
 
             Host.Stop();
@@ -222,8 +201,8 @@ namespace Torrobex.Tests
         public async Task FeedbackFromTheHelpSettingsReachesTheServer()
         {
             await SignedIn("Gus");
-            var settings = Settings("HelpFragment");
-            Tap(settings, p => p.Intent?.Action == "c.c");
+            var settings = AppStart.Settings("HelpFragment");
+            AppStart.Tap(settings, p => p.Intent?.Action == "c.c");
             Assert.NotNull(Host.WaitFor<FeedbackActivity>());
             AppStart.Type(Resource.Id.edtEmail, "gus");
             AppStart.Click(Resource.Id.btnSend);
@@ -242,7 +221,7 @@ namespace Torrobex.Tests
         public async Task AboutFromTheHelpSettingsShowsTheVersionAndTheConnection()
         {
             await SignedIn("Ida");
-            Tap(Settings("HelpFragment"), p => p.Intent?.Action == "a.n");
+            AppStart.Tap(AppStart.Settings("HelpFragment"), p => p.Intent?.Action == "a.n");
             Assert.NotNull(Host.WaitFor<AboutActivity>());
 
             Assert.True(AppStart.Until(() => Text(Resource.Id.lblAccounts) == $"{GlobalResources.UsersOnline}: 1"));
@@ -268,7 +247,7 @@ namespace Torrobex.Tests
             Assert.DoesNotContain(UserDialogs.Shown.Skip(shown).OfType<AlertConfig>(), a => a.Message == GlobalResources.NoUpdateAvailable);
 
             // Asked by hand: Help's update row.
-            Tap(Settings("HelpFragment"), p => p.Key == "CHECKUPDATE");
+            AppStart.Tap(AppStart.Settings("HelpFragment"), p => p.Key == "CHECKUPDATE");
             Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().Any(a => a.Message == GlobalResources.NoUpdateAvailable)));
             Assert.Empty(Host.Errors);
         }
@@ -278,7 +257,7 @@ namespace Torrobex.Tests
         public async Task DesktopPairingFromTheSecuritySettingsShowsTheServersCode()
         {
             await SignedIn("Dan");
-            Tap(Settings("SecurityFragment"), p => p.Intent?.Action == "c.a");
+            AppStart.Tap(AppStart.Settings("SecurityFragment"), p => p.Intent?.Action == "c.a");
             var desktops = Host.WaitFor<DesktopActivity>();
             int shown = UserDialogs.Shown.Count;
             AppStart.Menu(Resource.Id.action_add);

@@ -167,7 +167,7 @@ namespace Torrobex.Tests
 
             AppStart.Click(Resource.Id.btn_attachment);
             foreach (var item in menu)
-                ScreenJobTests.ChooseInSheet((string)typeof(MenuResources).GetProperty(item).GetValue(null));
+                AppStart.ChooseInSheet((string)typeof(MenuResources).GetProperty(item).GetValue(null));
             var picker = Host.WaitFor<SystemActivity>();
             Assert.NotNull(picker);
             Host.Post(() => picker.Answer(made == null ? new string[0] : new[] { made }));

@@ -26,7 +26,9 @@ namespace Torrobex.Tests
         {
             AppStart.NewInstall();
             AppStart.Launch();
-            Host.Post(() => Host.Top.StartActivity(new Intent("b.w")));
+            AppStart.SignInAnonymously("Wes");
+            Assert.NotNull(Host.WaitFor<MainActivity>());
+            AppStart.Tap(AppStart.Settings("HelpFragment"), p => p.Intent?.Action == "b.w");
             var welcome = Host.WaitFor<WelcomeActivity>();
             // The tutorial fragment that WelcomeActivity puts in; the host has run it into its container.
             var tutorial = (WelcomeFragment)welcome.FragmentManager.Fragments.Single();

@@ -156,14 +156,6 @@ namespace Torrobex.Tests
             Assert.Empty(Host.Errors);
         }
     
-        // The item of that text in the bottom sheet shown last, tapped.
-        private static void ChooseInSheet(string text)
-        {
-            Assert.True(AppStart.Until(() => Dialog.Shown.OfType<BottomSheet>().LastOrDefault()?.IsShowing == true));
-            var items = Dialog.Shown.OfType<BottomSheet>().Last().FindViewById<ViewGroup>(Resource.Id.main);
-            Host.Post(() => Enumerable.Range(0, items.ChildCount).Select(items.GetChildAt).OfType<TextView>().Single(b => b.Text == text).PerformClick());
-        }
-
         [Fact]
         public async System.Threading.Tasks.Task StatusSetOnTheStatusScreenReachesAFriend()
         {
@@ -171,7 +163,7 @@ namespace Torrobex.Tests
             var main = Host.WaitFor<MainActivity>();
             Host.Post(() => main.FindViewById<ViewPager>(Resource.Id.viewPager).CurrentItem = 1);
             AppStart.Menu(Resource.Id.menu_more);
-            ChooseInSheet(Torrobex.Resources.Strings.GlobalResources.State);
+            AppStart.ChooseInSheet(Torrobex.Resources.Strings.GlobalResources.State);
             var status = Host.WaitFor<StatusActivity>();
             Assert.NotNull(status);
 

@@ -63,15 +63,6 @@ namespace Torrobex.Tests
         private static Task<DetailChat> Received(UserInfo to, string fromId, MessageType type) =>
             AppStart.Until(async () => (await MessagesDb.GetChatMessages(new ShortProfile { Id = to.Id }, new ShortProfile { Id = fromId }, false, false)).FirstOrDefault(m => m.Type == type));
 
-        // The button whose text is given, once the last bottom sheet shown holds it.
-        internal static void ChooseInSheet(string text)
-        {
-            AppCompatButton button = null;
-            Assert.True(AppStart.Until(() => Dialog.Shown.OfType<BottomSheet>().LastOrDefault() is { IsShowing: true } sheet && sheet.FindViewById<ViewGroup>(Resource.Id.main) is ViewGroup main
-                && (button = Enumerable.Range(0, main.ChildCount).Select(main.GetChildAt).OfType<AppCompatButton>().SingleOrDefault(b => b.Text == text)) != null));
-            Host.Post(() => button.PerformClick());
-        }
-
         [Fact]
         public async Task ForwardedMessageReachesTheChosenFriend()
         {
@@ -128,7 +119,7 @@ namespace Torrobex.Tests
             Host.Post(() => new CommonFunctions(main).StartChat(jan.Id, kim.Id));
             Assert.NotNull(Host.WaitFor<ChatActivity>());
             AppStart.Click(Resource.Id.btn_attachment);
-            ChooseInSheet(MenuResources.Location);
+            AppStart.ChooseInSheet(MenuResources.Location);
 
             DetailChat received = await Received(kim, jan.Id, MessageType.Location);
             var place = JsonHelper.ConvertToObject<GeoLocation>(received.Message);
@@ -169,7 +160,7 @@ namespace Torrobex.Tests
             // The chats tab, then its more item in the main screen's menu.
             Host.Post(() => main.FindViewById<ViewPager>(Resource.Id.viewPager).CurrentItem = 2);
             AppStart.Menu(Resource.Id.menu_more);
-            ChooseInSheet(MenuResources.NewGroup);
+            AppStart.ChooseInSheet(MenuResources.NewGroup);
 
             var group = Host.WaitFor<GroupActivity>();
             Assert.NotNull(group);

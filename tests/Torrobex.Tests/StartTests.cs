@@ -76,6 +76,36 @@ namespace Torrobex.Tests
             throw new TimeoutException();
         }
 
+        // The button whose text is given, once the last bottom sheet shown holds it.
+        internal static void ChooseInSheet(string text)
+        {
+            AndroidX.AppCompat.Widget.AppCompatButton button = null;
+            Assert.True(AppStart.Until(() => Dialog.Shown.OfType<BottomSheet>().LastOrDefault() is { IsShowing: true } sheet && sheet.FindViewById<ViewGroup>(Resource.Id.main) is ViewGroup main
+                && (button = Enumerable.Range(0, main.ChildCount).Select(main.GetChildAt).OfType<AndroidX.AppCompat.Widget.AppCompatButton>().SingleOrDefault(b => b.Text == text)) != null));
+            Host.Post(() => button.PerformClick());
+        }
+
+        // The drawer's settings, opened at one of their sections.
+        internal static SettingsActivity Settings(string section)
+        {
+            AppStart.Click(Resource.Id.ctSettings);
+            var settings = Host.WaitFor<SettingsActivity>();
+            Assert.NotNull(settings);
+            Tap(settings, p => p.Fragment == section);
+            Assert.True(AppStart.Until(() => Shown(settings).Any() && Shown(settings).All(p => p.Fragment == null)));
+            return settings;
+        }
+
+        internal static void Tap(SettingsActivity settings, Func<AndroidX.Preference.Preference, bool> match) => Host.Post(() => Shown(settings).First(match).PerformClick());
+
+        // The preferences of the settings fragment shown.
+        internal static System.Collections.Generic.IEnumerable<AndroidX.Preference.Preference> Shown(SettingsActivity settings)
+        {
+            var screen = settings.SupportFragmentManager.Fragments.OfType<AndroidX.Preference.PreferenceFragmentCompat>().LastOrDefault()?.PreferenceScreen;
+            for (int i = 0; i < (screen?.PreferenceCount ?? 0); i++)
+                yield return screen.GetPreference(i);
+        }
+
         internal static bool Shows(int id) => Until(() => Find(id)?.Visibility == ViewStates.Visible);
 
         // Ben signs in on a new install; Ann, a further account of the device, is his friend and the current user.
