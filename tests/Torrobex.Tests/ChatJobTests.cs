@@ -187,7 +187,7 @@ namespace Torrobex.Tests
 
             using (Page("<html><head><title>plain</title><meta property=\"og:title\" content=\"A page\"><meta property=\"og:description\" content=\"Served here\"><meta property=\"og:url\" content=\"http://pages.example/a\"></head><body></body></html>"))
             {
-                AppStart.Type(Resource.Id.edt_chat, "look http://preview.example/a");
+                AppStart.Type(Resource.Id.edt_chat, "look http://preview.example/a for the firing times");
                 AppStart.Click(Resource.Id.btn_send);
                 DetailChat received = null;
                 Assert.True(AppStart.Until(() => (received = Stored(ben, ann).FirstOrDefault()) != null));

@@ -324,7 +324,7 @@ namespace Torrobex.Shared
             HashSet<string> urls = new HashSet<string>();
             if (!string.IsNullOrWhiteSpace(text))
             {
-                Regex regex = new Regex(@"http(s)?://([\w-]+\.)+[\w-]+(/[\w- ./?%&=]*)?", RegexOptions.IgnoreCase);
+                Regex regex = new Regex(@"http(s)?://([\w-]+\.)+[\w-]+(/[\w-./?%&=]*)?", RegexOptions.IgnoreCase);
                 MatchCollection? matches = regex.Matches(text);
                 string url;
                 foreach (Match match in matches.Cast<Match>())
