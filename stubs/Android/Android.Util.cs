@@ -3,7 +3,10 @@ using Android.Runtime;
 
 namespace Android.Util
 {
-    public interface IAttributeSet : IJavaObject { }
+    public interface IAttributeSet : IJavaObject
+    {
+        float GetAttributeFloatValue(string @namespace, string attribute, float defaultValue);
+    }
     public class SparseArray : Java.Lang.Object { }
 
     public class TypedValue : Java.Lang.Object

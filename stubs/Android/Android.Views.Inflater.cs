@@ -59,8 +59,20 @@ namespace Android.Views
         static int Id(XElement e) => ((string)e.Attribute(android + "id"))?.Split('/') is [_, var id]
             ? int.TryParse(id, out var number) ? number : (int)resource.GetNestedType("Id").GetField(id, Any).GetValue(null) : 0;
 
-        static object Create(Type type, Context context) => type.GetConstructor(Any, null, new[] { typeof(Context) }, null) is ConstructorInfo ctor ? ctor.Invoke(new object[] { context })
-            : type.GetConstructor(Any, null, new[] { typeof(Context), typeof(Android.Util.IAttributeSet) }, null).Invoke(new object[] { context, null });
+        static object Create(Type type, Context context, Android.Util.IAttributeSet attrs = null) => (attrs == null ? null : AttrsConstructor(type)) is ConstructorInfo inflated ? inflated.Invoke(new object[] { context, attrs })
+            : type.GetConstructor(Any, null, new[] { typeof(Context) }, null) is ConstructorInfo ctor ? ctor.Invoke(new object[] { context })
+            : AttrsConstructor(type).Invoke(new object[] { context, null });
+
+        static ConstructorInfo AttrsConstructor(Type type) => type.GetConstructor(Any, null, new[] { typeof(Context), typeof(Android.Util.IAttributeSet) }, null);
+
+        // A layout element's attributes, as a view's (Context, AttributeSet) constructor reads them.
+        sealed class Attributes : Java.Lang.Object, Android.Util.IAttributeSet
+        {
+            readonly XElement element;
+            internal Attributes(XElement element) => this.element = element;
+            public float GetAttributeFloatValue(string @namespace, string attribute, float defaultValue) =>
+                float.TryParse((string)element.Attribute(XName.Get(attribute, @namespace ?? "")), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, out var value) ? value : defaultValue;
+        }
 
         // MenuInflater's default: Resources/menu/<name>.xml, each <item> by its android:id, an <item> holding a <menu> as a submenu,
         // an item naming app:actionViewClass with a new view of that class as its action view.
@@ -112,7 +124,7 @@ namespace Android.Views
             if (e.Name.LocalName == "include")
                 return Build(context, File($"layout/{((string)e.Attribute("layout")).Split('/')[1]}.xml"));
             var type = ViewType(e.Name.LocalName == "view" ? (string)e.Attribute("class") : e.Name.LocalName);
-            var view = (View)Create(type, context);
+            var view = (View)Create(type, context, new Attributes(e));
             if (e.Attribute(android + "id") != null)
                 view.Id = Id(e);
             if ((string)e.Attribute(android + "visibility") is string visibility)

@@ -30,8 +30,9 @@ namespace JavaSide.com.xw.repo
         object listener;
 
         public BubbleSeekBar(Context context) { }
-        public BubbleSeekBar(Context context, IAttributeSet attrs) { }
-        public BubbleSeekBar(Context context, IAttributeSet attrs, int defStyleAttr) { }
+        // A layout's bar: its bsb_max attribute (app namespace) gives the top of the range.
+        public BubbleSeekBar(Context context, IAttributeSet attrs) => max = attrs?.GetAttributeFloatValue("http://schemas.android.com/apk/res-auto", "bsb_max", max) ?? max;
+        public BubbleSeekBar(Context context, IAttributeSet attrs, int defStyleAttr) : this(context, attrs) { }
 
         public float getMin() => min;
         public float getMax() => max;
