@@ -5,6 +5,8 @@ using System.Linq;
 using System.Text.RegularExpressions;
 using System.Threading.Tasks;
 using Acr.UserDialogs;
+using Microsoft.AspNetCore.SignalR.Client;
+using Newtonsoft.Json;
 using Plugin.Fingerprint;
 using Android.App;
 using Android.Views;
@@ -80,7 +82,8 @@ namespace Torrobex.Tests
             var settings = Host.WaitFor<SettingsActivity>();
             Assert.NotNull(settings);
             Tap(settings, p => p.Fragment == section);
-            Assert.True(AppStart.Until(() => Shown(settings).Any() && Shown(settings).All(p => p.Fragment == null)));
+            // The list is read once a check: while the section replaces the headers, no list is shown for a moment.
+            Assert.True(AppStart.Until(() => Shown(settings).ToList() is var shown && shown.Any() && shown.All(p => p.Fragment == null)));
             return settings;
         }
 
@@ -166,6 +169,13 @@ namespace Torrobex.Tests
             Assert.Same(main, Host.WaitFor<MainActivity>());
             Assert.True(AppStart.Until(() => Text(Resource.Id.lblName) == "Cid (Mail)"));
             Assert.NotEqual(ann, Globals.User.Id);
+            // Hal, on a phone of his, asks the added account for friendship: the running app gets it (the drawer's invites badge).
+            var phone = new HubConnectionBuilder().WithUrl(Environment.GetEnvironmentVariable("TORROBEX_SIGNAL_URL")).Build();
+            await phone.StartAsync();
+            await phone.InvokeAsync("ReceiveMessage", JsonConvert.SerializeObject(new { Type = "Hello", Parameters = new { Ids = new[] { new { Id = "hal", Name = "Hal" } } } }));
+            await phone.InvokeAsync("ReceiveMessage", JsonConvert.SerializeObject(new { Type = "SaveInvite", Parameters = new { FromUser = new { Id = "hal", Name = "Hal", Picture = "-", TimeTicks = DateTime.UtcNow.Ticks, InviteType = 1 }, ToUserIds = new[] { Globals.User.Id } } }));
+            await phone.DisposeAsync();
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblRecentInvitesBadge) == "1"));
 
             AppStart.Click(Resource.Id.imgProfileOne);
             Assert.True(AppStart.Until(() => Text(Resource.Id.lblName) == "Ann (Anonymous)"));
@@ -190,11 +200,50 @@ namespace Torrobex.Tests
             Assert.Empty(Host.Errors);
         }
 
+        // Accounts stored by another device (its id in their rows, as a database brought over from an old phone): the
+        // launcher asks to refresh them; each is verified again, the mail account by a new code, the anonymous one by its password.
+        [Fact]
+        public async Task AccountsOfAnotherDeviceAreVerifiedAgainAndTheMainScreenOpens()
+        {
+            await SignedIn("Ann");
+            AppStart.Click(Resource.Id.imgAdd);
+            Assert.NotNull(Host.WaitFor<AuthActivity>());
+            await SignInByMail("Rea@example.org", "Rea");
+            Assert.True(AppStart.Until(() => Globals.User?.Name == "Rea" && Host.Top is MainActivity));
+            Host.Stop();
+            Globals.Client.StopSignalingAsTask().Wait();
+            Assert.True(AppStart.Until(() => !Globals.Client.SignalingStarted));
+            DataManager.Instance.Connection.Execute("UPDATE ACCOUNTS SET SECRET = ?", "another device");
+
+            int shown = UserDialogs.Shown.Count;
+            AppStart.Launch();
+            ConfirmConfig ask = null;
+            Assert.True(AppStart.Until(() => (ask = UserDialogs.Shown.Skip(shown).OfType<ConfirmConfig>().FirstOrDefault()) != null));
+            Assert.Equal(GlobalResources.DeviceChanged, ask.Message);
+            Host.Post(() => ask.OnAction(true));
+            // The stored accounts in their order: Ann's password, then Rea's new code.
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().Any(a => a.Message == string.Format(GlobalResources.AuthThisUser, "Ann (Anonymous)"))));
+            Assert.True(AppStart.Shows(Resource.Id.inputPassword));
+            AppStart.Type(Resource.Id.edtPassword, "a secret of mine");
+            AppStart.Click(Resource.Id.btnAnonAction);
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<AlertConfig>().Any(a => a.Message == string.Format(GlobalResources.AuthThisUser, "Rea (Mail)"))));
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblMailState) == string.Format(ProfilesResources.EMailCodeSent, "rea@example.org")));
+            AppStart.Type(Resource.Id.edtMailCode, await server.WaitForLog("code for rea@example.org: \\d+[\\s\\S]*code for rea@example.org: (\\d+)"));
+            AppStart.Click(Resource.Id.btnMailAction);
+
+            Assert.NotNull(Host.WaitFor<MainActivity>());
+            Assert.True(AppStart.Until(() => Globals.Client.SignalingStarted && Globals.UsersOnline.Count == 2));
+            Assert.Equal("Rea", Globals.User.Name);
+            Assert.Empty(DataManager.Instance.Connection.QueryScalars<string>("SELECT ID FROM ACCOUNTS WHERE SECRET <> ?", Globals.DeviceId));
+            Assert.Empty(Host.Errors);
+        }
+
         // Switched on in the security settings, the lock asks for the fingerprint at the next start.
         [Fact]
         public async Task AppLockAsksForTheFingerprintAtTheNextStartAndTryAgainOpens()
         {
             await SignedIn("Lia");
+            string lia = Globals.User.Id;
             var settings = Settings("SecurityFragment");
             Tap(settings, p => p.Key == SettingsDb.LOCKAPP);
             Assert.True(AppStart.Until(() => Shown(settings).OfType<SwitchPreference>().Single().Checked));
@@ -210,6 +259,8 @@ namespace Torrobex.Tests
                 CrossFingerprint.Accepts = true;
                 AppStart.Click(Resource.Id.lblTryAgain);
                 Assert.NotNull(Host.WaitFor<MainActivity>());
+                // The opened main screen connects (and the next test's new install finds the connection up, to stop it).
+                Assert.True(AppStart.Until(() => Globals.Client.SignalingStarted && Globals.UsersOnline.ContainsKey(lia)));
             }
             finally
             {

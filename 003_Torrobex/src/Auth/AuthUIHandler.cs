@@ -273,14 +273,14 @@ namespace Torrobex.Auth
                     Globals.User.CoverImage = await SettingsDb.GetStringValueAsync(Globals.User.Id, string.Empty, SettingsDb.COVERIMAGE, string.Empty);
                 }
                 if (save)
-                    await AccountsDb.InsertOrUpdateAccount(user, Globals.DeviceId, setLatestAccount, this.AddNewAccount);
+                    NewAccountAdded = await AccountsDb.InsertOrUpdateAccount(user, Globals.DeviceId, setLatestAccount, this.AddNewAccount) && this.AddNewAccount;
 
                 OnHandleAuthFinish?.Invoke(user.Id);
             }
         }
 
         /// <summary>
-        /// Hello is sent only after a refresh added an account and all accounts passed.
+        /// Hello is sent only for an account that add-account mode saved, once all accounts passed.
         /// </summary>
         internal async void FinishAuth(string userId)
         {
