@@ -92,7 +92,8 @@ namespace Torrobex.Tests
             var settings = Host.WaitFor<SettingsActivity>();
             Assert.NotNull(settings);
             Tap(settings, p => p.Fragment == section);
-            Assert.True(AppStart.Until(() => Shown(settings).Any() && Shown(settings).All(p => p.Fragment == null)));
+            // The list is read once a check: while the section replaces the headers, no list is shown for a moment.
+            Assert.True(AppStart.Until(() => Shown(settings).ToList() is var shown && shown.Any() && shown.All(p => p.Fragment == null)));
             return settings;
         }
 
