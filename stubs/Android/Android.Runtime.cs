@@ -99,7 +99,6 @@ namespace Android.Runtime
     public class JavaList : Java.Lang.Object, System.Collections.IEnumerable
     {
         readonly List<Java.Lang.Object> items = new List<Java.Lang.Object>();
-        public int Count => items.Count;
         public int Add(Java.Lang.Object item) { items.Add(item); return items.Count - 1; }
         public System.Collections.IEnumerator GetEnumerator() => items.GetEnumerator();
     }
