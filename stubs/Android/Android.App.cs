@@ -83,9 +83,10 @@ namespace Android.App
         public void SetContentView(int layoutResID) => ContentView = Activity.Inflate?.Invoke(Context, layoutResID);
         public void SetContentView(View view) => ContentView = view;
         public T FindViewById<T>(int id) where T : View => ContentView?.FindViewById(id) as T;
-        // The dialogs shown, in order, for the host or a test to answer.
-        public static List<Dialog> Shown { get; } = new List<Dialog>();
-        public void Show() { IsShowing = true; lock (Shown) Shown.Add(this); }
+        // The dialogs shown, in order, for the host or a test to answer (a copy: the main thread adds to it while a test reads it).
+        static readonly List<Dialog> shown = new List<Dialog>();
+        public static IReadOnlyList<Dialog> Shown { get { lock (shown) return shown.ToArray(); } }
+        public void Show() { IsShowing = true; lock (shown) shown.Add(this); }
         public void Dismiss() => IsShowing = false;
     }
 

@@ -312,15 +312,24 @@ namespace Android.Views
 
     public abstract class ViewGroup : View
     {
-        readonly List<View> children = new List<View>();
+        // Replaced, not changed, on each add or remove: a test reads the views from its own thread while the main thread changes them.
+        View[] children = new View[0];
         protected ViewGroup(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer) { }
         protected ViewGroup(Context context) : base(context) { }
         protected ViewGroup(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
 
-        public int ChildCount => children.Count;
-        public View GetChildAt(int index) => index >= 0 && index < children.Count ? children[index] : null;
+        public int ChildCount => children.Length;
+        public View GetChildAt(int index) { var c = children; return index >= 0 && index < c.Length ? c[index] : null; }
         public virtual void AddView(View child) => AddView(child, -1);
-        public void AddView(View child, int index) { if (index < 0 || index > children.Count) index = children.Count; children.Insert(index, child); child.Parent = this; child.LayoutParameters = Fit(child.LayoutParameters); }
+        public void AddView(View child, int index)
+        {
+            var list = new List<View>(children);
+            if (index < 0 || index > list.Count) index = list.Count;
+            list.Insert(index, child);
+            children = list.ToArray();
+            child.Parent = this;
+            child.LayoutParameters = Fit(child.LayoutParameters);
+        }
         // The child's LayoutParams in this group's own kind, as Android's generateLayoutParams makes them when they don't fit.
         LayoutParams Fit(LayoutParams p)
         {
@@ -337,10 +346,10 @@ namespace Android.Views
         public void AddView(View child, LayoutParams @params) { child.LayoutParameters = @params; AddView(child); }
         public void AddView(View child, int width, int height) => AddView(child, new LayoutParams(width, height));
         public void AddView(View child, int index, LayoutParams @params) { child.LayoutParameters = @params; AddView(child, index); }
-        public virtual void RemoveView(View child) { children.Remove(child); child.Parent = null; }
+        public virtual void RemoveView(View child) { children = Array.FindAll(children, c => c != child); child.Parent = null; }
         public virtual bool OnInterceptTouchEvent(MotionEvent ev) => false;
-        public virtual void RemoveAllViews() { foreach (var c in children) c.Parent = null; children.Clear(); }
-        internal override void Shown() { foreach (var c in children.ToArray()) if (c.Visibility != ViewStates.Gone) c.Shown(); }
+        public virtual void RemoveAllViews() { foreach (var c in children) c.Parent = null; children = new View[0]; }
+        internal override void Shown() { foreach (var c in children) if (c.Visibility != ViewStates.Gone) c.Shown(); }
 
         internal View FindChild(Func<View, View> find)
         {

@@ -181,7 +181,9 @@ namespace AndroidX.Fragment.App
         int state = Fragment.Created;
         internal FragmentManager(FragmentActivity activity) { this.activity = activity; }
         readonly System.Collections.Generic.List<FragmentTransaction> backStack = new System.Collections.Generic.List<FragmentTransaction>();
-        public System.Collections.Generic.IList<Fragment> Fragments { get; } = new System.Collections.Generic.List<Fragment>();
+        readonly System.Collections.Generic.List<Fragment> added = new System.Collections.Generic.List<Fragment>();
+        // A copy, as on Android: the main thread may add or remove fragments while it is read.
+        public System.Collections.Generic.IList<Fragment> Fragments { get { lock (added) return added.ToArray(); } }
         public int BackStackEntryCount => backStack.Count;
         public event EventHandler BackStackChanged;
         public FragmentTransaction BeginTransaction() => new FragmentTransaction(this);
@@ -208,7 +210,7 @@ namespace AndroidX.Fragment.App
         internal void MoveTo(int newState)
         {
             state = newState;
-            foreach (var f in System.Linq.Enumerable.ToArray(Fragments)) Bring(f);
+            foreach (var f in Fragments) Bring(f);
         }
 
         internal void Add(Fragment f)
@@ -216,7 +218,7 @@ namespace AndroidX.Fragment.App
             f.Activity = activity;
             f.Manager = this;
             f.IsVisible = true;
-            Fragments.Add(f);
+            lock (added) added.Add(f);
             Bring(f);
             if (f.ShowsMenu) activity.InvalidateOptionsMenu();
         }
@@ -237,7 +239,7 @@ namespace AndroidX.Fragment.App
         internal void Remove(Fragment f, bool destroy)
         {
             if (f.ShowsMenu) activity.InvalidateOptionsMenu();
-            Fragments.Remove(f);
+            lock (added) added.Remove(f);
             f.IsVisible = false;
             if (f.State == Fragment.Resumed) f.OnPause();
             if (f.State >= Fragment.ViewCreated) { f.CreatedView?.Parent?.RemoveView(f.CreatedView); f.CreatedView = null; f.State = Fragment.Created; }

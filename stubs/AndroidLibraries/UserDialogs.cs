@@ -88,7 +88,7 @@ namespace Acr.UserDialogs
 
         sealed class Dialogs : IUserDialogs
         {
-            IDisposable Keep(object config) { lock (Shown) Shown.Add(config); return new Progress(); }
+            IDisposable Keep(object config) { lock (shown) shown.Add(config); return new Progress(); }
             public IDisposable Alert(AlertConfig config) => Keep(config);
             public IDisposable Confirm(ConfirmConfig config) => Keep(config);
             public IDisposable Prompt(PromptConfig config) => Keep(config);
@@ -102,8 +102,9 @@ namespace Acr.UserDialogs
             }
         }
 
-        // Every dialog, toast and progress config shown so far.
-        public static List<object> Shown { get; } = new List<object>();
+        // Every dialog, toast and progress config shown so far (a copy: the app's threads add to it while a test reads it).
+        static readonly List<object> shown = new List<object>();
+        public static IReadOnlyList<object> Shown { get { lock (shown) return shown.ToArray(); } }
         public static IUserDialogs Instance { get; } = new Dialogs();
         public static void Init(Activity activity) { }
     }

@@ -92,19 +92,25 @@ namespace Torrobex.Tests
             var settings = Host.WaitFor<SettingsActivity>();
             Assert.NotNull(settings);
             Tap(settings, p => p.Fragment == section);
-            // The list is read once a check: while the section replaces the headers, no list is shown for a moment.
-            Assert.True(AppStart.Until(() => Shown(settings).ToList() is var shown && shown.Any() && shown.All(p => p.Fragment == null)));
+            // While the section replaces the headers, no list is shown for a moment.
+            Assert.True(AppStart.Until(() => Shown(settings) is var shown && shown.Any() && shown.All(p => p.Fragment == null)));
             return settings;
         }
 
         internal static void Tap(SettingsActivity settings, Func<AndroidX.Preference.Preference, bool> match) => Host.Post(() => Shown(settings).First(match).PerformClick());
 
-        // The preferences of the settings fragment shown.
-        internal static System.Collections.Generic.IEnumerable<AndroidX.Preference.Preference> Shown(SettingsActivity settings)
+        // The preferences of the settings fragment shown, read on the main thread, which changes them.
+        internal static System.Collections.Generic.List<AndroidX.Preference.Preference> Shown(SettingsActivity settings)
         {
-            var screen = settings.SupportFragmentManager.Fragments.OfType<AndroidX.Preference.PreferenceFragmentCompat>().LastOrDefault()?.PreferenceScreen;
-            for (int i = 0; i < (screen?.PreferenceCount ?? 0); i++)
-                yield return screen.GetPreference(i);
+            var shown = new System.Collections.Generic.List<AndroidX.Preference.Preference>();
+            Host.Post(() =>
+            {
+                var screen = settings.SupportFragmentManager.Fragments.OfType<AndroidX.Preference.PreferenceFragmentCompat>().LastOrDefault()?.PreferenceScreen;
+                for (int i = 0; i < (screen?.PreferenceCount ?? 0); i++)
+                    shown.Add(screen.GetPreference(i));
+            });
+            Host.Idle();
+            return shown;
         }
 
         internal static bool Shows(int id) => Until(() => Find(id)?.Visibility == ViewStates.Visible);
