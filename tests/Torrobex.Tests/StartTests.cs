@@ -28,8 +28,12 @@ namespace Torrobex.Tests
             // xunit would wait for each such method that the test thread starts.
             SynchronizationContext.SetSynchronizationContext(null);
             Host.Stop();
-            Globals.Client.StopSignalingAsTask().Wait();
-            Until(() => !Globals.Client.SignalingStarted);
+            // A connection that was still being made when the app stopped is stopped too, once it stands.
+            Until(() =>
+            {
+                Globals.Client.StopSignalingAsTask().Wait();
+                return !Globals.Client.SignalingStarted;
+            });
             // What the app still delivers (a message for an account) ends before its rows go.
             Thread.Sleep(500);
             var connection = DataManager.Instance.Connection;
