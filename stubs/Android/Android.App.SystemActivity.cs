@@ -24,7 +24,8 @@ namespace Android.App
         public Intent Request => Intent.GetParcelableExtra("android.intent.extra.INTENT") as Intent ?? Intent;
 
         // A user's answer: the files picked (the ringtone picker takes one, none is silence). The camera takes none: it
-        // writes a blank picture, or a blank video of the time it was open, to the output asked for.
+        // writes a blank picture, or a blank video of the time it was open, to the output asked for. The battery
+        // optimization and overlay pages take none: the package they name is allowed.
         public void Answer(params string[] files)
         {
             var picked = files.Select(f => Android.Net.Uri.Parse($"content://{Documents}{Path.GetFullPath(f)}")).ToArray();
@@ -40,6 +41,12 @@ namespace Android.App
                     if (Request.Action == MediaStore.ActionImageCapture) File.WriteAllBytes(output.Path, BlankPicture(640, 480));
                     else Mpeg4.Write(output.Path, (long)(DateTime.UtcNow - opened).TotalMilliseconds);
                     data.SetData(output);
+                    break;
+                case Settings.ActionRequestIgnoreBatteryOptimizations:
+                    Android.OS.PowerManager.IgnoringBatteryOptimizations.Add(Request.Data.Path);
+                    break;
+                case Settings.ActionManageOverlayPermission:
+                    Settings.DrawOverlays.Add(Request.Data.Path);
                     break;
                 default:
                     if (picked.Length == 1) data.SetData(picked[0]);

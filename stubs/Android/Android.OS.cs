@@ -83,7 +83,9 @@ namespace Android.OS
     public sealed class PowerManager : Java.Lang.Object
     {
         public WakeLock NewWakeLock(WakeLockFlags levelAndFlags, string tag) => new WakeLock();
-        public bool IsIgnoringBatteryOptimizations(string packageName) => true;
+        // The packages a user let ignore battery optimization on the system's page (SystemActivity); none on a fresh install.
+        public static HashSet<string> IgnoringBatteryOptimizations { get; } = new HashSet<string>();
+        public bool IsIgnoringBatteryOptimizations(string packageName) => IgnoringBatteryOptimizations.Contains(packageName);
         public bool IsInteractive { get; set; } = true;
         public bool IsDeviceIdleMode { get; set; }
 

@@ -5,7 +5,9 @@ namespace Android.Provider
     {
         public const string ActionManageOverlayPermission = "android.settings.action.MANAGE_OVERLAY_PERMISSION";
         public const string ActionRequestIgnoreBatteryOptimizations = "android.settings.REQUEST_IGNORE_BATTERY_OPTIMIZATIONS";
-        public static bool CanDrawOverlays(Android.Content.Context context) => true;
+        // The packages a user let draw over other apps on the system's page (SystemActivity); none on a fresh install.
+        public static global::System.Collections.Generic.HashSet<string> DrawOverlays { get; } = new global::System.Collections.Generic.HashSet<string>();
+        public static bool CanDrawOverlays(Android.Content.Context context) => DrawOverlays.Contains(context.PackageName);
         public static class Secure
         {
             public const string AndroidId = "android_id";

@@ -92,8 +92,9 @@ namespace Android.Views
         }
 
         // PreferenceFragmentCompat's default: Resources/xml/<name>.xml, each element the AndroidX.Preference (or app) type of its name
-        // with its android:key and android:fragment, an <intent> child (android:action, android:targetClass) as its intent, groups
-        // holding their children; each is bound to the fragment's store (PreferenceManager).
+        // with its android:key, android:fragment, android:title and android:summary (the app turns resource names into text),
+        // android:entryValues (@array/ from values/arrays.xml) and android:defaultValue, an <intent> child (android:action,
+        // android:targetClass) as its intent, groups holding their children; each is bound to the fragment's store (PreferenceManager).
         public static void InflatePreferences(AndroidX.Preference.PreferenceFragmentCompat fragment, int xmlId, string rootKey)
         {
             Load(fragment.Context);
@@ -107,6 +108,16 @@ namespace Android.Views
             var p = (AndroidX.Preference.Preference)Create(ViewType(name.Contains('.') ? name : "androidx.preference." + name), fragment.Context);
             p.Key = (string)e.Attribute(android + "key");
             p.Fragment = (string)e.Attribute(android + "fragment");
+            p.Title = (string)e.Attribute(android + "title");
+            p.Summary = (string)e.Attribute(android + "summary");
+            // A list's values are a string-array of values/arrays.xml; a default stands until a value is stored.
+            if (((string)e.Attribute(android + "entryValues"))?.Split('/')[1] is string array)
+            {
+                var values = File("values/arrays.xml").Elements("string-array").Single(a => (string)a.Attribute("name") == array).Elements("item").Select(i => i.Value).ToArray();
+                if (p is AndroidX.Preference.ListPreference list) list.EntryValues = values; else ((AndroidX.Preference.MultiSelectListPreference)p).EntryValues = values;
+            }
+            if ((string)e.Attribute(android + "defaultValue") is string value)
+                if (p is AndroidX.Preference.SwitchPreference switchPreference) switchPreference.Checked = value == "true"; else ((AndroidX.Preference.ListPreference)p).Value = value;
             foreach (var child in e.Elements())
                 if (child.Name.LocalName == "intent")
                 {

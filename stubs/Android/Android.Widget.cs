@@ -131,7 +131,7 @@ namespace Android.Widget
         protected CompoundButton(Context context) : base(context) { }
         protected CompoundButton(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
         bool isChecked;
-        public bool Checked
+        public virtual bool Checked
         {
             get => isChecked;
             set { if (isChecked == value) return; isChecked = value; CheckedChange?.Invoke(this, new CheckedChangeEventArgs(value)); }
@@ -158,6 +158,8 @@ namespace Android.Widget
     {
         public string TextOn { get; set; }
         public string TextOff { get; set; }
+        // Setting it shows TextOn or TextOff, whichever fits and is set.
+        public override bool Checked { get => base.Checked; set { base.Checked = value; Text = (value ? TextOn : TextOff) ?? Text; } }
         public ToggleButton(Context context) : base(context) { }
         public ToggleButton(Context context, Android.Util.IAttributeSet attrs) : base(context, attrs) { }
     }

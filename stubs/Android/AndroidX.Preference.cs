@@ -2,6 +2,7 @@
 // read from their fragment's store when inflated and written back when set; the fragment shows them as rows of a list.
 using System;
 using System.Collections.Generic;
+using System.Linq;
 using Android.Content;
 
 namespace AndroidX.Preference
@@ -156,6 +157,33 @@ namespace AndroidX.Preference
         public string[] EntryValues { get; set; } = new string[0];
         public string[] GetEntryValues() => EntryValues;
         public void SetEntries(string[] entries) => Entries = entries;
+        // A tap opens its list of entries over its fragment's screen.
+        protected override void OnClick() => new ListPreferenceDialogFragmentCompat(this).Show(PreferenceManager.Fragment.Manager, null);
+    }
+
+    // A list preference's dialog: a radio button per entry, the stored value's checked, and Cancel; a tap on an entry
+    // asks the preference's change handler, keeps that entry's value and closes the dialog.
+    public class ListPreferenceDialogFragmentCompat : AndroidX.Fragment.App.DialogFragment
+    {
+        readonly ListPreference preference;
+        internal ListPreferenceDialogFragmentCompat(ListPreference preference) { this.preference = preference; }
+        public override Android.App.Dialog OnCreateDialog(Android.OS.Bundle savedInstanceState)
+        {
+            var list = new Android.Widget.RadioGroup(Activity);
+            for (int i = 0; i < preference.EntryValues.Length; i++)
+            {
+                var value = preference.EntryValues[i];
+                var entry = new Android.Widget.RadioButton(Activity) { Text = preference.Entries[i], Checked = value == preference.Value };
+                entry.Click += (s, e) =>
+                {
+                    Dismiss();
+                    if (preference.CallChangeListener(new Java.Lang.String(value))) preference.Value = value;
+                };
+                list.AddView(entry);
+            }
+            return new AndroidX.AppCompat.App.AlertDialog.Builder(Activity).SetTitle(preference.DialogTitle ?? preference.Title).SetView(list)
+                .SetNegativeButton("Cancel", (s, e) => Dismiss()).Create();
+        }
     }
 
     public class MultiSelectListPreference : DialogPreference
@@ -168,6 +196,33 @@ namespace AndroidX.Preference
         ICollection<string> values = new List<string>();
         public ICollection<string> Values { get => values; set { values = value; Persist(e => e.PutStringSet(Key, value)); } }
         internal override void OnSetInitialValue(ISharedPreferences store) => values = store.GetStringSet(Key, values);
+        // A tap opens its list of entries over its fragment's screen.
+        protected override void OnClick() => new MultiSelectListPreferenceDialogFragmentCompat(this).Show(PreferenceManager.Fragment.Manager, null);
+    }
+
+    // A multi-select list preference's dialog: a check box per entry, the stored values' checked, OK and Cancel; OK asks
+    // the preference's change handler with the checked entries' values (a Java list), then keeps them.
+    public class MultiSelectListPreferenceDialogFragmentCompat : AndroidX.Fragment.App.DialogFragment
+    {
+        readonly MultiSelectListPreference preference;
+        internal MultiSelectListPreferenceDialogFragmentCompat(MultiSelectListPreference preference) { this.preference = preference; }
+        public override Android.App.Dialog OnCreateDialog(Android.OS.Bundle savedInstanceState)
+        {
+            var list = new Android.Widget.LinearLayout(Activity);
+            var entries = new Android.Widget.CheckBox[preference.EntryValues.Length];
+            for (int i = 0; i < entries.Length; i++)
+                list.AddView(entries[i] = new Android.Widget.CheckBox(Activity) { Text = preference.Entries[i], Checked = preference.Values.Contains(preference.EntryValues[i]) });
+            return new AndroidX.AppCompat.App.AlertDialog.Builder(Activity).SetTitle(preference.DialogTitle ?? preference.Title).SetView(list)
+                .SetPositiveButton("OK", (s, e) =>
+                {
+                    var values = new HashSet<string>(preference.EntryValues.Where((v, i) => entries[i].Checked));
+                    var set = new Android.Runtime.JavaList();
+                    foreach (var v in values) set.Add(new Java.Lang.String(v));
+                    if (preference.CallChangeListener(set)) preference.Values = values;
+                    Dismiss();
+                })
+                .SetNegativeButton("Cancel", (s, e) => Dismiss()).Create();
+        }
     }
 
     public class EditTextPreference : DialogPreference

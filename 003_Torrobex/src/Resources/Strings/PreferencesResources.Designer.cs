@@ -1,20 +1,32 @@
 namespace Torrobex.Resources.Strings {
     public class PreferencesResources : StringResources<PreferencesResources> {
+        public static string APPSTYLE_black => Get();
+        public static string APPSTYLE_dark => Get();
+        public static string APPSTYLE_light => Get();
+        public static string APPSTYLE_modern => Get();
+        public static string About => Get();
         public static string AllowShare => Get();
+        public static string AppColor => Get();
         public static string AppLock => Get();
         public static string AppLockAuth => Get();
         public static string AppLockFailed => Get();
+        public static string AppStyle => Get();
+        public static string BatteryNetwork => Get();
         public static string CHATDATAUSAGE_audio => Get();
         public static string CHATDATAUSAGE_files => Get();
         public static string CHATDATAUSAGE_images => Get();
         public static string CHATDATAUSAGE_video => Get();
         public static string CallNotifications => Get();
         public static string CallNotificationsSum => Get();
+        public static string CallRingtone => Get();
+        public static string CallerWindowSettings => Get();
+        public static string CheckUpdate => Get();
         public static string ConnectDesktop => Get();
         public static string Coverimage => Get();
         public static string CreateNewShortcuts => Get();
         public static string DatausageAllmedia => Get();
         public static string DatausageNomedia => Get();
+        public static string DeleteOwnLifetime => Get();
         public static string DesktopPassword => Get();
         public static string HandleSettings => Get();
         public static string HeaderCalls => Get();
@@ -24,11 +36,14 @@ namespace Torrobex.Resources.Strings {
         public static string HeaderNotifications => Get();
         public static string HeaderProfile => Get();
         public static string HeaderSecurity => Get();
+        public static string IgnoreBatteryOptimization => Get();
         public static string InviteNotifications => Get();
         public static string InviteNotificationsSum => Get();
         public static string KeepAlive => Get();
+        public static string ManufacturerSettings => Get();
         public static string MessageNotifications => Get();
         public static string MessageNotificationsSum => Get();
+        public static string MobileDataUsage => Get();
         public static string PostsNotifications => Get();
         public static string PostsNotificationsSum => Get();
         public static string Profileimage => Get();
@@ -36,8 +51,18 @@ namespace Torrobex.Resources.Strings {
         public static string ProgressNotifications => Get();
         public static string ReadedNotifications => Get();
         public static string ReadedNotificationsSum => Get();
+        public static string RoamingDataUsage => Get();
+        public static string SERVICEALERT_0 => Get();
+        public static string SERVICEALERT_60 => Get();
+        public static string SaveReceivedToAlbum => Get();
+        public static string SaveRecordedToAlbum => Get();
+        public static string ServiceAlert => Get();
+        public static string ShowInDirectory => Get();
         public static string Synchronization => Get();
+        public static string UseProfileImage => Get();
         public static string WarningNotifications => Get();
         public static string WarningNotificationsSum => Get();
+        public static string Welcome => Get();
+        public static string WlanDataUsage => Get();
     }
 }
