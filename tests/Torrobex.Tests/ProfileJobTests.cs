@@ -7,6 +7,7 @@ using AndroidX.RecyclerView.Widget;
 using AndroidX.ViewPager.Widget;
 using Torrobex.Communication;
 using Torrobex.Data;
+using Torrobex.Resources.Strings;
 using Torrobex.Shared;
 using Torrobex.UI;
 using Xunit;
@@ -191,6 +192,40 @@ namespace Torrobex.Tests
 
         private static void Tap(AndroidX.Preference.Preference preference) => Host.Post(() => preference.PerformClick());
 
+        // The titles that the rows of the settings list shown read.
+        private static List<string> Titles()
+        {
+            var titles = new List<string>();
+            Host.Post(() =>
+            {
+                var list = (ViewGroup)((ViewGroup)Host.Top.FindViewById(Resource.Id.container)).GetChildAt(0);
+                for (int i = 0; i < list.ChildCount; i++)
+                    titles.Add(((TextView)(list.GetChildAt(i).FindViewById(Android.Resource.Id.Title) ?? list.GetChildAt(i).FindViewById(Resource.Id.title))).Text);
+            });
+            Host.Idle();
+            return titles;
+        }
+
+        // Each row of the section shown reads a title.
+        private static void RowsTitled() => Assert.All(Titles(), t => Assert.False(string.IsNullOrWhiteSpace(t)));
+
+        // A list's row tapped, and in the dialog it opens the entry of that text tapped, or (several) those checked, then OK.
+        private static void Choose(AndroidX.Preference.Preference list, params string[] entries)
+        {
+            int shown = Dialog.Shown.Count;
+            Tap(list);
+            AndroidX.AppCompat.App.AlertDialog dialog = null;
+            Assert.True(AppStart.Until(() => (dialog = Dialog.Shown.Skip(shown).OfType<AndroidX.AppCompat.App.AlertDialog>().LastOrDefault(d => d.IsShowing)) != null));
+            Host.Post(() =>
+            {
+                var boxes = (ViewGroup)dialog.View;
+                foreach (var box in Enumerable.Range(0, boxes.ChildCount).Select(boxes.GetChildAt).Cast<CompoundButton>())
+                    if (box is RadioButton ? entries.Contains(box.Text) : entries.Contains(box.Text) != box.Checked) box.PerformClick();
+                if (dialog.IsShowing) dialog.FindViewById<Button>(Android.Resource.Id.Button1).PerformClick();
+            });
+            Assert.True(AppStart.Until(() => !dialog.IsShowing));
+        }
+
         [Fact]
         public void EachSettingsSectionShowsTheStoredValueAndWritesAChange()
         {
@@ -203,24 +238,88 @@ namespace Torrobex.Tests
             SettingsDb.SetGlobalStringValue(SettingsDb.TONECALLRINGTONE, "content://media/internal/audio/media/Bells");
             Host.Post(() => main.FindViewById<ViewPager>(Resource.Id.viewPager).CurrentItem = 3);
             AppStart.Click(Resource.Id.ctSettings);
+            Section<HeadersFragment>();
+            Assert.Equal(new[] { PreferencesResources.HeaderProfile, PreferencesResources.HeaderCommon, PreferencesResources.HeaderConversations,
+                PreferencesResources.HeaderNotifications, PreferencesResources.HeaderCalls, PreferencesResources.HeaderSecurity, PreferencesResources.HeaderHelp }, Titles());
 
             var profile = OpenSection<ProfileSettingsFragment>("ProfileSettingsFragment");
+            RowsTitled();
             Assert.Equal("Anna", profile.FindPreference(SettingsDb.PROFILENAME).Summary);
+            // Shown in the directory unless the user says otherwise.
+            var directory = (AndroidX.Preference.SwitchPreference)profile.FindPreference(SettingsDb.SHOWINDIRECTORY);
+            Assert.True(directory.Checked);
+            foreach (var shown in new[] { false, true })
+            {
+                Tap(directory);
+                Assert.True(AppStart.Until(() => SettingsDb.GetBoolValue(Globals.User.Id, string.Empty, SettingsDb.SHOWINDIRECTORY, !shown) == shown));
+            }
             Back();
             var common = OpenSection<CommonFragment>("CommonFragment");
+            RowsTitled();
+            var serviceAlert = common.FindPreference(SettingsDb.SENDLIFEMINUTES);
+            foreach (var minutes in new[] { "0", "60" })
+            {
+                Choose(serviceAlert, minutes);
+                Assert.True(AppStart.Until(() => SettingsDb.GetGlobalStringValue(SettingsDb.SENDLIFEMINUTES) == minutes && serviceAlert.Summary == "SERVICEALERT " + minutes));
+            }
+            // The profile image is used by the modern style alone.
+            var style = common.FindPreference(SettingsDb.APPSTYLE);
+            var profileImage = (AndroidX.Preference.SwitchPreference)common.FindPreference(SettingsDb.USEPROFILEIMAGE);
+            foreach (var (value, modern) in new[] { ("light", false), ("modern", true) })
+            {
+                Choose(style, "APPSTYLE " + value);
+                Assert.True(AppStart.Until(() => SettingsDb.GetGlobalStringValue(SettingsDb.APPSTYLE) == value && style.Summary == "APPSTYLE " + value && profileImage.Enabled == modern));
+            }
+            foreach (var on in new[] { true, false })
+            {
+                Tap(profileImage);
+                Assert.True(AppStart.Until(() => SettingsDb.GetGlobalBoolValue(SettingsDb.USEPROFILEIMAGE, !on) == on && profileImage.Checked == on));
+            }
+            // A fresh install is asked to ignore battery optimization; allowed on the system's page, the row goes.
+            var battery = common.FindPreference("IGNOREBATTERYOPTIMIZATION");
+            Assert.NotNull(battery);
+            Tap(battery);
+            var batteryPage = Host.WaitFor<SystemActivity>();
+            Assert.Equal(Android.Provider.Settings.ActionRequestIgnoreBatteryOptimizations, batteryPage?.Request.Action);
+            Host.Post(() => batteryPage.Answer());
+            Assert.True(AppStart.Until(() => Host.Top is SettingsActivity && common.FindPreference("IGNOREBATTERYOPTIMIZATION") == null));
             var keepAlive = (AndroidX.Preference.SwitchPreference)common.FindPreference(SettingsDb.KEEPALIVEENABLED);
             Assert.False(keepAlive.Checked);
             Tap(keepAlive);
-            Assert.True(AppStart.Until(() => SettingsDb.GetGlobalBoolValue(SettingsDb.KEEPALIVEENABLED, false)));
-            Assert.False(common.FindPreference(SettingsDb.SENDLIFEMINUTES).Enabled);
+            Assert.True(AppStart.Until(() => SettingsDb.GetGlobalBoolValue(SettingsDb.KEEPALIVEENABLED, false) && !serviceAlert.Enabled));
+            Back();
+            Assert.Null(OpenSection<CommonFragment>("CommonFragment").FindPreference("IGNOREBATTERYOPTIMIZATION"));
             Back();
             var conversations = OpenSection<ConversationsFragment>("ConversationsFragment");
+            RowsTitled();
+            var lifetime = conversations.FindPreference(SettingsDb.LIFETIME);
+            foreach (var (seconds, shown) in new[] { ("60", "60s"), ("0", GlobalResources.Endless) })
+            {
+                Choose(lifetime, seconds);
+                Assert.True(AppStart.Until(() => SettingsDb.GetGlobalStringValue(SettingsDb.LIFETIME) == seconds && lifetime.Summary.EndsWith(": " + shown)));
+            }
+            var deleteOwn = (AndroidX.Preference.SwitchPreference)conversations.FindPreference(SettingsDb.DELETEOWNLIFETIME);
+            foreach (var on in new[] { true, false })
+            {
+                Tap(deleteOwn);
+                Assert.True(AppStart.Until(() => SettingsDb.GetGlobalBoolValue(SettingsDb.DELETEOWNLIFETIME, !on) == on && Globals.DeleteOwnLifetime == on));
+            }
+            // Mobile data loads images alone at first.
+            var mobile = conversations.FindPreference(SettingsDb.CHATMOBILEDATAUSAGE);
+            Assert.Equal(PreferencesResources.CHATDATAUSAGE_images, mobile.Summary);
+            Choose(mobile, PreferencesResources.CHATDATAUSAGE_images, PreferencesResources.CHATDATAUSAGE_audio);
+            Assert.True(AppStart.Until(() => new SettingsHelper().GetDataUsageSettings(SettingsDb.CHATMOBILEDATAUSAGE).Result is { Images: true, Audio: true, Video: false, Files: false }
+                && mobile.Summary == PreferencesResources.CHATDATAUSAGE_images + ", " + PreferencesResources.CHATDATAUSAGE_audio));
+            Choose(mobile, PreferencesResources.CHATDATAUSAGE_video);
+            Assert.True(AppStart.Until(() => new SettingsHelper().GetDataUsageSettings(SettingsDb.CHATMOBILEDATAUSAGE).Result is { Images: false, Audio: false, Video: true, Files: false }
+                && mobile.Summary == PreferencesResources.CHATDATAUSAGE_video));
             var saveRecorded = (AndroidX.Preference.SwitchPreference)conversations.FindPreference(SettingsDb.SAVERECORDEDTOALBUM);
             Assert.True(saveRecorded.Checked);
             Tap(saveRecorded);
             Assert.True(AppStart.Until(() => !SettingsDb.GetGlobalBoolValue(SettingsDb.SAVERECORDEDTOALBUM, true) && !saveRecorded.Checked));
             Back();
             var notifications = OpenSection<NotificationsFragment>("NotificationsFragment");
+            RowsTitled();
             // A channel's row opens its page in the system's settings.
             Tap(notifications.FindPreference("MESSAGENOTIFICATIONSETTINGS"));
             var page = Host.WaitFor<SystemActivity>();
@@ -229,9 +328,23 @@ namespace Torrobex.Tests
             Host.Post(() => page.Finish());
             Back();
             var calls = OpenSection<CallsFragment>("CallsFragment");
+            RowsTitled();
             Assert.Equal("Bells", calls.FindPreference(SettingsDb.TONECALLRINGTONE).Summary);
+            // A fresh install may not draw over other apps: the row asks, and the system's page allows it.
+            int dialogs = Dialog.Shown.Count;
+            Tap(calls.FindPreference("CALLERWINDOWSETTINGS"));
+            Dialog ask = null;
+            Assert.True(AppStart.Until(() => (ask = Dialog.Shown.Skip(dialogs).LastOrDefault(d => d.IsShowing)) != null));
+            Host.Post(() => ask.FindViewById<Button>(Android.Resource.Id.Button1).PerformClick());
+            var overlayPage = Host.WaitFor<SystemActivity>();
+            Assert.Equal(Android.Provider.Settings.ActionManageOverlayPermission, overlayPage?.Request.Action);
+            Host.Post(() => overlayPage.Answer());
+            Assert.True(AppStart.Until(() => Host.Top is SettingsActivity));
+            Back();
+            Assert.Null(OpenSection<CallsFragment>("CallsFragment").FindPreference("CALLERWINDOWSETTINGS"));
             Back();
             var security = OpenSection<SecurityFragment>("SecurityFragment");
+            RowsTitled();
             var lockApp = (AndroidX.Preference.SwitchPreference)security.FindPreference(SettingsDb.LOCKAPP);
             Assert.False(lockApp.Checked);
             // The lock is turned on only by a finger the sensor accepts.
@@ -244,6 +357,7 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => SettingsDb.GetGlobalBoolValue(SettingsDb.LOCKAPP, false) && lockApp.Checked));
             Back();
             var help = OpenSection<HelpFragment>("HelpFragment");
+            RowsTitled();
             Assert.NotNull(help.FindPreference("CHECKUPDATE"));
             Back();
             Back();
@@ -360,9 +474,15 @@ namespace Torrobex.Tests
             var pager = friend.FindViewById<ViewPager>(Resource.Id.viewpager);
             Host.Post(() => pager.CurrentItem = 1);
 
-            string refused = string.Format(Torrobex.Resources.Strings.ProfilesResources.LocationNotAllowed, "Fin");
+            string refused = string.Format(ProfilesResources.LocationNotAllowed, "Fin");
             Assert.True(AppStart.Until(() => Texts(friend.FindViewById(Resource.Id.messagebar)).Contains(refused)));
             Assert.Equal(ViewStates.Gone, Page(pager, 1).FindViewById(Resource.Id.location).Visibility);
+            // The toggles read their labels; Fin gave no address, so his about page shows no map.
+            Assert.Equal((ProfilesResources.Following, ProfilesResources.ShareLocation),
+                (friend.FindViewById<ToggleButton>(Resource.Id.btn_Following).Text, friend.FindViewById<ToggleButton>(Resource.Id.btn_Location).Text));
+            Host.Post(() => pager.CurrentItem = 2);
+            Assert.True(AppStart.Until(() => Texts(Page(pager, 2)).Contains("- " + ProfilesResources.NotSpecified + " -")));
+            Assert.Equal(ViewStates.Gone, Page(pager, 2).FindViewById(Resource.Id.ctMap).Visibility);
         }
 
         [Fact]
