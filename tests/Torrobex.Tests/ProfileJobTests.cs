@@ -207,7 +207,7 @@ namespace Torrobex.Tests
         }
 
         // Each row of the section shown reads a title.
-        private static void RowsTitled() => Assert.All(Titles(), t => Assert.False(string.IsNullOrWhiteSpace(t)));
+        private static void RowsTitled() => Assert.True(Titles() is var titles && titles.Count > 0 && titles.All(t => !string.IsNullOrWhiteSpace(t)));
 
         // A list's row tapped, and in the dialog it opens the entry of that text tapped, or (several) those checked, then OK.
         private static void Choose(AndroidX.Preference.Preference list, params string[] entries)
