@@ -304,7 +304,22 @@ namespace Android.Content
             : url.Host == Android.App.SystemActivity.Documents ? Android.Webkit.MimeTypeMap.Singleton.GetMimeTypeFromExtension(Android.Webkit.MimeTypeMap.GetFileExtensionFromUrl(url.Path)) : null;
         public Android.Database.ICursor Query(Android.Net.Uri uri, string[] projection, string selection, string[] selectionArgs, string sortOrder) => null;
         public System.IO.Stream OpenInputStream(Android.Net.Uri uri) => System.IO.File.OpenRead(uri.Path);
-        public System.IO.Stream OpenOutputStream(Android.Net.Uri uri) => System.IO.File.Create(uri.Path);
+        public System.IO.Stream OpenOutputStream(Android.Net.Uri uri) => Row(uri) is ContentValues row ? MediaFile(row) : System.IO.File.Create(uri.Path);
+        // The media-store row that Insert gave the URI of.
+        ContentValues Row(Android.Net.Uri uri)
+        {
+            lock (Inserted)
+                for (int i = 0; i < Inserted.Count; i++)
+                    if (uri?.ToString() == Inserted[i].Key + "/" + (i + 1)) return Inserted[i].Value;
+            return null;
+        }
+        // A media-store row's stream writes the device's file of its name in its folder (Pictures, Movies, Music).
+        static System.IO.Stream MediaFile(ContentValues row)
+        {
+            var folder = Android.OS.Environment.GetExternalStoragePublicDirectory((string)row.Get("relative_path")).AbsolutePath;
+            System.IO.Directory.CreateDirectory(folder);
+            return System.IO.File.Create(System.IO.Path.Combine(folder, (string)row.Get("_display_name")));
+        }
     }
 
     public interface ISharedPreferences : IJavaObject

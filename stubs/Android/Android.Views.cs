@@ -512,9 +512,38 @@ namespace Android.Views.InputMethods
 {
     public class EditorInfo : Java.Lang.Object
     {
+        // The types of content (pictures) the field takes from a keyboard.
+        public string[] ContentMimeTypes { get; set; }
     }
 
-    public interface IInputConnection : Android.Runtime.IJavaObject { }
+    public interface IInputConnection : Android.Runtime.IJavaObject
+    {
+        bool CommitContent(InputContentInfo inputContentInfo, int flags, Android.OS.Bundle opts);
+    }
+
+    // Content a keyboard commits: its URI and description.
+    public class InputContentInfo : Java.Lang.Object
+    {
+        public InputContentInfo(Android.Net.Uri contentUri, Android.Content.ClipDescription description) { ContentUri = contentUri; Description = description; }
+        public Android.Net.Uri ContentUri { get; }
+        public Android.Content.ClipDescription Description { get; }
+    }
+
+    // The device's keyboard. A picture a user chooses in it is a file of the device, which the keyboard serves under its
+    // own provider; as Android's keyboards do, it offers it only to a field that takes its type, and commits it through
+    // the input connection the field makes, granting read access.
+    public static class Keyboard
+    {
+        public const string Provider = "com.android.inputmethod.content";
+        public static bool CommitContent(Android.Widget.TextView field, string file, string mimeType)
+        {
+            var editorInfo = new EditorInfo();
+            var connection = field.OnCreateInputConnection(editorInfo);
+            var uri = Android.Net.Uri.Parse($"content://{Provider}{System.IO.Path.GetFullPath(file)}");
+            return connection != null && System.Array.IndexOf(editorInfo.ContentMimeTypes ?? new string[0], mimeType) >= 0
+                && connection.CommitContent(new InputContentInfo(uri, new Android.Content.ClipDescription(null, new[] { mimeType })), 1, null);
+        }
+    }
 }
 
 namespace Android.Views.Animations

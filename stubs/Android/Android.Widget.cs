@@ -183,12 +183,39 @@ namespace Android.Widget
         public bool Indeterminate { get; set; }
     }
 
+    // A grid holds a view per item of its adapter (its GetView), made again when the adapter tells of a change, once the
+    // grid is shown (as a list's rows are); a tap on one of them raises ItemClick with its position.
     public class GridView : AdapterView
     {
         public GridView(Context context) : base(context) { }
         public int NumColumns { get; set; }
-        public Java.Lang.Object Adapter { get; set; }
+        BaseAdapter adapter;
+        public Java.Lang.Object Adapter
+        {
+            get => adapter;
+            set
+            {
+                if (adapter != null) adapter.Changed -= Build;
+                adapter = value as BaseAdapter;
+                if (adapter != null) adapter.Changed += Build;
+                Build();
+            }
+        }
         public event EventHandler<ItemClickEventArgs> ItemClick;
+        bool buildPending;
+        internal override void Shown() { if (buildPending) Build(); else base.Shown(); }
+        void Build()
+        {
+            buildPending = !IsLaidOut;
+            if (buildPending) return;
+            RemoveAllViews();
+            for (var i = 0; i < (adapter?.Count ?? 0); i++)
+            {
+                var (view, position) = (adapter.GetView(i, null, this), i);
+                view.Click += (sender, e) => ItemClick?.Invoke(this, new ItemClickEventArgs(this, view, position, adapter.GetItemId(position)));
+                AddView(view);
+            }
+        }
     }
 
     // A video view holds its source and whether it plays; nothing is decoded here.
@@ -252,8 +279,9 @@ namespace Android.Widget
         public abstract Java.Lang.Object GetItem(int position);
         public abstract long GetItemId(int position);
         public abstract View GetView(int position, View convertView, ViewGroup parent);
-        public int Changes { get; private set; }
-        public void NotifyDataSetChanged() => Changes++;
+        // The views shown from it are made again when it tells of a change.
+        internal event Action Changed;
+        public void NotifyDataSetChanged() => Changed?.Invoke();
     }
 
     // A seek bar holds its progress and range.

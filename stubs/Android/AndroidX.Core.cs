@@ -232,13 +232,25 @@ namespace AndroidX.Core.View.InputMethod
     public static class InputConnectionCompat
     {
         public const int InputContentGrantReadUriPermission = 1;
-        public static Android.Views.InputMethods.IInputConnection CreateWrapper(Android.Views.InputMethods.IInputConnection inputConnection, Android.Views.InputMethods.EditorInfo editorInfo, IOnCommitContentListener onCommitContentListener) => inputConnection;
-        public interface IOnCommitContentListener : Android.Runtime.IJavaObject { }
+        // The wrapper hands the content a keyboard commits to the listener.
+        public static Android.Views.InputMethods.IInputConnection CreateWrapper(Android.Views.InputMethods.IInputConnection inputConnection, Android.Views.InputMethods.EditorInfo editorInfo, IOnCommitContentListener onCommitContentListener) => new Wrapper(onCommitContentListener);
+        public interface IOnCommitContentListener : Android.Runtime.IJavaObject
+        {
+            bool OnCommitContent(InputContentInfoCompat inputContentInfo, int flags, Android.OS.Bundle opts);
+        }
+
+        sealed class Wrapper : Java.Lang.Object, Android.Views.InputMethods.IInputConnection
+        {
+            readonly IOnCommitContentListener listener;
+            internal Wrapper(IOnCommitContentListener listener) { this.listener = listener; }
+            public bool CommitContent(Android.Views.InputMethods.InputContentInfo info, int flags, Android.OS.Bundle opts)
+                => listener.OnCommitContent(new InputContentInfoCompat(info.ContentUri, info.Description), flags, opts);
+        }
     }
 
     public static class EditorInfoCompat
     {
-        public static void SetContentMimeTypes(Android.Views.InputMethods.EditorInfo editorInfo, string[] contentMimeTypes) { }
+        public static void SetContentMimeTypes(Android.Views.InputMethods.EditorInfo editorInfo, string[] contentMimeTypes) => editorInfo.ContentMimeTypes = contentMimeTypes;
     }
 
     // Content committed by a keyboard: its URI and description.

@@ -177,7 +177,7 @@ namespace Xamarin.Essentials
         public FilePickerFileType FileTypes { get; set; }
     }
 
-    // The system's document picker, behind a chooser: the documents picked (by their content URI), or null when the user leaves it.
+    // The system's document picker, behind a chooser: the documents picked (copies in the cache), or null when the user leaves it.
     public static class FilePicker
     {
         public static async Task<FileResult> PickAsync(PickOptions options = null) => (await Pick(options?.FileTypes?.MimeType ?? "*/*", false))?.FirstOrDefault();
@@ -188,9 +188,20 @@ namespace Xamarin.Essentials
             var picked = new TaskCompletionSource<IEnumerable<FileResult>>();
             var intent = new Intent(Intent.ActionGetContent).SetType(mimeType).AddCategory(Intent.CategoryOpenable).PutExtra(Intent.ExtraAllowMultiple, multiple);
             if (!Host.StartActivityForResult(Intent.CreateChooser(intent, null), (result, data) => picked.SetResult(result != Result.Ok ? null
-                : data.ClipData == null ? new[] { new FileResult(data.Data.ToString()) } : Enumerable.Range(0, data.ClipData.ItemCount).Select(i => new FileResult(data.ClipData.GetItemAt(i).Uri.ToString())).ToArray())))
+                : data.ClipData == null ? new[] { Cached(data.Data) } : Enumerable.Range(0, data.ClipData.ItemCount).Select(i => Cached(data.ClipData.GetItemAt(i).Uri)).ToArray())))
                 picked.SetResult(null);
             return picked.Task;
+        }
+
+        // As Xamarin.Essentials does, a picked document is copied into the cache under its own name: FullPath is that file.
+        static FileResult Cached(Android.Net.Uri uri)
+        {
+            var path = System.IO.Path.Combine(FileSystem.CacheDirectory, Guid.NewGuid().ToString("N"), System.IO.Path.GetFileName(uri.Path));
+            System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(path));
+            using (var document = Host.Application.ContentResolver.OpenInputStream(uri))
+            using (var file = System.IO.File.Create(path))
+                document.CopyTo(file);
+            return new FileResult(path);
         }
     }
 
