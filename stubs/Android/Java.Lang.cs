@@ -36,11 +36,30 @@ namespace Java.Lang
         // The managed value a Java box holds.
         internal static object Unbox(Object value) => value is Boxed b ? b.Value : value is String s ? s.ToString() : value;
 
-        sealed class Boxed : Object
+        // A box of a number or a flag converts as Mono.Android's Integer, Long, Double and Boolean do (they are IConvertible).
+        sealed class Boxed : Object, IConvertible
         {
             public Boxed(object value) { Value = value; }
             public object Value { get; }
             public override string ToString() => Value?.ToString();
+            IConvertible Convertible => (IConvertible)Value;
+            public TypeCode GetTypeCode() => Convertible.GetTypeCode();
+            public bool ToBoolean(IFormatProvider provider) => Convertible.ToBoolean(provider);
+            public byte ToByte(IFormatProvider provider) => Convertible.ToByte(provider);
+            public char ToChar(IFormatProvider provider) => Convertible.ToChar(provider);
+            public DateTime ToDateTime(IFormatProvider provider) => Convertible.ToDateTime(provider);
+            public decimal ToDecimal(IFormatProvider provider) => Convertible.ToDecimal(provider);
+            public double ToDouble(IFormatProvider provider) => Convertible.ToDouble(provider);
+            public short ToInt16(IFormatProvider provider) => Convertible.ToInt16(provider);
+            public int ToInt32(IFormatProvider provider) => Convertible.ToInt32(provider);
+            public long ToInt64(IFormatProvider provider) => Convertible.ToInt64(provider);
+            public sbyte ToSByte(IFormatProvider provider) => Convertible.ToSByte(provider);
+            public float ToSingle(IFormatProvider provider) => Convertible.ToSingle(provider);
+            public string ToString(IFormatProvider provider) => Convertible.ToString(provider);
+            public object ToType(Type conversionType, IFormatProvider provider) => Convertible.ToType(conversionType, provider);
+            public ushort ToUInt16(IFormatProvider provider) => Convertible.ToUInt16(provider);
+            public uint ToUInt32(IFormatProvider provider) => Convertible.ToUInt32(provider);
+            public ulong ToUInt64(IFormatProvider provider) => Convertible.ToUInt64(provider);
         }
 
         protected virtual IntPtr ThresholdClass => IntPtr.Zero;

@@ -193,6 +193,67 @@ namespace Torrobex.Tests
         // The tiles of the chat's gallery of media to send (with the tile that adds more).
         private static int Queued(ChatActivity chat) => (chat.FindViewById<GridView>(Resource.Id.galeria).Adapter as BaseAdapter)?.Count ?? 0;
 
+        // A picture chosen in the keyboard, the camera's photo and a picked file wait as tiles of the chat's gallery, with
+        // the tile that adds more; the file's tile removed, the two pictures reach the friend. With "save recorded to
+        // album" on, the camera's picture is in the device's Pictures too.
+        [Fact]
+        public void QueuedMediaShowAsTilesAndTheOnesLeftReachTheFriend()
+        {
+            var (ann, ben) = AppStart.TwoFriends();
+            var settings = AppStart.Settings("ConversationsFragment");
+            AppStart.Tap(settings, p => p.Key == SettingsDb.SAVERECORDEDTOALBUM);
+            Assert.True(AppStart.Until(() => SettingsDb.GetGlobalBoolValue(SettingsDb.SAVERECORDEDTOALBUM, false)));
+            Host.Post(() => settings.Finish());
+            var chat = OpenChat(ben);
+            Send("look");
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 1));
+            string folder = System.IO.Directory.CreateTempSubdirectory().FullName;
+            string sticker = System.IO.Path.Combine(folder, "sticker.png"), notes = System.IO.Path.Combine(folder, "notes.pdf");
+            System.IO.File.WriteAllBytes(sticker, new byte[] { 4, 5, 6 });
+            System.IO.File.WriteAllBytes(notes, new byte[] { 1, 2, 3 });
+
+            bool committed = false;
+            Host.Post(() => committed = Android.Views.InputMethods.Keyboard.CommitContent(chat.FindViewById<TextView>(Resource.Id.edt_chat), sticker, "image/png"));
+            Assert.True(AppStart.Until(() => committed && Tiles(chat).Length == 2));
+            AppStart.Click(Resource.Id.btn_attachment);
+            AppStart.ChooseInSheet(MenuResources.RecordPicture);
+            var camera = Host.WaitFor<SystemActivity>();
+            string photo = ((Android.Net.Uri)camera.Request.GetParcelableExtra(Android.Provider.MediaStore.ExtraOutput)).Path;
+            Host.Post(() => camera.Answer());
+            var crop = Host.WaitFor<TheArtOfDev.Edmodo.Cropper.CropImageActivity>();
+            Host.Post(() => crop.Crop());
+            string album = System.IO.Path.Combine(Android.OS.Environment.GetExternalStoragePublicDirectory(Android.OS.Environment.DirectoryPictures).AbsolutePath, System.IO.Path.GetFileName(photo));
+            Assert.True(AppStart.Until(() => System.IO.File.Exists(album)));
+            Assert.Equal(System.IO.File.ReadAllBytes(photo), System.IO.File.ReadAllBytes(album));
+            // The tile that adds more opens the attachment menu.
+            Assert.True(AppStart.Until(() => Host.Top == chat && Tiles(chat).Length == 3));
+            Host.Post(() => Tiles(chat).Last().PerformClick());
+            AppStart.ChooseInSheet(MenuResources.File);
+            var picker = Host.WaitFor<SystemActivity>();
+            Host.Post(() => picker.Answer(notes));
+            View[] tiles = null;
+            Assert.True(AppStart.Until(() => (tiles = Tiles(chat)).Count(t => t.FindViewById(Resource.Id.imageRemove).Visibility == ViewStates.Visible) == 3));
+            Host.Post(() => tiles[2].FindViewById(Resource.Id.imageRemove).PerformClick());
+            Assert.True(AppStart.Until(() => Tiles(chat).Length == 3));
+            AppStart.Click(Resource.Id.btn_send);
+
+            System.Collections.Generic.List<MediaItem> received = null;
+            Assert.True(AppStart.Until(() => (received = Stored(ben, ann).Where(m => m.Type != MessageType.Text).Select(m => JsonConvert.DeserializeObject<MediaItem>(m.Message)).ToList()).Count == 2));
+            Assert.DoesNotContain(Stored(ann, ben), m => m.Type == MessageType.File);
+            var fromKeyboard = received.Single(m => m.Original == "sticker.png");
+            string arrived = System.IO.Path.Combine(ConversationHelper.GetConversationFolder(false), fromKeyboard.Filename);
+            Assert.True(AppStart.Until(() => System.IO.File.Exists(arrived)));
+            Assert.Equal(new byte[] { 4, 5, 6 }, System.IO.File.ReadAllBytes(arrived));
+            Assert.Empty(Host.Errors);
+        }
+
+        // The views the chat's gallery shows, the tile that adds more last.
+        private static View[] Tiles(ChatActivity chat)
+        {
+            var grid = chat.FindViewById<GridView>(Resource.Id.galeria);
+            return Enumerable.Range(0, grid.ChildCount).Select(grid.GetChildAt).Where(v => v != null).ToArray();
+        }
+
         // A finger on the view, or lifted from it.
         private static void Touch(View view, MotionEventActions action) => Host.Post(() => view.DispatchTouchEvent(MotionEvent.Obtain(0, 0, action, 0, 0, 0)));
 
@@ -267,7 +328,9 @@ namespace Torrobex.Tests
             Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(cid.Id).Result).Result);
             Task.WaitAll(FriendsDb.InsertFriends(ann, new() { new InviteProfile { Id = cid.Id, Name = "Cid", Picture = "-" } }, true),
                 FriendsDb.InsertFriends(cid.Id, new() { new InviteProfile { Id = ann, Name = "Ann", Picture = "-" } }, true));
-            string team = MakeGroup("Team", false);
+            string picture = System.IO.Path.Combine(System.IO.Directory.CreateTempSubdirectory().FullName, "team.png");
+            System.IO.File.WriteAllBytes(picture, new byte[] { 7, 8, 9 });
+            string team = MakeGroup("Team", false, picture);
             Send("hi team");
             // Back to the main screen.
             Host.Post(() => Host.Top.Finish());
@@ -279,16 +342,31 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => Stored(cid.Id, team, true).Any(m => m.Type == MessageType.Text)));
             Assert.True(AppStart.Until(() => (broadcast = Stored(ben, ann).FirstOrDefault(m => m.Type == MessageType.Text)) != null));
             Assert.Equal(("hi team", "news for all"), (ConversationHelper.GetMessage(inGroup.Message).Text, ConversationHelper.GetMessage(broadcast.Message).Text));
+            // The group's picture, from the gallery, is the member's too.
+            string teamPicture = GroupsDb.GetGroupNameAndPicture(ann, team).Result.Picture;
+            Assert.StartsWith("data:image/", teamPicture);
+            Assert.True(AppStart.Until(() => GroupsDb.GetGroupNameAndPicture(cid.Id, team).Result.Picture == teamPicture));
             Assert.Empty(Host.Errors);
         }
 
-        // A group (or broadcast) of the current user with the one friend, made on the group screen; its chat opens.
-        private static string MakeGroup(string name, bool broadcast)
+        // A group (or broadcast) of the current user with the one friend, made on the group screen, with a picture from the
+        // gallery (through the crop screen) if one is given; its chat opens.
+        private static string MakeGroup(string name, bool broadcast, string picture = null)
         {
             var main = Host.WaitFor<MainActivity>();
             Host.Post(() => new CommonFunctions(main).StartAddNewGroup(main, broadcast));
             var group = Host.WaitFor<GroupActivity>();
             AppStart.Type(Resource.Id.edtGroupname, name);
+            if (picture != null)
+            {
+                AppStart.Click(Resource.Id.PictureButton);
+                AppStart.ChooseInSheet(MenuResources.Gallery);
+                var gallery = Host.WaitFor<SystemActivity>();
+                Host.Post(() => gallery.Answer(picture));
+                var crop = Host.WaitFor<TheArtOfDev.Edmodo.Cropper.CropImageActivity>();
+                Host.Post(() => crop.Crop());
+                Assert.True(AppStart.Until(() => Host.Top == group && group.FindViewById<ImageView>(Resource.Id.GroupPicture).Drawable is FFImageLoading.Drawables.SelfDisposingBitmapDrawable { Source: var shown } && shown.StartsWith("data:image/")));
+            }
             Assert.True(AppStart.Until(() => group.FindViewById<RecyclerView>(Resource.Id.List).GetAdapter()?.ItemCount == 2));
             Host.Post(() => { group.OnClick(null, 0); group.OnClick(null, 1); });
             AppStart.Click(Resource.Id.btnAddGroup);
