@@ -541,7 +541,7 @@ namespace Android.Views.InputMethods
             var connection = field.OnCreateInputConnection(editorInfo);
             var uri = Android.Net.Uri.Parse($"content://{Provider}{System.IO.Path.GetFullPath(file)}");
             return connection != null && System.Array.IndexOf(editorInfo.ContentMimeTypes ?? new string[0], mimeType) >= 0
-                && connection.CommitContent(new InputContentInfo(uri, new Android.Content.ClipDescription(null, new[] { mimeType })), 1, null);
+                && connection.CommitContent(new InputContentInfo(uri, new Android.Content.ClipDescription(null, new[] { mimeType })), AndroidX.Core.View.InputMethod.InputConnectionCompat.InputContentGrantReadUriPermission, null);
         }
     }
 }
