@@ -129,7 +129,8 @@ namespace Android.App
         static void Report(string step) => Step?.Invoke(step);
 
         // The class an intent names, or the activity whose intent filter takes its action, its categories (an activity's with
-        // DEFAULT, as a link tapped in a browser carries BROWSABLE) and its data (scheme, host, path prefix).
+        // DEFAULT, as a link tapped in a browser carries BROWSABLE), its data (scheme, host, path prefix) and its type, where the
+        // filter names one (any with "*/*").
         internal static Type Resolve(Intent intent, Type kind, bool needsDefault = true)
         {
             var types = (appAssembly?.GetTypes() ?? new Type[0]).Concat(AppDomain.CurrentDomain.GetAssemblies().SelectMany(a => a.GetTypes())).Where(t => t.IsSubclassOf(kind) && !t.IsAbstract);
@@ -139,7 +140,8 @@ namespace Android.App
             return types.FirstOrDefault(t => t.GetCustomAttributes<IntentFilterAttribute>().Any(f => f.Actions.Contains(intent.Action)
                 && categories.All(c => f.Categories?.Contains(c) ?? false)
                 && (f.DataScheme == null ? intent.Data == null : intent.Data?.Scheme == f.DataScheme
-                    && (f.DataHost == null || intent.Data.Host == f.DataHost) && (f.DataPathPrefix == null || (intent.Data.Path ?? "").StartsWith(f.DataPathPrefix)))));
+                    && (f.DataHost == null || intent.Data.Host == f.DataHost) && (f.DataPathPrefix == null || (intent.Data.Path ?? "").StartsWith(f.DataPathPrefix)))
+                && (f.DataMimeType == null || intent.Type != null && (f.DataMimeType == "*/*" || f.DataMimeType == intent.Type))));
         }
 
         // Starts an activity; its result (if one is asked for) goes to the callback when it finishes, as Android hands it to
@@ -149,6 +151,7 @@ namespace Android.App
         internal static bool StartActivity(Intent intent, Action<Result, Intent> resultTo)
         {
             if (queue == null || Resolve(intent, typeof(Activity)) is not Type type) return false;
+            intent.MigrateExtraStreamToClipData();
             Post(() =>
             {
                 // ClearTop ends the activities above an instance that runs; a single-top one takes the intent, another is made anew.

@@ -342,6 +342,7 @@ namespace Android.App
         public string DataScheme { get; set; }
         public string DataHost { get; set; }
         public string DataPathPrefix { get; set; }
+        public string DataMimeType { get; set; }
         public bool AutoVerify { get; set; }
         public int Priority { get; set; }
     }

@@ -230,6 +230,7 @@ namespace Android.Content
         public Intent PutExtra(string name, string[] value) => Put(name, value);
         public Intent PutExtra(string name, IParcelable value) => Put(name, value);
         public Intent PutExtra(string name, Bundle value) => Put(name, value);
+        public Intent PutParcelableArrayListExtra(string name, IList<IParcelable> value) => Put(name, value);
         public Intent PutExtras(Intent src) { foreach (var e in src.extras) extras[e.Key] = e.Value; return this; }
         public Intent PutExtras(Bundle extras) { foreach (var k in extras.KeySet()) Put(k, extras.Raw(k)); return this; }
 
@@ -241,6 +242,14 @@ namespace Android.Content
         public bool GetBooleanExtra(string name, bool defaultValue) => Get(name, defaultValue);
         public Bundle GetBundleExtra(string name) => Get<Bundle>(name, null);
         public Java.Lang.Object GetParcelableExtra(string name) => Get<Java.Lang.Object>(name, null);
+
+        // As Android does when an activity is started: a send's streams (EXTRA_STREAM, one or a list) become its clip data.
+        internal void MigrateExtraStreamToClipData()
+        {
+            if (ClipData != null || (Action != ActionSend && Action != ActionSendMultiple) || !extras.TryGetValue(ExtraStream, out var stream)) return;
+            foreach (var uri in System.Linq.Enumerable.OfType<Android.Net.Uri>(stream as IEnumerable<IParcelable> ?? new[] { stream as IParcelable }))
+                if (ClipData == null) ClipData = ClipData.NewRawUri(null, uri); else ClipData.AddItem(new ClipData.Item(uri));
+        }
 
         public static Intent CreateChooser(Intent target, string title)
         {

@@ -196,6 +196,52 @@ namespace Torrobex.Tests
         // A finger on the view, or lifted from it.
         private static void Touch(View view, MotionEventActions action) => Host.Post(() => view.DispatchTouchEvent(MotionEvent.Obtain(0, 0, action, 0, 0, 0)));
 
+        // Shares from another app, started with no class named as that app starts them: the select screen opens, and the
+        // friend picked there gets a text in the chat's input, or a picture and a PDF of one share queued; each is sent.
+        [Fact]
+        public void ShareFromAnotherAppGoesToTheFriendPickedOnTheSelectScreen()
+        {
+            var (ann, ben) = AppStart.TwoFriends();
+            ChatActivity Share(Intent share)
+            {
+                Assert.True(Host.StartActivityForResult(share, null));
+                var select = Host.WaitFor<SelectActivity>();
+                Assert.NotNull(select);
+                View row = null;
+                Assert.True(AppStart.Until(() => (row = RowOf(select.FindViewById<RecyclerView>(Resource.Id.List), ben)) != null));
+                Host.Post(() => row.FindViewById(Resource.Id.listItemLayout).PerformClick());
+                return Host.WaitFor<ChatActivity>(c => c.Intent.GetStringExtra(ActivityConsts.FRIENDID) == ben);
+            }
+
+            var chat = Share(new Intent(Intent.ActionSend) { Type = "text/plain" }.PutExtra(Intent.ExtraText, "seen this?"));
+            Assert.NotNull(chat);
+            Assert.True(AppStart.Until(() => ((TextView)AppStart.Find(Resource.Id.edt_chat)).Text == "seen this?"));
+            AppStart.Click(Resource.Id.btn_send);
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Any(m => ConversationHelper.GetMessage(m.Message).Text == "seen this?")));
+
+            string folder = System.IO.Directory.CreateTempSubdirectory().FullName;
+            var files = new[] { "beach.png", "notes.pdf" }.Select(f => System.IO.Path.Combine(folder, f)).ToArray();
+            for (int i = 0; i < files.Length; i++) System.IO.File.WriteAllBytes(files[i], new byte[] { 1, 2, (byte)i });
+            var streams = files.Select(f => (IParcelable)Android.Net.Uri.Parse($"content://{SystemActivity.Documents}{f}")).ToList();
+            chat = Share(new Intent(Intent.ActionSendMultiple) { Type = "*/*" }.PutParcelableArrayListExtra(Intent.ExtraStream, streams));
+            Assert.NotNull(chat);
+            // Two tiles, and the one that adds more.
+            Assert.True(AppStart.Until(() => Queued(chat) == 3));
+            AppStart.Click(Resource.Id.btn_send);
+
+            var received = new System.Collections.Generic.List<DetailChat>();
+            Assert.True(AppStart.Until(() => (received = Stored(ben, ann).Where(m => m.Type != MessageType.Text).ToList()).Count == 2));
+            foreach (var (type, file) in new[] { (MessageType.Picture, files[0]), (MessageType.File, files[1]) })
+            {
+                var media = JsonConvert.DeserializeObject<MediaItem>(received.Single(m => m.Type == type).Message);
+                string arrived = System.IO.Path.Combine(ConversationHelper.GetConversationFolder(false), media.Filename);
+                Assert.Equal(System.IO.Path.GetFileName(file), media.Original);
+                Assert.True(AppStart.Until(() => System.IO.File.Exists(arrived)));
+                Assert.Equal(System.IO.File.ReadAllBytes(file), System.IO.File.ReadAllBytes(arrived));
+            }
+            Assert.Empty(Host.Errors);
+        }
+
         [Fact]
         public void RecordedAudioMessageArrivesAndItsRowShowsInBothChats()
         {

@@ -15,9 +15,11 @@ namespace Torrobex.UI
     /// <summary>
     /// Chooses a chat to open or to forward items to (FORWARDFROMUSER, FORWARDELEMENTS extras with
     /// ActionSendto). The chat the items come from is left out of the list; a forward is asked
-    /// first and then goes on to the chosen chat with the extras.
+    /// first and then goes on to the chosen chat with the extras. A share from another app
+    /// (ActionSend, ActionSendMultiple) goes on to the chosen chat as it came.
     /// </summary>
-    [Activity(Label = "@string/my_name")]
+    [Activity(Label = "@string/my_name", Exported = true)]
+    [IntentFilter(new[] { Intent.ActionSend, Intent.ActionSendMultiple }, Categories = new[] { Intent.CategoryDefault }, DataMimeType = "*/*")]
     internal class SelectActivity : BaseActivity, IMultiSelectAdapter
     {
         private FriendsAdapter adapter;
@@ -27,6 +29,8 @@ namespace Torrobex.UI
         public AppCompatActivity ActionActivity => this;
 
         private bool IsForward => Intent.Action == Intent.ActionSendto;
+
+        private bool IsShare => Intent.Action == Intent.ActionSend || Intent.Action == Intent.ActionSendMultiple;
 
         protected override void OnCreate(Bundle savedInstanceState)
         {
@@ -48,7 +52,7 @@ namespace Torrobex.UI
             var chat = adapter.Friends[position];
             if (!IsForward)
             {
-                OpenChat(chat, null);
+                OpenChat(chat, IsShare ? Intent : null);
                 return;
             }
             var ask = new MessagesHelper();
