@@ -136,24 +136,53 @@ namespace Torrobex.Tests
         }
 
         // The drawer's add-account opens the launcher in add-account mode; the drawer then switches and the accounts screen deletes.
+        // A tap on the drawer's recent invites, which says that there are none.
+        private static void NoInvitesSaid()
+        {
+            int shown = UserDialogs.Shown.Count;
+            AppStart.Click(Resource.Id.ctRecentInvites);
+            Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<ToastConfig>().Any(t => t.Message == GlobalResources.NoInvites)));
+            Assert.IsType<MainActivity>(Host.Top);
+        }
+
         [Fact]
         public async Task AccountAddedFromTheDrawerIsSwitchedAndDeleted()
         {
             var main = await SignedIn("Ann");
             string ann = Globals.User.Id;
+            // No invites yet: the drawer shows no badge, and a tap on recent invites says there are none.
+            Assert.Equal(ViewStates.Gone, AppStart.Find(Resource.Id.lblRecentInvitesBadge).Visibility);
+            NoInvitesSaid();
             AppStart.Click(Resource.Id.imgAdd);
             Assert.NotNull(Host.WaitFor<AuthActivity>());
             await SignInByMail("Cid@example.org", "Cid");
             Assert.Same(main, Host.WaitFor<MainActivity>());
             Assert.True(AppStart.Until(() => Text(Resource.Id.lblName) == "Cid (Mail)"));
             Assert.NotEqual(ann, Globals.User.Id);
-            // Hal, on a phone of his, asks the added account for friendship: the running app gets it (the drawer's invites badge).
-            var phone = new HubConnectionBuilder().WithUrl(Environment.GetEnvironmentVariable("TORROBEX_SIGNAL_URL")).Build();
-            await phone.StartAsync();
-            await phone.InvokeAsync("ReceiveMessage", JsonConvert.SerializeObject(new { Type = "Hello", Parameters = new { Ids = new[] { new { Id = "hal", Name = "Hal" } } } }));
-            await phone.InvokeAsync("ReceiveMessage", JsonConvert.SerializeObject(new { Type = "SaveInvite", Parameters = new { FromUser = new { Id = "hal", Name = "Hal", Picture = "-", TimeTicks = DateTime.UtcNow.Ticks, InviteType = 1 }, ToUserIds = new[] { Globals.User.Id } } }));
-            await phone.DisposeAsync();
-            Assert.True(AppStart.Until(() => Text(Resource.Id.lblRecentInvitesBadge) == "1"));
+            // Hal and Ivo, each on a phone of his, ask the added account for friendship: the running app gets it (the drawer's invites badge).
+            string added = Globals.User.Id;
+            foreach (var (id, name) in new[] { ("hal", "Hal"), ("ivo", "Ivo") })
+            {
+                var phone = new HubConnectionBuilder().WithUrl(Environment.GetEnvironmentVariable("TORROBEX_SIGNAL_URL")).Build();
+                await phone.StartAsync();
+                await phone.InvokeAsync("ReceiveMessage", JsonConvert.SerializeObject(new { Type = "Hello", Parameters = new { Ids = new[] { new { Id = id, Name = name } } } }));
+                await phone.InvokeAsync("ReceiveMessage", JsonConvert.SerializeObject(new { Type = "SaveInvite", Parameters = new { FromUser = new { Id = id, Name = name, Picture = "-", TimeTicks = DateTime.UtcNow.Ticks, InviteType = 1 }, ToUserIds = new[] { added } } }));
+                await phone.DisposeAsync();
+            }
+            Assert.True(await AppStart.Until(async () => (await new InvitesHelper(null).GetInvitesToHandle(added)).NewInvites.Count == 2));
+            Assert.True(AppStart.Until(() => Text(Resource.Id.lblRecentInvitesBadge) == "1" && AppStart.Find(Resource.Id.lblRecentInvitesBadge).Visibility == ViewStates.Visible));
+
+            // Both are denied on the invites screen, which then closes: the badge goes, and a tap says there are none.
+            AppStart.Click(Resource.Id.ctRecentInvites);
+            var invites = Host.WaitFor<InvitesActivity>();
+            Assert.NotNull(invites);
+            RecyclerView rows = null;
+            Assert.True(AppStart.Until(() => (rows = invites.FindViewById<RecyclerView>(Resource.Id.messages_list))?.ChildCount == 2));
+            Host.Post(() => { rows.GetChildAt(0).PerformClick(); rows.GetChildAt(1).PerformClick(); });
+            AppStart.Click(Resource.Id.btnDelete);
+            Assert.Same(main, Host.WaitFor<MainActivity>());
+            Assert.True(AppStart.Until(() => AppStart.Find(Resource.Id.lblRecentInvitesBadge).Visibility == ViewStates.Gone));
+            NoInvitesSaid();
 
             AppStart.Click(Resource.Id.imgProfileOne);
             Assert.True(AppStart.Until(() => Text(Resource.Id.lblName) == "Ann (Anonymous)"));

@@ -150,9 +150,25 @@ namespace Torrobex.Tests
             Back();
             Back();
 
-            Assert.True(AppStart.Until(() => Host.Top is MainActivity));
+            var main = Host.WaitFor<MainActivity>();
+            Assert.NotNull(main);
             Assert.Equal("Anna Maria", Globals.User.Name);
+            Assert.True(AppStart.Until(() => main.FindViewById<TextView>(Resource.Id.lblName).Text == "Anna Maria (Anonymous)"));
             Assert.True(AppStart.Until(() => AsFriendSeesAnna(beaId)?.Name == "Anna Maria"));
+
+            // Renamed again on the home screen (the timeline tab's menu), through its profile settings.
+            Host.Post(() => pager.CurrentItem = 0);
+            AppStart.Menu(Resource.Id.menu_home);
+            Assert.NotNull(Host.WaitFor<HomeActivity>());
+            AppStart.Menu(Resource.Id.nav_settings);
+            name = (AndroidX.Preference.EditTextPreference)Section<ProfileSettingsFragment>().FindPreference(SettingsDb.PROFILENAME);
+            EnterText(name, "Anna Lena");
+            Assert.True(AppStart.Until(() => name.Summary == "Anna Lena"));
+            Back();
+            Assert.NotNull(Host.WaitFor<HomeActivity>());
+            Back();
+            Assert.Same(main, Host.WaitFor<MainActivity>());
+            Assert.True(AppStart.Until(() => main.FindViewById<TextView>(Resource.Id.lblName).Text == "Anna Lena (Anonymous)"));
             Assert.Empty(Host.Errors);
         }
     

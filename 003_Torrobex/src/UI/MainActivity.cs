@@ -85,8 +85,9 @@ namespace Torrobex.UI
 
         /// <summary>
         /// Results of the drawer's screens: an added account, the accounts screen (which may ask to
-        /// add one), the invites screen reports new friends. A new group from the chats tab's menu
-        /// opens its chat.
+        /// add one), the settings and the home screen (a changed profile) show the accounts anew;
+        /// the invites screen reports new friends and changed invites, whose badge then follows
+        /// the invites still waiting. A new group from the chats tab's menu opens its chat.
         /// </summary>
         protected override void OnActivityResult(int requestCode, Result resultCode, Intent data)
         {
@@ -99,16 +100,29 @@ namespace Torrobex.UI
                     break;
                 case ActivityResults.AddAccount:
                 case ActivityResults.HandleAccounts:
+                case ActivityResults.Settings:
+                case ActivityResults.StartActivity:
                     drawer?.ShowProfiles(true);
                     break;
-                case ActivityResults.HandleInvites when data.GetBooleanExtra(ActivityConsts.ADDNEWFRIENDS, false):
-                    UpdateAllLists();
+                case ActivityResults.HandleInvites:
+                    if (data.GetBooleanExtra(ActivityConsts.ADDNEWFRIENDS, false)) UpdateAllLists();
+                    if (data.GetBooleanExtra(ActivityConsts.CHANGEDINVITES, false)) ShowInvitesWaiting();
                     break;
                 case ActivityResults.AddGroup:
                     UpdateAllLists();
                     new CommonFunctions(this).StartChat(Globals.User.Id, data.GetStringExtra(ActivityConsts.NEWGROUP));
                     break;
             }
+        }
+
+        /// <summary>
+        /// The badge shows how many invites of the current account are still to be handled.
+        /// </summary>
+        private async void ShowInvitesWaiting()
+        {
+            var waiting = await new InvitesHelper(this).GetInvitesToHandle(Globals.User.Id);
+            int count = waiting.AcceptedInvites.Count + waiting.NewInvites.Count + waiting.NotAcceptedInvites.Count;
+            MainThread.BeginInvokeOnMainThread(() => drawer?.SetRecentBadge(count));
         }
 
         /// <summary>
