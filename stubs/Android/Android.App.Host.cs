@@ -219,6 +219,13 @@ namespace Android.App
             });
         }
 
+        // After its delay the action runs on the main thread; one that is due after the app stopped is dropped.
+        internal static void PostDelayed(Action action, long delayMillis)
+        {
+            var q = queue;
+            if (q != null) System.Threading.Tasks.Task.Delay(TimeSpan.FromMilliseconds(delayMillis)).ContinueWith(_ => { if (queue == q) Add(q, action); });
+        }
+
         // At its time, an alarm that is still set sends its intent to the app's receiver.
         internal static void SetAlarm(AlarmManager manager, PendingIntent operation, long triggerAtMillis)
         {

@@ -116,6 +116,7 @@ namespace Android.Graphics
         public int Height => Bitmap?.Height ?? 0;
         public void DrawPaint(Paint paint) { }
         public void DrawLine(float startX, float startY, float stopX, float stopY, Paint paint) { }
+        public void DrawCircle(float cx, float cy, float radius, Paint paint) { }
         public void DrawText(string text, float x, float y, Paint paint) { }
         public void DrawBitmap(Bitmap bitmap, float left, float top, Paint paint) { }
         public void DrawBitmap(Bitmap bitmap, Matrix matrix, Paint paint) { }
@@ -124,7 +125,7 @@ namespace Android.Graphics
     public class Paint : Java.Lang.Object
     {
         public enum Align { Left, Center, Right }
-        public enum Style { Fill }
+        public enum Style { Fill, Stroke }
         public Color Color { get; set; }
         public int Alpha { get; set; } = 255;
         public float StrokeWidth { get; set; }

@@ -100,6 +100,17 @@ namespace Android.Views
 
         public virtual View FindViewById(int id) => Id == id ? this : null;
         public bool Post(Action action) { action(); return true; }
+        // A delayed action runs on the main thread after its time unless it is removed before; a redraw calls OnDraw with a
+        // canvas (which draws nothing) once the message that runs now is done, while the view is laid out.
+        readonly List<Action> delayed = new List<Action>();
+        public bool PostDelayed(Action action, long delayMillis)
+        {
+            lock (delayed) delayed.Add(action);
+            Android.App.Host.PostDelayed(() => { lock (delayed) if (!delayed.Remove(action)) return; action(); }, delayMillis);
+            return true;
+        }
+        public bool RemoveCallbacks(Action action) { lock (delayed) return delayed.RemoveAll(a => a == action) > 0; }
+        public void Invalidate() => Android.App.Host.PostNext(() => { if (IsLaidOut) OnDraw(new Android.Graphics.Canvas()); });
         public static View Inflate(Context context, int resource, ViewGroup root) => LayoutInflater.From(context).Inflate(resource, root);
         public virtual bool OnTouchEvent(MotionEvent e) => false;
         protected virtual void OnDetachedFromWindow() { }

@@ -337,7 +337,7 @@ namespace Org.Webrtc
         public enum ScalingType { ScaleAspectFit, ScaleAspectFill }
     }
 
-    // The device has one camera, facing front; its capturer runs at the size asked for and its frames are blank (no picture).
+    // The device has a back and a front camera; a capturer runs at the size asked for, its frames are blank (no picture).
     public interface ICameraEnumerator : Android.Runtime.IJavaObject
     {
         string[] GetDeviceNames();
@@ -354,19 +354,25 @@ namespace Org.Webrtc
     {
         public Camera2Enumerator(Context context) { }
         public static bool IsSupported(Context context) => true;
-        public string[] GetDeviceNames() => new[] { CameraCapturer.Device };
-        public bool IsFrontFacing(string deviceName) => deviceName == CameraCapturer.Device;
-        public ICameraVideoCapturer CreateCapturer(string deviceName, Java.Lang.Object eventsHandler) => deviceName == CameraCapturer.Device ? new CameraCapturer() : null;
+        public string[] GetDeviceNames() => new[] { CameraCapturer.Back, CameraCapturer.Front };
+        public bool IsFrontFacing(string deviceName) => deviceName == CameraCapturer.Front;
+        public ICameraVideoCapturer CreateCapturer(string deviceName, Java.Lang.Object eventsHandler) => deviceName == CameraCapturer.Back || deviceName == CameraCapturer.Front ? new CameraCapturer(deviceName) : null;
     }
 
     sealed class CameraCapturer : Java.Lang.Object, ICameraVideoCapturer
     {
-        internal const string Device = "0";
+        internal const string Back = "0", Front = "1";
+        string device;
+        internal CameraCapturer(string deviceName) { device = deviceName; }
         public void Initialize(SurfaceTextureHelper surfaceTextureHelper, Context applicationContext, ICapturerObserver capturerObserver) { }
         public void StartCapture(int width, int height, int framerate) { }
         public void StopCapture() { }
-        // With one camera there is none to switch to, as WebRTC reports it.
-        public void SwitchCamera(ICameraVideoCapturerCameraSwitchHandler switchEventsHandler) => switchEventsHandler?.OnCameraSwitchError("No camera to switch to.");
+        // Switches to the other camera and tells the handler whether it faces front.
+        public void SwitchCamera(ICameraVideoCapturerCameraSwitchHandler switchEventsHandler)
+        {
+            device = device == Front ? Back : Front;
+            switchEventsHandler?.OnCameraSwitchDone(device == Front);
+        }
     }
 
     // A camera capturer holds its observer.

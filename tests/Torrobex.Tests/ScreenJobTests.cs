@@ -147,6 +147,16 @@ namespace Torrobex.Tests
             // Once connected an audio call shows its running time; a video call hides the call layout for the friend's picture.
             Assert.True(AppStart.Until(() => video ? answer.FindViewById(Resource.Id.layout_call).Visibility == ViewStates.Gone
                 : Regex.IsMatch(answer.FindViewById<TextView>(Resource.Id.lblCallState).Text ?? "", @"^\d\d:\d\d:\d\d$")));
+            // The audio output is a button of the audio call only (a video call picks it in its menu); a video call's menu
+            // turns the camera to the back one and to the front again, as its item's icon shows.
+            Assert.Equal(!video, answer.FindViewById(Resource.Id.switch_audio_button) != null);
+            if (video)
+                foreach (var camera in new[] { Com.Elretia.Typeface.GoogleMaterial.Icon.GmdCameraRear, Com.Elretia.Typeface.GoogleMaterial.Icon.GmdCameraFront })
+                {
+                    AppStart.Menu(Resource.Id.menu_camera_direction);
+                    Assert.True(AppStart.Until(() => (answer.OptionsMenu.FindItem(Resource.Id.menu_camera_direction).Icon as Com.Elretia.Iconics.IconicsDrawable)?.Character
+                        == new Com.Elretia.Iconics.IconicsDrawable(answer, camera).Character));
+                }
             Assert.Empty(Host.Errors);
         }
 
