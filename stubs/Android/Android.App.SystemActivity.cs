@@ -14,6 +14,8 @@ namespace Android.App
     [IntentFilter(new[] { RingtoneManager.ActionRingtonePicker, "android.intent.action.CHOOSER", Intent.ActionGetContent, MediaStore.ActionPickImages,
         MediaStore.ActionImageCapture, MediaStore.ActionVideoCapture, "android.settings.CHANNEL_NOTIFICATION_SETTINGS" }, Categories = new[] { Intent.CategoryDefault })]
     [IntentFilter(new[] { Settings.ActionRequestIgnoreBatteryOptimizations, Settings.ActionManageOverlayPermission }, Categories = new[] { Intent.CategoryDefault }, DataScheme = "package")]
+    // Also the store's page of an app (market://details?id=), shown until a user leaves it.
+    [IntentFilter(new[] { Intent.ActionView }, Categories = new[] { Intent.CategoryDefault }, DataScheme = "market")]
     public class SystemActivity : Activity
     {
         // The documents the pickers hand out are the device's files, under this provider's authority.

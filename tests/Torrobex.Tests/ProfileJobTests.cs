@@ -81,6 +81,15 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => Texts(Page(pager, 2)).Contains("hello Anna")));
             Assert.True(AppStart.Until(() => Texts(Page(pager, 3)).Any(t => t.StartsWith("Anna"))));
 
+            // The drawer's "rate this app" opens the store's page of the app, which the user leaves; its row is gone.
+            Assert.True(AppStart.Shows(Resource.Id.ctRateThisApp));
+            AppStart.Click(Resource.Id.ctRateThisApp);
+            var store = Host.WaitFor<SystemActivity>();
+            Assert.Equal("market://details?id=" + store.PackageName, store.Request.Data?.ToString());
+            Host.Post(store.Finish);
+            Assert.NotNull(Host.WaitFor<MainActivity>());
+            Assert.Equal(ViewStates.Gone, AppStart.Find(Resource.Id.ctRateThisApp).Visibility);
+
             // A tap on the chats tab's row opens that chat.
             Host.Post(() => pager.CurrentItem = 2);
             Tap(Page(pager, 2).FindViewById<RecyclerView>(Resource.Id.rclPosts), 0);
