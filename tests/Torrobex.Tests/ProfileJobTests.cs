@@ -82,6 +82,15 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => Texts(Page(pager, 2)).Contains("hello Anna")));
             Assert.True(AppStart.Until(() => Texts(Page(pager, 3)).Any(t => t.StartsWith("Anna"))));
 
+            // The drawer's "rate this app" opens the store's page of the app, which the user leaves; its row is gone.
+            Assert.True(AppStart.Shows(Resource.Id.ctRateThisApp));
+            AppStart.Click(Resource.Id.ctRateThisApp);
+            var store = Host.WaitFor<SystemActivity>();
+            Assert.Equal("market://details?id=" + store.PackageName, store.Request.Data?.ToString());
+            Host.Post(store.Finish);
+            Assert.NotNull(Host.WaitFor<MainActivity>());
+            Assert.Equal(ViewStates.Gone, AppStart.Find(Resource.Id.ctRateThisApp).Visibility);
+
             // A tap on the chats tab's row opens that chat.
             Host.Post(() => pager.CurrentItem = 2);
             Tap(Page(pager, 2).FindViewById<RecyclerView>(Resource.Id.rclPosts), 0);
@@ -151,9 +160,25 @@ namespace Torrobex.Tests
             Back();
             Back();
 
-            Assert.True(AppStart.Until(() => Host.Top is MainActivity));
+            var main = Host.WaitFor<MainActivity>();
+            Assert.NotNull(main);
             Assert.Equal("Anna Maria", Globals.User.Name);
+            Assert.True(AppStart.Until(() => main.FindViewById<TextView>(Resource.Id.lblName).Text == "Anna Maria (Anonymous)"));
             Assert.True(AppStart.Until(() => AsFriendSeesAnna(beaId)?.Name == "Anna Maria"));
+
+            // Renamed again on the home screen (the timeline tab's menu), through its profile settings.
+            Host.Post(() => pager.CurrentItem = 0);
+            AppStart.Menu(Resource.Id.menu_home);
+            Assert.NotNull(Host.WaitFor<HomeActivity>());
+            AppStart.Menu(Resource.Id.nav_settings);
+            name = (AndroidX.Preference.EditTextPreference)Section<ProfileSettingsFragment>().FindPreference(SettingsDb.PROFILENAME);
+            EnterText(name, "Anna Lena");
+            Assert.True(AppStart.Until(() => name.Summary == "Anna Lena"));
+            Back();
+            Assert.NotNull(Host.WaitFor<HomeActivity>());
+            Back();
+            Assert.Same(main, Host.WaitFor<MainActivity>());
+            Assert.True(AppStart.Until(() => main.FindViewById<TextView>(Resource.Id.lblName).Text == "Anna Lena (Anonymous)"));
             Assert.Empty(Host.Errors);
         }
     
