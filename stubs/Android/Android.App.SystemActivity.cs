@@ -13,6 +13,7 @@ namespace Android.App
 {
     [IntentFilter(new[] { RingtoneManager.ActionRingtonePicker, "android.intent.action.CHOOSER", Intent.ActionGetContent, MediaStore.ActionPickImages,
         MediaStore.ActionImageCapture, MediaStore.ActionVideoCapture, "android.settings.CHANNEL_NOTIFICATION_SETTINGS" }, Categories = new[] { Intent.CategoryDefault })]
+    [IntentFilter(new[] { Intent.ActionCreateDocument }, Categories = new[] { Intent.CategoryDefault, Intent.CategoryOpenable })]
     [IntentFilter(new[] { Settings.ActionRequestIgnoreBatteryOptimizations, Settings.ActionManageOverlayPermission }, Categories = new[] { Intent.CategoryDefault }, DataScheme = "package")]
     public class SystemActivity : Activity
     {
@@ -41,6 +42,10 @@ namespace Android.App
                     else Mpeg4.Write(output.Path, (long)(DateTime.UtcNow - opened).TotalMilliseconds);
                     data.SetData(output);
                     break;
+                case Intent.ActionCreateDocument:
+                    // The document screen makes the (empty) file named; the app writes it.
+                    File.Create(files.Single()).Dispose();
+                    goto default;
                 default:
                     if (picked.Length == 1) data.SetData(picked[0]);
                     else if (picked.Length > 1)

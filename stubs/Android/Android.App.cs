@@ -254,6 +254,8 @@ namespace Android.App
         public int Progress { get; set; }
         public Java.Lang.Object Style { get; set; }
         public List<Java.Lang.Object> Actions { get; } = new List<Java.Lang.Object>();
+        public PendingIntent ContentIntent { get; set; }
+        public bool AutoCancel { get; set; }
     }
 
     public class NotificationChannel : Java.Lang.Object
@@ -292,10 +294,18 @@ namespace Android.App
         public void DeleteNotificationChannel(string channelId) => channels.RemoveAll(c => c.Id == channelId);
     }
 
+    // Sending a pending intent starts its activity, or hands its broadcast to the app's receiver, through the host.
     public sealed class PendingIntent : Java.Lang.Object
     {
         public Intent Intent { get; private set; }
+        bool broadcast;
         public static PendingIntent GetActivity(Context context, int requestCode, Intent intent, PendingIntentFlags flags) => new PendingIntent { Intent = intent };
+        public bool Send()
+        {
+            if (!broadcast) return Host.StartActivity(Intent, null);
+            Host.SendBroadcast(Intent);
+            return true;
+        }
 
         // As in Android, a broadcast of the same request code, action and target is the same pending intent, now with this intent.
         static readonly List<(int requestCode, PendingIntent pending)> broadcasts = new List<(int, PendingIntent)>();
@@ -304,7 +314,7 @@ namespace Android.App
             lock (broadcasts)
             {
                 var (_, pending) = broadcasts.Find(b => b.requestCode == requestCode && b.pending.Intent.Action == intent.Action && b.pending.Intent.Component?.ClassName == intent.Component?.ClassName);
-                if (pending == null) broadcasts.Add((requestCode, pending = new PendingIntent()));
+                if (pending == null) broadcasts.Add((requestCode, pending = new PendingIntent { broadcast = true }));
                 pending.Intent = intent;
                 return pending;
             }

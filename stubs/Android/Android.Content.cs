@@ -433,29 +433,33 @@ namespace Android.Content.PM
 
     public class ResolveInfo : Java.Lang.Object { }
 
-    // A shortcut holds what its builder set.
+    // A shortcut holds what its builder set. A user's tap on it, pinned on the home screen, starts its intent through the host.
     public class ShortcutInfo : Java.Lang.Object
     {
         public string Id { get; private set; }
+        public string ShortLabel { get; private set; }
         public Intent Intent { get; private set; }
         public Android.Graphics.Drawables.Icon Icon { get; private set; }
+        public bool PerformClick() => Android.App.Host.StartActivity(Intent, null);
 
         public class Builder : Java.Lang.Object
         {
             readonly ShortcutInfo info = new ShortcutInfo();
             public Builder(Context context, string id) { info.Id = id; }
             public Builder SetIntent(Intent intent) { info.Intent = intent; return this; }
-            public Builder SetShortLabel(string shortLabel) => this;
+            public Builder SetShortLabel(string shortLabel) { info.ShortLabel = shortLabel; return this; }
             public Builder SetLongLabel(string longLabel) => this;
             public Builder SetIcon(Android.Graphics.Drawables.Icon icon) { info.Icon = icon; return this; }
             public ShortcutInfo Build() => info;
         }
     }
 
+    // The launcher keeps the shortcuts pinned to the home screen.
     public class ShortcutManager : Java.Lang.Object
     {
+        public static List<ShortcutInfo> Pinned { get; } = new List<ShortcutInfo>();
         public bool IsRequestPinShortcutSupported => true;
-        public bool RequestPinShortcut(ShortcutInfo shortcut, Android.Content.IntentSender resultIntent) => true;
+        public bool RequestPinShortcut(ShortcutInfo shortcut, Android.Content.IntentSender resultIntent) { lock (Pinned) Pinned.Add(shortcut); return true; }
     }
 
     [Flags]

@@ -29,7 +29,7 @@ namespace Android.Webkit
         public string GetMimeTypeFromExtension(string extension) => extension switch
         {
             "jpg" or "jpeg" => "image/jpeg", "png" => "image/png", "gif" => "image/gif", "mp4" => "video/mp4",
-            "mp3" => "audio/mpeg", "m4a" => "audio/mp4", "pdf" => "application/pdf", "txt" => "text/plain",
+            "mp3" => "audio/mpeg", "m4a" => "audio/mp4", "pdf" => "application/pdf", "txt" => "text/plain", "csv" => "text/csv",
             _ => null,
         };
     }

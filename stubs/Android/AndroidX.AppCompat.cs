@@ -71,14 +71,15 @@ namespace AndroidX.AppCompat.App
 
 namespace AndroidX.AppCompat.View
 {
-    // An action mode holds its title and menu, which its callback fills when it starts; finishing it tells the callback.
+    // An action mode holds its title and menu, which its callback fills when it starts; a tap on a shown item
+    // (PerformIdentifierAction) goes to the callback's OnActionItemClicked; finishing it tells the callback.
     public class ActionMode : Java.Lang.Object
     {
         readonly ICallback callback;
-        public ActionMode(ICallback callback) { this.callback = callback; }
+        public ActionMode(ICallback callback) { this.callback = callback; Menu = new Android.Views.Menu { Selected = item => !Finished && callback.OnActionItemClicked(this, item) }; }
         public string Title { get; set; }
         public Android.Views.MenuInflater MenuInflater { get; } = new Android.Views.MenuInflater();
-        public Android.Views.IMenu Menu { get; } = new Android.Views.Menu();
+        public Android.Views.IMenu Menu { get; }
         public bool Finished { get; private set; }
         internal bool Start()
         {

@@ -59,10 +59,10 @@ namespace AndroidX.Core.App
             Builder Set(System.Action<Notification> set) { set(notification); return this; }
             public Builder SetContentTitle(string title) => Set(n => n.Title = title);
             public Builder SetContentText(string text) => Set(n => n.Text = text);
-            public Builder SetContentIntent(PendingIntent intent) => this;
+            public Builder SetContentIntent(PendingIntent intent) => Set(n => n.ContentIntent = intent);
             public Builder SetSmallIcon(int icon) => Set(n => n.Icon = icon);
             public Builder SetLargeIcon(Android.Graphics.Bitmap icon) => this;
-            public Builder SetAutoCancel(bool autoCancel) => this;
+            public Builder SetAutoCancel(bool autoCancel) => Set(n => n.AutoCancel = autoCancel);
             public Builder SetOnlyAlertOnce(bool onlyAlertOnce) => this;
             public Builder SetCategory(string category) => Set(n => n.Category = category);
             public Builder SetPriority(int priority) => Set(n => n.Priority = priority);
@@ -141,7 +141,9 @@ namespace AndroidX.Core.App
         public PendingIntent GetPendingIntent(int requestCode, int flags) => PendingIntent.GetActivity(null, requestCode, intents[intents.Count - 1], (PendingIntentFlags)flags);
     }
 
-    // The notifications shown, by id.
+    // The notifications shown, by id. A user's tap on one sends its content intent (one that cancels itself goes); a reply
+    // typed into an action with a remote input is put into the action's intent under the input's key, and its pending
+    // intent is sent.
     public sealed class NotificationManagerCompat : Java.Lang.Object
     {
         static readonly NotificationManagerCompat instance = new NotificationManagerCompat();
@@ -149,6 +151,21 @@ namespace AndroidX.Core.App
         public System.Collections.Generic.Dictionary<int, Notification> Shown { get; } = new System.Collections.Generic.Dictionary<int, Notification>();
         public void Notify(int id, Notification notification) { lock (Shown) Shown[id] = notification; }
         public void Cancel(int id) { lock (Shown) Shown.Remove(id); }
+        Notification Showing(int id) { lock (Shown) return Shown.TryGetValue(id, out var n) ? n : null; }
+        public bool Tap(int id)
+        {
+            if (Showing(id) is not Notification shown || shown.ContentIntent == null) return false;
+            if (shown.AutoCancel) Cancel(id);
+            return shown.ContentIntent.Send();
+        }
+        public bool Reply(int id, NotificationCompat.Action action, string text)
+        {
+            if (Showing(id)?.Actions.Contains(action) != true || action.RemoteInput == null) return false;
+            var results = new Android.OS.Bundle();
+            results.PutString(action.RemoteInput.ResultKey, text);
+            RemoteInput.AddResultsToIntent(new[] { action.RemoteInput }, action.Intent.Intent, results);
+            return action.Intent.Send();
+        }
     }
 
     // The reply typed into a notification travels in the intent's extras under the result key.
@@ -157,6 +174,12 @@ namespace AndroidX.Core.App
         public string ResultKey { get; private set; }
         public string Label { get; private set; }
         public static Android.OS.Bundle GetResultsFromIntent(Intent intent) => intent?.GetBundleExtra("android.remoteinput.resultsData");
+        public static void AddResultsToIntent(RemoteInput[] remoteInputs, Intent intent, Android.OS.Bundle results)
+        {
+            var kept = GetResultsFromIntent(intent) ?? new Android.OS.Bundle();
+            foreach (var input in remoteInputs) kept.PutString(input.ResultKey, results.GetString(input.ResultKey));
+            intent.PutExtra("android.remoteinput.resultsData", kept);
+        }
 
         public sealed class Builder : Java.Lang.Object
         {

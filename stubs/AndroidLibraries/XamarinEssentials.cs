@@ -127,6 +127,8 @@ namespace Xamarin.Essentials
         public FileBase(string fullPath) { FullPath = fullPath; FileName = System.IO.Path.GetFileName(fullPath); }
         public string FullPath { get; }
         public string FileName { get; set; }
+        // The type that the file's extension names.
+        public string ContentType => Android.Webkit.MimeTypeMap.Singleton.GetMimeTypeFromExtension(Android.Webkit.MimeTypeMap.GetFileExtensionFromUrl(FullPath));
     }
 
     public class ReadOnlyFile : FileBase
@@ -152,14 +154,28 @@ namespace Xamarin.Essentials
         public string Uri { get; set; }
     }
 
+    // Android's chooser over a send of the request's text (and link), under the request's title.
     public static class Share
     {
-        public static Task RequestAsync(ShareTextRequest request) => Task.CompletedTask;
+        public static Task RequestAsync(ShareTextRequest request)
+        {
+            var send = new Intent(Intent.ActionSend).SetType("text/plain")
+                .PutExtra(Intent.ExtraText, string.Join(Environment.NewLine, new[] { request.Text, request.Uri }.Where(t => !string.IsNullOrWhiteSpace(t))));
+            Platform.Application.StartActivity(Intent.CreateChooser(send, request.Title ?? string.Empty).SetFlags(ActivityFlags.ClearTop | ActivityFlags.NewTask));
+            return Task.CompletedTask;
+        }
     }
 
+    // Android's chooser over a view of the file: its content URI (the library's file provider) and its type.
     public static class Launcher
     {
-        public static Task OpenAsync(OpenFileRequest request) => Task.CompletedTask;
+        public static Task OpenAsync(OpenFileRequest request)
+        {
+            var uri = AndroidX.Core.Content.FileProvider.GetUriForFile(Platform.Application, $"{AppInfo.PackageName}.fileProvider", new Java.IO.File(request.File.FullPath));
+            var view = new Intent(Intent.ActionView).SetDataAndType(uri, request.File.ContentType).SetFlags(ActivityFlags.GrantReadUriPermission);
+            Platform.Application.StartActivity(Intent.CreateChooser(view, request.Title ?? string.Empty).SetFlags(ActivityFlags.ClearTop | ActivityFlags.NewTask));
+            return Task.CompletedTask;
+        }
     }
 
     public enum DistanceUnits { Kilometers, Miles }

@@ -795,7 +795,7 @@ namespace Torrobex.UI
 									MessagesHelper.ShowMessagesDeleted(1);
 								}
 							};
-							mh1.AskDeleteMessages(Adapter.SelectedCount);
+							mh1.AskDeleteMessages(1);
 							break;
 						case Resource.Id.action_forward:
 							List<DetailChat> forwardMessages1 = new List<DetailChat> { message };
