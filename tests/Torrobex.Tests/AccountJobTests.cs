@@ -166,7 +166,7 @@ namespace Torrobex.Tests
             Press(accounts.List, cid, hold: true);
             Assert.True(AppStart.Until(() => accounts.ActionMode != null));
             int shown = UserDialogs.Shown.Count;
-            Host.Post(() => accounts.OnActionItemClicked(accounts.ActionMode, accounts.ActionMode.Menu.FindItem(Resource.Id.action_delete)));
+            Host.Post(() => accounts.ActionMode.Menu.PerformIdentifierAction(Resource.Id.action_delete, MenuPerformFlags.None));
             Assert.True(AppStart.Until(() => UserDialogs.Shown.Skip(shown).OfType<ConfirmConfig>().Any()));
             Host.Post(() => UserDialogs.Shown.Skip(shown).OfType<ConfirmConfig>().First().OnAction(true));
             Assert.True(AppStart.Until(() => accounts.Adapter.ItemCount == 1));

@@ -324,16 +324,27 @@ namespace Torrobex.Tests
 
             var notes = NotificationManagerCompat.From(Host.Application);
             NotificationCompat.Action reply = null;
-            Assert.True(AppStart.Until(() => (reply = Shown(notes).Where(n => n.Title == "Ann").SelectMany(n => n.Actions.OfType<NotificationCompat.Action>())
+            Assert.True(AppStart.Until(() => (reply = Shown(notes).Where(n => n.Value.Title == "Ann").SelectMany(n => n.Value.Actions.OfType<NotificationCompat.Action>())
                 .FirstOrDefault(a => a.RemoteInput != null && a.Intent.Intent.GetStringExtra(ActivityConsts.USERID) == ben)) != null));
-            // The system puts the typed answer into the reply's intent and sends its broadcast.
-            var answer = new Bundle();
-            answer.PutString(reply.RemoteInput.ResultKey, "yes, here");
-            Host.SendBroadcast(reply.Intent.Intent.PutExtra("android.remoteinput.resultsData", answer));
+            int note = Shown(notes).Single(n => n.Value.Actions.Contains(reply)).Key;
+            // The user types the answer into the notification's reply action.
+            Assert.True(notes.Reply(note, reply, "yes, here"));
 
             DetailChat received = null;
             Assert.True(AppStart.Until(() => (received = Stored(ann, ben).FirstOrDefault(m => !m.IsSender)) != null));
             Assert.Equal("yes, here", ConversationHelper.GetMessage(received.Message).Text);
+
+            // The answer marks her message read, which takes the notification away; the next one shows it again, and Ben
+            // taps it.
+            Assert.True(AppStart.Until(() => !Shown(notes).Any(n => n.Key == note)));
+            AppStart.Type(Resource.Id.edt_chat, "good");
+            AppStart.Click(Resource.Id.btn_send);
+            Assert.True(AppStart.Until(() => Shown(notes).Any(n => n.Key == note)));
+            Assert.True(notes.Tap(note));
+            // It starts the launcher with the chat's account and friend, which hands them on to the main screen, made anew
+            // (ClearTop ends the chat that was open above it); no screen of the app opens the chat from them.
+            Assert.NotNull(Host.WaitFor<MainActivity>(m => m.Intent.GetStringExtra(ActivityConsts.USERID) == ben && m.Intent.GetStringExtra(ActivityConsts.FRIENDID) == ann));
+            Assert.Single(Host.Activities);
             Assert.Empty(Host.Errors);
         }
 
@@ -364,9 +375,9 @@ namespace Torrobex.Tests
             Assert.Empty(Host.Errors);
         }
 
-        private static Notification[] Shown(NotificationManagerCompat notes)
+        private static System.Collections.Generic.KeyValuePair<int, Notification>[] Shown(NotificationManagerCompat notes)
         {
-            lock (notes.Shown) return notes.Shown.Values.ToArray();
+            lock (notes.Shown) return notes.Shown.ToArray();
         }
 
         // A page served on this machine: the machine's proxy setting points at a listener on a loopback port that
