@@ -178,18 +178,31 @@ namespace Torrobex.Tests
         [Fact]
         public async Task InviteLinkOpensTheInviteAndItIsAccepted()
         {
-            await MainScreen("Rex");
-            UserInfo rex = Globals.User;
-            UserInfo sam = new AuthHandlerFunctions().GetUserInfo("sam", "sam@example.org", "sam@example.org", AuthProviders.Mail);
-            Assert.True(await AccountsDb.InsertOrUpdateAccount(sam, Globals.DeviceId, false, true));
-            Assert.True(await Globals.Client.HelloAsync(await AccountsDb.GetShortProfile(sam.Id)));
-            InviteLink link = await Globals.Client.GetInviteLinkIDAndText(sam);
+            var main = await MainScreen("Sam");
+            UserInfo sam = Globals.User;
+            // The drawer's "invite friends": the share screen shows the invite text with its link, which Sam reads, then leaves.
+            AppStart.Click(Resource.Id.ctInviteFriends);
+            var share = Host.WaitFor<SystemActivity>();
+            Assert.NotNull(share);
+            Assert.Equal(($"{GlobalResources.InviteAFriend}:", Intent.ActionSend, "text/plain"), (share.Intent.GetStringExtra(Intent.ExtraTitle), share.Request.Action, share.Request.Type));
+            string text = share.Request.GetStringExtra(Intent.ExtraText);
+            System.IO.File.AppendAllText("/tmp/wt27-notes.txt", $"invite: title={share.Intent.GetStringExtra(Intent.ExtraTitle)} text={text}\n"); // NOTE-TMP
+            Assert.Matches("https://", text);
+            Host.Post(share.Finish);
+            Assert.Same(main, Host.WaitFor<MainActivity>());
+
+            // Rex, a further account of the device, is made current by the drawer's account switch.
+            UserInfo rex = new AuthHandlerFunctions().GetUserInfo("rex", "rex@example.org", "rex@example.org", AuthProviders.Mail);
+            Assert.True(await AccountsDb.InsertOrUpdateAccount(rex, Globals.DeviceId, false, true));
+            Assert.True(await Globals.Client.HelloAsync(await AccountsDb.GetShortProfile(rex.Id)));
+            Host.Post(() => main.ProfileChanged(rex));
+            Assert.True(AppStart.Until(() => Globals.User?.Id == rex.Id));
 
             // The link, tapped in a browser, opens the app: the launcher, which hands it on to the main screen.
             Host.Stop();
-            Host.Start(typeof(ChaosApp).Assembly, new Intent(Intent.ActionView, Android.Net.Uri.Parse(link.LinkText.Substring(link.LinkText.IndexOf("https://"))))
+            Host.Start(typeof(ChaosApp).Assembly, new Intent(Intent.ActionView, Android.Net.Uri.Parse(text.Substring(text.IndexOf("https://"))))
                 .AddCategory(Intent.CategoryBrowsable));
-            var main = Host.WaitFor<MainActivity>();
+            main = Host.WaitFor<MainActivity>();
             Assert.NotNull(main);
             InviteFragment invite = null;
             Assert.True(AppStart.Until(() => (invite = main.SupportFragmentManager.Fragments.OfType<InviteFragment>().FirstOrDefault())?.Dialog?.IsShowing == true));
@@ -198,6 +211,7 @@ namespace Torrobex.Tests
             var invites = new InvitesHelper(null);
             InviteProfile accepted = await AppStart.Until(async () => (await invites.GetInvitesToHandle(sam.Id)).AcceptedInvites.SingleOrDefault());
             Assert.Equal(rex.Id, accepted.Id);
+            System.IO.File.AppendAllText("/tmp/wt27-notes.txt", $"invite accepted by {accepted.Id} (rex {rex.Id})\n"); // NOTE-TMP
         }
     }
 }
