@@ -79,17 +79,6 @@ namespace Torrobex.Tests
         private static Dialog Dialog<T>(AndroidX.Fragment.App.FragmentActivity activity) where T : AndroidX.Fragment.App.DialogFragment
             => activity.SupportFragmentManager.Fragments.OfType<T>().SingleOrDefault()?.Dialog;
 
-        // A press on a row of the list: a tap, or held for a long press.
-        private static void Press(RecyclerView list, int position, bool hold)
-        {
-            float y = position * RecyclerView.RowHeight + 1;
-            Host.Post(() =>
-            {
-                list.DispatchTouchEvent(MotionEvent.Obtain(0, 0, MotionEventActions.Down, 1, y, 0));
-                list.DispatchTouchEvent(MotionEvent.Obtain(0, hold ? 1000 : 10, MotionEventActions.Up, 1, y, 0));
-            });
-        }
-
         [Fact]
         public async Task MailSignInWithTheCodeFromTheServerOpensTheMainScreen()
         {
@@ -163,7 +152,7 @@ namespace Torrobex.Tests
             AppStart.Click(Resource.Id.imgEdit);
             var accounts = Host.WaitFor<AccountActivity>();
             int cid = accounts.Adapter is AccountAdapter a ? a.Accounts.FindIndex(u => u.Id != ann) : -1;
-            Press(accounts.List, cid, hold: true);
+            AppStart.Press(accounts.List, cid, hold: true);
             Assert.True(AppStart.Until(() => accounts.ActionMode != null));
             int shown = UserDialogs.Shown.Count;
             Host.Post(() => accounts.ActionMode.Menu.PerformIdentifierAction(Resource.Id.action_delete, MenuPerformFlags.None));

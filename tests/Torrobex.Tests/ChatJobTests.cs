@@ -257,6 +257,250 @@ namespace Torrobex.Tests
             return AndroidX.AppCompat.Widget.PopupMenu.Showing;
         }
 
+        // The popup of the shown message that matches, opened by its row's context icon.
+        private static AndroidX.AppCompat.Widget.PopupMenu Popup(ChatActivity chat, Func<DetailChat, bool> match)
+        {
+            Assert.True(AppStart.Until(() => Row(chat, match) != null));
+            Host.Post(() => Row(chat, match).FindViewById(Resource.Id.contextIcon).PerformClick());
+            Host.Idle();
+            Assert.True(AndroidX.AppCompat.Widget.PopupMenu.Showing.Shown);
+            return AndroidX.AppCompat.Widget.PopupMenu.Showing;
+        }
+
+        // The position in the chat's list of the first message that matches (-1 if none), read on the main thread.
+        private static int Position(ChatActivity chat, Func<DetailChat, bool> match)
+        {
+            int position = -1;
+            Host.Post(() => position = (chat.FindViewById<RecyclerView>(Resource.Id.chat_recyclerview).GetAdapter() as MessagesAdapter)?.Messages.FindIndex(m => m is DetailChat d && match(d)) ?? -1);
+            Host.Idle();
+            return position;
+        }
+
+        private static View Row(ChatActivity chat, Func<DetailChat, bool> match) => Position(chat, match) is int p && p >= 0 ? chat.FindViewById<RecyclerView>(Resource.Id.chat_recyclerview).GetChildAt(p) : null;
+
+        private static Func<DetailChat, bool> Text(string text) => m => m.Type == MessageType.Text && ConversationHelper.GetMessage(m.Message).Text == text;
+
+        // A file of the bytes in a new folder of its own.
+        private static string NewFile(string name, params byte[] bytes)
+        {
+            string path = System.IO.Path.Combine(System.IO.Directory.CreateTempSubdirectory().FullName, name);
+            System.IO.File.WriteAllBytes(path, bytes);
+            return path;
+        }
+
+        // The file picked in the system's picker that the attachment menu's items open, then sent.
+        private static void SendPicked(ChatActivity chat, string file, params string[] menu)
+        {
+            AppStart.Click(Resource.Id.btn_attachment);
+            foreach (var item in menu)
+                AppStart.ChooseInSheet(item);
+            var picker = Host.WaitFor<SystemActivity>();
+            Assert.NotNull(picker);
+            Host.Post(() => picker.Answer(file));
+            Assert.True(AppStart.Until(() => Host.Top == chat && Queued(chat) > 0));
+            AppStart.Click(Resource.Id.btn_send);
+        }
+
+        // The system's screen that the app opened, once it is on top; the user reads it and leaves it.
+        private static SystemActivity Leave()
+        {
+            var shown = Host.WaitFor<SystemActivity>();
+            Assert.NotNull(shown);
+            Host.Post(shown.Finish);
+            Assert.NotNull(Host.WaitFor<ChatActivity>());
+            return shown;
+        }
+
+        private static ClipData Clip() => ((ClipboardManager)Host.Application.GetSystemService(Context.ClipboardService)).PrimaryClip;
+
+        [Fact]
+        public void MessagePopupCopiesSharesSavesAsAndDeletes()
+        {
+            var (ann, ben) = AppStart.TwoFriends();
+            var chat = OpenChat(ben);
+            // A chat just opened with an empty input shows the microphone and no settings button.
+            Assert.Equal(ViewStates.Gone, chat.FindViewById(Resource.Id.btn_settings).Visibility);
+            Assert.Equal(new Com.Elretia.Iconics.IconicsDrawable(chat, Com.Elretia.Typeface.GoogleMaterial.Icon.GmdMic).Character, (chat.FindViewById<ImageView>(Resource.Id.btn_send).Drawable as Com.Elretia.Iconics.IconicsDrawable)?.Character);
+            Send("copy me");
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 1));
+            string beach = NewFile("beach.png", 1, 2, 3);
+            SendPicked(chat, beach, MenuResources.Gallery, MenuResources.Images);
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 2));
+            Func<DetailChat, bool> picture = m => m.Type == MessageType.Picture;
+            Assert.True(AppStart.Until(() => Stored(ann, ben).Any(picture)));
+            string file = System.IO.Path.Combine(ConversationHelper.GetConversationFolder(true, true), JsonConvert.DeserializeObject<MediaItem>(Stored(ann, ben).Single(picture).Message).Filename);
+
+            // Copy: the text, and a content URI of the picture's file.
+            var popup = Popup(chat, Text("copy me"));
+            Host.Post(() => popup.PerformItemClick(Resource.Id.action_copy));
+            Assert.True(AppStart.Until(() => Clip()?.GetItemAt(0).Text == "copy me"));
+            popup = Popup(chat, picture);
+            Host.Post(() => popup.PerformItemClick(Resource.Id.action_copy));
+            Assert.True(AppStart.Until(() => Clip()?.GetItemAt(0).Uri?.Path == file));
+            Assert.Equal("content", Clip().GetItemAt(0).Uri.Scheme);
+
+            // Share: a chooser over a send of the text, then of the picture's stream.
+            popup = Popup(chat, Text("copy me"));
+            Host.Post(() => popup.PerformItemClick(Resource.Id.action_share));
+            var share = Leave();
+            Assert.Equal((GlobalResources.ShareWith, Intent.ActionSend, "text/plain", "copy me"), (share.Intent.GetStringExtra(Intent.ExtraTitle), share.Request.Action, share.Request.Type, share.Request.GetStringExtra(Intent.ExtraText)));
+            popup = Popup(chat, picture);
+            Host.Post(() => popup.PerformItemClick(Resource.Id.action_share));
+            share = Leave();
+            Assert.Equal(("image/*", file), (share.Request.Type, Android.Net.Uri.Parse(share.Request.GetStringExtra(Intent.ExtraStream)).Path));
+
+            // Save as: the document screen, answered with a new file, which gets the picture's bytes.
+            popup = Popup(chat, picture);
+            Host.Post(() => popup.PerformItemClick(Resource.Id.action_save_as));
+            var document = Host.WaitFor<SystemActivity>();
+            Assert.Equal((Intent.ActionCreateDocument, "image/png", "beach.png"), (document.Request.Action, document.Request.Type, document.Request.GetStringExtra(Intent.ExtraTitle)));
+            string saved = System.IO.Path.Combine(System.IO.Directory.CreateTempSubdirectory().FullName, "saved.png");
+            Host.Post(() => document.Answer(saved));
+            Assert.True(AppStart.Until(() => System.IO.File.Exists(saved) && System.IO.File.ReadAllBytes(saved).SequenceEqual(System.IO.File.ReadAllBytes(beach))));
+
+            // Delete asks for the one message: No keeps it, Yes removes it.
+            foreach (bool yes in new[] { false, true })
+            {
+                int shown = Acr.UserDialogs.UserDialogs.Shown.Count;
+                popup = Popup(chat, Text("copy me"));
+                Host.Post(() => popup.PerformItemClick(Resource.Id.action_delete));
+                Acr.UserDialogs.ConfirmConfig ask = null;
+                Assert.True(AppStart.Until(() => (ask = Acr.UserDialogs.UserDialogs.Shown.Skip(shown).OfType<Acr.UserDialogs.ConfirmConfig>().FirstOrDefault()) != null));
+                Assert.Equal(string.Format(GlobalResources.DeleteMessages, 1), ask.Message);
+                Host.Post(() => ask.OnAction(yes));
+                Assert.True(Host.Idle() && (yes || Stored(ann, ben).Any(Text("copy me"))));
+            }
+            Assert.True(AppStart.Until(() => Stored(ann, ben).Select(m => m.Type).SequenceEqual(new[] { MessageType.Picture })));
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void SelectedMessagesAreCopiedSharedForwardedAndDeleted()
+        {
+            var (ann, ben) = AppStart.TwoFriends();
+            // Cid, a further account of the device, is Ann's friend too, to forward to.
+            UserInfo cid = new AuthHandlerFunctions().GetUserInfo("Cid", "cid@example.org", "cid@example.org", AuthProviders.Mail);
+            Assert.True(AccountsDb.InsertOrUpdateAccount(cid, Globals.DeviceId, false, true).Result);
+            Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(cid.Id).Result).Result);
+            Task.WaitAll(FriendsDb.InsertFriends(ann, new() { new InviteProfile { Id = cid.Id, Name = "Cid", Picture = "-" } }, true),
+                FriendsDb.InsertFriends(cid.Id, new() { new InviteProfile { Id = ann, Name = "Ann", Picture = "-" } }, true));
+            var chat = OpenChat(ben);
+            foreach (var text in new[] { "one", "two", "three" })
+                Send(text);
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 3));
+            bool Tap(ChatActivity on, int item)
+            {
+                bool taken = false;
+                Host.Post(() => taken = on.ActionMode.Menu.PerformIdentifierAction(item, MenuPerformFlags.None));
+                return Host.Idle() && taken;
+            }
+
+            // One message held: copy and share it.
+            Assert.True(AppStart.Until(() => Position(chat, Text("one")) >= 0));
+            AppStart.Press(chat.List, Position(chat, Text("one")), hold: true);
+            Assert.True(AppStart.Until(() => chat.ActionMode != null));
+            Assert.True(Tap(chat, Resource.Id.action_copy));
+            Assert.Equal("one", Clip().GetItemAt(0).Text);
+            Assert.True(Tap(chat, Resource.Id.action_share));
+            Assert.Equal("one", Leave().Request.GetStringExtra(Intent.ExtraText));
+
+            // A second one tapped: no copy or share for two; forward sends both to the friend chosen, Cid, whose chat opens.
+            AppStart.Press(chat.List, Position(chat, Text("two")), hold: false);
+            Assert.True(AppStart.Until(() => chat.Adapter.SelectedCount == 2));
+            Assert.False(Tap(chat, Resource.Id.action_copy));
+            Assert.False(Tap(chat, Resource.Id.action_share));
+            Assert.True(Tap(chat, Resource.Id.action_forward));
+            var select = Host.WaitFor<SelectActivity>();
+            Assert.NotNull(select);
+            int shown = Acr.UserDialogs.UserDialogs.Shown.Count;
+            Host.Post(() => select.OnClick(null, 0));
+            Assert.True(AppStart.Until(() => Acr.UserDialogs.UserDialogs.Shown.Skip(shown).OfType<Acr.UserDialogs.ConfirmConfig>().Any()));
+            Host.Post(() => Acr.UserDialogs.UserDialogs.Shown.Skip(shown).OfType<Acr.UserDialogs.ConfirmConfig>().First().OnAction(true));
+            var cidChat = Host.WaitFor<ChatActivity>(c => c.Intent.GetStringExtra(ActivityConsts.FRIENDID) == cid.Id);
+            Assert.NotNull(cidChat);
+            Assert.True(AppStart.Until(() => Stored(cid.Id, ann).Count == 2));
+            Assert.Equal(new[] { "one", "two" }, Stored(cid.Id, ann).Select(m => ConversationHelper.GetMessage(m.Message).Text).OrderBy(t => t));
+
+            // In Cid's chat, both held and tapped are deleted.
+            Assert.True(AppStart.Until(() => Position(cidChat, Text("one")) >= 0 && Position(cidChat, Text("two")) >= 0));
+            AppStart.Press(cidChat.List, Position(cidChat, Text("one")), hold: true);
+            Assert.True(AppStart.Until(() => cidChat.ActionMode != null));
+            AppStart.Press(cidChat.List, Position(cidChat, Text("two")), hold: false);
+            Assert.True(AppStart.Until(() => cidChat.Adapter.SelectedCount == 2));
+            shown = Acr.UserDialogs.UserDialogs.Shown.Count;
+            Assert.True(Tap(cidChat, Resource.Id.action_delete));
+            Acr.UserDialogs.ConfirmConfig ask = null;
+            Assert.True(AppStart.Until(() => (ask = Acr.UserDialogs.UserDialogs.Shown.Skip(shown).OfType<Acr.UserDialogs.ConfirmConfig>().FirstOrDefault()) != null));
+            Assert.Equal(string.Format(GlobalResources.DeleteMessages, 2), ask.Message);
+            Host.Post(() => ask.OnAction(true));
+            Assert.True(AppStart.Until(() => Stored(ann, cid.Id).Count == 0));
+            Assert.Equal(3, Stored(ann, ben).Count);
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void ReceivedFilesOpenInAViewerAndAMissingOneIsSaid()
+        {
+            var (ann, ben) = AppStart.TwoFriends();
+            var chat = OpenChat(ben);
+            Send("files");
+            Assert.True(AppStart.Until(() => Stored(ben, ann).Count == 1));
+            var files = new[] { ("notes.txt", "text/plain"), ("table.csv", "text/csv") };
+            foreach (var (name, _) in files)
+                SendPicked(chat, NewFile(name, 1, 2, 3), MenuResources.File);
+            string Arrived(string name) => System.IO.Path.Combine(ConversationHelper.GetConversationFolder(false, true),
+                Stored(ben, ann).Where(m => m.Type == MessageType.File).Select(m => JsonConvert.DeserializeObject<MediaItem>(m.Message)).FirstOrDefault(f => f.Original == name)?.Filename ?? "-");
+            Assert.True(AppStart.Until(() => files.All(f => System.IO.File.Exists(Arrived(f.Item1)))));
+
+            // Ben, the drawer's other account, opens his chat with Ann and taps each file.
+            Host.Post(() => Host.Top.Finish());
+            var main = Host.WaitFor<MainActivity>();
+            Host.Post(() => main.ProfileChanged(AccountsDb.GetAccountProfile(ben)));
+            Assert.True(AppStart.Until(() => Globals.User?.Id == ben));
+            var benChat = OpenChat(ann);
+            void TapFile(string name)
+            {
+                Func<DetailChat, bool> file = m => m.Type == MessageType.File && JsonConvert.DeserializeObject<MediaItem>(m.Message).Original == name;
+                Assert.True(AppStart.Until(() => Row(benChat, file)?.FindViewById<LinearLayout>(Resource.Id.playerFileContainer)?.ChildCount > 0));
+                Host.Post(() => Row(benChat, file).FindViewById<LinearLayout>(Resource.Id.playerFileContainer).GetChildAt(0).PerformClick());
+            }
+            foreach (var (name, type) in files)
+            {
+                TapFile(name);
+                var viewer = Leave();
+                Assert.Equal(("android.intent.action.CHOOSER", Intent.ActionView, Arrived(name), type), (viewer.Intent.Action, viewer.Request.Action, viewer.Request.Data.Path, viewer.Request.Type));
+                Assert.Equal("content", viewer.Request.Data.Scheme);
+            }
+
+            // A file removed from the device: its tap says so.
+            System.IO.File.Delete(Arrived("notes.txt"));
+            int shown = Acr.UserDialogs.UserDialogs.Shown.Count;
+            TapFile("notes.txt");
+            Assert.True(AppStart.Until(() => Acr.UserDialogs.UserDialogs.Shown.Skip(shown).OfType<Acr.UserDialogs.AlertConfig>().Any(a => a.Message == GlobalResources.MediumNotExists)));
+            Assert.Same(benChat, Host.Top);
+            Assert.Empty(Host.Errors);
+        }
+
+        [Fact]
+        public void ChatShortcutIsPinnedAndItsTapStartsTheApp()
+        {
+            var (ann, ben) = AppStart.TwoFriends();
+            OpenChat(ben);
+            int pinned = Android.Content.PM.ShortcutManager.Pinned.Count;
+            AppStart.Menu(Resource.Id.action_create_shortcut);
+            Android.Content.PM.ShortcutInfo shortcut = null;
+            Assert.True(AppStart.Until(() => (shortcut = Android.Content.PM.ShortcutManager.Pinned.Skip(pinned).FirstOrDefault()) != null));
+            Assert.Equal("Ben", shortcut.ShortLabel);
+
+            // Back on the main screen, the user taps the shortcut on the home screen: the launcher starts with the chat's
+            // account and friend and hands them on to the main screen; no screen of the app opens the chat from them.
+            Host.Post(() => Host.Top.Finish());
+            Assert.NotNull(Host.WaitFor<MainActivity>());
+            Assert.True(shortcut.PerformClick());
+            Assert.NotNull(Host.WaitFor<MainActivity>(m => m.Intent.GetStringExtra(ActivityConsts.USERID) == ann && m.Intent.GetStringExtra(ActivityConsts.FRIENDID) == ben));
+            Assert.Empty(Host.Errors);
+        }
+
         [Fact]
         public void MessagesToAGroupReachItsMembersAndABroadcastComesAsTheSendersOwn()
         {

@@ -60,6 +60,17 @@ namespace Torrobex.Tests
             Assert.True(Host.Idle() && taken);
         }
 
+        // A press on a row of the list: a tap, or held for a long press.
+        internal static void Press(AndroidX.RecyclerView.Widget.RecyclerView list, int position, bool hold)
+        {
+            float y = position * AndroidX.RecyclerView.Widget.RecyclerView.RowHeight + 1;
+            Host.Post(() =>
+            {
+                list.DispatchTouchEvent(MotionEvent.Obtain(0, 0, MotionEventActions.Down, 1, y, 0));
+                list.DispatchTouchEvent(MotionEvent.Obtain(0, hold ? 1000 : 10, MotionEventActions.Up, 1, y, 0));
+            });
+        }
+
         // Waits for what the app does in the background (20 s at most).
         internal static bool Until(Func<bool> condition)
         {
