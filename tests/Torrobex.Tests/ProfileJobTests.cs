@@ -349,6 +349,77 @@ namespace Torrobex.Tests
             Assert.Empty(Host.Errors);
         }
     
+        // Two pictures of a chat, held and tapped in its media screen: forwarded to the friend chosen, then deleted.
+        [Fact]
+        public async System.Threading.Tasks.Task PicturesSelectedInTheMediaListAreForwardedAndDeleted()
+        {
+            AppStart.NewInstall();
+            AppStart.Launch();
+            AppStart.SignInAnonymously("Anna");
+            var main = Host.WaitFor<MainActivity>();
+            string anna = Globals.User.Id;
+            string eveId = await FriendWithAMessage("Eve", "look");
+            string finId = await FriendWithAMessage("Fin", "hi");
+            await ReceivedMedia(eveId, MessageType.Picture, Android.OS.Environment.DirectoryPictures, "beach.jpg");
+            await ReceivedMedia(eveId, MessageType.Picture, Android.OS.Environment.DirectoryPictures, "dunes.jpg");
+            System.Collections.Generic.List<DetailChat> Pictures(string friendId) => MessagesDb.GetChatMessages(new ShortProfile { Id = anna }, new ShortProfile { Id = friendId }, false, false).Result.Where(m => m.Type == MessageType.Picture).ToList();
+
+            // Eve's chat (from the main screen), its media screen, the two pictures held and tapped.
+            MediaListActivity list = null;
+            void SelectBoth()
+            {
+                Host.Post(() => new CommonFunctions(main).StartChat(anna, eveId));
+                Assert.NotNull(Host.WaitFor<ChatActivity>());
+                AppStart.Menu(Resource.Id.action_galerry);
+                list = Host.WaitFor<MediaListActivity>();
+                Assert.NotNull(list);
+                var tabs = list.FindViewById<ViewPager>(Resource.Id.vwpMedias);
+                MediaListFragment pictures = null;
+                int[] rows = null;
+                Assert.True(AppStart.Until(() => (pictures = (tabs.Adapter as AndroidX.Fragment.App.FragmentPagerAdapter)?.GetItem(0) as MediaListFragment)?.Adapter?.Items is var items && items != null
+                    && (rows = Enumerable.Range(0, items.Count).Where(i => (items[i] as GalleryItem)?.Media != null).ToArray()).Length == 2));
+                AppStart.Press(pictures.List, rows[0], hold: true);
+                Assert.True(AppStart.Until(() => list.ActionMode != null));
+                AppStart.Press(pictures.List, rows[1], hold: false);
+                Assert.True(AppStart.Until(() => pictures.Adapter.SelectedCount == 2));
+            }
+            bool Tap(int item)
+            {
+                bool taken = false;
+                Host.Post(() => taken = list.ActionMode.Menu.PerformIdentifierAction(item, MenuPerformFlags.None));
+                return Host.Idle() && taken;
+            }
+
+            // Forward: the friend chosen, Fin, whose chat opens in place of Eve's (ClearTop) and sends them.
+            SelectBoth();
+            Assert.True(Tap(Resource.Id.menu_forward));
+            var select = Host.WaitFor<SelectActivity>();
+            Assert.NotNull(select);
+            int fin = -1;
+            Assert.True(AppStart.Until(() => (fin = (select.FindViewById<RecyclerView>(Resource.Id.List).GetAdapter() as FriendsAdapter)?.Friends.FindIndex(f => f.Id == finId) ?? -1) >= 0));
+            int shown = Acr.UserDialogs.UserDialogs.Shown.Count;
+            Host.Post(() => select.OnClick(null, fin));
+            Acr.UserDialogs.ConfirmConfig ask = null;
+            Assert.True(AppStart.Until(() => (ask = Acr.UserDialogs.UserDialogs.Shown.Skip(shown).OfType<Acr.UserDialogs.ConfirmConfig>().FirstOrDefault()) != null));
+            Host.Post(() => ask.OnAction(true));
+            var finChat = Host.WaitFor<ChatActivity>(c => c.Intent.GetStringExtra(ActivityConsts.FRIENDID) == finId);
+            Assert.NotNull(finChat);
+            Assert.True(AppStart.Until(() => Pictures(finId).Count == 2));
+
+            // Delete asks for the two and removes them.
+            Host.Post(finChat.Finish);
+            Assert.Same(main, Host.WaitFor<MainActivity>());
+            SelectBoth();
+            shown = Acr.UserDialogs.UserDialogs.Shown.Count;
+            Assert.True(Tap(Resource.Id.menu_delete));
+            Assert.True(AppStart.Until(() => (ask = Acr.UserDialogs.UserDialogs.Shown.Skip(shown).OfType<Acr.UserDialogs.ConfirmConfig>().FirstOrDefault()) != null));
+            Assert.Equal(string.Format(Resources.Strings.GlobalResources.DeleteMessages, 2), ask.Message);
+            Host.Post(() => ask.OnAction(true));
+            Assert.True(AppStart.Until(() => Pictures(eveId).Count == 0));
+            Assert.Equal(2, Pictures(finId).Count);
+            Assert.Empty(Host.Errors);
+        }
+
         [Fact]
         public async System.Threading.Tasks.Task LocationOfAFriendWhoDidNotAllowItIsNotAsked()
         {
