@@ -186,7 +186,6 @@ namespace Torrobex.Tests
             Assert.NotNull(share);
             Assert.Equal(($"{GlobalResources.InviteAFriend}:", Intent.ActionSend, "text/plain"), (share.Intent.GetStringExtra(Intent.ExtraTitle), share.Request.Action, share.Request.Type));
             string text = share.Request.GetStringExtra(Intent.ExtraText);
-            System.IO.File.AppendAllText("/tmp/wt27-notes.txt", $"invite: title={share.Intent.GetStringExtra(Intent.ExtraTitle)} text={text}\n"); // NOTE-TMP
             Assert.Matches("https://", text);
             Host.Post(share.Finish);
             Assert.Same(main, Host.WaitFor<MainActivity>());
@@ -211,7 +210,6 @@ namespace Torrobex.Tests
             var invites = new InvitesHelper(null);
             InviteProfile accepted = await AppStart.Until(async () => (await invites.GetInvitesToHandle(sam.Id)).AcceptedInvites.SingleOrDefault());
             Assert.Equal(rex.Id, accepted.Id);
-            System.IO.File.AppendAllText("/tmp/wt27-notes.txt", $"invite accepted by {accepted.Id} (rex {rex.Id})\n"); // NOTE-TMP
         }
     }
 }
