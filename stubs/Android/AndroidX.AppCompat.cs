@@ -76,7 +76,11 @@ namespace AndroidX.AppCompat.View
     public class ActionMode : Java.Lang.Object
     {
         readonly ICallback callback;
-        public ActionMode(ICallback callback) { this.callback = callback; Menu = new Android.Views.Menu { Selected = item => !Finished && callback.OnActionItemClicked(this, item) }; }
+        public ActionMode(ICallback callback)
+        {
+            this.callback = callback;
+            Menu = new Android.Views.Menu { Selected = item => !Finished && callback.OnActionItemClicked(this, item) };
+        }
         public string Title { get; set; }
         public Android.Views.MenuInflater MenuInflater { get; } = new Android.Views.MenuInflater();
         public Android.Views.IMenu Menu { get; }
