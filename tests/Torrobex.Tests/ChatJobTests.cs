@@ -589,7 +589,7 @@ namespace Torrobex.Tests
         }
 
         [Fact]
-        public void ChatShortcutIsPinnedAndItsTapStartsTheApp()
+        public void ChatShortcutIsPinnedAndItsTapOpensTheChat()
         {
             var (ann, ben) = AppStart.TwoFriends();
             OpenChat(ben);
@@ -600,11 +600,11 @@ namespace Torrobex.Tests
             Assert.Equal("Ben", shortcut.ShortLabel);
 
             // Back on the main screen, the user taps the shortcut on the home screen: the launcher starts with the chat's
-            // account and friend and hands them on to the main screen; no screen of the app opens the chat from them.
+            // account and friend and hands them on to the main screen, which opens the chat.
             Host.Post(() => Host.Top.Finish());
             Assert.NotNull(Host.WaitFor<MainActivity>());
             Assert.True(shortcut.PerformClick());
-            Assert.NotNull(Host.WaitFor<MainActivity>(m => m.Intent.GetStringExtra(ActivityConsts.USERID) == ann && m.Intent.GetStringExtra(ActivityConsts.FRIENDID) == ben));
+            Assert.NotNull(Host.WaitFor<ChatActivity>(c => c.Intent.GetStringExtra(ActivityConsts.USERID) == ann && c.Intent.GetStringExtra(ActivityConsts.FRIENDID) == ben));
             Assert.Empty(Host.Errors);
         }
 
@@ -710,9 +710,9 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => Shown(notes).Any(n => n.Key == note)));
             Assert.True(notes.Tap(note));
             // It starts the launcher with the chat's account and friend, which hands them on to the main screen, made anew
-            // (ClearTop ends the chat that was open above it); no screen of the app opens the chat from them.
-            Assert.NotNull(Host.WaitFor<MainActivity>(m => m.Intent.GetStringExtra(ActivityConsts.USERID) == ben && m.Intent.GetStringExtra(ActivityConsts.FRIENDID) == ann));
-            Assert.Single(Host.Activities);
+            // (ClearTop ends the chat that was open above it); the main screen opens Ben's chat with Ann.
+            Assert.NotNull(Host.WaitFor<ChatActivity>(c => c.Intent.GetStringExtra(ActivityConsts.USERID) == ben && c.Intent.GetStringExtra(ActivityConsts.FRIENDID) == ann));
+            Assert.Equal(new[] { typeof(MainActivity), typeof(ChatActivity) }, Host.Activities.Select(a => a.GetType()));
             Assert.Empty(Host.Errors);
         }
 

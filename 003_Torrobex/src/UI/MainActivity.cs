@@ -60,6 +60,20 @@ namespace Torrobex.UI
             viewPager.Adapter = new MainAdapter(SupportFragmentManager, home, friends, chats, drawer);
             ConfigureTabs(viewPager, tabLayout);
             OpenInvite(Intent);
+            OpenRequestedChat(Intent);
+        }
+
+        /// <summary>
+        /// A chat that a shortcut or a notification asked for (its FRIENDID, which AuthActivity
+        /// forwarded) opens over the tabs; the extra is then removed, so a recreated screen does
+        /// not open it again.
+        /// </summary>
+        private void OpenRequestedChat(Intent intent)
+        {
+            var friendId = intent?.GetStringExtra(ActivityConsts.FRIENDID);
+            if (string.IsNullOrWhiteSpace(friendId) || Globals.User == null) return;
+            intent.RemoveExtra(ActivityConsts.FRIENDID);
+            new CommonFunctions(this).StartChat(Globals.User.Id, friendId);
         }
 
         /// <summary>
