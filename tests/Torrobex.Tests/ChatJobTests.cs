@@ -383,6 +383,7 @@ namespace Torrobex.Tests
             return position;
         }
 
+        // The row of that message, once the list shows it.
         private static View Row(ChatActivity chat, Func<DetailChat, bool> match) => Position(chat, match) is int p && p >= 0 ? chat.FindViewById<RecyclerView>(Resource.Id.chat_recyclerview).GetChildAt(p) : null;
 
         private static Func<DetailChat, bool> Text(string text) => m => m.Type == MessageType.Text && ConversationHelper.GetMessage(m.Message).Text == text;
@@ -503,7 +504,7 @@ namespace Torrobex.Tests
             }
 
             // One message held: copy and share it.
-            Assert.True(AppStart.Until(() => Position(chat, Text("one")) >= 0));
+            Assert.True(AppStart.Until(() => Row(chat, Text("one")) != null && Row(chat, Text("two")) != null));
             AppStart.Press(chat.List, Position(chat, Text("one")), hold: true);
             Assert.True(AppStart.Until(() => chat.ActionMode != null));
             Assert.True(Tap(chat, Resource.Id.action_copy));
@@ -529,7 +530,7 @@ namespace Torrobex.Tests
             Assert.Equal(new[] { "one", "two" }, Stored(cid.Id, ann).Select(m => ConversationHelper.GetMessage(m.Message).Text).OrderBy(t => t));
 
             // In Cid's chat, both held and tapped are deleted.
-            Assert.True(AppStart.Until(() => Position(cidChat, Text("one")) >= 0 && Position(cidChat, Text("two")) >= 0));
+            Assert.True(AppStart.Until(() => Row(cidChat, Text("one")) != null && Row(cidChat, Text("two")) != null));
             AppStart.Press(cidChat.List, Position(cidChat, Text("one")), hold: true);
             Assert.True(AppStart.Until(() => cidChat.ActionMode != null));
             AppStart.Press(cidChat.List, Position(cidChat, Text("two")), hold: false);
