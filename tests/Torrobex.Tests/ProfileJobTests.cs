@@ -516,7 +516,7 @@ namespace Torrobex.Tests
                 MediaListFragment pictures = null;
                 int[] rows = null;
                 Assert.True(AppStart.Until(() => (pictures = (tabs.Adapter as AndroidX.Fragment.App.FragmentPagerAdapter)?.GetItem(0) as MediaListFragment)?.Adapter?.Items is var items && items != null
-                    && (rows = Enumerable.Range(0, items.Count).Where(i => (items[i] as GalleryItem)?.Media != null).ToArray()).Length == 2));
+                    && (rows = Enumerable.Range(0, items.Count).Where(i => (items[i] as GalleryItem)?.Media != null).ToArray()).Length == 2 && pictures.List.ChildCount == items.Count));
                 AppStart.Press(pictures.List, rows[0], hold: true);
                 Assert.True(AppStart.Until(() => list.ActionMode != null));
                 AppStart.Press(pictures.List, rows[1], hold: false);
