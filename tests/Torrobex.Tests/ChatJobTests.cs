@@ -388,6 +388,17 @@ namespace Torrobex.Tests
 
         private static Func<DetailChat, bool> Text(string text) => m => m.Type == MessageType.Text && ConversationHelper.GetMessage(m.Message).Text == text;
 
+        // Cid, a further account of the device, announced to the server and made Ann's friend too; his id.
+        private static string FriendCid(string ann)
+        {
+            UserInfo cid = new AuthHandlerFunctions().GetUserInfo("Cid", "cid@example.org", "cid@example.org", AuthProviders.Mail);
+            Assert.True(AccountsDb.InsertOrUpdateAccount(cid, Globals.DeviceId, false, true).Result);
+            Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(cid.Id).Result).Result);
+            Task.WaitAll(FriendsDb.InsertFriends(ann, new() { new InviteProfile { Id = cid.Id, Name = "Cid", Picture = "-" } }, true),
+                FriendsDb.InsertFriends(cid.Id, new() { new InviteProfile { Id = ann, Name = "Ann", Picture = "-" } }, true));
+            return cid.Id;
+        }
+
         // A file of the bytes in a new folder of its own.
         private static string NewFile(string name, params byte[] bytes)
         {
@@ -487,11 +498,7 @@ namespace Torrobex.Tests
         {
             var (ann, ben) = AppStart.TwoFriends();
             // Cid, a further account of the device, is Ann's friend too, to forward to.
-            UserInfo cid = new AuthHandlerFunctions().GetUserInfo("Cid", "cid@example.org", "cid@example.org", AuthProviders.Mail);
-            Assert.True(AccountsDb.InsertOrUpdateAccount(cid, Globals.DeviceId, false, true).Result);
-            Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(cid.Id).Result).Result);
-            Task.WaitAll(FriendsDb.InsertFriends(ann, new() { new InviteProfile { Id = cid.Id, Name = "Cid", Picture = "-" } }, true),
-                FriendsDb.InsertFriends(cid.Id, new() { new InviteProfile { Id = ann, Name = "Ann", Picture = "-" } }, true));
+            string cid = FriendCid(ann);
             var chat = OpenChat(ben);
             foreach (var text in new[] { "one", "two", "three" })
                 Send(text);
@@ -524,10 +531,10 @@ namespace Torrobex.Tests
             Host.Post(() => select.OnClick(null, 0));
             Assert.True(AppStart.Until(() => Acr.UserDialogs.UserDialogs.Shown.Skip(shown).OfType<Acr.UserDialogs.ConfirmConfig>().Any()));
             Host.Post(() => Acr.UserDialogs.UserDialogs.Shown.Skip(shown).OfType<Acr.UserDialogs.ConfirmConfig>().First().OnAction(true));
-            var cidChat = Host.WaitFor<ChatActivity>(c => c.Intent.GetStringExtra(ActivityConsts.FRIENDID) == cid.Id);
+            var cidChat = Host.WaitFor<ChatActivity>(c => c.Intent.GetStringExtra(ActivityConsts.FRIENDID) == cid);
             Assert.NotNull(cidChat);
-            Assert.True(AppStart.Until(() => Stored(cid.Id, ann).Count == 2));
-            Assert.Equal(new[] { "one", "two" }, Stored(cid.Id, ann).Select(m => ConversationHelper.GetMessage(m.Message).Text).OrderBy(t => t));
+            Assert.True(AppStart.Until(() => Stored(cid, ann).Count == 2));
+            Assert.Equal(new[] { "one", "two" }, Stored(cid, ann).Select(m => ConversationHelper.GetMessage(m.Message).Text).OrderBy(t => t));
 
             // In Cid's chat, both held and tapped are deleted.
             Assert.True(AppStart.Until(() => Row(cidChat, Text("one")) != null && Row(cidChat, Text("two")) != null));
@@ -541,7 +548,7 @@ namespace Torrobex.Tests
             Assert.True(AppStart.Until(() => (ask = Acr.UserDialogs.UserDialogs.Shown.Skip(shown).OfType<Acr.UserDialogs.ConfirmConfig>().FirstOrDefault()) != null));
             Assert.Equal(string.Format(GlobalResources.DeleteMessages, 2), ask.Message);
             Host.Post(() => ask.OnAction(true));
-            Assert.True(AppStart.Until(() => Stored(ann, cid.Id).Count == 0));
+            Assert.True(AppStart.Until(() => Stored(ann, cid).Count == 0));
             Assert.Equal(3, Stored(ann, ben).Count);
             Assert.Empty(Host.Errors);
         }
@@ -614,11 +621,7 @@ namespace Torrobex.Tests
         {
             var (ann, ben) = AppStart.TwoFriends();
             // A group has two members at least: Cid, a further account of the device, is Ann's friend too.
-            UserInfo cid = new AuthHandlerFunctions().GetUserInfo("Cid", "cid@example.org", "cid@example.org", AuthProviders.Mail);
-            Assert.True(AccountsDb.InsertOrUpdateAccount(cid, Globals.DeviceId, false, true).Result);
-            Assert.True(Globals.Client.HelloAsync(AccountsDb.GetShortProfile(cid.Id).Result).Result);
-            Task.WaitAll(FriendsDb.InsertFriends(ann, new() { new InviteProfile { Id = cid.Id, Name = "Cid", Picture = "-" } }, true),
-                FriendsDb.InsertFriends(cid.Id, new() { new InviteProfile { Id = ann, Name = "Ann", Picture = "-" } }, true));
+            string cid = FriendCid(ann);
             string picture = System.IO.Path.Combine(System.IO.Directory.CreateTempSubdirectory().FullName, "team.png");
             System.IO.File.WriteAllBytes(picture, new byte[] { 7, 8, 9 });
             string team = MakeGroup("Team", false, picture);
@@ -630,13 +633,13 @@ namespace Torrobex.Tests
 
             DetailChat inGroup = null, broadcast = null;
             Assert.True(AppStart.Until(() => (inGroup = Stored(ben, team, true).FirstOrDefault(m => m.Type == MessageType.Text)) != null));
-            Assert.True(AppStart.Until(() => Stored(cid.Id, team, true).Any(m => m.Type == MessageType.Text)));
+            Assert.True(AppStart.Until(() => Stored(cid, team, true).Any(m => m.Type == MessageType.Text)));
             Assert.True(AppStart.Until(() => (broadcast = Stored(ben, ann).FirstOrDefault(m => m.Type == MessageType.Text)) != null));
             Assert.Equal(("hi team", "news for all"), (ConversationHelper.GetMessage(inGroup.Message).Text, ConversationHelper.GetMessage(broadcast.Message).Text));
             // The group's picture, from the gallery, is the member's too.
             string teamPicture = GroupsDb.GetGroupNameAndPicture(ann, team).Result.Picture;
             Assert.StartsWith("data:image/", teamPicture);
-            Assert.True(AppStart.Until(() => GroupsDb.GetGroupNameAndPicture(cid.Id, team).Result.Picture == teamPicture));
+            Assert.True(AppStart.Until(() => GroupsDb.GetGroupNameAndPicture(cid, team).Result.Picture == teamPicture));
             Assert.Empty(Host.Errors);
         }
 

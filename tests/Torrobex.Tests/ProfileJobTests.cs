@@ -47,6 +47,8 @@ namespace Torrobex.Tests
         // A tap on a list's row, as the touch reaches the list.
         internal static void Tap(RecyclerView list, int row)
         {
+            // The list binds its rows on the main thread after its adapter's items are loaded.
+            Assert.True(AppStart.Until(() => list.ChildCount > row));
             foreach (var action in new[] { MotionEventActions.Down, MotionEventActions.Up })
                 Host.Post(() => list.DispatchTouchEvent(MotionEvent.Obtain(0, 0, action, 10, row * RecyclerView.RowHeight + 10, 0)));
         }

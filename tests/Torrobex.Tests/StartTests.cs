@@ -63,6 +63,8 @@ namespace Torrobex.Tests
         // A press on a row of the list: a tap, or held for a long press.
         internal static void Press(AndroidX.RecyclerView.Widget.RecyclerView list, int position, bool hold)
         {
+            // The list binds its rows on the main thread after its adapter's items are loaded.
+            Assert.True(Until(() => list.ChildCount > position));
             float y = position * AndroidX.RecyclerView.Widget.RecyclerView.RowHeight + 1;
             Host.Post(() =>
             {
