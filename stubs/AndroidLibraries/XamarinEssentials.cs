@@ -20,9 +20,10 @@ namespace Xamarin.Essentials
         public static void Init(Android.App.Application application) { Application = application; }
     }
 
+    // On the main thread the action runs at once; from another thread it is posted to the host's main thread.
     public static class MainThread
     {
-        public static void BeginInvokeOnMainThread(Action action) => action();
+        public static void BeginInvokeOnMainThread(Action action) => Host.Post(action);
     }
 
     public static class AppInfo
