@@ -545,7 +545,7 @@ namespace Android.Views.InputMethods
     // the input connection the field makes, granting read access.
     public static class Keyboard
     {
-        public const string Provider = "com.android.inputmethod.content";
+        const string Provider = "com.android.inputmethod.content";
         public static bool CommitContent(Android.Widget.TextView field, string file, string mimeType)
         {
             var editorInfo = new EditorInfo();

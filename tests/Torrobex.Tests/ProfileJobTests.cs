@@ -44,15 +44,6 @@ namespace Torrobex.Tests
             return Enumerable.Range(0, pager.ChildCount).Select(pager.GetChildAt).SingleOrDefault(v => pager.Adapter.IsViewFromObject(v, fragment));
         }
 
-        // A tap on a list's row, as the touch reaches the list.
-        internal static void Tap(RecyclerView list, int row)
-        {
-            // The list binds its rows on the main thread after its adapter's items are loaded.
-            Assert.True(AppStart.Until(() => list.ChildCount > row));
-            foreach (var action in new[] { MotionEventActions.Down, MotionEventActions.Up })
-                Host.Post(() => list.DispatchTouchEvent(MotionEvent.Obtain(0, 0, action, 10, row * RecyclerView.RowHeight + 10, 0)));
-        }
-
         // A friend of the signed-in user, both ways, as an accepted invite leaves them, with one message from the friend;
         // signed in on this device as a further account.
         private static async System.Threading.Tasks.Task<string> FriendWithAMessage(string name, string text)
@@ -95,7 +86,7 @@ namespace Torrobex.Tests
 
             // A tap on the chats tab's row opens that chat.
             Host.Post(() => pager.CurrentItem = 2);
-            Tap(Page(pager, 2).FindViewById<RecyclerView>(Resource.Id.rclPosts), 0);
+            AppStart.Press(Page(pager, 2).FindViewById<RecyclerView>(Resource.Id.rclPosts), 0, hold: false);
             Assert.Equal(friendId, Host.WaitFor<ChatActivity>()?.Intent.GetStringExtra(ActivityConsts.FRIENDID));
             Assert.Empty(Host.Errors);
         }
@@ -200,7 +191,7 @@ namespace Torrobex.Tests
             var list = status.FindViewById<RecyclerView>(Resource.Id.lstStates);
             int row = -1;
             Assert.True(AppStart.Until(() => (row = Enumerable.Range(0, list.ChildCount).FirstOrDefault(i => Texts(list.GetChildAt(i)).Contains("On holiday"), -1)) >= 0));
-            Tap(list, row);
+            AppStart.Press(list, row, hold: false);
             Assert.True(AppStart.Until(() => AccountsDb.GetUserStates(Globals.User.Id).Result.Item2 == "On holiday"));
             Back();
 
@@ -471,7 +462,7 @@ namespace Torrobex.Tests
             var pictures = (MediaListFragment)((AndroidX.Fragment.App.FragmentPagerAdapter)tabs.Adapter).GetItem(0);
             int row = -1;
             Assert.True(AppStart.Until(() => (row = pictures.Adapter?.Items.FindIndex(i => (i as GalleryItem)?.Media != null) ?? -1) >= 0));
-            Tap(pictures.List, row);
+            AppStart.Press(pictures.List, row, hold: false);
 
             var gallery = Host.WaitFor<GalleryActivity>();
             Assert.NotNull(gallery);
