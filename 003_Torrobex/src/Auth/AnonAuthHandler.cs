@@ -42,6 +42,8 @@ namespace Torrobex.Auth
             {
                 // Needs id set first by AskForPassword; otherwise the check runs with a null id.
                 doOk = await AccountsDb.AccountIsValid(this.id, password);
+                if (doOk)
+                    this.password = password;
             }
             else
             {
