@@ -479,9 +479,8 @@ namespace Torrobex.Common
 		{
 			if (imageToClean != null)
 			{
-				// A drawable that is not a BitmapDrawable makes the cast yield null, so this line
-				// throws.
-				if (imageToClean.Drawable != null && (imageToClean.Drawable as Android.Graphics.Drawables.BitmapDrawable).Bitmap != null)
+				// A drawable that is not a BitmapDrawable is not recycled here, only cleared below.
+				if (imageToClean.Drawable is Android.Graphics.Drawables.BitmapDrawable && (imageToClean.Drawable as Android.Graphics.Drawables.BitmapDrawable).Bitmap != null)
 				{
 					(imageToClean.Drawable as Android.Graphics.Drawables.BitmapDrawable).Bitmap.Recycle();
 					(imageToClean.Drawable as Android.Graphics.Drawables.BitmapDrawable).Bitmap.Dispose();
@@ -586,8 +585,17 @@ namespace Torrobex.Common
 					if (result == null)
 					{
 						// Width and height 0 are rejected by Bitmap.CreateBitmap, so this fallback
-						// throws instead of returning an empty bitmap.
-						result = Bitmap.CreateBitmap(0, 0, Bitmap.Config.Rgb565);
+						// fails and the result stays null.
+						try
+						{
+							result = Bitmap.CreateBitmap(0, 0, Bitmap.Config.Rgb565);
+						}
+						catch (System.Exception ex)
+						{
+							result = null;
+
+							LogHelper.Debug(nameof(LoadFilePreview), ex.Message, false);
+						}
 					}
 				}
 			}
