@@ -2,6 +2,7 @@ using System;
 using System.Collections.Concurrent;
 using System.Collections.Generic;
 using System.IO;
+using System.Linq;
 using System.Text;
 using Torrobex.Common;
 using Torrobex.Concurrent;
@@ -720,7 +721,10 @@ namespace Torrobex.Communication
 
                 case RtcDataType.ChatRead:
                     var read1 = JsonHelper.ConvertToObject<RtcTimeSync>(datas.Datas);
-                    HandleReaded(read1);
+                    if (read1 != null)
+                    {
+                        HandleReaded(read1);
+                    }
                     break;
 
                 case RtcDataType.MessageExists:
@@ -951,9 +955,8 @@ namespace Torrobex.Communication
                 // are cached chunk by chunk until all have arrived.
                 if (receivedMessage.Chunks == 1)
                 {
-                    canHandled = true;
                     media = GetTargetFilename(receivedMessage.Message, fromControl? receivedMessage.IsSender : !receivedMessage.IsSender, out targetFilename);
-                    await WriteChunk(targetFilename, receivedMessage).ConfigureAwait(false);
+                    canHandled = await WriteChunk(targetFilename, receivedMessage).ConfigureAwait(false);
                 }
                 else
                 {
@@ -965,7 +968,10 @@ namespace Torrobex.Communication
                         {
                             ReceivedChunks.TryAdd(receivedMessage.Id, new ConcurrentBag<int>());
                         }
-                        ReceivedChunks[receivedMessage.Id].Add(receivedMessage.Current);
+                        if (!ReceivedChunks[receivedMessage.Id].Contains(receivedMessage.Current))
+                        {
+                            ReceivedChunks[receivedMessage.Id].Add(receivedMessage.Current);
+                        }
                         ShowProgress(receivedMessage.Type, receivedMessage.TimeTicks, false, receivedMessage.Chunks,
                             ReceivedChunks[receivedMessage.Id].Count, receivedMessage.GroupId);
                         // Assembly starts once the number of recorded positions reaches Chunks.
