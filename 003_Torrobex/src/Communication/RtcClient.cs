@@ -277,7 +277,8 @@ namespace Torrobex.Communication
 
                 foreach (var key in toRemove)
                 {
-                    _ = RemoveDataPeer(key);
+                    if (peerType == PeerType.Control) RemoveControlPeer(key);
+                    else _ = RemoveDataPeer(key);
                 }
             }
 
@@ -602,6 +603,12 @@ namespace Torrobex.Communication
                 }
 
                 dataPeers.Clear();
+
+                foreach (var controlPeer in controlPeers.Values)
+                {
+                    controlPeer.Dispose();
+                }
+                controlPeers.Clear();
 
                 foreach (var mediaPeer in mediaPeers.Values)
                 {
