@@ -425,10 +425,11 @@ GROUP BY F.FRIENDID, F.GROUPOWNER, M.MESSAGE, M.TYPE, M.TIMETICKS, M.ISSENDER, F
           extraQueryParams = " AND GROUPID IS NULL";
         }
 
-        var list = await database.SelectAsync<ChatMessage>("MESSAGES", new HashSet<String>{ "ID AS USERID", "FRIENDID", "TIMETICKS", "MESSAGE", "TYPE", "LIFETIME", "ALLOWSHARE", "ISSENDER", "GROUPID", "COUNT", "PART", "FORWARDED", "BROADCAST" }, queryParams, extraQueryParams).ConfigureAwait(false);
+        var list = await database.SelectAsync<ObjectReader.UnsentChatMessageSelect>("MESSAGES", new HashSet<String>{ "ID AS USERID", "FRIENDID", "TIMETICKS", "MESSAGE", "TYPE", "LIFETIME", "ALLOWSHARE", "ISSENDER", "GROUPID", "COUNT", "PART", "FORWARDED", "BROADCAST", "QUOTE", "EDITEDTICKS" }, queryParams, extraQueryParams).ConfigureAwait(false);
         if (!database.HasError && list?.Count == 1)
         {
-          result = list[0];
+          var message = list[0];
+          result = new ChatMessage{ Type = message.Type, Part = message.Part, Count = message.Count, UserId = message.UserId, Message = message.Message, GroupId = message.GroupId, FriendId = message.FriendId, Lifetime = message.Lifetime, IsSender = message.IsSender, TimeTicks = message.TimeTicks, Forwarded = message.Forwarded, Broadcast = message.Broadcast, AllowShare = message.AllowShare, EditedTicks = message.EditedTicks, Quote = JsonHelper.ConvertToObject<Quote>(message.Quote) };
         }
       }
       return result;
@@ -724,7 +725,7 @@ GROUP BY F.FRIENDID, F.GROUPOWNER, M.MESSAGE, M.TYPE, M.TIMETICKS, M.ISSENDER, F
           extraQueryParams = extraQueryParams + " AND (GROUPID IS NULL OR BROADCAST=1)";
         }
 
-        var list = await database.SelectAsync<ObjectReader.UnsentChatMessageSelect>("MESSAGES", new HashSet<String>{ "DISTINCT ID AS USERID", "GROUP_CONCAT(FRIENDID) AS FRIENDID", "TIMETICKS", "MESSAGE", "TYPE", "LIFETIME", "ALLOWSHARE", "ISSENDER", "GROUPID", "COUNT", "PART", "QUOTE", "FORWARDED", "BROADCAST" }, queryParams, extraQueryParams + " GROUP BY USERID, TIMETICKS, MESSAGE, TYPE, LIFETIME, ALLOWSHARE, ISSENDER, GROUPID, COUNT, PART, FORWARDED").ConfigureAwait(false);
+        var list = await database.SelectAsync<ObjectReader.UnsentChatMessageSelect>("MESSAGES", new HashSet<String>{ "DISTINCT ID AS USERID", "GROUP_CONCAT(FRIENDID) AS FRIENDID", "TIMETICKS", "MESSAGE", "TYPE", "LIFETIME", "ALLOWSHARE", "ISSENDER", "GROUPID", "COUNT", "PART", "QUOTE", "FORWARDED", "BROADCAST", "EDITEDTICKS" }, queryParams, extraQueryParams + " GROUP BY USERID, TIMETICKS, MESSAGE, TYPE, LIFETIME, ALLOWSHARE, ISSENDER, GROUPID, COUNT, PART, FORWARDED").ConfigureAwait(false);
         if (!database.HasError && list?.Count > 0)
         {
           foreach(var message in list)
