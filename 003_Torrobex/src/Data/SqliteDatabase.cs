@@ -222,6 +222,7 @@ namespace Torrobex.Data {
 			if (e is SQLiteException && ((e as SQLiteException).Result == SQLite3.Result.Busy || (e as SQLiteException).Result == SQLite3.Result.Locked)) {
 				//  We need to retry each time and let the caller know an error was encountered even though we're not storing that permanently
 				commandException.Error = true;
+				commandException.Exception = e;
 			} else {
 				HasError = true;
 				commandException.Exception = e;
@@ -256,6 +257,9 @@ namespace Torrobex.Data {
 					commandException = HandleException(e);
 				}
 			} while (commandException != null && commandException.Error && Environment.TickCount - start < commandTimeout);
+			if (commandException != null && commandException.Error) {
+				HasError = true;
+			}
 			if (HasError) {
 				DebugCommandParamsAndResult<int>(command, string.Empty, null, commandException?.Exception);
 			}
@@ -284,6 +288,9 @@ namespace Torrobex.Data {
 					commandException = HandleException(e);
 				}
 			} while (commandException != null && commandException.Error && Environment.TickCount - start < commandTimeout);
+			if (commandException != null && commandException.Error) {
+				HasError = true;
+			}
 			if (HasError) {
 				DebugCommandParamsAndResult<int>(command, string.Empty, null, commandException?.Exception);
 			}
@@ -312,6 +319,9 @@ namespace Torrobex.Data {
 					commandException = HandleException(e);
 				}
 			} while (commandException != null && commandException.Error && Environment.TickCount - start < commandTimeout);
+			if (commandException != null && commandException.Error) {
+				HasError = true;
+			}
 			if (HasError) {
 				DebugCommandParamsAndResult<int>(command, string.Empty, null, commandException?.Exception);
 			}
