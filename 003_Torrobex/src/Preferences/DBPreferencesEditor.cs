@@ -36,10 +36,11 @@ namespace Torrobex.Preferences
 
         public void Apply()
         {
-            // Listeners are told only at Apply, once per changed key, and the set is then emptied
-            // so the next Apply reports only newer writes.
-            foreach (var Key in changedValues) OnValueChanged?.Invoke(this, Key);
+            // Listeners are told only at Apply, once per changed key; the set is emptied before they
+            // are told, so the next Apply reports only newer writes.
+            var Keys = new List<string>(changedValues);
             changedValues.Clear();
+            foreach (var Key in Keys) OnValueChanged?.Invoke(this, Key);
         }
         public ISharedPreferencesEditor Clear()
         {
