@@ -117,7 +117,7 @@ namespace Torrobex.Services
                                 StopFromForeground(false);
                                 StopSelf();
                             }
-                        }, CancellationToken.None, TaskCreationOptions.LongRunning, TaskScheduler.Default);
+                        }, CancellationToken.None, TaskCreationOptions.LongRunning, TaskScheduler.Default).Unwrap();
                     }
                 }
                 catch (Exception ex)
@@ -127,7 +127,7 @@ namespace Torrobex.Services
                 finally
                 {
                     timerLock.Release();
-                    // Resets once the inner loop has been launched, not when it ends.
+                    // Resets once the inner loop has ended.
                     timerStarted = false;
                 }
             }
