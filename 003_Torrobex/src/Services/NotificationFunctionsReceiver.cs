@@ -4,6 +4,7 @@ using Android.Content;
 using AndroidX.Core.App;
 using Torrobex.Communication;
 using Torrobex.Json;
+using Torrobex.Logs;
 using Torrobex.Shared;
 using Torrobex.UI;
 using Torrobex.Data;
@@ -45,33 +46,40 @@ namespace Torrobex.Services
         }
 
         /// <summary>
-        /// async void, so exceptions are not observed by OnReceive and the broadcast may finish
-        /// before this completes.
+        /// async void, so OnReceive does not await it; exceptions are caught and logged here, and
+        /// the broadcast may finish before this completes.
         /// </summary>
         internal async void HandleNotificationAction(Context Context, NotifyFunction Action, string UserId, string FriendId, string InputText)
         {
-            var User = await AccountsDb.GetShortProfile(UserId);
-            var Friend = await FriendsDb.GetFriendProfile(UserId, FriendId);
-            if (User != null && Friend != null)
+            try
             {
-                // The main service is started first so a connection exists for the read receipts
-                // and reply sent below.
-                await ServiceRunHelper.StartMainService(Context, UserId, TAG, false).ConfigureAwait(false);
-                var PeerHandler = new PeerHelper(UserId, Friend);
-                // Every action, Reply included, first marks the conversation read.
-                await PeerHandler.SendAllReaded();
-                FormOrNoteHelper.OnMessageStateChanged(new PeerUsers() { UserId = UserId, FriendId = FriendId }, Friend.IsGroup ? Friend.Id : string.Empty, MessageState.Readed, false, false);
-                if (Action == NotifyFunction.Reply && !string.IsNullOrWhiteSpace(InputText))
+                var User = await AccountsDb.GetShortProfile(UserId);
+                var Friend = await FriendsDb.GetFriendProfile(UserId, FriendId);
+                if (User != null && Friend != null)
                 {
-                    bool AllowShare = await SettingsDb.GetGlobalBoolValueAsync(SettingsDb.ALLOWSHARE, true);
-                    // Lifetime is stored as a string; a non-numeric value throws here.
-                    int Lifetime = Convert.ToInt32(await SettingsDb.GetGlobalStringValueAsync(SettingsDb.LIFETIME, "0"));
-                    var Message = new TextMessage() { Text = InputText, Links = await UrlHelper.GetOGDatas(InputText) };
-                    string Json = JsonHelper.ConvertToJson(Message, false, false);
-                    PeerHandler.SendMessage(Json, MessageType.Text, null, 0, 0, AllowShare, Lifetime, 1, 1);                    
+                    // The main service is started first so a connection exists for the read receipts
+                    // and reply sent below.
+                    await ServiceRunHelper.StartMainService(Context, UserId, TAG, false).ConfigureAwait(false);
+                    var PeerHandler = new PeerHelper(UserId, Friend);
+                    // Every action, Reply included, first marks the conversation read.
+                    await PeerHandler.SendAllReaded();
+                    FormOrNoteHelper.OnMessageStateChanged(new PeerUsers() { UserId = UserId, FriendId = FriendId }, Friend.IsGroup ? Friend.Id : string.Empty, MessageState.Readed, false, false);
+                    if (Action == NotifyFunction.Reply && !string.IsNullOrWhiteSpace(InputText))
+                    {
+                        bool AllowShare = await SettingsDb.GetGlobalBoolValueAsync(SettingsDb.ALLOWSHARE, true);
+                        // Lifetime is stored as a string; a non-numeric value throws here.
+                        int Lifetime = Convert.ToInt32(await SettingsDb.GetGlobalStringValueAsync(SettingsDb.LIFETIME, "0"));
+                        var Message = new TextMessage() { Text = InputText, Links = await UrlHelper.GetOGDatas(InputText) };
+                        string Json = JsonHelper.ConvertToJson(Message, false, false);
+                        PeerHandler.SendMessage(Json, MessageType.Text, null, 0, 0, AllowShare, Lifetime, 1, 1);                    
+                    }
+                    // Notifications are cleared last, after read state and any reply were sent.
+                    Globals.Notify.RemoveAllNotifications(UserId, FriendId, Friend.IsGroup, PeerHandler);
                 }
-                // Notifications are cleared last, after read state and any reply were sent.
-                Globals.Notify.RemoveAllNotifications(UserId, FriendId, Friend.IsGroup, PeerHandler);
+            }
+            catch (Exception ex)
+            {
+                LogHelper.Error(TAG, ex.ToString());
             }
         }
     }
