@@ -761,14 +761,18 @@ namespace Torrobex.Services
             if (notifyId != 0)
             {
                 RemoveNotification(notifyId, false);
-                // This uses lock on the dictionary, not upDownLock, so it is not in step with
-                // OnUpDownProgress.
-                lock (progressNotes)
+                // This uses upDownLock, so it is in step with OnUpDownProgress.
+                await upDownLock.WaitAsync();
+                try
                 {
                     if (progressNotes.ContainsKey(notifyId))
                     {
                         progressNotes.Remove(notifyId);
                     }
+                }
+                finally
+                {
+                    upDownLock.Release();
                 }
                 // The service is taken out of the foreground after each transfer, even if other
                 // transfers are still listed in progressNotes.
