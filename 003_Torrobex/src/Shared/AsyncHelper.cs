@@ -1,6 +1,7 @@
 using Torrobex.Logs;
 using System;
 using System.Collections.Generic;
+using System.Runtime.ExceptionServices;
 using System.Threading;
 using System.Threading.Tasks;
 
@@ -43,7 +44,7 @@ namespace Torrobex.Shared
                 }
                 catch (Exception e)
                 {
-                    // Stored but never rethrown to the caller after the loop ends.
+                    // Stored and rethrown to the caller after the loop ends.
                     synch.InnerException = e;
                     throw;
                 }
@@ -58,6 +59,8 @@ namespace Torrobex.Shared
 
             // Restores the caller's context even though task threw, since the loop still ends.
             SynchronizationContext.SetSynchronizationContext(currentContext);
+            if (synch.InnerException != null)
+                ExceptionDispatchInfo.Capture(synch.InnerException).Throw();
         }
 
         internal static T RunSync<T>(Func<Task<T>> task)
@@ -65,7 +68,7 @@ namespace Torrobex.Shared
             var currentContext = SynchronizationContext.Current;
             var synch = new ExclusiveSynchronizationContext();
             SynchronizationContext.SetSynchronizationContext(synch);
-            // Returns default(T) if task throws.
+            // Rethrows the task's exception if task throws.
             T ret = default(T);
             synch.Post(async _ =>
             {
@@ -86,6 +89,8 @@ namespace Torrobex.Shared
             synch.BeginMessageLoop();
 
             SynchronizationContext.SetSynchronizationContext(currentContext);
+            if (synch.InnerException != null)
+                ExceptionDispatchInfo.Capture(synch.InnerException).Throw();
             return ret;
         }
 
