@@ -27,7 +27,7 @@ namespace Torrobex.Shared
             // With a group id the key prefix is user id plus group id. Otherwise it is
             // PeerUsers.ToString(), which must begin the same way as "User.Id_Friend.Id" in
             // GetCommId for the prefix match to hit.
-            return !string.IsNullOrWhiteSpace(groupId) ? users.UserId + "_" + groupId : users.ToString();
+            return (!string.IsNullOrWhiteSpace(groupId) ? users.UserId + "_" + groupId : users.ToString()) + "_";
         }
 
         internal static ICommListner GetComm(PeerUsers users, string groupId, bool ignoreActive)
@@ -85,8 +85,8 @@ namespace Torrobex.Shared
 
                 foreach (string key in comms.Keys)
                 {
-                    // Prefix matching also catches any key whose ids begin with the search id. For
-                    // example, a search for "5_1" matches "5_12_...".
+                    // The search id ends with the separator, so a search for "5_1_" does not
+                    // match "5_12_...".
                     if (key.StartsWith(searchId))
                     {
                         // The indexer can throw if the key was removed after Keys was read. The
