@@ -104,6 +104,14 @@ namespace Torrobex.Tests
             Assert.NotNull(Host.WaitFor<HomeActivity>());
             Assert.Contains("Hello followers", (await PostsDb.GetPosts(hal.Id, string.Empty, false, false, 10, 0)).Select(p => p.Post));
             Assert.True(await AppStart.Until(async () => (await PostsDb.GetPosts(ivy.Id, hal.Id, false, false, 10, 0)).Any(p => p.Post == "Hello followers")));
+
+            // A typed path holds a backslash and a "u" that start no unicode escape; the post is saved as typed.
+            AppStart.Click(Resource.Id.btnFab);
+            Assert.NotNull(Host.WaitFor<PostActivity>());
+            AppStart.Type(Resource.Id.edtPost, @"Saved in C:\users\hal");
+            AppStart.Click(Resource.Id.btnSend);
+            Assert.NotNull(Host.WaitFor<HomeActivity>());
+            Assert.Contains(@"Saved in C:\users\hal", (await PostsDb.GetPosts(hal.Id, string.Empty, false, false, 10, 0)).Select(p => p.Post));
         }
 
         [Fact]
