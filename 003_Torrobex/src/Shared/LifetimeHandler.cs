@@ -125,52 +125,61 @@ namespace Torrobex.Shared
                     // Start the background task
                     await Task.Factory.StartNew(async () =>
                     {
-                        List<ILifetimeItem> currMessages;
-                        do
+                        try
                         {
-                            var delay = 1000;
-                            // Only items with a lifetime count; the user's own messages count only
-                            // when DeleteOwnLifetime is on.
-                            currMessages = messages.FindAll(i => i.Lifetime != 0 && (!i.IsSender || Globals.DeleteOwnLifetime));
-                            foreach (var message in currMessages)
+                            List<ILifetimeItem> currMessages;
+                            do
                             {
-                                // Calculate current lifetime
-                                var currLife = GetCurrentLifetime(message.Lifetime, message.IsSender ? message.SentTicks : message.ReadedTicks);
-                                // -1000 marks an expired item; it stays nonzero, so the item is
-                                // picked up again on the next pass.
-                                if (currLife < 1)
-                                    message.Lifetime = -1000;
-
-                                // If lifetime changed
-                                if (message.Lifetime != currLife)
+                                var delay = 1000;
+                                // Only items with a lifetime count; the user's own messages count only
+                                // when DeleteOwnLifetime is on.
+                                currMessages = messages.FindAll(i => i.Lifetime != 0 && (!i.IsSender || Globals.DeleteOwnLifetime));
+                                foreach (var message in currMessages)
                                 {
-                                    // The index is looked up again by MessageId because the list
-                                    // may have changed.
-                                    var index = messages.FindIndex(i => i.MessageId == message.MessageId);
-                                    if (index != -1)
-                                        OnItemHandled?.Invoke(index, currLife, message.Lifetime == -1000);
+                                    // Calculate current lifetime
+                                    var currLife = GetCurrentLifetime(message.Lifetime, message.IsSender ? message.SentTicks : message.ReadedTicks);
+                                    // -1000 marks an expired item; it stays nonzero, so the item is
+                                    // picked up again on the next pass.
+                                    if (currLife < 1)
+                                        message.Lifetime = -1000;
+
+                                    // If lifetime changed
+                                    if (message.Lifetime != currLife)
+                                    {
+                                        // The index is looked up again by MessageId because the list
+                                        // may have changed.
+                                        var index = messages.FindIndex(i => i.MessageId == message.MessageId);
+                                        if (index != -1)
+                                            OnItemHandled?.Invoke(index, currLife, message.Lifetime == -1000);
+                                    }
+
+                                    // If expired
+                                    if (message.Lifetime == -1000)
+                                    {
+                                        // After an expiry the next check waits 2s instead of 1s and
+                                        // the rest of this pass is skipped.
+                                        delay = 2000;
+                                        if (stopIfExpired)
+                                            lifetimeHandled = false;
+
+                                        break;
+                                    }
                                 }
 
-                                // If expired
-                                if (message.Lifetime == -1000)
-                                {
-                                    // After an expiry the next check waits 2s instead of 1s and
-                                    // the rest of this pass is skipped.
-                                    delay = 2000;
-                                    if (stopIfExpired)
-                                        lifetimeHandled = false;
-
-                                    break;
-                                }
+                                // Recheck in 1s
+                                await Task.Delay(delay).ConfigureAwait(false);
                             }
-
-                            // Recheck in 1s
-                            await Task.Delay(delay).ConfigureAwait(false);
+                            while (isRunning && currMessages?.Count > 0 && lifetimeHandled);
                         }
-                        while (isRunning && currMessages?.Count > 0 && lifetimeHandled);
-
-                        // Reset on exit so a later call can start a new loop.
-                        lifetimeHandled = false;
+                        catch (Exception ex)
+                        {
+                            LogHelper.Debug(nameof(HandleMessagesLifetime), ex.Message);
+                        }
+                        finally
+                        {
+                            // Reset on exit so a later call can start a new loop.
+                            lifetimeHandled = false;
+                        }
                     }, CancellationToken.None, TaskCreationOptions.LongRunning, TaskScheduler.Default).ConfigureAwait(false);
                 }
             }
@@ -199,27 +208,37 @@ namespace Torrobex.Shared
                     lifetimeHandled = true;
                     await Task.Factory.StartNew(async () =>
                     {
-                        // Check messages with lifetime
-                        var messages = await MessagesDb.GetLifetimeMessages().ConfigureAwait(false);
-                        // Deletes each message whose remaining seconds have dropped below 1.
-                        if (messages.Count > 0)
+                        try
                         {
-                            foreach (var message in messages)
+                            // Check messages with lifetime
+                            var messages = await MessagesDb.GetLifetimeMessages().ConfigureAwait(false);
+                            // Deletes each message whose remaining seconds have dropped below 1.
+                            if (messages.Count > 0)
                             {
-                                // Calculate current
-                                var currLife = GetCurrentLifetime(message.Lifetime, message.IsSender ? message.SentTicks : message.ReadedTicks);
-                                // If expired
-                                if (currLife < 1)
+                                foreach (var message in messages)
                                 {
-                                    // Delete
-                                    await ConversationHelper.DeleteMessage(message.Users.UserId, message.IsGroup ? message.GroupId : message.Users.FriendId, message.IsGroup, message).ConfigureAwait(false);
+                                    // Calculate current
+                                    var currLife = GetCurrentLifetime(message.Lifetime, message.IsSender ? message.SentTicks : message.ReadedTicks);
+                                    // If expired
+                                    if (currLife < 1)
+                                    {
+                                        // Delete
+                                        await ConversationHelper.DeleteMessage(message.Users.UserId, message.IsGroup ? message.GroupId : message.Users.FriendId, message.IsGroup, message).ConfigureAwait(false);
+                                    }
                                 }
                             }
-                        }
 
-                        // Cleared only after the sweep finishes, so overlapping sweeps are
-                        // skipped.
-                        lifetimeHandled = false;
+                        }
+                        catch (Exception ex)
+                        {
+                            LogHelper.Debug(nameof(HandleExpiredMessages), ex.Message);
+                        }
+                        finally
+                        {
+                            // Cleared only after the sweep finishes, so overlapping sweeps are
+                            // skipped.
+                            lifetimeHandled = false;
+                        }
                     }, CancellationToken.None, TaskCreationOptions.LongRunning, TaskScheduler.Default).ConfigureAwait(false);
                 }
             }
