@@ -1042,7 +1042,15 @@ namespace Torrobex.Common
 				return;
 			}
 
-			FileResult photo = await MediaPicker.CapturePhotoAsync();
+			FileResult photo = null;
+			try
+			{
+				photo = await MediaPicker.CapturePhotoAsync();
+			}
+			catch (System.Exception ex)
+			{
+				LogHelper.Debug(nameof(TakePictureFromCamera), ex.Message, false);
+			}
 
 			if (photo != null)
 			{
@@ -1052,7 +1060,15 @@ namespace Torrobex.Common
 
 		private async void TakePictureFromGallery()
 		{
-			var file = await MediaPicker.PickPhotoAsync();
+			FileResult file = null;
+			try
+			{
+				file = await MediaPicker.PickPhotoAsync();
+			}
+			catch (System.Exception ex)
+			{
+				LogHelper.Debug(nameof(TakePictureFromGallery), ex.Message, false);
+			}
 			if (file != null)
 			{
 				CreateProfileOrCoverImage(file);

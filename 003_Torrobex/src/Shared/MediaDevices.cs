@@ -1,6 +1,7 @@
 using Torrobex.Common;
 using Torrobex.Data;
 using Torrobex.UI;
+using System;
 using System.Threading.Tasks;
 using Xamarin.Essentials;
 
@@ -13,11 +14,19 @@ namespace Torrobex.Shared
 
         private async void TakeVideo()
         {
-            // Resumes on the calling context so the event handler runs where it was captured.
-            FileResult FileSummary = await MediaPicker.CaptureVideoAsync().ConfigureAwait(true);
-            // A cancelled capture returns null; SaveToGallery then does nothing and no event is
-            // raised.
-            await SaveToGallery(FileSummary, MediaType.Video);
+            FileResult FileSummary = null;
+            try
+            {
+                // Resumes on the calling context so the event handler runs where it was captured.
+                FileSummary = await MediaPicker.CaptureVideoAsync().ConfigureAwait(true);
+                // A cancelled capture returns null; SaveToGallery then does nothing and no event is
+                // raised.
+                await SaveToGallery(FileSummary, MediaType.Video);
+            }
+            catch (Exception)
+            {
+                // A failed capture raises no event; a failed gallery copy still reports the capture.
+            }
             if (FileSummary != null)
             {
                 OnMediaResult?.Invoke(FileSummary, MediaType.Video);
@@ -26,8 +35,16 @@ namespace Torrobex.Shared
 
         private async void TakePhoto()
         {
-            FileResult FileSummary = await MediaPicker.CapturePhotoAsync().ConfigureAwait(true);
-            await SaveToGallery(FileSummary, MediaType.Image);
+            FileResult FileSummary = null;
+            try
+            {
+                FileSummary = await MediaPicker.CapturePhotoAsync().ConfigureAwait(true);
+                await SaveToGallery(FileSummary, MediaType.Image);
+            }
+            catch (Exception)
+            {
+                // A failed capture raises no event; a failed gallery copy still reports the capture.
+            }
             if (FileSummary != null)
             {
                 OnMediaResult?.Invoke(FileSummary, MediaType.Image);
