@@ -153,8 +153,8 @@ namespace Torrobex.Shared
         internal async Task<bool> UploadMediaMessage(DetailChat messageToUpload)
         {
             bool result = false;
-            // The upload is allowed before sending; if any recipient's send fails, the allowance
-            // is removed again, even when another recipient already succeeded.
+            // The upload is allowed before sending; if no recipient's send succeeds, the allowance
+            // is removed again.
             DataHelper.AddToAllowedUploads(messageToUpload, true);
             ChatMessage messageToSend = new ChatMessage() { UserId = messageToUpload.Users.UserId, FriendId = messageToUpload.Users.FriendId, Message = messageToUpload.Message, TimeTicks = messageToUpload.TimeTicks, Type = messageToUpload.Type, IsSender = messageToUpload.IsSender };
             foreach (string receipient in Receipients)
@@ -165,10 +165,10 @@ namespace Torrobex.Shared
                 {
                     result = true;
                 }
-                else
-                {
-                    DataHelper.RemoveAllowedUploads(messageToUpload, true);
-                }
+            }
+            if (!result)
+            {
+                DataHelper.RemoveAllowedUploads(messageToUpload, true);
             }
             return result;
         }
