@@ -594,6 +594,7 @@ namespace Torrobex.UI
             switch (currentMode)
             {
                 case AuthInputMode.Initialized:
+                case AuthInputMode.VerifyFailed:
                     var mail = edtMail.Text;
                     // An empty address is rejected before the format check, and no handler is
                     // created for invalid input.
