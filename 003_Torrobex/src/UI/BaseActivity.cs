@@ -124,9 +124,9 @@ namespace Torrobex.UI
                         // "-" is treated as a placeholder meaning no image, the same as empty.
                         if (!string.IsNullOrWhiteSpace(imageUrl) && imageUrl != "-")
                         {
-                                // The URL passed here is always the picture, even when the cover
-                                // image was chosen above.
-                                SetBackgroundUrl(Globals.User.Picture);
+                                // The URL passed here is the one chosen above, cover image or
+                                // picture.
+                                SetBackgroundUrl(imageUrl);
                         }
                         else
                         {
