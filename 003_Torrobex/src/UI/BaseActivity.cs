@@ -19,12 +19,15 @@ namespace Torrobex.UI
         internal class BaseActivity : AppCompatActivity, Java.Lang.Thread.IUncaughtExceptionHandler
         {
                 private bool canSetTheme;
+                // The handler that was in place before the first activity replaced it, so an
+                // uncaught exception is handed on to it after it is logged.
+                private static Java.Lang.Thread.IUncaughtExceptionHandler previousHandler;
                 private ThemeHelper themes;
 
                 /// <summary>
                 /// Registered as the process-wide default handler in OnCreate, so uncaught Java
-                /// exceptions from any thread land here; they are only logged, and a null throwable
-                /// is ignored.
+                /// exceptions from any thread land here; they are logged (a null throwable is not) and
+                /// handed on to the handler that was in place before.
                 /// </summary>
                 public void UncaughtException(Java.Lang.Thread thread, Java.Lang.Throwable ex)
                 {
@@ -32,6 +35,7 @@ namespace Torrobex.UI
                         {
                                 LogHelper.Error(Class.Name + " UncaughtException", $"{ ex.Message }\r\n{ ex.StackTrace }");
                         }
+                        previousHandler?.UncaughtException(thread, ex);
                 }
 
                 /// <summary>
@@ -291,6 +295,8 @@ namespace Torrobex.UI
 
                 protected virtual void OnCreate(Android.OS.Bundle savedInstanceState, bool canSetTheme, bool getGlobalUser = true)
                 {
+                        if (Java.Lang.Thread.DefaultUncaughtExceptionHandler is not BaseActivity)
+                                previousHandler = Java.Lang.Thread.DefaultUncaughtExceptionHandler;
                         // Each created activity replaces the process-wide handler with itself.
                         Java.Lang.Thread.DefaultUncaughtExceptionHandler = this;
                         UserDialogs.Init(this);

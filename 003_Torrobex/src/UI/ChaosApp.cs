@@ -27,6 +27,7 @@ internal class ChaosApp : Application, IUncaughtExceptionHandler, Application.IA
     private readonly object serviceLock = new();
     private int runningActivities;
     private bool serviceChecked;
+    private IUncaughtExceptionHandler previousHandler;
 
     protected ChaosApp(IntPtr javaReference, JniHandleOwnership transfer) : base(javaReference, transfer)
     {
@@ -77,6 +78,7 @@ internal class ChaosApp : Application, IUncaughtExceptionHandler, Application.IA
     {
         if (ex != null)
             LogHelper.Error(TAG, "UncaughtException - " + ex.Message + "\r\n" + ((Exception)ex).StackTrace);
+        previousHandler?.UncaughtException(thread, ex);
     }
 
     public override void OnCreate()
@@ -84,6 +86,7 @@ internal class ChaosApp : Application, IUncaughtExceptionHandler, Application.IA
         base.OnCreate();
         // Handlers are installed before Platform and network setup so errors raised during that
         // setup are logged too.
+        previousHandler = Thread.DefaultUncaughtExceptionHandler;
         Thread.DefaultUncaughtExceptionHandler = this;
         AppDomain.CurrentDomain.UnhandledException += UnhandledException;
         AndroidEnvironment.UnhandledExceptionRaiser += UnhandledExceptionRaiser;
