@@ -419,7 +419,7 @@ namespace Torrobex.UI
 							// where they start in the list.
 							int position = Adapter.ItemCount;
 							(Adapter as MessagesAdapter).Messages.AddRange(newItems);
-							Adapter.NotifyItemRangeInserted(position + 1, newItems.Count);
+							Adapter.NotifyItemRangeInserted(position, newItems.Count);
 							lifetime.HandleMessagesLifetime((Adapter as MessagesAdapter).Messages);
 						}
 					});
@@ -1045,6 +1045,7 @@ namespace Torrobex.UI
 								{
 									if (!isRecordStarted)
 									{
+										MediaHandler.Instance.StopRecord();
 										MessagesHelper.ShowHoldDownToRecord();
 									}
 									else
