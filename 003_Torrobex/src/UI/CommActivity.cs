@@ -73,7 +73,7 @@ namespace Torrobex.UI
             var Image = FindViewById<ImageView>(ResourceId);
             if(Image != null)
             {
-                if (clickableToolbar) { Image.Click += ProfileNameClick; }
+                if (clickableToolbar) { Image.Click -= ProfileNameClick; Image.Click += ProfileNameClick; }
                 ifUIHelper.SetProfileImageAsync(Image, friend.Picture, friend.IsGroup ? friend.Broadcast ? UserImageType.Broadcast : UserImageType.Group : UserImageType.User, CircleBorder, CircleBorderColor);
             }
         }
