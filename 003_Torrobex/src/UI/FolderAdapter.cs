@@ -23,6 +23,7 @@ namespace Torrobex.UI
 		private readonly string appFolder;
 		private readonly Drawable FolderPlaceholder;
 		private readonly ImageFileUIHelper ifUIHelper;
+		private readonly Dictionary<ImageView, GalleryItem> requestedItems = new Dictionary<ImageView, GalleryItem>();
 
 		internal event EventHandler<int>? ItemClick;
 
@@ -47,7 +48,14 @@ namespace Torrobex.UI
 
 		protected async void SetImage(ImageView PreviewImage, GalleryItem Item)
 		{
+			requestedItems[PreviewImage] = Item;
 			var bitmap = await ifUIHelper.GetBitmapImage(Item.Media!.Filename, picDimension, picDimension, Item.Type);
+
+			if (!ReferenceEquals(requestedItems[PreviewImage], Item))
+			{
+				bitmap?.Dispose();
+				return;
+			}
 
 			try
 			{
