@@ -164,7 +164,7 @@ namespace Torrobex.UI
 
                         (adapter as PostsAdapter).Posts = posts;
 
-                        adapter.NotifyItemRangeInserted(itemCount + 1, NewItems.Count);
+                        adapter.NotifyItemRangeInserted(itemCount, NewItems.Count);
                     }
                 });
             }
