@@ -136,6 +136,7 @@ namespace Torrobex.UI
 			// Shifts the event by how far the parent has already moved this view, so positions
 			// stay consistent during the gesture.
 			e.OffsetLocation(0, nestedYOffset);
+			trackedEvent.OffsetLocation(0, nestedYOffset);
 
 			switch (action)
 			{
