@@ -41,6 +41,7 @@ namespace Torrobex.UI
         {
             user = User;
             invites = Invites;
+            selectedItems.Clear();
 
             if (adapter != null)
             {
