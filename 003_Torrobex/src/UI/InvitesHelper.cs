@@ -107,7 +107,7 @@ namespace Torrobex.UI
                     string linkId = path.Substring(path.LastIndexOf('/') + 1);
                     if (!string.IsNullOrWhiteSpace(linkId))
                     {
-                        InviteProfile profile = await Globals.Client.GetInvite(linkId).ConfigureAwait(false);
+                        InviteProfile profile = await Globals.Client.GetInvite(linkId);
                         if (profile != null)
                         {
                             invite = new Invite()
