@@ -161,9 +161,8 @@ namespace Torrobex.UI
             }
         }
         /// <summary>
-        /// The 500 ms delay lets the last countdown frame show before removal. Position is the one
-        /// captured at bind time; if the list shifts during the awaits, a different item is
-        /// removed.
+        /// The 500 ms delay lets the last countdown frame show before removal. The item's current
+        /// position is looked up after the awaits, since the list may shift in the meantime.
         /// </summary>
         private async void RemoveExpiredItem(int Position, GalleryItem CurrentItem)
         {
@@ -174,8 +173,13 @@ namespace Torrobex.UI
             bool isGroup = ca.Friend.IsGroup;
             // Remove on Database
             await ConversationHelper.DeleteMessages(id, chatPartnerId, isGroup, new List<GalleryItem>() { CurrentItem });
-            items.RemoveAt(Position);
-            NotifyItemRemoved(Position);
+            int currentPosition = items.FindIndex(i => ReferenceEquals(i, CurrentItem));
+            if (currentPosition < 0)
+            {
+                return;
+            }
+            items.RemoveAt(currentPosition);
+            NotifyItemRemoved(currentPosition);
         }
 
         private void HandleGroup(RecyclerView.ViewHolder holder, int position)
