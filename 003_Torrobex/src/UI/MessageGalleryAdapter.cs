@@ -128,15 +128,17 @@ namespace Torrobex.UI
 		}
 
 		/// <summary>
-		/// The internal list is replaced right away, but the refresh is posted to the main thread
-		/// so this can be called from any thread.
+		/// The items are copied right away, but the internal list is replaced and refreshed on the
+		/// main thread so this can be called from any thread.
 		/// </summary>
 		internal void UpdateGallery(SendMedia medias)
 		{
-			AddToInternalImages(medias);
+			SendMedia snapshot = new SendMedia();
+			snapshot.AddRange(medias);
 
 			MainThread.BeginInvokeOnMainThread(() =>
 			{
+				AddToInternalImages(snapshot);
 				NotifyDataSetChanged();
 			});
 		}
