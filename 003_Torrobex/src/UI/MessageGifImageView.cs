@@ -24,6 +24,7 @@ namespace Torrobex.UI
             // Stops frame decoding once the view leaves the window, such as when scrolled off
             // screen.
             StopAnimation();
+            base.OnDetachedFromWindow();
         }
     }
 }
