@@ -195,8 +195,9 @@ namespace Torrobex.UI
 							player.Stop();
 						}
 
-						// The old player is stopped and dropped here but never released. Only
-						// FreePlayer releases a player.
+						// The old player is stopped, released and dropped here.
+						player.Release();
+						player.Dispose();
 						player = null;
 					}
 
@@ -969,8 +970,8 @@ namespace Torrobex.UI
 		}
 
 		/// <summary>
-		/// async void, so exceptions are not observed by any caller. The stored position is used
-		/// after the awaits, which means it has to still point at this message when RemoveAt runs.
+		/// async void, so exceptions are not observed by any caller. The message's current index is
+		/// looked up again after the awaits, before RemoveAt runs.
 		/// </summary>
 		private async void RemoveExpiredItem(int position, DetailChat currentMessage)
 		{
@@ -992,8 +993,13 @@ namespace Torrobex.UI
 			};
 
 			await ConversationHelper.DeleteMessages(own, friend, isGroup, removeList);
-			Messages.RemoveAt(position);
-			NotifyItemRemoved(position);
+			int index = Messages.IndexOf(currentMessage);
+
+			if (index >= 0)
+			{
+				Messages.RemoveAt(index);
+				NotifyItemRemoved(index);
+			}
 		}
 
 		private void HandlePicture(ImageView pictureToCheck, ImageClicks imageClickListner)
