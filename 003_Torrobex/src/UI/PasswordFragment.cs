@@ -62,6 +62,12 @@ namespace Torrobex.UI
             if (!string.IsNullOrWhiteSpace(edtPassword.Text)) createAction?.Invoke(edtPassword.Text);
         }
 
+        // The parameterless constructor used when the system recreates the dialog
+        public PasswordFragment()
+        {
+            Init();
+        }
+
         // The default constructor
         internal PasswordFragment(Action<string> createAction)
         {
