@@ -166,7 +166,10 @@ namespace Torrobex.UI
 				player.SetDataSource(filename);
 				player.Prepare();
 			}
-			catch { }
+			catch
+			{
+				filename = null;
+			}
 			finalTime = player.Duration;
 			// Duration is in milliseconds; for example 75000 becomes a 1:15 span before
 			// formatting.
@@ -399,6 +402,7 @@ namespace Torrobex.UI
 		{
 			if (player != null)
 			{
+				progressTimer?.Stop();
 				if (player.IsPlaying)
 				{
 					player.Stop();
