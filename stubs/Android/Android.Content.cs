@@ -42,7 +42,13 @@ namespace Android.Content
         public virtual ContentResolver ContentResolver { get; } = new ContentResolver();
         public virtual Android.Content.PM.PackageManager PackageManager { get; } = new Android.Content.PM.PackageManager();
 
-        public virtual void StartActivity(Intent intent) { lock (Started) Started.Add(intent); Android.App.Host.StartActivity(intent, null); }
+        // As on Android, a start that no activity takes throws.
+        public virtual void StartActivity(Intent intent)
+        {
+            lock (Started) Started.Add(intent);
+            if (!Android.App.Host.StartActivity(intent, null) && Android.App.Host.Resolve(intent, typeof(Android.App.Activity)) == null)
+                throw new ActivityNotFoundException("No Activity found to handle " + intent.Action);
+        }
         public virtual ComponentName StartService(Intent service) { lock (Started) Started.Add(service); Android.App.Host.StartService(service); return new ComponentName(this, service.Component?.ClassName); }
         public virtual Intent RegisterReceiver(BroadcastReceiver receiver, IntentFilter filter) => null;
         public virtual void UnregisterReceiver(BroadcastReceiver receiver) { }
@@ -106,6 +112,11 @@ namespace Android.Content
     public interface IDialogInterface : IJavaObject { }
 
     public class IntentSender : Java.Lang.Object { }
+
+    public class ActivityNotFoundException : Java.Lang.RuntimeException
+    {
+        public ActivityNotFoundException(string message) : base(message) { }
+    }
 
     public interface IDialogInterfaceOnCancelListener : IJavaObject { }
 

@@ -286,7 +286,13 @@ namespace Torrobex.UI
             public override void OnClick( View widget )
             {
                 Intent intent = new Intent( Intent.ActionView, Android.Net.Uri.Parse( url ) );
-                this.activity.StartActivity( intent );
+                try
+                {
+                    this.activity.StartActivity( intent );
+                }
+                catch ( ActivityNotFoundException )
+                {
+                }
             }
         }
     }
