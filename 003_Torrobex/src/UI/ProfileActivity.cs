@@ -65,7 +65,7 @@ namespace Torrobex.UI
         
         /// <summary>
         /// Runs without awaiting from OnCreate, so Profile stays null until the load finishes; Save
-        /// or the birthday picker used before then would dereference null.
+        /// and the birthday picker do nothing before then.
         /// </summary>
         async void ShowProfile()
         {
@@ -92,6 +92,8 @@ namespace Torrobex.UI
         /// </summary>
         async void SaveClick(object? sender, EventArgs e)
         {
+            if (Profile == null)
+                return;
             Profile.Email = edtEmail.Text;
             Profile.Music = edtMusic.Text;
             Profile.Hobbys = edtHobbys.Text;
@@ -130,6 +132,8 @@ namespace Torrobex.UI
 
         void ShowDatePicker()
         {
+            if (Profile == null)
+                return;
             DatePickerDialog dpd;
             // An unset birthday (0 ticks) opens the picker on today instead of year 1.
             DateTime date = Profile.Birthday == 0 ? DateTime.Today : new DateTime(Profile.Birthday);
