@@ -56,8 +56,9 @@ namespace Torrobex.UI
             ImageView remove = FindViewById<ImageView>(Resource.Id.quoteRemove);
             remove.Visibility = preview ? ViewStates.Visible : ViewStates.Gone;
             remove.SetImageDrawable(IconHelper.Drawable(Context, Com.Elretia.Typeface.GoogleMaterial.Icon.GmdRemove, 10, Android.Resource.Color.White, 0));
-            // The handler is attached on every call, so repeated calls make one click raise
-            // OnRemove more than once.
+            // The handler is detached before attaching, so repeated calls still make one click
+            // raise OnRemove once.
+            remove.Click -= RemoveClick;
             remove.Click += RemoveClick;
 
             ImageView quoteImage = FindViewById<ImageView>(Resource.Id.quoteImage);
