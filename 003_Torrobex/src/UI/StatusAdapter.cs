@@ -51,9 +51,12 @@ namespace Torrobex.UI
         /// </summary>
         internal void Updates(List<UserState> States, string CurrentState)
         {
-            states = States;
-            currentState = CurrentState;
-            X.MainThread.BeginInvokeOnMainThread(() => NotifyDataSetChanged());
+            X.MainThread.BeginInvokeOnMainThread(() =>
+            {
+                states = States;
+                currentState = CurrentState;
+                NotifyDataSetChanged();
+            });
         }
         public override RecyclerView.ViewHolder OnCreateViewHolder(ViewGroup parent, int viewType)
         {
