@@ -203,7 +203,7 @@ namespace Torrobex.UI
                         // the inserted range starts.
                         int ItemCount = adapter.ItemCount;
                         (adapter as PostsAdapter).Posts.AddRange(NewItems);
-                        adapter.NotifyItemRangeInserted(ItemCount + 1, NewItems.Count);
+                        adapter.NotifyItemRangeInserted(ItemCount, NewItems.Count);
                     }
                 });
             }
