@@ -86,7 +86,15 @@ namespace Torrobex.UI
 		/// </summary>
 		private async void StartFilePicker(IValueCallback callback)
 		{
-			FileResult photo = await FilePicker.PickAsync(new PickOptions() { FileTypes = FilePickerFileType.Images });
+			FileResult photo;
+			try
+			{
+				photo = await FilePicker.PickAsync(new PickOptions() { FileTypes = FilePickerFileType.Images });
+			}
+			catch (Exception)
+			{
+				photo = null;
+			}
 			if (photo == null)
 			{
 				callback.OnReceiveValue(null);
@@ -125,7 +133,13 @@ namespace Torrobex.UI
 			// Every link leaves the web view and opens in another app; returning true keeps the
 			// web view from loading it.
 			Intent i = new Intent(Intent.ActionView, request.Url);
-			activity.StartActivity(i);
+			try
+			{
+				activity.StartActivity(i);
+			}
+			catch (ActivityNotFoundException)
+			{
+			}
 			return true;
 		}
 	}
