@@ -2,7 +2,7 @@
 ''' The tweaks that TweakBuilder names: each shows its class name and holds its value.
 ''' </summary>
 Public MustInherit Class BooleanTweak
-    Inherits F.__n5feceb66ffc86f38d952786c
+    Inherits F.BooleanOptionBase
     Implements IBooleanTweaker
 
     Public Overridable ReadOnly Property Name As String Implements IBooleanTweaker.Name

@@ -1,7 +1,7 @@
 namespace F
 {
 	/// <summary>Base of the boolean option items.</summary>
-	public abstract class __n5feceb66ffc86f38d952786c
+	public abstract class BooleanOptionBase
 	{
 	}
 

@@ -2,7 +2,7 @@ using F;
 
 namespace App.Options
 {
-	public class OptionItem03 : __n5feceb66ffc86f38d952786c
+	public class OptionItem03 : BooleanOptionBase
 	{
         /// <summary>
         /// Name is read through js on every access, never cached here.

@@ -5,7 +5,7 @@ namespace App.Options
 	/// <summary>
 	/// Name is read through js on every access, never cached here.
 	/// </summary>
-	public class OptionItem05 : __n5feceb66ffc86f38d952786c
+	public class OptionItem05 : BooleanOptionBase
 	{
         public virtual string Name => js.Ҳ();
 

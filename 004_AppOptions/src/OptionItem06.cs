@@ -2,7 +2,7 @@ using F;
 
 namespace App.Options
 {
-	public class OptionItem06 : __n5feceb66ffc86f38d952786c
+	public class OptionItem06 : BooleanOptionBase
 	{
         /// <summary>
         /// Description is empty unless a subclass overrides this virtual property.

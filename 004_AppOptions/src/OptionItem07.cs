@@ -2,7 +2,7 @@ using F;
 
 namespace App.Options
 {
-	public class OptionItem07 : __n5feceb66ffc86f38d952786c
+	public class OptionItem07 : BooleanOptionBase
 	{
         /// <summary>
         /// Name is evaluated anew on each read; nothing is stored here.

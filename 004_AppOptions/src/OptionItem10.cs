@@ -3,7 +3,7 @@ using System.Drawing.Imaging;
 
 namespace App.Options
 {
-	public class OptionItem10 : F.__n5feceb66ffc86f38d952786c
+	public class OptionItem10 : F.BooleanOptionBase
 	{
         /// <summary>
         /// Name is read through js on every access, never cached here.

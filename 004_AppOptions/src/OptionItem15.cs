@@ -2,7 +2,7 @@ using F;
 
 namespace App.Options
 {
-	public class OptionItem15 : __n5feceb66ffc86f38d952786c
+	public class OptionItem15 : BooleanOptionBase
 	{
         /// <summary>
         /// Description is empty; both members are virtual for subclasses to override.

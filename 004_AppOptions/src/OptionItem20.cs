@@ -5,7 +5,7 @@ using F;
 namespace App.Options
 {
 	[F.b]
-	public class OptionItem20 : __n5feceb66ffc86f38d952786c
+	public class OptionItem20 : BooleanOptionBase
 	{
         /// <summary>
         /// Name is read through js on every access, never cached here.

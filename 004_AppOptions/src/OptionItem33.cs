@@ -4,7 +4,7 @@ using System.Drawing.Drawing2D;
 using F;
 namespace App.Options
 {
-	public class OptionItem33 : __n5feceb66ffc86f38d952786c
+	public class OptionItem33 : BooleanOptionBase
 	{
         /// <summary>
         /// Description is empty unless a subclass overrides this virtual property.

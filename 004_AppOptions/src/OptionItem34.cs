@@ -5,7 +5,7 @@ using F;
 namespace App.Options
 {
     [F.b]
-	public class OptionItem34 : __n5feceb66ffc86f38d952786c
+	public class OptionItem34 : BooleanOptionBase
 	{
         /// <summary>
         /// Name is evaluated anew on each read; nothing is stored here.

@@ -3,7 +3,7 @@ using System.Drawing.Imaging;
 using F;
 namespace App.Options
 {
-	public class OptionItem36 : __n5feceb66ffc86f38d952786c
+	public class OptionItem36 : BooleanOptionBase
 	{
         /// <summary>
         /// Description is empty unless a subclass overrides this virtual property.

@@ -4,7 +4,7 @@ using System.Drawing.Drawing2D;
 using F;
 namespace App.Options
 {
-	public class OptionItem40 : __n5feceb66ffc86f38d952786c
+	public class OptionItem40 : BooleanOptionBase
 	{
         /// <summary>
         /// Name is evaluated anew on each read; nothing is stored here.

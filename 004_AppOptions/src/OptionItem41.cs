@@ -4,7 +4,7 @@ using System.Drawing.Drawing2D;
 using F;
 namespace App.Options
 {
-	public class OptionItem41 : __n5feceb66ffc86f38d952786c
+	public class OptionItem41 : BooleanOptionBase
 	{
         /// <summary>
         /// Name is read through js on every access, never cached here.

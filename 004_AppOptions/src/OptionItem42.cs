@@ -5,7 +5,7 @@ using F;
 namespace App.Options
 {
     [F.b]
-	public class OptionItem42 : __n5feceb66ffc86f38d952786c
+	public class OptionItem42 : BooleanOptionBase
 	{
         /// <summary>
         /// Description is empty unless a subclass overrides this virtual property.

@@ -5,7 +5,7 @@ using F;
 namespace App.Options
 {
     [F.b]
-	public class OptionItem45 : __n5feceb66ffc86f38d952786c
+	public class OptionItem45 : BooleanOptionBase
 	{
         /// <summary>
         /// Description is empty unless a subclass overrides this virtual property.

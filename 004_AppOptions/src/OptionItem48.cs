@@ -3,7 +3,7 @@ using System.Drawing.Imaging;
 
 namespace App.Options
 {
-	public class OptionItem48 : F.__n5feceb66ffc86f38d952786c
+	public class OptionItem48 : F.BooleanOptionBase
 	{
         /// <summary>
         /// Description is empty unless a subclass overrides this virtual property.

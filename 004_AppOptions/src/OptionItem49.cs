@@ -3,7 +3,7 @@ using System.Drawing.Imaging;
 
 namespace App.Options
 {
-	public class OptionItem49 : F.__n5feceb66ffc86f38d952786c
+	public class OptionItem49 : F.BooleanOptionBase
 	{
         /// <summary>
         /// Name is evaluated anew on each read; nothing is stored here.
