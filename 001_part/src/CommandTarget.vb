@@ -131,7 +131,7 @@ Public Class TweakControlFactory
     End Function
 
     ''' <summary>An interval tweak: a slider over its range.</summary>
-    Public Shared Function CreateControl(ByVal tweak As F.__n4d7b3ef7300acf70c892d832, Optional ByVal width As Integer = 200) As Control
+    Public Shared Function CreateControl(ByVal tweak As F.RangeOptionBase, Optional ByVal width As Integer = 200) As Control
         Dim range As Object = tweak
         Dim bar As New TrackBar() With {.Minimum = range.MinVal, .Maximum = range.MaxVal, .SmallChange = range.Step,
             .LargeChange = range.Step, .TickFrequency = range.Step, .Width = width}

@@ -6,7 +6,7 @@ namespace F
 	}
 
 	/// <summary>Base of the range option items (MinVal, MaxVal, Step).</summary>
-	public abstract class __n4d7b3ef7300acf70c892d832
+	public abstract class RangeOptionBase
 	{
 	}
 

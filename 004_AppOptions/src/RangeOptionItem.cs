@@ -4,7 +4,7 @@ using System.Drawing.Drawing2D;
 using F;
 namespace App.Options
 {
-	public class RangeOptionItem : __n4d7b3ef7300acf70c892d832
+	public class RangeOptionItem : RangeOptionBase
 	{
         public virtual string Name => js.у();
 
