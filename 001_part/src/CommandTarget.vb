@@ -148,26 +148,26 @@ Public Class TweakControlFactory
     End Function
 
     ''' <summary>A list of programs to start: a double click starts one.</summary>
-    Public Shared Function CreateControl(ByVal items As G.ILaunchItem()) As Control
+    Public Shared Function CreateControl(ByVal items As Launching.ILaunchItem()) As Control
         Dim icons As New ImageList() With {.ImageSize = New Size(16, 16)}
         Dim list As New ListView() With {.View = View.Details, .SmallImageList = icons, .FullRowSelect = True, .Size = New Size(600, 180)}
         list.Columns.Add("Program", 220)
         list.Columns.Add("Description", 360)
-        For Each item As G.ILaunchItem In items
+        For Each item As Launching.ILaunchItem In items
             If item.Icon IsNot Nothing Then icons.Images.Add(item.Icon)
-            list.Items.Add(New ListViewItem(New String() {DirectCast(item, G.LaunchItemBase).Name, item.Description},
+            list.Items.Add(New ListViewItem(New String() {DirectCast(item, Launching.LaunchItemBase).Name, item.Description},
                 If(item.Icon IsNot Nothing, icons.Images.Count - 1, -1)) With {.Tag = item})
         Next
         AddHandler list.ItemActivate, Sub()
                                           For Each selected As ListViewItem In list.SelectedItems
-                                              DirectCast(selected.Tag, G.LaunchItemBase).Launch()
+                                              DirectCast(selected.Tag, Launching.LaunchItemBase).Launch()
                                           Next
                                       End Sub
         Return list
     End Function
 
     ''' <summary>An item that starts something: a button.</summary>
-    Public Shared Function CreateControl(ByVal item As G.LaunchItemBase) As Control
+    Public Shared Function CreateControl(ByVal item As Launching.LaunchItemBase) As Control
         Dim button As New Button() With {.Text = item.Name, .AutoSize = True}
         AddHandler button.Click, Sub()
                                      Try
@@ -206,7 +206,7 @@ End Class
 
 ''' <summary>The program lists of the ProgramList and ProgramGroups commands.</summary>
 Public Class ProgramLauncherList
-    Private Shared _tool, _admin, _panel, _setting, _utility As G.ILaunchItem()
+    Private Shared _tool, _admin, _panel, _setting, _utility As Launching.ILaunchItem()
 
     Public Shared Sub Fill()
         If _tool IsNot Nothing Then Return
@@ -217,27 +217,27 @@ Public Class ProgramLauncherList
         _utility = Launchers.ProgramItem.GetOptionalTools()
     End Sub
 
-    Public Shared Function GetToolLaunchers() As G.ILaunchItem()
+    Public Shared Function GetToolLaunchers() As Launching.ILaunchItem()
         Fill()
         Return _tool
     End Function
 
-    Public Shared Function GetAdminLaunchers() As G.ILaunchItem()
+    Public Shared Function GetAdminLaunchers() As Launching.ILaunchItem()
         Fill()
         Return _admin
     End Function
 
-    Public Shared Function GetPanelLaunchers() As G.ILaunchItem()
+    Public Shared Function GetPanelLaunchers() As Launching.ILaunchItem()
         Fill()
         Return _panel
     End Function
 
-    Public Shared Function GetSettingLaunchers() As G.ILaunchItem()
+    Public Shared Function GetSettingLaunchers() As Launching.ILaunchItem()
         Fill()
         Return _setting
     End Function
 
-    Public Shared Function GetUtilityLaunchers() As G.ILaunchItem()
+    Public Shared Function GetUtilityLaunchers() As Launching.ILaunchItem()
         Fill()
         Return _utility
     End Function

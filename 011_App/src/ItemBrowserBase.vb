@@ -266,7 +266,7 @@ Public Class LauncherButton
 
     Protected Overrides Sub OnClick(ByVal e As EventArgs)
         MyBase.OnClick(e)
-        Dim item As G.LaunchItemBase = TryCast(Launcher, G.LaunchItemBase)
+        Dim item As Launching.LaunchItemBase = TryCast(Launcher, Launching.LaunchItemBase)
         If item IsNot Nothing Then item.Launch()
     End Sub
 End Class
@@ -293,7 +293,7 @@ End Class
 
 ''' <summary>Opens a file (or folder) with the program the system gives it.</summary>
 Public Class FileLauncher
-    Implements IProgramsLauncher, G.LaunchItemBase
+    Implements IProgramsLauncher, Launching.LaunchItemBase
 
     Private ReadOnly _path, _name As String
 
@@ -302,19 +302,19 @@ Public Class FileLauncher
         _name = name
     End Sub
 
-    Public ReadOnly Property Name As String Implements IProgramsLauncher.Name, G.LaunchItemBase.Name
+    Public ReadOnly Property Name As String Implements IProgramsLauncher.Name, Launching.LaunchItemBase.Name
         Get
             Return _name
         End Get
     End Property
 
-    Public ReadOnly Property Description As String Implements IProgramsLauncher.Description, G.LaunchItemBase.Description
+    Public ReadOnly Property Description As String Implements IProgramsLauncher.Description, Launching.LaunchItemBase.Description
         Get
             Return _path
         End Get
     End Property
 
-    Public Sub Launch() Implements G.LaunchItemBase.Launch
+    Public Sub Launch() Implements Launching.LaunchItemBase.Launch
         Process.Start(_path)
     End Sub
 End Class

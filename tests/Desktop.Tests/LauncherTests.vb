@@ -29,7 +29,7 @@ Public Class LauncherTests
             Dim programList As CommandTarget = TweakBuilder.BuildPages(New AppContext())(2).Commands(5).GetInstance()
             Dim list As ListView = Find(Of ListView)(programList)(0)
             Assert.Equal(1, list.Items.Count)
-            DirectCast(list.Items(0).Tag, G.LaunchItemBase).Launch()
+            DirectCast(list.Items(0).Tag, Launching.LaunchItemBase).Launch()
             WaitFor(Function() File.Exists(Path.Combine(folder, "ran")))
         Finally
             Launchers.ProgramItem.SystemFolder = Environment.SystemDirectory

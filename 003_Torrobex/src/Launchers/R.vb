@@ -7,13 +7,13 @@ Namespace Launchers
   ''' and Launch hands off to ToolCommands.
   ''' </summary>
   Public Class SystemToolItem
-    Implements G.LaunchItemBase
+    Implements Launching.LaunchItemBase
 
 #Region "Implements"
 
 #Region "Properties"
 
-    Public ReadOnly Property Name() As String Implements G.LaunchItemBase.Name
+    Public ReadOnly Property Name() As String Implements Launching.LaunchItemBase.Name
       Get
         Return ResourceStrings.Compatibility_LongFiles
       End Get
@@ -24,7 +24,7 @@ Namespace Launchers
 
 #Region "Methods"
 
-    Public Sub Launch() Implements G.LaunchItemBase.Launch
+    Public Sub Launch() Implements Launching.LaunchItemBase.Launch
       ToolCommands.NTFSLongFiles()
     End Sub
 
@@ -35,7 +35,7 @@ Namespace Launchers
 
 #Region "Properties"
 
-    Public ReadOnly Property Description() As String Implements G.LaunchItemBase.Description
+    Public ReadOnly Property Description() As String Implements Launching.LaunchItemBase.Description
       Get
         Return ResourceStrings.Compatibility_LongFilesDescription
       End Get
@@ -50,13 +50,13 @@ Namespace Launchers
   ''' Menu entry for a compatibility setting. Launch hands off to ToolCommands.NTFSAlternateStreams.
   ''' </summary>
   Public Class AdminToolItem
-    Implements G.LaunchItemBase
+    Implements Launching.LaunchItemBase
 
 #Region "Implements"
 
 #Region "Properties"
 
-    Public ReadOnly Property Name() As String Implements G.LaunchItemBase.Name
+    Public ReadOnly Property Name() As String Implements Launching.LaunchItemBase.Name
       Get
         Return ResourceStrings.Compatibility_NTFSStreams
       End Get
@@ -67,7 +67,7 @@ Namespace Launchers
 
 #Region "Methods"
 
-    Public Sub Launch() Implements G.LaunchItemBase.Launch
+    Public Sub Launch() Implements Launching.LaunchItemBase.Launch
       ToolCommands.NTFSAlternateStreams()
     End Sub
 
@@ -78,7 +78,7 @@ Namespace Launchers
 
 #Region "Properties"
 
-    Public ReadOnly Property Description() As String Implements G.LaunchItemBase.Description
+    Public ReadOnly Property Description() As String Implements Launching.LaunchItemBase.Description
       Get
         Return ResourceStrings.Compatibility_NTFSStreamsDescription
       End Get
@@ -93,13 +93,13 @@ Namespace Launchers
   ''' Menu entry for a compatibility setting. Launch hands off to ToolCommands.MFTZonePerc.
   ''' </summary>
   Public Class ShellCommandItem
-    Implements G.LaunchItemBase
+    Implements Launching.LaunchItemBase
 
 #Region "Implements"
 
 #Region "Properties"
 
-    Public ReadOnly Property Name() As String Implements G.LaunchItemBase.Name
+    Public ReadOnly Property Name() As String Implements Launching.LaunchItemBase.Name
       Get
         Return ResourceStrings.Compatibility_MFT
       End Get
@@ -110,7 +110,7 @@ Namespace Launchers
 
 #Region "Methods"
 
-    Public Sub Launch() Implements G.LaunchItemBase.Launch
+    Public Sub Launch() Implements Launching.LaunchItemBase.Launch
       ToolCommands.MFTZonePerc()
     End Sub
 
@@ -121,7 +121,7 @@ Namespace Launchers
 
 #Region "Properties"
 
-    Public ReadOnly Property Description() As String Implements G.LaunchItemBase.Description
+    Public ReadOnly Property Description() As String Implements Launching.LaunchItemBase.Description
       Get
         Return ResourceStrings.Compatibility_MFTDescription
       End Get
@@ -136,7 +136,7 @@ Namespace Launchers
   ''' Menu entry that lets the user pick an image file and opens it with an external command.
   ''' </summary>
   Public Class OpenFileItem
-    Implements G.LaunchItemBase
+    Implements Launching.LaunchItemBase
 
 #Region "Implements"
 
@@ -162,7 +162,7 @@ Namespace Launchers
 
 #Region "Properties"
 
-    Public ReadOnly Property Name() As String Implements G.LaunchItemBase.Name
+    Public ReadOnly Property Name() As String Implements Launching.LaunchItemBase.Name
       Get
         Return ResourceStrings.ImageFileDropDownList
       End Get
@@ -177,7 +177,7 @@ Namespace Launchers
     ''' Every failure, including a cancelled or failed open, surfaces as one exception whose message
     ''' is ErrorImageFile followed by the cause's message. Cancelling the dialog does nothing.
     ''' </summary>
-    Public Sub Launch() Implements G.LaunchItemBase.Launch
+    Public Sub Launch() Implements Launching.LaunchItemBase.Launch
       Try
         ' Show the file selection dialog
         Dim ofd As New OpenFileDialog()
@@ -215,7 +215,7 @@ Namespace Launchers
 
 #Region "Properties"
 
-    Public ReadOnly Property Description() As String Implements G.LaunchItemBase.Description
+    Public ReadOnly Property Description() As String Implements Launching.LaunchItemBase.Description
       Get
         Return ResourceStrings.ImageFileDescription
       End Get
@@ -232,7 +232,7 @@ Namespace Launchers
     ''' TryCreateItem, which also loads the icon.
     ''' </summary>
     Public Class ProgramItem
-        Implements G.LaunchItemBase, G.ILaunchItem
+        Implements Launching.LaunchItemBase, Launching.ILaunchItem
 
 #Region "Implements"
 
@@ -251,7 +251,7 @@ Namespace Launchers
         Private _is64Bit As Boolean
         Private _icon As Drawing.Icon
 
-        Public ReadOnly Property Name As String Implements G.LaunchItemBase.Name
+        Public ReadOnly Property Name As String Implements Launching.LaunchItemBase.Name
             Get
                 Return [_name]
             End Get
@@ -261,7 +261,7 @@ Namespace Launchers
         ''' Start failures are reported through ErrorHandler.ShowException and not rethrown, so
         ''' callers need no handler of their own.
         ''' </summary>
-        Public Sub Launch() Implements G.LaunchItemBase.Launch
+        Public Sub Launch() Implements Launching.LaunchItemBase.Launch
             Try
                 ' When _is64Bit is set, the NativeToolLauncher program is started with _arguments
                 ' instead of _binary. For those items the arguments must name what to run, and
@@ -276,7 +276,7 @@ Namespace Launchers
             End Try
         End Sub
 
-        Public ReadOnly Property Description As String Implements G.LaunchItemBase.Description, G.ILaunchItem.Description
+        Public ReadOnly Property Description As String Implements Launching.LaunchItemBase.Description, Launching.ILaunchItem.Description
             Get
                 Return _description
             End Get
@@ -286,7 +286,7 @@ Namespace Launchers
 
 #Region "Properties"
 
-        Public ReadOnly Property Icon As Drawing.Icon Implements G.ILaunchItem.Icon
+        Public ReadOnly Property Icon As Drawing.Icon Implements Launching.ILaunchItem.Icon
             Get
                 Return Me._icon
             End Get
@@ -306,7 +306,7 @@ Namespace Launchers
         ''' Builds the system tool list from entries that exist on this machine, sorted by name.
         ''' Array order here has no effect on the result.
         ''' </summary>
-        Public Shared Function GetWindowsTools() As G.ILaunchItem()
+        Public Shared Function GetWindowsTools() As Launching.ILaunchItem()
             Dim dir As String
             ' Environment.SystemDirectory has no trailing separator, so every file resource
             ' appended to it must begin with one.
@@ -317,7 +317,7 @@ Namespace Launchers
             Dim progFilesDir As String = Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles).ToString()
             ' Each missing file yields Nothing here; FillCompatWindows removes those before
             ' sorting.
-            Dim list As List(Of G.ILaunchItem) = New List(Of G.ILaunchItem)(New G.ILaunchItem() { _
+            Dim list As List(Of Launching.ILaunchItem) = New List(Of Launching.ILaunchItem)(New Launching.ILaunchItem() { _
                 TryCreateItem(dir & ResourceStrings.NtfsInfoFile, ResourceStrings.RunExternalNtfsInfo, ResourceStrings.EmptyText, ResourceStrings.RunExternalNtfsInfoHintText, False), _
                 TryCreateItem(dir & ResourceStrings.FsutilFile, ResourceStrings.RunExternalFsutil, ResourceStrings.FsutilArguments, ResourceStrings.RunExternalFsutilHintText, False), _
                 TryCreateItem(sysDir & ResourceStrings.NtbackupFile, ResourceStrings.RunExternalNtbackup, ResourceStrings.NtbackupArguments, ResourceStrings.RunExternalNtBackupHintText, False), _
@@ -344,11 +344,11 @@ Namespace Launchers
         ''' <summary>
         ''' Same pattern as GetWindowsTools: probe each path, drop what is missing, sort by name.
         ''' </summary>
-        Public Shared Function GetLegacyTools() As G.ILaunchItem()
+        Public Shared Function GetLegacyTools() As Launching.ILaunchItem()
             Dim dir As String
             dir = SystemFolder
             ' The first entry is looked up under Program Files rather than the system directory.
-            Dim list As List(Of G.ILaunchItem) = New List(Of G.ILaunchItem)(New G.ILaunchItem() { _
+            Dim list As List(Of Launching.ILaunchItem) = New List(Of Launching.ILaunchItem)(New Launching.ILaunchItem() { _
                 TryCreateItem(Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles) & ResourceStrings.WmeRecoverFile, ResourceStrings.RunExternalWMErecover, ResourceStrings.EmptyText, ResourceStrings.RunExternalWMErecoverHintText, False), _
                 TryCreateItem(dir & ResourceStrings.TelephonCplFile, ResourceStrings.RunExternalTelephonCpl, ResourceStrings.EmptyText, ResourceStrings.RunExternalTelephonCplHintText, False), _
                 TryCreateItem(dir & ResourceStrings.DeskCplFile, ResourceStrings.RunExternalDeskCpl, ResourceStrings.EmptyText, ResourceStrings.RunExternalDeskCplHintText, False), _
@@ -370,10 +370,10 @@ Namespace Launchers
         ''' Entries flagged True here run through NativeToolLauncher with their Arguments resource,
         ''' not through the probed file.
         ''' </summary>
-        Public Shared Function GetAdminTools() As G.ILaunchItem()
+        Public Shared Function GetAdminTools() As Launching.ILaunchItem()
             Dim dir As String
             dir = SystemFolder
-            Dim list As List(Of G.ILaunchItem) = New List(Of G.ILaunchItem)(New G.ILaunchItem() { _
+            Dim list As List(Of Launching.ILaunchItem) = New List(Of Launching.ILaunchItem)(New Launching.ILaunchItem() { _
                 TryCreateItem(dir & ResourceStrings.AdminTool01File, ResourceStrings.AdminTool01Name, ResourceStrings.EmptyText, ResourceStrings.AdminTool01Hint, False), _
                 TryCreateItem(dir & ResourceStrings.AdminTool02File, ResourceStrings.AdminTool02Name, ResourceStrings.EmptyText, ResourceStrings.AdminTool02Hint, False), _
                 TryCreateItem(dir & ResourceStrings.AdminTool03File, ResourceStrings.AdminTool03Name, ResourceStrings.EmptyText, ResourceStrings.AdminTool03Hint, False), _
@@ -394,11 +394,11 @@ Namespace Launchers
         ''' Mixes Program Files and system directory paths. Entries flagged True start through
         ''' NativeToolLauncher.
         ''' </summary>
-        Public Shared Function GetOptionalTools() As G.ILaunchItem()
+        Public Shared Function GetOptionalTools() As Launching.ILaunchItem()
             Dim dir As String
             dir = SystemFolder
             Dim progFilesDir As String = Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles).ToString()
-            Dim list As List(Of G.ILaunchItem) = New List(Of G.ILaunchItem)(New G.ILaunchItem() { _
+            Dim list As List(Of Launching.ILaunchItem) = New List(Of Launching.ILaunchItem)(New Launching.ILaunchItem() { _
                 TryCreateItem(progFilesDir & ResourceStrings.OptionalTool01File, ResourceStrings.OptionalTool01Name, ResourceStrings.OptionalTool01Arguments, ResourceStrings.OptionalTool01Hint, False), _
                 TryCreateItem(dir & ResourceStrings.OptionalTool02File, ResourceStrings.OptionalTool02Name, ResourceStrings.EmptyText, ResourceStrings.OptionalTool02Hint, False), _
                 TryCreateItem(dir & ResourceStrings.OptionalTool03File, ResourceStrings.OptionalTool03Name, ResourceStrings.EmptyText, ResourceStrings.OptionalTool03Hint, False), _
@@ -423,11 +423,11 @@ Namespace Launchers
         ''' All entries start their probed file directly. Two of them are looked up under Program
         ''' Files.
         ''' </summary>
-        Public Shared Function GetNetworkTools() As G.ILaunchItem()
+        Public Shared Function GetNetworkTools() As Launching.ILaunchItem()
             Dim dir As String
             dir = SystemFolder
             Dim progFilesDir As String = Environment.GetFolderPath(System.Environment.SpecialFolder.ProgramFiles).ToString()
-            Dim list As List(Of G.ILaunchItem) = New List(Of G.ILaunchItem)(New G.ILaunchItem() { _
+            Dim list As List(Of Launching.ILaunchItem) = New List(Of Launching.ILaunchItem)(New Launching.ILaunchItem() { _
                 TryCreateItem(dir & ResourceStrings.NetworkTool01File, ResourceStrings.NetworkTool01Name, ResourceStrings.EmptyText, ResourceStrings.NetworkTool01Hint, False), _
                 TryCreateItem(dir & ResourceStrings.NetworkTool02File, ResourceStrings.NetworkTool02Name, ResourceStrings.EmptyText, ResourceStrings.NetworkTool02Hint, False), _
                 TryCreateItem(dir & ResourceStrings.NetworkTool03File, ResourceStrings.NetworkTool03Name, ResourceStrings.EmptyText, ResourceStrings.NetworkTool03Hint, False), _
@@ -454,11 +454,11 @@ Namespace Launchers
         ''' Returns Nothing when path does not exist, so every caller must remove Nothing entries
         ''' before use. Existence is checked once, here; a file deleted later fails only at Launch.
         ''' </summary>
-        Public Shared Function TryCreateItem(path As String, name As String, args As String, hint As String, is64Bit As Boolean) As G.ILaunchItem
+        Public Shared Function TryCreateItem(path As String, name As String, args As String, hint As String, is64Bit As Boolean) As Launching.ILaunchItem
             If IO.File.Exists(path) Then
                 Dim item As ProgramItem = New ProgramItem(name, hint, path, args, is64Bit)
                 ' The icon is read once at creation and kept for the item's lifetime.
-                item._icon = G.ExtractIcon(path, G.IconSize.Small, Nothing)
+                item._icon = Launching.ExtractIcon(path, Launching.IconSize.Small, Nothing)
                 Return item
             Else
                 Return Nothing
@@ -469,7 +469,7 @@ Namespace Launchers
         ''' Must run before the sort, because the comparer dereferences each item and would fail on
         ''' Nothing.
         ''' </summary>
-        Private Shared Sub FillCompatWindows(list As List(Of G.ILaunchItem))
+        Private Shared Sub FillCompatWindows(list As List(Of Launching.ILaunchItem))
             Dim i As Integer = 0
             ' The index advances only when nothing was removed, so adjacent Nothing entries are
             ' not skipped. Example: [A, Nothing, Nothing, B] keeps i at 1 through two removals and
@@ -495,13 +495,13 @@ Namespace Launchers
     ''' order can differ between UI languages.
     ''' </summary>
     Friend Class ItemNameComparer
-        Implements IComparer(Of G.ILaunchItem)
+        Implements IComparer(Of Launching.ILaunchItem)
 
-        Public Function Compare(x As G.ILaunchItem, y As G.ILaunchItem) As Integer Implements IComparer(Of G.ILaunchItem).Compare
-            ' Each item must also implement G.LaunchItemBase, or DirectCast throws
+        Public Function Compare(x As Launching.ILaunchItem, y As Launching.ILaunchItem) As Integer Implements IComparer(Of Launching.ILaunchItem).Compare
+            ' Each item must also implement Launching.LaunchItemBase, or DirectCast throws
             ' InvalidCastException. A Nothing item throws NullReferenceException when its Name is
             ' read.
-            Return StringComparer.Create(CultureInfo.CurrentCulture, True).Compare(DirectCast(x, G.LaunchItemBase).Name, DirectCast(y, G.LaunchItemBase).Name)
+            Return StringComparer.Create(CultureInfo.CurrentCulture, True).Compare(DirectCast(x, Launching.LaunchItemBase).Name, DirectCast(y, Launching.LaunchItemBase).Name)
         End Function
     End Class
 

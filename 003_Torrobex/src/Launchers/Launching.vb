@@ -1,5 +1,5 @@
 ''' <summary>What the program lists can start, and the icons of the programs they name.</summary>
-Public Class G
+Public Class Launching
     Public Interface LaunchItemBase
         ReadOnly Property Name As String
         ReadOnly Property Description As String
