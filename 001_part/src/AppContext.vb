@@ -126,13 +126,13 @@ End Class
 ''' <summary>Which Windows the program runs on.</summary>
 Public Class OsChecker
     ''' <summary>Windows 7 or later of the NT 6 line.</summary>
-    Public Shared Function b() As Boolean
+    Public Shared Function IsWindows7() As Boolean
         Dim os = Environment.OSVersion
         Return os.Platform = PlatformID.Win32NT AndAlso os.Version.Major = 6 AndAlso os.Version.Minor >= 1
     End Function
 
     ''' <summary>Windows Vista.</summary>
-    Public Shared Function c() As Boolean
+    Public Shared Function IsVista() As Boolean
         Dim os = Environment.OSVersion
         Return os.Platform = PlatformID.Win32NT AndAlso os.Version.Major = 6 AndAlso os.Version.Minor = 0
     End Function

@@ -41,7 +41,7 @@ Friend Module Program
                         If ErrorLogger.a(String.Format("", "")) = DialogResult.Yes Then Return
                     End Try
 
-                    VistaOnlyAttribute.IsOnVista = OsChecker.c() OrElse OsChecker.b()
+                    VistaOnlyAttribute.IsOnVista = OsChecker.IsVista() OrElse OsChecker.IsWindows7()
                     context.e()
                     Application.DoEvents()
 
