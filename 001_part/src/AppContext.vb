@@ -42,7 +42,7 @@ Public Class Paths
     End Function
 
     ''' <summary>The log file.</summary>
-    Public Shared Function b() As String
+    Public Shared Function GetLogPath() As String
         Return IO.Path.Combine(c(), Application.ProductName & ".log")
     End Function
 
@@ -89,7 +89,7 @@ Public Class ErrorLogger
     Public Shared Sub c(ByVal message As String)
         Try
             IO.Directory.CreateDirectory(Paths.c())
-            IO.File.AppendAllText(Paths.b(), String.Format("{0:u} {1}{2}", Date.Now, message, Environment.NewLine))
+            IO.File.AppendAllText(Paths.GetLogPath(), String.Format("{0:u} {1}{2}", Date.Now, message, Environment.NewLine))
         Catch
         End Try
     End Sub

@@ -45,8 +45,8 @@ Friend Module Program
                     context.e()
                     Application.DoEvents()
 
-                    If File.Exists(Paths.b()) AndAlso New FileInfo(Paths.b()).Length > 5242880L Then
-                        File.Delete(Paths.b())
+                    If File.Exists(Paths.GetLogPath()) AndAlso New FileInfo(Paths.GetLogPath()).Length > 5242880L Then
+                        File.Delete(Paths.GetLogPath())
                     End If
 
                     Try

@@ -88,7 +88,7 @@ Public Class CommandTests
             AddHandler form.Shown, Sub() Raise(form, "LogOffUser")
             Application.Run(form)
         End Using
-        Assert.Single(IO.File.ReadAllLines(Paths.b()), Function(line) line.EndsWith("ExitWindowsEx LogOff"))
+        Assert.Single(IO.File.ReadAllLines(Paths.GetLogPath()), Function(line) line.EndsWith("ExitWindowsEx LogOff"))
     End Sub
 
     <Fact>
