@@ -176,7 +176,7 @@ Public Class ImageLoader
         Return New Bitmap(16, 16)
     End Function
 
-    Public Shared Function b(ByVal name As String) As Icon
+    Public Shared Function LoadIcon(ByVal name As String) As Icon
         Using blank As New Bitmap(32, 32)
             Return Icon.FromHandle(blank.GetHicon())
         End Using

@@ -20,7 +20,7 @@ Friend Class CommandPage
             Dim bbi As New BarButtonItem() With {.Tag = sc}
             AddHandler bbi.ItemClick, AddressOf bbi_ItemClick
             bbi.Caption = sc.Caption
-            bbi.LargeGlyph = ImageLoader.b(sc.Name).ToBitmap
+            bbi.LargeGlyph = ImageLoader.LoadIcon(sc.Name).ToBitmap
             bbi.LargeWidth = 80
             bbi.ButtonStyle = BarButtonStyle.DropDown
             bbi.Appearance.Options.UseForeColor = True
