@@ -5,7 +5,7 @@ Public Class AppContext
     Private _splash As Form
     Private _progress As ProgressBar
 
-    Public Sub e()
+    Public Sub ShowSplash()
         _splash = New Form() With {.FormBorderStyle = FormBorderStyle.None, .StartPosition = FormStartPosition.CenterScreen,
             .Size = New Size(420, 140), .ShowInTaskbar = False, .BackColor = Paths.PanelBackColor}
         _progress = New ProgressBar() With {.Dock = DockStyle.Bottom, .Height = 12}

@@ -42,7 +42,7 @@ Friend Module Program
                     End Try
 
                     VistaOnlyAttribute.IsOnVista = OsChecker.IsVista() OrElse OsChecker.IsWindows7()
-                    context.e()
+                    context.ShowSplash()
                     Application.DoEvents()
 
                     If File.Exists(Paths.GetLogPath()) AndAlso New FileInfo(Paths.GetLogPath()).Length > 5242880L Then

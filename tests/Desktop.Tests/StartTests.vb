@@ -4,7 +4,7 @@ Public Class StartTests
     <Fact>
     Public Sub MainWindowBuildsFivePagesAndDocksTheFirstCommand()
         Dim context As New AppContext()
-        context.e()
+        context.ShowSplash()
         Using form As New MainForm(context)
             context.CloseSplash()
             Dim ribbon As RibbonControl = Field(Of RibbonControl)(form, "appMenuToolBar")
