@@ -55,7 +55,7 @@ Friend Class CommandPage
 
     Public Sub RunCommand(ByVal oCategory As CommandDefinition)
         Try
-            oCategory.GetInstance().a(oCategory.Caption & oCategory.Hint)
+            oCategory.GetInstance().SetCaption(oCategory.Caption & oCategory.Hint)
             oCategory.GetInstance().e = oCategory.Hint
             RaiseEvent CommandExecuted(Me, New CommandEventArgs() With {.Command = oCategory})
         Catch ex As System.Exception

@@ -27,7 +27,7 @@ Public Class CommandTarget
     Public ReadOnly Property RequiresRegistration As Boolean
 
     ''' <summary>Sets the caption.</summary>
-    Public Sub a(ByVal caption As String)
+    Public Sub SetCaption(ByVal caption As String)
         _caption.Text = caption
     End Sub
 
