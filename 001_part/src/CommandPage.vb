@@ -56,7 +56,7 @@ Friend Class CommandPage
     Public Sub RunCommand(ByVal oCategory As CommandDefinition)
         Try
             oCategory.GetInstance().SetCaption(oCategory.Caption & oCategory.Hint)
-            oCategory.GetInstance().e = oCategory.Hint
+            oCategory.GetInstance().Hint = oCategory.Hint
             RaiseEvent CommandExecuted(Me, New CommandEventArgs() With {.Command = oCategory})
         Catch ex As System.Exception
             If ex.Message.Contains("") Then

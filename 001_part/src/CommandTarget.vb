@@ -32,7 +32,7 @@ Public Class CommandTarget
     End Sub
 
     ''' <summary>The hint under the caption.</summary>
-    Public Property e As String
+    Public Property Hint As String
         Get
             Return _hint.Text
         End Get
