@@ -72,7 +72,7 @@ Public Class ErrorLogger
         Function(text, buttons, icon) MessageBox.Show(text, Application.ProductName, buttons, icon)
 
     ''' <summary>Asks a Yes/No question with a warning.</summary>
-    Public Shared Function a(ByVal message As String) As DialogResult
+    Public Shared Function AskWarning(ByVal message As String) As DialogResult
         Return Prompt(message, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
     End Function
 

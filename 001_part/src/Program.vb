@@ -38,7 +38,7 @@ Friend Module Program
                             ServiceKey.DeleteValue("", True)
                         End Using
                     Catch
-                        If ErrorLogger.a(String.Format("", "")) = DialogResult.Yes Then Return
+                        If ErrorLogger.AskWarning(String.Format("", "")) = DialogResult.Yes Then Return
                     End Try
 
                     VistaOnlyAttribute.IsOnVista = OsChecker.IsVista() OrElse OsChecker.IsWindows7()
