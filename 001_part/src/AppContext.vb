@@ -76,12 +76,12 @@ Public Class ErrorLogger
         Return Prompt(message, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
     End Function
 
-    Public Shared Sub b(ByVal ex As Exception)
+    Public Shared Sub ShowError(ByVal ex As Exception)
         Log(ex)
         Prompt(ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
-    Public Shared Sub b(ByVal message As String)
+    Public Shared Sub ShowError(ByVal message As String)
         c(message)
         Prompt(message, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
@@ -107,7 +107,7 @@ Public Class ErrorLogger
     End Sub
 
     Public Shared Sub Report(ByVal ex As Exception)
-        b(ex)
+        ShowError(ex)
     End Sub
 
     Public Shared Sub CustomErrorHandler(ByVal ex As Exception)

@@ -60,7 +60,7 @@ Friend Class CommandPage
             RaiseEvent CommandExecuted(Me, New CommandEventArgs() With {.Command = oCategory})
         Catch ex As System.Exception
             If ex.Message.Contains("") Then
-                ErrorLogger.b("")
+                ErrorLogger.ShowError("")
                 ErrorLogger.d(ex)
                 Return
             End If

@@ -173,7 +173,7 @@ Public Class TweakControlFactory
                                      Try
                                          item.Launch()
                                      Catch ex As Exception
-                                         ErrorLogger.b(ex)
+                                         ErrorLogger.ShowError(ex)
                                      End Try
                                  End Sub
         Return Described(button, item.Description)

@@ -59,7 +59,7 @@ Friend Module Program
                         ErrorLogger.d(ex)
                     End Try
                 Catch ex As System.Exception
-                    ErrorLogger.b(ex)
+                    ErrorLogger.ShowError(ex)
                 End Try
 
                 Try

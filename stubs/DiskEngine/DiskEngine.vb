@@ -2,7 +2,7 @@
 Namespace __n83891d7fe85c33e52c8b4e58
     Public Class ErrorHandler
         Public Shared Sub ShowException(ByVal ex As Exception)
-            ErrorLogger.b(ex)
+            ErrorLogger.ShowError(ex)
         End Sub
     End Class
 
