@@ -82,11 +82,11 @@ Public Class ErrorLogger
     End Sub
 
     Public Shared Sub ShowError(ByVal message As String)
-        c(message)
+        WriteLog(message)
         Prompt(message, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
-    Public Shared Sub c(ByVal message As String)
+    Public Shared Sub WriteLog(ByVal message As String)
         Try
             IO.Directory.CreateDirectory(Paths.c())
             IO.File.AppendAllText(Paths.GetLogPath(), String.Format("{0:u} {1}{2}", Date.Now, message, Environment.NewLine))
@@ -94,7 +94,7 @@ Public Class ErrorLogger
         End Try
     End Sub
 
-    Public Shared Sub c(ByVal ex As Exception)
+    Public Shared Sub WriteLog(ByVal ex As Exception)
         Log(ex)
     End Sub
 
@@ -103,7 +103,7 @@ Public Class ErrorLogger
     End Sub
 
     Public Shared Sub Log(ByVal ex As Exception)
-        c(ex.ToString())
+        WriteLog(ex.ToString())
     End Sub
 
     Public Shared Sub Report(ByVal ex As Exception)

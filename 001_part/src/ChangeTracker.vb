@@ -142,7 +142,7 @@ End Class
 Public Class StartupTasks
     Public Shared Sub Run()
         Try
-            ErrorLogger.c(String.Format("{0} {1} on {2}", Application.ProductName, Application.ProductVersion, Environment.OSVersion))
+            ErrorLogger.WriteLog(String.Format("{0} {1} on {2}", Application.ProductName, Application.ProductVersion, Environment.OSVersion))
             SettingsStore.Save()
         Catch ex As Exception
             ErrorLogger.d(ex)

@@ -48,7 +48,7 @@ Friend Class CommandPage
             Dim sc As CommandDefinition = e.Item.Tag
             RunCommand(sc)
         Catch ex As System.Exception
-            ErrorLogger.c(ex)
+            ErrorLogger.WriteLog(ex)
         End Try
 
     End Sub
@@ -64,7 +64,7 @@ Friend Class CommandPage
                 ErrorLogger.d(ex)
                 Return
             End If
-            ErrorLogger.c(ex)
+            ErrorLogger.WriteLog(ex)
         End Try
     End Sub
 End Class

@@ -28,7 +28,7 @@ Friend Module Program
                     End If
 
                     AddHandler Application.ThreadException, AddressOf Application_ThreadException
-                    ErrorLogger.c("")
+                    ErrorLogger.WriteLog("")
                     Dim processes As Process() = Process.GetProcessesByName(Process.GetCurrentProcess().ProcessName)
                     If processes.Length > 1 Then Return
 
@@ -66,9 +66,9 @@ Friend Module Program
                     Dim mainWindow As New MainForm(context)
                     AppState.f = mainWindow
                     Application.Run(mainWindow)
-                    ErrorLogger.c("")
+                    ErrorLogger.WriteLog("")
                 Catch ex As System.Exception
-                    ErrorLogger.c(ex)
+                    ErrorLogger.WriteLog(ex)
                     Application.Exit()
                 End Try
             Else
@@ -78,7 +78,7 @@ Friend Module Program
     End Sub
 
     Private Sub Application_ThreadException(ByVal sender As Object, ByVal e As ThreadExceptionEventArgs)
-        ErrorLogger.c(e.Exception)
+        ErrorLogger.WriteLog(e.Exception)
     End Sub
 
 

@@ -345,6 +345,6 @@ End Class
 ''' <summary>Writes a line to the program's log.</summary>
 Public Class Logger
     Public Shared Sub Log(ByVal message As String)
-        ErrorLogger.c(message)
+        ErrorLogger.WriteLog(message)
     End Sub
 End Class

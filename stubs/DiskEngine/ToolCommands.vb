@@ -16,6 +16,6 @@ Public Class ToolCommands
 
     Private Shared Sub Run(ByVal command As String)
         Requested.Add(command)
-        ErrorLogger.c("ToolCommands " & command)
+        ErrorLogger.WriteLog("ToolCommands " & command)
     End Sub
 End Class
