@@ -6,10 +6,10 @@ Public NotInheritable Class SeriousBitUpdateable
     Private _noSubFolders As Boolean
     Private _protos As Integer
 
-    Public Sub New(ByVal s As String, ByVal i4 As Integer, ByVal b5 As Boolean)
-        _folder = s
-        _protos = i4
-        _noSubFolders = b5
+    Public Sub New(ByVal folder As String, ByVal protos As Integer, ByVal noSubFolders As Boolean)
+        _folder = folder
+        _protos = protos
+        _noSubFolders = noSubFolders
     End Sub
 
     Public ReadOnly Property Folder() As String
