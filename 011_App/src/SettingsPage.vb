@@ -180,7 +180,7 @@ Partial Public Class SettingsPage
 
   Protected Overrides Function GetItemName(ByVal item As SetupItem) As String
 
-    Return item.b() & item.h() & item.g()
+    Return item.GetName() & item.GetKind() & item.GetDetail()
 
   End Function
 

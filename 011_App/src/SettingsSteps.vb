@@ -10,15 +10,15 @@ Public Class SetupItem
         _detail = detail
     End Sub
 
-    Public Function b() As String
+    Public Function GetName() As String
         Return _name
     End Function
 
-    Public Function h() As String
+    Public Function GetKind() As String
         Return _kind
     End Function
 
-    Public Function g() As String
+    Public Function GetDetail() As String
         Return _detail
     End Function
 
