@@ -72,7 +72,7 @@ Public MustInherit Class ItemBrowserBase(Of TItem)
 
     Private Sub LoadChecked()
         For Each node As ItemNode(Of TItem) In GetItemList()
-            If node.b().Checked Then node.Load()
+            If node.GetCheck().Checked Then node.Load()
         Next
     End Sub
 
@@ -159,7 +159,7 @@ Public Class ItemNode(Of T)
         label.Text = loader.Text
     End Sub
 
-    Public Function b() As CheckEdit
+    Public Function GetCheck() As CheckEdit
         Return _check
     End Function
 

@@ -78,7 +78,7 @@ Partial Public Class SettingsPage
 
     For Each node As ItemNode(Of SetupItem) In Me.itemNodes
 
-      Me.ItemsListView.a(node.b(), 0, index)
+      Me.ItemsListView.a(node.GetCheck(), 0, index)
       Me.ItemsListView.a(node.j, 1, index)
       Me.ItemsListView.a(node.sl, 2, index)
       Me.ItemsListView.a(node.sk, 3, index)
