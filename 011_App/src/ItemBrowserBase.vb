@@ -256,7 +256,7 @@ Public Class LauncherButton
     End Property
     Private _icon As Icon
 
-    Public Sub a(ByVal icon As Icon)
+    Public Sub SetButtonIcon(ByVal icon As Icon)
         ButtonIcon = icon
     End Sub
 

@@ -212,7 +212,7 @@ Partial Class SettingsPage
       Me.InstallButton1.Appearance.Options.UseTextOptions = True
       Me.InstallButton1.Cursor = System.Windows.Forms.Cursors.Default
       Me.InstallButton1.Enabled = False
-      Me.InstallButton1.a(CType(Nothing, System.Drawing.Icon))
+      Me.InstallButton1.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.InstallButton1.Location = New System.Drawing.Point(316, 33)
       Me.InstallButton1.LookAndFeel.SkinName = "Black"
       Me.InstallButton1.LookAndFeel.UseDefaultLookAndFeel = False
@@ -228,7 +228,7 @@ Partial Class SettingsPage
       Me.InstallButton2.Appearance.Options.UseForeColor = True
       Me.InstallButton2.Cursor = System.Windows.Forms.Cursors.Default
       Me.InstallButton2.Enabled = False
-      Me.InstallButton2.a(CType(Nothing, System.Drawing.Icon))
+      Me.InstallButton2.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.InstallButton2.Location = New System.Drawing.Point(316, 66)
       Me.InstallButton2.LookAndFeel.SkinName = "Black"
       Me.InstallButton2.LookAndFeel.UseDefaultLookAndFeel = False
@@ -244,7 +244,7 @@ Partial Class SettingsPage
       Me.InstallButton3.Appearance.Options.UseForeColor = True
       Me.InstallButton3.Cursor = System.Windows.Forms.Cursors.Default
       Me.InstallButton3.Enabled = False
-      Me.InstallButton3.a(CType(Nothing, System.Drawing.Icon))
+      Me.InstallButton3.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.InstallButton3.Location = New System.Drawing.Point(316, 104)
       Me.InstallButton3.LookAndFeel.SkinName = "Black"
       Me.InstallButton3.LookAndFeel.UseDefaultLookAndFeel = False
@@ -260,7 +260,7 @@ Partial Class SettingsPage
       Me.InstallButton4.Appearance.Options.UseForeColor = True
       Me.InstallButton4.Cursor = System.Windows.Forms.Cursors.Default
       Me.InstallButton4.Enabled = False
-      Me.InstallButton4.a(CType(Nothing, System.Drawing.Icon))
+      Me.InstallButton4.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.InstallButton4.Location = New System.Drawing.Point(316, 140)
       Me.InstallButton4.LookAndFeel.SkinName = "Black"
       Me.InstallButton4.LookAndFeel.UseDefaultLookAndFeel = False
@@ -276,7 +276,7 @@ Partial Class SettingsPage
       Me.InstallButton5.Appearance.Options.UseForeColor = True
       Me.InstallButton5.Cursor = System.Windows.Forms.Cursors.Default
       Me.InstallButton5.Enabled = False
-      Me.InstallButton5.a(CType(Nothing, System.Drawing.Icon))
+      Me.InstallButton5.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.InstallButton5.Location = New System.Drawing.Point(316, 176)
       Me.InstallButton5.LookAndFeel.SkinName = "Black"
       Me.InstallButton5.LookAndFeel.UseDefaultLookAndFeel = False
@@ -292,7 +292,7 @@ Partial Class SettingsPage
       Me.InstallButton6.Appearance.Options.UseForeColor = True
       Me.InstallButton6.Cursor = System.Windows.Forms.Cursors.Default
       Me.InstallButton6.Enabled = False
-      Me.InstallButton6.a(CType(Nothing, System.Drawing.Icon))
+      Me.InstallButton6.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.InstallButton6.Location = New System.Drawing.Point(316, 212)
       Me.InstallButton6.LookAndFeel.SkinName = "Black"
       Me.InstallButton6.LookAndFeel.UseDefaultLookAndFeel = False
@@ -308,7 +308,7 @@ Partial Class SettingsPage
       Me.InstallButton7.Appearance.Options.UseForeColor = True
       Me.InstallButton7.Cursor = System.Windows.Forms.Cursors.Default
       Me.InstallButton7.Enabled = False
-      Me.InstallButton7.a(CType(Nothing, System.Drawing.Icon))
+      Me.InstallButton7.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.InstallButton7.Location = New System.Drawing.Point(316, 246)
       Me.InstallButton7.LookAndFeel.SkinName = "Black"
       Me.InstallButton7.LookAndFeel.UseDefaultLookAndFeel = False
@@ -415,7 +415,7 @@ Partial Class SettingsPage
       Me.ExtraButton6.Appearance.Options.UseForeColor = True
       Me.ExtraButton6.Cursor = System.Windows.Forms.Cursors.Default
       Me.ExtraButton6.Enabled = False
-      Me.ExtraButton6.a(CType(Nothing, System.Drawing.Icon))
+      Me.ExtraButton6.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.ExtraButton6.Location = New System.Drawing.Point(250, 212)
       Me.ExtraButton6.LookAndFeel.SkinName = "Black"
       Me.ExtraButton6.LookAndFeel.UseDefaultLookAndFeel = False
@@ -431,7 +431,7 @@ Partial Class SettingsPage
       Me.ExtraButton5.Appearance.Options.UseForeColor = True
       Me.ExtraButton5.Cursor = System.Windows.Forms.Cursors.Default
       Me.ExtraButton5.Enabled = False
-      Me.ExtraButton5.a(CType(Nothing, System.Drawing.Icon))
+      Me.ExtraButton5.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.ExtraButton5.Location = New System.Drawing.Point(250, 176)
       Me.ExtraButton5.LookAndFeel.SkinName = "Black"
       Me.ExtraButton5.LookAndFeel.UseDefaultLookAndFeel = False
@@ -447,7 +447,7 @@ Partial Class SettingsPage
       Me.ExtraButton4.Appearance.Options.UseForeColor = True
       Me.ExtraButton4.Cursor = System.Windows.Forms.Cursors.Default
       Me.ExtraButton4.Enabled = False
-      Me.ExtraButton4.a(CType(Nothing, System.Drawing.Icon))
+      Me.ExtraButton4.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.ExtraButton4.Location = New System.Drawing.Point(250, 140)
       Me.ExtraButton4.LookAndFeel.SkinName = "Black"
       Me.ExtraButton4.LookAndFeel.UseDefaultLookAndFeel = False
@@ -463,7 +463,7 @@ Partial Class SettingsPage
       Me.ExtraButton3.Appearance.Options.UseForeColor = True
       Me.ExtraButton3.Cursor = System.Windows.Forms.Cursors.Default
       Me.ExtraButton3.Enabled = False
-      Me.ExtraButton3.a(CType(Nothing, System.Drawing.Icon))
+      Me.ExtraButton3.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.ExtraButton3.Location = New System.Drawing.Point(250, 104)
       Me.ExtraButton3.LookAndFeel.SkinName = "Black"
       Me.ExtraButton3.LookAndFeel.UseDefaultLookAndFeel = False
@@ -479,7 +479,7 @@ Partial Class SettingsPage
       Me.ExtraButton2.Appearance.Options.UseForeColor = True
       Me.ExtraButton2.Cursor = System.Windows.Forms.Cursors.Default
       Me.ExtraButton2.Enabled = False
-      Me.ExtraButton2.a(CType(Nothing, System.Drawing.Icon))
+      Me.ExtraButton2.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.ExtraButton2.Location = New System.Drawing.Point(250, 66)
       Me.ExtraButton2.LookAndFeel.SkinName = "Black"
       Me.ExtraButton2.LookAndFeel.UseDefaultLookAndFeel = False
@@ -496,7 +496,7 @@ Partial Class SettingsPage
       Me.ExtraButton1.Appearance.Options.UseTextOptions = True
       Me.ExtraButton1.Cursor = System.Windows.Forms.Cursors.Default
       Me.ExtraButton1.Enabled = False
-      Me.ExtraButton1.a(CType(Nothing, System.Drawing.Icon))
+      Me.ExtraButton1.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.ExtraButton1.Location = New System.Drawing.Point(249, 33)
       Me.ExtraButton1.LookAndFeel.SkinName = "Black"
       Me.ExtraButton1.LookAndFeel.UseDefaultLookAndFeel = False
@@ -512,7 +512,7 @@ Partial Class SettingsPage
       Me.ExtraButton7.Appearance.Options.UseForeColor = True
       Me.ExtraButton7.Cursor = System.Windows.Forms.Cursors.Default
       Me.ExtraButton7.Enabled = False
-      Me.ExtraButton7.a(CType(Nothing, System.Drawing.Icon))
+      Me.ExtraButton7.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.ExtraButton7.Location = New System.Drawing.Point(250, 246)
       Me.ExtraButton7.LookAndFeel.SkinName = "Black"
       Me.ExtraButton7.LookAndFeel.UseDefaultLookAndFeel = False
@@ -602,7 +602,7 @@ Partial Class SettingsPage
       Me.OpenIconsCacheButton.Appearance.ForeColor = System.Drawing.Color.Black
       Me.OpenIconsCacheButton.Appearance.Options.UseForeColor = True
       Me.OpenIconsCacheButton.Cursor = System.Windows.Forms.Cursors.Default
-      Me.OpenIconsCacheButton.a(CType(Nothing, System.Drawing.Icon))
+      Me.OpenIconsCacheButton.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.OpenIconsCacheButton.Location = New System.Drawing.Point(208, 30)
       Me.OpenIconsCacheButton.LookAndFeel.SkinName = "Black"
       Me.OpenIconsCacheButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -618,7 +618,7 @@ Partial Class SettingsPage
       Me.OpenDefaultUserIconsCacheButton.Appearance.ForeColor = System.Drawing.Color.Black
       Me.OpenDefaultUserIconsCacheButton.Appearance.Options.UseForeColor = True
       Me.OpenDefaultUserIconsCacheButton.Cursor = System.Windows.Forms.Cursors.Default
-      Me.OpenDefaultUserIconsCacheButton.a(CType(Nothing, System.Drawing.Icon))
+      Me.OpenDefaultUserIconsCacheButton.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.OpenDefaultUserIconsCacheButton.Location = New System.Drawing.Point(403, 30)
       Me.OpenDefaultUserIconsCacheButton.LookAndFeel.SkinName = "Black"
       Me.OpenDefaultUserIconsCacheButton.LookAndFeel.UseDefaultLookAndFeel = False
@@ -674,7 +674,7 @@ Partial Class SettingsPage
       Me.IconsActionButton.Appearance.ForeColor = System.Drawing.Color.Black
       Me.IconsActionButton.Appearance.Options.UseForeColor = True
       Me.IconsActionButton.Cursor = System.Windows.Forms.Cursors.Default
-      Me.IconsActionButton.a(CType(Nothing, System.Drawing.Icon))
+      Me.IconsActionButton.SetButtonIcon(CType(Nothing, System.Drawing.Icon))
       Me.IconsActionButton.Location = New System.Drawing.Point(701, 283)
       Me.IconsActionButton.LookAndFeel.SkinName = "Black"
       Me.IconsActionButton.LookAndFeel.UseDefaultLookAndFeel = False
