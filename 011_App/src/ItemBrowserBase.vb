@@ -260,7 +260,7 @@ Public Class LauncherButton
         ButtonIcon = icon
     End Sub
 
-    Public Sub a(ByVal launcher As IProgramsLauncher)
+    Public Sub SetLauncher(ByVal launcher As IProgramsLauncher)
         Me.Launcher = launcher
     End Sub
 

@@ -220,7 +220,7 @@ Partial Class SettingsPage
       Me.InstallButton1.Size = New System.Drawing.Size(60, 25)
       Me.InstallButton1.TabIndex = 17
       Me.InstallButton1.Text = "Install"
-      Me.InstallButton1.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.InstallButton1.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'InstallButton2
       '
@@ -236,7 +236,7 @@ Partial Class SettingsPage
       Me.InstallButton2.Size = New System.Drawing.Size(60, 25)
       Me.InstallButton2.TabIndex = 18
       Me.InstallButton2.Text = "Install"
-      Me.InstallButton2.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.InstallButton2.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'InstallButton3
       '
@@ -252,7 +252,7 @@ Partial Class SettingsPage
       Me.InstallButton3.Size = New System.Drawing.Size(60, 25)
       Me.InstallButton3.TabIndex = 20
       Me.InstallButton3.Text = "Install"
-      Me.InstallButton3.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.InstallButton3.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'InstallButton4
       '
@@ -268,7 +268,7 @@ Partial Class SettingsPage
       Me.InstallButton4.Size = New System.Drawing.Size(60, 25)
       Me.InstallButton4.TabIndex = 21
       Me.InstallButton4.Text = "Install"
-      Me.InstallButton4.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.InstallButton4.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'InstallButton5
       '
@@ -284,7 +284,7 @@ Partial Class SettingsPage
       Me.InstallButton5.Size = New System.Drawing.Size(60, 25)
       Me.InstallButton5.TabIndex = 22
       Me.InstallButton5.Text = "Install"
-      Me.InstallButton5.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.InstallButton5.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'InstallButton6
       '
@@ -300,7 +300,7 @@ Partial Class SettingsPage
       Me.InstallButton6.Size = New System.Drawing.Size(60, 25)
       Me.InstallButton6.TabIndex = 23
       Me.InstallButton6.Text = "Install"
-      Me.InstallButton6.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.InstallButton6.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'InstallButton7
       '
@@ -316,7 +316,7 @@ Partial Class SettingsPage
       Me.InstallButton7.Size = New System.Drawing.Size(60, 25)
       Me.InstallButton7.TabIndex = 24
       Me.InstallButton7.Text = "Install"
-      Me.InstallButton7.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.InstallButton7.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'StatusLabel1
       '
@@ -423,7 +423,7 @@ Partial Class SettingsPage
       Me.ExtraButton6.Size = New System.Drawing.Size(60, 25)
       Me.ExtraButton6.TabIndex = 39
       Me.ExtraButton6.Text = "Install"
-      Me.ExtraButton6.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.ExtraButton6.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'ExtraButton5
       '
@@ -439,7 +439,7 @@ Partial Class SettingsPage
       Me.ExtraButton5.Size = New System.Drawing.Size(60, 25)
       Me.ExtraButton5.TabIndex = 38
       Me.ExtraButton5.Text = "Install"
-      Me.ExtraButton5.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.ExtraButton5.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'ExtraButton4
       '
@@ -455,7 +455,7 @@ Partial Class SettingsPage
       Me.ExtraButton4.Size = New System.Drawing.Size(60, 25)
       Me.ExtraButton4.TabIndex = 37
       Me.ExtraButton4.Text = "Install"
-      Me.ExtraButton4.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.ExtraButton4.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'ExtraButton3
       '
@@ -471,7 +471,7 @@ Partial Class SettingsPage
       Me.ExtraButton3.Size = New System.Drawing.Size(60, 25)
       Me.ExtraButton3.TabIndex = 36
       Me.ExtraButton3.Text = "Install"
-      Me.ExtraButton3.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.ExtraButton3.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'ExtraButton2
       '
@@ -487,7 +487,7 @@ Partial Class SettingsPage
       Me.ExtraButton2.Size = New System.Drawing.Size(60, 25)
       Me.ExtraButton2.TabIndex = 35
       Me.ExtraButton2.Text = "Install"
-      Me.ExtraButton2.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.ExtraButton2.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'ExtraButton1
       '
@@ -504,7 +504,7 @@ Partial Class SettingsPage
       Me.ExtraButton1.Size = New System.Drawing.Size(60, 25)
       Me.ExtraButton1.TabIndex = 34
       Me.ExtraButton1.Text = "Install"
-      Me.ExtraButton1.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.ExtraButton1.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'ExtraButton7
       '
@@ -520,7 +520,7 @@ Partial Class SettingsPage
       Me.ExtraButton7.Size = New System.Drawing.Size(60, 25)
       Me.ExtraButton7.TabIndex = 40
       Me.ExtraButton7.Text = "Install"
-      Me.ExtraButton7.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.ExtraButton7.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'LeftButton
       '
@@ -610,7 +610,7 @@ Partial Class SettingsPage
       Me.OpenIconsCacheButton.Size = New System.Drawing.Size(168, 31)
       Me.OpenIconsCacheButton.TabIndex = 62
       Me.OpenIconsCacheButton.Text = "Open Icons Cache folder"
-      Me.OpenIconsCacheButton.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.OpenIconsCacheButton.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       AddHandler Me.OpenIconsCacheButton.Click, AddressOf Me.OpenIconsCacheButton_Click
       '
       'OpenDefaultUserIconsCacheButton
@@ -626,7 +626,7 @@ Partial Class SettingsPage
       Me.OpenDefaultUserIconsCacheButton.Size = New System.Drawing.Size(168, 31)
       Me.OpenDefaultUserIconsCacheButton.TabIndex = 63
       Me.OpenDefaultUserIconsCacheButton.Text = "Open DEFAULT USER Icons Cache folder"
-      Me.OpenDefaultUserIconsCacheButton.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.OpenDefaultUserIconsCacheButton.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'IconsListView
       '
@@ -682,7 +682,7 @@ Partial Class SettingsPage
       Me.IconsActionButton.Size = New System.Drawing.Size(157, 31)
       Me.IconsActionButton.TabIndex = 65
       Me.IconsActionButton.Text = "Warning"
-      Me.IconsActionButton.a(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
+      Me.IconsActionButton.SetLauncher(CType(Nothing, EnhanceMyVista.Interfaces.IProgramsLauncher))
       '
       'SettingsPage
       '

@@ -55,9 +55,9 @@ Partial Public Class SettingsPage
     Call Me.s()
     Call Me.InitializeItems()
 
-    Me.OpenIconsCacheButton.a(New FileLauncher(AppPaths.x, "Open Icons Cache folder"))
+    Me.OpenIconsCacheButton.SetLauncher(New FileLauncher(AppPaths.x, "Open Icons Cache folder"))
 
-    Me.OpenDefaultUserIconsCacheButton.a(New FolderLauncher(AppPaths.w, "Open DEFAULT USER Icons Cache folder"))
+    Me.OpenDefaultUserIconsCacheButton.SetLauncher(New FolderLauncher(AppPaths.w, "Open DEFAULT USER Icons Cache folder"))
 
     If (Not Directory.Exists(AppPaths.w)) Then
 
