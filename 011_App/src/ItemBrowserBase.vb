@@ -278,7 +278,7 @@ Public Class OptionCheckEdit
     Private _tweaker As IBooleanTweaker
     Private _a, _jb As Boolean
 
-    Public Sub a(ByVal tweaker As IBooleanTweaker)
+    Public Sub SetTweaker(ByVal tweaker As IBooleanTweaker)
         _tweaker = tweaker
     End Sub
 

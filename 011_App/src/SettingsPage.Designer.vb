@@ -88,7 +88,7 @@ Partial Class SettingsPage
       Me.Option1Check.Properties.LookAndFeel.UseDefaultLookAndFeel = False
       Me.Option1Check.Size = New System.Drawing.Size(173, 18)
       Me.Option1Check.TabIndex = 7
-      Me.Option1Check.a(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
+      Me.Option1Check.SetTweaker(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
       Me.Option1Check.jb(True)
       '
       'Option2Check
@@ -107,7 +107,7 @@ Partial Class SettingsPage
       Me.Option2Check.Properties.LookAndFeel.UseDefaultLookAndFeel = False
       Me.Option2Check.Size = New System.Drawing.Size(163, 18)
       Me.Option2Check.TabIndex = 9
-      Me.Option2Check.a(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
+      Me.Option2Check.SetTweaker(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
       Me.Option2Check.jb(True)
       '
       'Option3Check
@@ -126,7 +126,7 @@ Partial Class SettingsPage
       Me.Option3Check.Properties.LookAndFeel.UseDefaultLookAndFeel = False
       Me.Option3Check.Size = New System.Drawing.Size(141, 18)
       Me.Option3Check.TabIndex = 11
-      Me.Option3Check.a(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
+      Me.Option3Check.SetTweaker(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
       Me.Option3Check.jb(True)
       '
       'Option4Check
@@ -145,7 +145,7 @@ Partial Class SettingsPage
       Me.Option4Check.Properties.LookAndFeel.UseDefaultLookAndFeel = False
       Me.Option4Check.Size = New System.Drawing.Size(153, 18)
       Me.Option4Check.TabIndex = 12
-      Me.Option4Check.a(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
+      Me.Option4Check.SetTweaker(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
       Me.Option4Check.jb(True)
       '
       'Option5Check
@@ -164,7 +164,7 @@ Partial Class SettingsPage
       Me.Option5Check.Properties.LookAndFeel.UseDefaultLookAndFeel = False
       Me.Option5Check.Size = New System.Drawing.Size(163, 18)
       Me.Option5Check.TabIndex = 13
-      Me.Option5Check.a(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
+      Me.Option5Check.SetTweaker(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
       Me.Option5Check.jb(True)
       '
       'Option6Check
@@ -183,7 +183,7 @@ Partial Class SettingsPage
       Me.Option6Check.Properties.LookAndFeel.UseDefaultLookAndFeel = False
       Me.Option6Check.Size = New System.Drawing.Size(65, 18)
       Me.Option6Check.TabIndex = 14
-      Me.Option6Check.a(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
+      Me.Option6Check.SetTweaker(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
       Me.Option6Check.jb(True)
       '
       'Option7Check
@@ -202,7 +202,7 @@ Partial Class SettingsPage
       Me.Option7Check.Properties.LookAndFeel.UseDefaultLookAndFeel = False
       Me.Option7Check.Size = New System.Drawing.Size(66, 18)
       Me.Option7Check.TabIndex = 15
-      Me.Option7Check.a(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
+      Me.Option7Check.SetTweaker(CType(Nothing, EnhanceMyVista.Interfaces.IBooleanTweaker))
       Me.Option7Check.jb(True)
       '
       'InstallButton1
