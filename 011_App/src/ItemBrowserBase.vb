@@ -230,7 +230,7 @@ Public Class ColoredListView
         TextColor = color
     End Sub
 
-    Public Sub c(ByVal color As Color)
+    Public Sub SetGridLineColor(ByVal color As Color)
         GridLineColor = color
     End Sub
 

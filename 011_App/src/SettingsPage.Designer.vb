@@ -551,7 +551,7 @@ Partial Class SettingsPage
       Me.ItemsListView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.NameColumn, Me.PathColumn, Me.CategoryColumn, Me.StateColumn, Me.VersionColumn})
       Me.ItemsListView.FullRowSelect = True
       Me.ItemsListView.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
-      Me.ItemsListView.c(System.Drawing.SystemColors.Highlight)
+      Me.ItemsListView.SetGridLineColor(System.Drawing.SystemColors.Highlight)
       Me.ItemsListView.a(System.Drawing.SystemColors.HighlightText)
       Me.ItemsListView.Items.AddRange(New System.Windows.Forms.ListViewItem() {ListViewItem1, ListViewItem2, ListViewItem3, ListViewItem4, ListViewItem5, ListViewItem6, ListViewItem7})
       Me.ItemsListView.Location = New System.Drawing.Point(6, 64)
@@ -638,7 +638,7 @@ Partial Class SettingsPage
       Me.IconsListView.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.IconsCheckColumn, Me.IconsNameColumn, Me.IconsPathColumn, Me.IconsInfoColumn})
       Me.IconsListView.FullRowSelect = True
       Me.IconsListView.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
-      Me.IconsListView.c(System.Drawing.SystemColors.Highlight)
+      Me.IconsListView.SetGridLineColor(System.Drawing.SystemColors.Highlight)
       Me.IconsListView.a(System.Drawing.SystemColors.HighlightText)
       Me.IconsListView.Location = New System.Drawing.Point(6, 315)
       Me.IconsListView.Name = "IconsListView"
