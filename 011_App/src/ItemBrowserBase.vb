@@ -226,7 +226,7 @@ Public Class ColoredListView
         HighlightColor = color
     End Sub
 
-    Public Sub b(ByVal color As Color)
+    Public Sub SetTextColor(ByVal color As Color)
         TextColor = color
     End Sub
 

@@ -559,7 +559,7 @@ Partial Class SettingsPage
       Me.ItemsListView.a(25)
       Me.ItemsListView.Size = New System.Drawing.Size(852, 218)
       Me.ItemsListView.TabIndex = 59
-      Me.ItemsListView.b(System.Drawing.SystemColors.Control)
+      Me.ItemsListView.SetTextColor(System.Drawing.SystemColors.Control)
       Me.ItemsListView.UseCompatibleStateImageBehavior = False
       AddHandler Me.ItemsListView.Resize, AddressOf Me.ItemsListView_Resize
       '
@@ -644,7 +644,7 @@ Partial Class SettingsPage
       Me.IconsListView.Name = "IconsListView"
       Me.IconsListView.Size = New System.Drawing.Size(852, 175)
       Me.IconsListView.TabIndex = 64
-      Me.IconsListView.b(System.Drawing.SystemColors.Control)
+      Me.IconsListView.SetTextColor(System.Drawing.SystemColors.Control)
       Me.IconsListView.UseCompatibleStateImageBehavior = False
       AddHandler Me.IconsListView.Resize, AddressOf Me.IconsListView_Resize
       '
