@@ -222,7 +222,7 @@ Public Class ColoredListView
         SetControl(control, column, row)
     End Sub
 
-    Public Sub a(ByVal color As Color)
+    Public Sub SetHighlightColor(ByVal color As Color)
         HighlightColor = color
     End Sub
 

@@ -552,7 +552,7 @@ Partial Class SettingsPage
       Me.ItemsListView.FullRowSelect = True
       Me.ItemsListView.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
       Me.ItemsListView.SetGridLineColor(System.Drawing.SystemColors.Highlight)
-      Me.ItemsListView.a(System.Drawing.SystemColors.HighlightText)
+      Me.ItemsListView.SetHighlightColor(System.Drawing.SystemColors.HighlightText)
       Me.ItemsListView.Items.AddRange(New System.Windows.Forms.ListViewItem() {ListViewItem1, ListViewItem2, ListViewItem3, ListViewItem4, ListViewItem5, ListViewItem6, ListViewItem7})
       Me.ItemsListView.Location = New System.Drawing.Point(6, 64)
       Me.ItemsListView.Name = "ItemsListView"
@@ -639,7 +639,7 @@ Partial Class SettingsPage
       Me.IconsListView.FullRowSelect = True
       Me.IconsListView.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
       Me.IconsListView.SetGridLineColor(System.Drawing.SystemColors.Highlight)
-      Me.IconsListView.a(System.Drawing.SystemColors.HighlightText)
+      Me.IconsListView.SetHighlightColor(System.Drawing.SystemColors.HighlightText)
       Me.IconsListView.Location = New System.Drawing.Point(6, 315)
       Me.IconsListView.Name = "IconsListView"
       Me.IconsListView.Size = New System.Drawing.Size(852, 175)
