@@ -234,7 +234,7 @@ Public Class ColoredListView
         GridLineColor = color
     End Sub
 
-    Public Sub a(ByVal rows As Integer)
+    Public Sub SetRowCount(ByVal rows As Integer)
         RowCount = rows
     End Sub
 End Class

@@ -556,7 +556,7 @@ Partial Class SettingsPage
       Me.ItemsListView.Items.AddRange(New System.Windows.Forms.ListViewItem() {ListViewItem1, ListViewItem2, ListViewItem3, ListViewItem4, ListViewItem5, ListViewItem6, ListViewItem7})
       Me.ItemsListView.Location = New System.Drawing.Point(6, 64)
       Me.ItemsListView.Name = "ItemsListView"
-      Me.ItemsListView.a(25)
+      Me.ItemsListView.SetRowCount(25)
       Me.ItemsListView.Size = New System.Drawing.Size(852, 218)
       Me.ItemsListView.TabIndex = 59
       Me.ItemsListView.SetTextColor(System.Drawing.SystemColors.Control)
