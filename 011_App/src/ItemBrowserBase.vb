@@ -23,7 +23,7 @@ Public MustInherit Class ItemBrowserBase(Of TItem)
         End Get
     End Property
 
-    Public Sub c(ByVal title As String)
+    Public Sub SetTitle(ByVal title As String)
         Me.Title = title
     End Sub
 

@@ -687,7 +687,7 @@ Partial Class SettingsPage
       'SettingsPage
       '
       Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-      Me.c("")
+      Me.SetTitle("")
       Me.Controls.Add(Me.IconsActionButton)
       Me.Controls.Add(Me.IconsListView)
       Me.Controls.Add(Me.OpenDefaultUserIconsCacheButton)
