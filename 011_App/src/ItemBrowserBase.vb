@@ -142,7 +142,7 @@ End Class
 Public Class ItemNode(Of T)
     Private ReadOnly _check As CheckEdit
 
-    Public ReadOnly j As Label
+    Public ReadOnly TextLabel As Label
     Public ReadOnly sl, sk As LauncherButton
     Public ReadOnly StartButton As New LauncherButton()
     Public ReadOnly Loader As ItemLoader(Of T)
@@ -153,7 +153,7 @@ Public Class ItemNode(Of T)
     Public Sub New(ByVal check As CheckEdit, ByVal firstButton As LauncherButton, ByVal label As Label, ByVal loader As ItemLoader(Of T), ByVal secondButton As LauncherButton)
         _check = check
         sl = firstButton
-        j = label
+        TextLabel = label
         Me.Loader = loader
         sk = secondButton
         label.Text = loader.Text

@@ -79,7 +79,7 @@ Partial Public Class SettingsPage
     For Each node As ItemNode(Of SetupItem) In Me.itemNodes
 
       Me.ItemsListView.a(node.GetCheck(), 0, index)
-      Me.ItemsListView.a(node.j, 1, index)
+      Me.ItemsListView.a(node.TextLabel, 1, index)
       Me.ItemsListView.a(node.sl, 2, index)
       Me.ItemsListView.a(node.sk, 3, index)
       Me.ItemsListView.a(node.sm, 4, index)
