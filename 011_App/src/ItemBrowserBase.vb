@@ -143,7 +143,7 @@ Public Class ItemNode(Of T)
     Private ReadOnly _check As CheckEdit
 
     Public ReadOnly TextLabel As Label
-    Public ReadOnly sl, sk As LauncherButton
+    Public ReadOnly FirstButton, SecondButton As LauncherButton
     Public ReadOnly StartButton As New LauncherButton()
     Public ReadOnly Loader As ItemLoader(Of T)
     Public Property AssociatedTask As Object
@@ -152,10 +152,10 @@ Public Class ItemNode(Of T)
 
     Public Sub New(ByVal check As CheckEdit, ByVal firstButton As LauncherButton, ByVal label As Label, ByVal loader As ItemLoader(Of T), ByVal secondButton As LauncherButton)
         _check = check
-        sl = firstButton
+        Me.FirstButton = firstButton
         TextLabel = label
         Me.Loader = loader
-        sk = secondButton
+        Me.SecondButton = secondButton
         label.Text = loader.Text
     End Sub
 

@@ -80,8 +80,8 @@ Partial Public Class SettingsPage
 
       Me.ItemsListView.a(node.GetCheck(), 0, index)
       Me.ItemsListView.a(node.TextLabel, 1, index)
-      Me.ItemsListView.a(node.sl, 2, index)
-      Me.ItemsListView.a(node.sk, 3, index)
+      Me.ItemsListView.a(node.FirstButton, 2, index)
+      Me.ItemsListView.a(node.SecondButton, 3, index)
       Me.ItemsListView.a(node.sm, 4, index)
 
       index += 1
