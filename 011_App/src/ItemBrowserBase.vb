@@ -218,10 +218,6 @@ Public Class ColoredListView
         PlaceControls()
     End Sub
 
-    Public Sub a(ByVal control As Control, ByVal column As Integer, ByVal row As Integer)
-        SetControl(control, column, row)
-    End Sub
-
     Public Sub SetHighlightColor(ByVal color As Color)
         HighlightColor = color
     End Sub

@@ -78,11 +78,11 @@ Partial Public Class SettingsPage
 
     For Each node As ItemNode(Of SetupItem) In Me.itemNodes
 
-      Me.ItemsListView.a(node.GetCheck(), 0, index)
-      Me.ItemsListView.a(node.TextLabel, 1, index)
-      Me.ItemsListView.a(node.FirstButton, 2, index)
-      Me.ItemsListView.a(node.SecondButton, 3, index)
-      Me.ItemsListView.a(node.sm, 4, index)
+      Me.ItemsListView.SetControl(node.GetCheck(), 0, index)
+      Me.ItemsListView.SetControl(node.TextLabel, 1, index)
+      Me.ItemsListView.SetControl(node.FirstButton, 2, index)
+      Me.ItemsListView.SetControl(node.SecondButton, 3, index)
+      Me.ItemsListView.SetControl(node.sm, 4, index)
 
       index += 1
 
