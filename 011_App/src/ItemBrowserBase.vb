@@ -163,12 +163,6 @@ Public Class ItemNode(Of T)
         Return _check
     End Function
 
-    Public ReadOnly Property sm As LauncherButton
-        Get
-            Return StartButton
-        End Get
-    End Property
-
     Public Sub Load()
         FilesList = Loader.Load()
         RaiseEvent Selected(Me, Nothing)

@@ -82,7 +82,7 @@ Partial Public Class SettingsPage
       Me.ItemsListView.SetControl(node.TextLabel, 1, index)
       Me.ItemsListView.SetControl(node.FirstButton, 2, index)
       Me.ItemsListView.SetControl(node.SecondButton, 3, index)
-      Me.ItemsListView.SetControl(node.sm, 4, index)
+      Me.ItemsListView.SetControl(node.StartButton, 4, index)
 
       index += 1
 
