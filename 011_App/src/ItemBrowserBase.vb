@@ -66,10 +66,6 @@ Public MustInherit Class ItemBrowserBase(Of TItem)
         AddHandler GetFileList().ItemChecked, Sub() GetSecondaryButton().Enabled = GetFileList().CheckedItems.Count > 0
     End Sub
 
-    Protected Sub s()
-        AddReportButtons()
-    End Sub
-
     Private Sub LoadChecked()
         For Each node As ItemNode(Of TItem) In GetItemList()
             If node.GetCheck().Checked Then node.Load()

@@ -52,7 +52,7 @@ Partial Public Class SettingsPage
                New ItemNode(Of SetupItem)(Me.Option6Check, Me.InstallButton6, Me.StatusLabel6, New SixthStepHandler(), Me.ExtraButton6), _
                New ItemNode(Of SetupItem)(Me.Option7Check, Me.InstallButton7, Me.StatusLabel7, New SeventhStepHandler(), Me.ExtraButton7) })
 
-    Call Me.s()
+    Call Me.AddReportButtons()
     Call Me.InitializeItems()
 
     Me.OpenIconsCacheButton.SetLauncher(New FileLauncher(AppPaths.x, "Open Icons Cache folder"))
