@@ -106,10 +106,6 @@ Public MustInherit Class ItemBrowserBase(Of TItem)
             If node.FilesList IsNot Nothing Then node.Load()
         Next
     End Sub
-
-    Protected Sub t()
-        DownloadsClear()
-    End Sub
 End Class
 
 ''' <summary>Where a row of ItemBrowserBase takes its items from.</summary>

@@ -162,7 +162,7 @@ Partial Public Class SettingsPage
 
   Protected Overrides Sub ReloadData()
 
-    Call Me.t()
+    Call Me.DownloadsClear()
 
   End Sub
 
