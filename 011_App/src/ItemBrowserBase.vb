@@ -16,13 +16,6 @@ Public MustInherit Class ItemBrowserBase(Of TItem)
     ''' <summary>The page's title, which the designers set apart from the label's text.</summary>
     Public Property Title As String
 
-    ''' <summary>SettingsPage's designer names the title label and the title's setter so.</summary>
-    Protected ReadOnly Property cx As Label
-        Get
-            Return TitleLabel
-        End Get
-    End Property
-
     Public Sub SetTitle(ByVal title As String)
         Me.Title = title
     End Sub

@@ -68,9 +68,9 @@ Partial Class SettingsPage
       '
       'cx
       '
-      Me.cx.Location = New System.Drawing.Point(0, 0)
-      Me.cx.Size = New System.Drawing.Size(863, 18)
-      Me.cx.Text = "Color to use"
+      Me.TitleLabel.Location = New System.Drawing.Point(0, 0)
+      Me.TitleLabel.Size = New System.Drawing.Size(863, 18)
+      Me.TitleLabel.Text = "Color to use"
       '
       'Option1Check
       '
@@ -756,7 +756,7 @@ Partial Class SettingsPage
       Me.Controls.SetChildIndex(Me.RightButton, 0)
       Me.Controls.SetChildIndex(Me.StatusLabel7, 0)
       Me.Controls.SetChildIndex(Me.LeftButton, 0)
-      Me.Controls.SetChildIndex(Me.cx, 0)
+      Me.Controls.SetChildIndex(Me.TitleLabel, 0)
       Me.Controls.SetChildIndex(Me.ItemsListView, 0)
       Me.Controls.SetChildIndex(Me.IconsLabel, 0)
       Me.Controls.SetChildIndex(Me.OpenIconsCacheButton, 0)
