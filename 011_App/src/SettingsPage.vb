@@ -69,7 +69,7 @@ Partial Public Class SettingsPage
 
   Private Sub InitializeItems()
 
-    ItemsListView.BackColor = AppPaths.i
+    ItemsListView.BackColor = AppPaths.BackgroundColor
     ItemsListView.ForeColor = AppPaths.l
 
     AddHandler Me.IconsListView.ItemCheck, AddressOf Me.IconsListView_ItemCheck
