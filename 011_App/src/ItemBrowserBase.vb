@@ -306,7 +306,6 @@ End Class
 Public Class AppPaths
     Public Shared ReadOnly BackgroundColor As Color = Paths.PanelBackColor
     Public Shared ReadOnly ControlLabelsColor As Color = Color.Navy
-    Public Shared ReadOnly l As Color = ControlLabelsColor
     ''' <summary>The user's local application data, where the icon cache is kept.</summary>
     Public Shared ReadOnly x As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
     ''' <summary>

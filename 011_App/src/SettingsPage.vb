@@ -70,7 +70,7 @@ Partial Public Class SettingsPage
   Private Sub InitializeItems()
 
     ItemsListView.BackColor = AppPaths.BackgroundColor
-    ItemsListView.ForeColor = AppPaths.l
+    ItemsListView.ForeColor = AppPaths.ControlLabelsColor
 
     AddHandler Me.IconsListView.ItemCheck, AddressOf Me.IconsListView_ItemCheck
 
