@@ -307,7 +307,7 @@ Public Class AppPaths
     Public Shared ReadOnly BackgroundColor As Color = Paths.PanelBackColor
     Public Shared ReadOnly ControlLabelsColor As Color = Color.Navy
     ''' <summary>The user's local application data, where the icon cache is kept.</summary>
-    Public Shared ReadOnly x As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+    Public Shared ReadOnly IconCacheFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
     ''' <summary>
     ''' The icon cache of the default user: no API names that profile's folder, so the folder of
     ''' application data shared by all users stands for it.

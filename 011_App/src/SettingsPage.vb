@@ -55,7 +55,7 @@ Partial Public Class SettingsPage
     Call Me.AddReportButtons()
     Call Me.InitializeItems()
 
-    Me.OpenIconsCacheButton.SetLauncher(New FileLauncher(AppPaths.x, "Open Icons Cache folder"))
+    Me.OpenIconsCacheButton.SetLauncher(New FileLauncher(AppPaths.IconCacheFolder, "Open Icons Cache folder"))
 
     Me.OpenDefaultUserIconsCacheButton.SetLauncher(New FolderLauncher(AppPaths.w, "Open DEFAULT USER Icons Cache folder"))
 
