@@ -312,7 +312,7 @@ Public Class AppPaths
     ''' The icon cache of the default user: no API names that profile's folder, so the folder of
     ''' application data shared by all users stands for it.
     ''' </summary>
-    Public Shared ReadOnly w As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
+    Public Shared ReadOnly DefaultUserIconCacheFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
 End Class
 
 ''' <summary>Writes a line to the program's log.</summary>

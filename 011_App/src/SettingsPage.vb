@@ -57,11 +57,11 @@ Partial Public Class SettingsPage
 
     Me.OpenIconsCacheButton.SetLauncher(New FileLauncher(AppPaths.IconCacheFolder, "Open Icons Cache folder"))
 
-    Me.OpenDefaultUserIconsCacheButton.SetLauncher(New FolderLauncher(AppPaths.w, "Open DEFAULT USER Icons Cache folder"))
+    Me.OpenDefaultUserIconsCacheButton.SetLauncher(New FolderLauncher(AppPaths.DefaultUserIconCacheFolder, "Open DEFAULT USER Icons Cache folder"))
 
-    If (Not Directory.Exists(AppPaths.w)) Then
+    If (Not Directory.Exists(AppPaths.DefaultUserIconCacheFolder)) Then
 
-      Call Directory.CreateDirectory(AppPaths.w)
+      Call Directory.CreateDirectory(AppPaths.DefaultUserIconCacheFolder)
 
     End If
 
