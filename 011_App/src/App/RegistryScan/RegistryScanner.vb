@@ -17,7 +17,7 @@ Friend Class RegistryScanner
         Catch oException As Exception
             ' Any other failure counts as a missing class ID, so an unreadable key is reported
             ' rather than skipped.
-            ErrorLogger.__nb604409004ca68b1d8e29e49(oException)
+            ErrorLogger.LogScanError(oException)
             'errore
 
             Return False
@@ -43,7 +43,7 @@ Friend Class RegistryScanner
                 Catch oException As FatalException
                     Throw
                 Catch ex As Exception
-                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                    ErrorLogger.LogScanError(ex)
                 End Try
                 ' Uwo turns True once any non-empty string value is seen anywhere under the entry;
                 ' ScanClassesRoot clears it first and reports the entry if it stays False.
@@ -57,7 +57,7 @@ Friend Class RegistryScanner
         Catch oException As FatalException
             Throw
         Catch ex As Exception
-            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+            ErrorLogger.LogScanError(ex)
         End Try
 
     End Sub
@@ -74,7 +74,7 @@ Friend Class RegistryScanner
         Catch oException As FatalException
             Throw
         Catch ex As Exception
-            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+            ErrorLogger.LogScanError(ex)
         End Try
 
     End Sub
@@ -100,7 +100,7 @@ Friend Class RegistryScanner
         Catch oException As FatalException
             Throw
         Catch ex As Exception
-            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+            ErrorLogger.LogScanError(ex)
         End Try
 
     End Sub
@@ -119,7 +119,7 @@ Friend Class RegistryScanner
             Try
                 defaultValue = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath).GetValue(ScanStrings.ajm(), ScanStrings.ajm())
             Catch ex As Exception
-                ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                ErrorLogger.LogScanError(ex)
             End Try
             Try
                 ' Each suffix test is independent rather than ElseIf, so a path matching several
@@ -196,7 +196,7 @@ Friend Class RegistryScanner
             Catch oException As FatalException
                 Throw
             Catch ex As Exception
-                ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                ErrorLogger.LogScanError(ex)
             End Try
             UwU = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath)
             For Each valueName As String In UwU.GetValueNames()
@@ -207,7 +207,7 @@ Friend Class RegistryScanner
                 Catch oException As FatalException
                     Throw
                 Catch ex As Exception
-                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                    ErrorLogger.LogScanError(ex)
                 End Try
                 ' Same rule for Uwb: one non-empty string value anywhere in the class subtree
                 ' keeps the entry out of the final report in ScanClassesRoot.
@@ -221,7 +221,7 @@ Friend Class RegistryScanner
         Catch oException As FatalException
             Throw
         Catch ex As Exception
-            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+            ErrorLogger.LogScanError(ex)
         End Try
 
     End Sub
@@ -238,7 +238,7 @@ Friend Class RegistryScanner
         Catch oException As FatalException
             Throw
         Catch ex As Exception
-            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+            ErrorLogger.LogScanError(ex)
         End Try
 
     End Sub
@@ -311,14 +311,14 @@ Friend Class RegistryScanner
                 Catch oException As FatalException
                     Throw
                 Catch ex As Exception
-                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                    ErrorLogger.LogScanError(ex)
                 End Try
             Next
 
         Catch oException As FatalException
             Throw
         Catch ex As Exception
-            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+            ErrorLogger.LogScanError(ex)
         End Try
 
 
@@ -350,14 +350,14 @@ Friend Class RegistryScanner
                 Catch oException As FatalException
                     Throw
                 Catch ex As Exception
-                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                    ErrorLogger.LogScanError(ex)
                 End Try
             Next
 
         Catch oException As FatalException
             Throw
         Catch ex As Exception
-            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+            ErrorLogger.LogScanError(ex)
         End Try
 
     End Sub
@@ -403,7 +403,7 @@ Friend Class RegistryScanner
                                 Catch oException As FatalException
                                     Throw
                                 Catch ex As Exception
-                                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                                    ErrorLogger.LogScanError(ex)
                                 End Try
                             Next
                         End If
@@ -411,7 +411,7 @@ Friend Class RegistryScanner
                 Catch oException As FatalException
                     Throw
                 Catch ex As Exception
-                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                    ErrorLogger.LogScanError(ex)
                 End Try
                 Try
                     subKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auq() & ig & ScanStrings.auv())
@@ -432,7 +432,7 @@ Friend Class RegistryScanner
                                 Catch oException As FatalException
                                     Throw
                                 Catch ex As Exception
-                                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                                    ErrorLogger.LogScanError(ex)
                                 End Try
                             Next
                         End If
@@ -440,7 +440,7 @@ Friend Class RegistryScanner
                 Catch oException As FatalException
                     Throw
                 Catch ex As Exception
-                    ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+                    ErrorLogger.LogScanError(ex)
                 End Try
                 ' The entry itself is reported only when neither subkey had values to inspect.
                 If Not hasFirstKey AndAlso Not hasSecondKey Then
@@ -450,7 +450,7 @@ Friend Class RegistryScanner
         Catch oException As FatalException
             Throw
         Catch ex As Exception
-            ErrorLogger.__nb604409004ca68b1d8e29e49(ex)
+            ErrorLogger.LogScanError(ex)
         End Try
 
     End Sub

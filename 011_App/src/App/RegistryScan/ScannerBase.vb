@@ -143,7 +143,7 @@ End Namespace
 
 Partial Public Class ErrorLogger
     ''' <summary>Logs an error of the registry scan.</summary>
-    Public Shared Sub __nb604409004ca68b1d8e29e49(ByVal ex As Exception)
+    Public Shared Sub LogScanError(ByVal ex As Exception)
         Log(ex)
     End Sub
 End Class
