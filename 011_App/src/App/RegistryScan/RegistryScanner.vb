@@ -49,7 +49,7 @@ Friend Class RegistryScanner
                 ' ScanClassesRoot clears it first and reports the entry if it stays False.
                 If ih <> ScanStrings.ajm() Then
                     Uwo = True
-                    If KeyValueFilter.ls(ih) Then
+                    If KeyValueFilter.IsInvalidValue(ih) Then
                         xy(ScanStrings.ajl(), keyPath, valueName, ih, ScanStrings.awk)
                     End If
                 End If
@@ -213,7 +213,7 @@ Friend Class RegistryScanner
                 ' keeps the entry out of the final report in ScanClassesRoot.
                 If ih <> ScanStrings.ajm() Then
                     Uwb = True
-                    If KeyValueFilter.ls(ih) Then
+                    If KeyValueFilter.IsInvalidValue(ih) Then
                         xy(ScanStrings.ajl(), keyPath, valueName, ih, ScanStrings.ebj)
                     End If
                 End If

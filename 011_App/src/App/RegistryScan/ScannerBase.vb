@@ -133,10 +133,6 @@ Public Class KeyValueFilter
         Dim path As String = Environment.ExpandEnvironmentVariables(value).Trim(""""c)
         Return IO.Path.IsPathRooted(path) AndAlso Not IO.File.Exists(path) AndAlso Not IO.Directory.Exists(path)
     End Function
-
-    Public Shared Function ls(ByVal value As String) As Boolean
-        Return IsInvalidValue(value)
-    End Function
 End Class
 
 End Namespace
