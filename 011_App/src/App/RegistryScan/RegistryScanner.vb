@@ -29,7 +29,7 @@ Friend Class RegistryScanner
         ' Refresh repaints the label at once, so the current path shows before the lookups start.
         xn.Text = ScanStrings.avm() & keyPath
         xn.Refresh()
-        xZ()
+        UpdateData()
 
         Try
             UwU = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath)
@@ -69,7 +69,7 @@ Friend Class RegistryScanner
             For Each subKeyName As String In key.GetSubKeyNames()
                 CheckKeyValues(keyPath & ScanStrings.ajd & subKeyName)
                 CheckSubKeyValues(keyPath & ScanStrings.ajd & subKeyName)
-                xZ()
+                UpdateData()
             Next
         Catch oException As FatalException
             Throw
@@ -95,7 +95,7 @@ Friend Class RegistryScanner
                 If Not Uwa Then Exit For
                 CheckUserKeyEmpty(keyPath & ScanStrings.ajd & subKeyName)
                 CheckUserSubKeys(keyPath & ScanStrings.ajd & subKeyName)
-                xZ()
+                UpdateData()
             Next
         Catch oException As FatalException
             Throw
@@ -109,7 +109,7 @@ Friend Class RegistryScanner
 
         xn.Text = ScanStrings.avm() & keyPath
         xn.Refresh()
-        xZ()
+        UpdateData()
         Try
             ' ajm() serves as both the value name and the fallback, so a missing default value
             ' compares equal to it and counts as empty.
@@ -233,7 +233,7 @@ Friend Class RegistryScanner
             For Each subKeyName As String In key.GetSubKeyNames()
                 CheckClassKey(keyPath & ScanStrings.ajd() & subKeyName)
                 CheckClassSubKeys(keyPath & ScanStrings.ajd & subKeyName)
-                xZ()
+                UpdateData()
             Next
         Catch oException As FatalException
             Throw
@@ -258,7 +258,7 @@ Friend Class RegistryScanner
 
         xn.Text = ScanStrings.auw
         xn.Refresh()
-        xZ()
+        UpdateData()
 
         Try
 
@@ -269,7 +269,7 @@ Friend Class RegistryScanner
                     If ig.ToLower() <> ScanStrings.aux() AndAlso ig.ToLower() <> ScanStrings.auy() AndAlso ig.ToLower() <> ScanStrings.auz() AndAlso ig.ToLower() <> ScanStrings.ava() AndAlso ig.ToLower() <> ScanStrings.avb() AndAlso ig.ToLower() <> ScanStrings.avc() AndAlso ig.ToLower() <> ScanStrings.avd() AndAlso ig.ToLower() <> ScanStrings.ave() Then
                         xn.Text = ScanStrings.avf & ig
                         xn.Refresh()
-                        xZ()
+                        UpdateData()
                         If xD(Microsoft.Win32.Registry.ClassesRoot, ig) Then
                             xy(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avg())
                         ElseIf ig.StartsWith(ScanStrings.aqu()) Then
@@ -324,7 +324,7 @@ Friend Class RegistryScanner
 
         xn.Text = ScanStrings.avj
         xn.Refresh()
-        xZ()
+        UpdateData()
 
         'currentuser tree
         Try
@@ -334,7 +334,7 @@ Friend Class RegistryScanner
                 Try
                     xn.Text = ScanStrings.avk() & ig
                     xn.Refresh()
-                    xZ()
+                    UpdateData()
 
                     If xD(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq & ig) Then
                         xy(ScanStrings.ajn(), ScanStrings.auq() & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl)
@@ -366,7 +366,7 @@ Friend Class RegistryScanner
 
         xn.Text = ScanStrings.aun()
         xn.Refresh()
-        xZ()
+        UpdateData()
 
         Try
             UwU = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auo())
@@ -376,7 +376,7 @@ Friend Class RegistryScanner
                 Dim hasSecondKey As Boolean = False
                 xn.Text = ScanStrings.aup() & ig
                 xn.Refresh()
-                xZ()
+                UpdateData()
                 Try
                     ' hasFirstKey stays False when the subkey is absent or when KeyHasNoValues returns True
                     ' for it. In both cases its values are not read.

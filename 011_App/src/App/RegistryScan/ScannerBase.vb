@@ -93,10 +93,6 @@ Public MustInherit Class ScannerBase
         If _stop Then Throw New FatalException()
     End Sub
 
-    Protected Sub xZ()
-        UpdateData()
-    End Sub
-
     Protected Sub RaiseVulnerability(ByVal category As String, ByVal keyPath As String, ByVal valueName As String,
                                      ByVal value As String, ByVal text As String, ByVal group As String)
         Dim finding As New List(Of String) From {keyPath, category, keyPath, valueName, value, text, group}
