@@ -50,7 +50,7 @@ Friend Class RegistryScanner
                 If ih <> ScanStrings.ajm() Then
                     Uwo = True
                     If KeyValueFilter.IsInvalidValue(ih) Then
-                        xy(ScanStrings.ajl(), keyPath, valueName, ih, ScanStrings.awk)
+                        RaiseVulnerability(ScanStrings.ajl(), keyPath, valueName, ih, ScanStrings.awk)
                     End If
                 End If
             Next
@@ -126,48 +126,48 @@ Friend Class RegistryScanner
                 ' suffixes gets one report per match. The path is lowercased, so the suffixes must
                 ' be lowercase to match at all.
                 If keyPath.ToLower().EndsWith(ScanStrings.avn()) AndAlso defaultValue = ScanStrings.ajm() Then
-                    xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avo())
+                    RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avo())
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.avp()) AndAlso defaultValue = ScanStrings.ajm() Then
-                    xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avq)
+                    RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avq)
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.avr()) Then
                     If defaultValue = ScanStrings.ajm() Then
-                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avs())
+                        RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avs())
                     ElseIf defaultValue.StartsWith(ScanStrings.avt()) AndAlso defaultValue.EndsWith(ScanStrings.avu()) Then
                         If Not ClassIdExists(defaultValue) Then
-                            xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avv)
+                            RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avv)
                         End If
                     End If
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.avw()) Then
                     If defaultValue = ScanStrings.ajm() Then
-                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avx())
+                        RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avx())
                     Else
                         ' Here the whole default value is used as a ClassesRoot path.
                         If Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(defaultValue) Is Nothing Then
-                            xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), defaultValue, ScanStrings.avy())
+                            RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), defaultValue, ScanStrings.avy())
                         End If
                     End If
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.avz()) Then
                     If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
-                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awa())
+                        RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awa())
                     End If
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.awb()) Then
                     If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
-                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awc())
+                        RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awc())
                     End If
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.awd()) Then
                     If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
-                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awe())
+                        RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awe())
                     End If
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.awf()) Then
                     If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
-                        xy(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awg())
+                        RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awg())
                     End If
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.awh()) Then
@@ -177,16 +177,16 @@ Friend Class RegistryScanner
                     For Each subKeyName As String In Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath).GetSubKeyNames()
                         If subKeyName.StartsWith(ScanStrings.avt) AndAlso subKeyName.EndsWith(ScanStrings.avu()) Then
                             If Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ScanStrings.aqe() & subKeyName) Is Nothing Then
-                                xy(ScanStrings.ajl(), keyPath & ScanStrings.ajd() & subKeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awi)
+                                RaiseVulnerability(ScanStrings.ajl(), keyPath & ScanStrings.ajd() & subKeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awi)
                             End If
                         Else
                             defaultValue = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath & ScanStrings.ajd() & subKeyName).GetValue(ScanStrings.ajm(), ScanStrings.ajm())
                             If defaultValue = ScanStrings.ajm() Then
-                                xy(ScanStrings.ajl(), keyPath & ScanStrings.ajd() & subKeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awi)
+                                RaiseVulnerability(ScanStrings.ajl(), keyPath & ScanStrings.ajd() & subKeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awi)
                             Else
                                 If defaultValue.StartsWith(ScanStrings.avt) AndAlso defaultValue.EndsWith(ScanStrings.avu()) Then
                                     If Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ScanStrings.aqe() & defaultValue) Is Nothing Then
-                                        xy(ScanStrings.ajl(), keyPath & ScanStrings.ajd() & subKeyName, ScanStrings.ajm(), defaultValue, ScanStrings.awj)
+                                        RaiseVulnerability(ScanStrings.ajl(), keyPath & ScanStrings.ajd() & subKeyName, ScanStrings.ajm(), defaultValue, ScanStrings.awj)
                                     End If
                                 End If
                             End If
@@ -214,7 +214,7 @@ Friend Class RegistryScanner
                 If ih <> ScanStrings.ajm() Then
                     Uwb = True
                     If KeyValueFilter.IsInvalidValue(ih) Then
-                        xy(ScanStrings.ajl(), keyPath, valueName, ih, ScanStrings.ebj)
+                        RaiseVulnerability(ScanStrings.ajl(), keyPath, valueName, ih, ScanStrings.ebj)
                     End If
                 End If
             Next
@@ -271,7 +271,7 @@ Friend Class RegistryScanner
                         xn.Refresh()
                         UpdateData()
                         If xD(Microsoft.Win32.Registry.ClassesRoot, ig) Then
-                            xy(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avg())
+                            RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avg())
                         ElseIf ig.StartsWith(ScanStrings.aqu()) Then
                             ' UwU is a shared field that CheckKeyValues and CheckClassKey
                             ' reassign, so it must be read here before those calls.
@@ -283,14 +283,14 @@ Friend Class RegistryScanner
                             If UwU.GetValue(ScanStrings.ajm(), ScanStrings.ajm()) <> ScanStrings.ajm() Then
 
                                 If (Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(UwU.GetValue(ScanStrings.ajm(), ScanStrings.ajm()))) Is Nothing Then
-                                    xy(ScanStrings.ajl(), ig, ScanStrings.ajm(), UwU.GetValue(ScanStrings.ajm(), ScanStrings.ajm()), ScanStrings.aut)
+                                    RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), UwU.GetValue(ScanStrings.ajm(), ScanStrings.ajm()), ScanStrings.aut)
                                 End If
                             Else
                                 Uwo = False
                                 CheckKeyValues(ig)
                                 CheckSubKeyValues(ig)
                                 If Not Uwo Then
-                                    xy(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avh())
+                                    RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avh())
                                 End If
 
                             End If
@@ -302,7 +302,7 @@ Friend Class RegistryScanner
                             CheckClassKey(ig)
                             CheckClassSubKeys(ig)
                             If Not Uwb Then
-                                xy(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avi())
+                                RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avi())
                             End If
                         End If
                     End If
@@ -337,11 +337,11 @@ Friend Class RegistryScanner
                     UpdateData()
 
                     If xD(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq & ig) Then
-                        xy(ScanStrings.ajn(), ScanStrings.auq() & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl)
+                        RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl)
                     ElseIf KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig) Then
                         CheckUserSubKeys(ScanStrings.auq() & ig)
                         If Uwa Then
-                            xy(ScanStrings.ajn(), ScanStrings.auq & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl())
+                            RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl())
                         End If
                         ' Reset for the next entry, because CheckUserSubKeys visits nothing while
                         ' Uwa is False.
@@ -395,9 +395,9 @@ Friend Class RegistryScanner
                                         ' the inner handler skips just that value.
                                         Dim valueData As String = subKey.GetValue(valueName, ScanStrings.ajm())
                                         If valueData = ScanStrings.ajm() Then
-                                            xy(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.aur(), valueName, ScanStrings.ajm(), ScanStrings.aut)
+                                            RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.aur(), valueName, ScanStrings.ajm(), ScanStrings.aut)
                                         ElseIf (Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ScanStrings.auu() & valueData)) Is Nothing Then
-                                            xy(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.aur(), valueName, valueData, ScanStrings.aut)
+                                            RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.aur(), valueName, valueData, ScanStrings.aut)
                                         End If
                                     End If
                                 Catch oException As FatalException
@@ -427,7 +427,7 @@ Friend Class RegistryScanner
                                     ' Here the value name, not its data, is the ClassesRoot path
                                     ' being checked.
                                     If Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(valueName) Is Nothing Then
-                                        xy(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.auv(), valueName, ScanStrings.ajm(), ScanStrings.aut)
+                                        RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.auv(), valueName, ScanStrings.ajm(), ScanStrings.aut)
                                     End If
                                 Catch oException As FatalException
                                     Throw
@@ -444,7 +444,7 @@ Friend Class RegistryScanner
                 End Try
                 ' The entry itself is reported only when neither subkey had values to inspect.
                 If Not hasFirstKey AndAlso Not hasSecondKey Then
-                    xy(ScanStrings.ajn(), ScanStrings.auq() & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.aut)
+                    RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.aut)
                 End If
             Next
         Catch oException As FatalException

@@ -102,7 +102,7 @@ Public MustInherit Class ScannerBase
         _list.Items.Add(New ListViewItem(New String() {keyPath, valueName, value, text}) With {.Tag = finding})
     End Sub
 
-    Protected Sub xy(ByVal category As String, ByVal keyPath As String, ByVal valueName As String, ByVal value As String, ByVal text As String)
+    Protected Sub RaiseVulnerability(ByVal category As String, ByVal keyPath As String, ByVal valueName As String, ByVal value As String, ByVal text As String)
         RaiseVulnerability(category, keyPath, valueName, value, text, String.Empty)
     End Sub
 
