@@ -151,22 +151,22 @@ Friend Class RegistryScanner
                     End If
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.avz()) Then
-                    If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
+                    If KeyIsEmpty(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
                         RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awa())
                     End If
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.awb()) Then
-                    If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
+                    If KeyIsEmpty(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
                         RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awc())
                     End If
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.awd()) Then
-                    If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
+                    If KeyIsEmpty(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
                         RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awe())
                     End If
                 End If
                 If keyPath.ToLower().EndsWith(ScanStrings.awf()) Then
-                    If xD(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
+                    If KeyIsEmpty(Microsoft.Win32.Registry.ClassesRoot, keyPath) Then
                         RaiseVulnerability(ScanStrings.ajl(), keyPath, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.awg())
                     End If
                 End If
@@ -270,7 +270,7 @@ Friend Class RegistryScanner
                         xn.Text = ScanStrings.avf & ig
                         xn.Refresh()
                         UpdateData()
-                        If xD(Microsoft.Win32.Registry.ClassesRoot, ig) Then
+                        If KeyIsEmpty(Microsoft.Win32.Registry.ClassesRoot, ig) Then
                             RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avg())
                         ElseIf ig.StartsWith(ScanStrings.aqu()) Then
                             ' UwU is a shared field that CheckKeyValues and CheckClassKey
@@ -336,7 +336,7 @@ Friend Class RegistryScanner
                     xn.Refresh()
                     UpdateData()
 
-                    If xD(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq & ig) Then
+                    If KeyIsEmpty(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq & ig) Then
                         RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl)
                     ElseIf KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig) Then
                         CheckUserSubKeys(ScanStrings.auq() & ig)

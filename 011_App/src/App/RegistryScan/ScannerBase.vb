@@ -112,7 +112,7 @@ Public MustInherit Class ScannerBase
     End Function
 
     ''' <summary>The key holds neither a value nor a subkey (a missing key throws).</summary>
-    Protected Function xD(ByVal root As RegistryKey, ByVal keyPath As String) As Boolean
+    Protected Function KeyIsEmpty(ByVal root As RegistryKey, ByVal keyPath As String) As Boolean
         Dim key As RegistryKey = root.OpenSubKey(keyPath)
         Return key.ValueCount = 0 AndAlso key.SubKeyCount = 0
     End Function
