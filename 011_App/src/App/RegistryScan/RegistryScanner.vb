@@ -27,8 +27,8 @@ Friend Class RegistryScanner
 
     Private Sub CheckKeyValues(ByVal keyPath As String)
         ' Refresh repaints the label at once, so the current path shows before the lookups start.
-        xn.Text = ScanStrings.avm() & keyPath
-        xn.Refresh()
+        StatusLabel.Text = ScanStrings.avm() & keyPath
+        StatusLabel.Refresh()
         UpdateData()
 
         Try
@@ -107,8 +107,8 @@ Friend Class RegistryScanner
 
     Private Sub CheckClassKey(ByVal keyPath As String)
 
-        xn.Text = ScanStrings.avm() & keyPath
-        xn.Refresh()
+        StatusLabel.Text = ScanStrings.avm() & keyPath
+        StatusLabel.Refresh()
         UpdateData()
         Try
             ' ajm() serves as both the value name and the fallback, so a missing default value
@@ -256,8 +256,8 @@ Friend Class RegistryScanner
 
     Public Sub ScanClassesRoot()
 
-        xn.Text = ScanStrings.auw
-        xn.Refresh()
+        StatusLabel.Text = ScanStrings.auw
+        StatusLabel.Refresh()
         UpdateData()
 
         Try
@@ -267,8 +267,8 @@ Friend Class RegistryScanner
                     ' Comparison is on the lowercased name, so every excluded name from
                     ' ScanStrings must be lowercase to take effect.
                     If ig.ToLower() <> ScanStrings.aux() AndAlso ig.ToLower() <> ScanStrings.auy() AndAlso ig.ToLower() <> ScanStrings.auz() AndAlso ig.ToLower() <> ScanStrings.ava() AndAlso ig.ToLower() <> ScanStrings.avb() AndAlso ig.ToLower() <> ScanStrings.avc() AndAlso ig.ToLower() <> ScanStrings.avd() AndAlso ig.ToLower() <> ScanStrings.ave() Then
-                        xn.Text = ScanStrings.avf & ig
-                        xn.Refresh()
+                        StatusLabel.Text = ScanStrings.avf & ig
+                        StatusLabel.Refresh()
                         UpdateData()
                         If KeyIsEmpty(Microsoft.Win32.Registry.ClassesRoot, ig) Then
                             RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avg())
@@ -322,8 +322,8 @@ Friend Class RegistryScanner
         End Try
 
 
-        xn.Text = ScanStrings.avj
-        xn.Refresh()
+        StatusLabel.Text = ScanStrings.avj
+        StatusLabel.Refresh()
         UpdateData()
 
         'currentuser tree
@@ -332,8 +332,8 @@ Friend Class RegistryScanner
             ' that same key followed by the separator for these lookups to find them.
             For Each ig In Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auo()).GetSubKeyNames()
                 Try
-                    xn.Text = ScanStrings.avk() & ig
-                    xn.Refresh()
+                    StatusLabel.Text = ScanStrings.avk() & ig
+                    StatusLabel.Refresh()
                     UpdateData()
 
                     If KeyIsEmpty(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq & ig) Then
@@ -364,8 +364,8 @@ Friend Class RegistryScanner
 
     Public Sub ScanCurrentUser()
 
-        xn.Text = ScanStrings.aun()
-        xn.Refresh()
+        StatusLabel.Text = ScanStrings.aun()
+        StatusLabel.Refresh()
         UpdateData()
 
         Try
@@ -374,8 +374,8 @@ Friend Class RegistryScanner
                 Dim subKey As Microsoft.Win32.RegistryKey
                 Dim hasFirstKey As Boolean = False
                 Dim hasSecondKey As Boolean = False
-                xn.Text = ScanStrings.aup() & ig
-                xn.Refresh()
+                StatusLabel.Text = ScanStrings.aup() & ig
+                StatusLabel.Refresh()
                 UpdateData()
                 Try
                     ' hasFirstKey stays False when the subkey is absent or when KeyHasNoValues returns True

@@ -81,7 +81,7 @@ Public MustInherit Class ScannerBase
         Return _status
     End Function
 
-    Protected ReadOnly Property xn As Label
+    Protected ReadOnly Property StatusLabel As Label
         Get
             Return _status
         End Get
