@@ -5,8 +5,6 @@ Namespace App.RegistryScan
 ''' (and stops it where the scan may be stopped). A double click shows one finding in DetailsForm.
 ''' The scan runs on the window's thread: UpdateData lets the window paint between keys, and a stop
 ''' unwinds the whole walk as a FatalException, which every handler of the scanners lets through.
-''' RegistryScanner calls the members by its own short names (xn, xZ, xy, xD), RegistryHijackScanner
-''' by the long ones.
 ''' </summary>
 Public MustInherit Class ScannerBase
     Inherits UserControl
