@@ -32,13 +32,13 @@ Friend Class RegistryScanner
         UpdateData()
 
         Try
-            UwU = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath)
+            CurrentKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath)
             ' A missing key makes OpenSubKey return Nothing. The outer handler then logs the
             ' failure and the whole key is skipped.
-            For Each valueName As String In UwU.GetValueNames()
+            For Each valueName As String In CurrentKey.GetValueNames()
                 Try
-                    If UwU.GetValueKind(valueName) = Microsoft.Win32.RegistryValueKind.String Then
-                        ih = UwU.GetValue(valueName, ScanStrings.ajm())
+                    If CurrentKey.GetValueKind(valueName) = Microsoft.Win32.RegistryValueKind.String Then
+                        ih = CurrentKey.GetValue(valueName, ScanStrings.ajm())
                     End If
                 Catch oException As FatalException
                     Throw
@@ -198,11 +198,11 @@ Friend Class RegistryScanner
             Catch ex As Exception
                 ErrorLogger.LogScanError(ex)
             End Try
-            UwU = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath)
-            For Each valueName As String In UwU.GetValueNames()
+            CurrentKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath)
+            For Each valueName As String In CurrentKey.GetValueNames()
                 Try
-                    If UwU.GetValueKind(valueName) = Microsoft.Win32.RegistryValueKind.String Then
-                        ih = UwU.GetValue(valueName, ScanStrings.ajm())
+                    If CurrentKey.GetValueKind(valueName) = Microsoft.Win32.RegistryValueKind.String Then
+                        ih = CurrentKey.GetValue(valueName, ScanStrings.ajm())
                     End If
                 Catch oException As FatalException
                     Throw
@@ -273,17 +273,17 @@ Friend Class RegistryScanner
                         If KeyIsEmpty(Microsoft.Win32.Registry.ClassesRoot, ig) Then
                             RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avg())
                         ElseIf ig.StartsWith(ScanStrings.aqu()) Then
-                            ' UwU is a shared field that CheckKeyValues and CheckClassKey
+                            ' CurrentKey is a shared field that CheckKeyValues and CheckClassKey
                             ' reassign, so it must be read here before those calls.
-                            UwU = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ig)
+                            CurrentKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ig)
 
                             ' A non-empty default value is taken as a ClassesRoot key path, and
                             ' the entry is reported only if that key is missing. An empty one
                             ' sends the entry to the value walk instead.
-                            If UwU.GetValue(ScanStrings.ajm(), ScanStrings.ajm()) <> ScanStrings.ajm() Then
+                            If CurrentKey.GetValue(ScanStrings.ajm(), ScanStrings.ajm()) <> ScanStrings.ajm() Then
 
-                                If (Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(UwU.GetValue(ScanStrings.ajm(), ScanStrings.ajm()))) Is Nothing Then
-                                    RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), UwU.GetValue(ScanStrings.ajm(), ScanStrings.ajm()), ScanStrings.aut)
+                                If (Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(CurrentKey.GetValue(ScanStrings.ajm(), ScanStrings.ajm()))) Is Nothing Then
+                                    RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), CurrentKey.GetValue(ScanStrings.ajm(), ScanStrings.ajm()), ScanStrings.aut)
                                 End If
                             Else
                                 Uwo = False
@@ -369,8 +369,8 @@ Friend Class RegistryScanner
         UpdateData()
 
         Try
-            UwU = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auo())
-            For Each ig In UwU.GetSubKeyNames()
+            CurrentKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auo())
+            For Each ig In CurrentKey.GetSubKeyNames()
                 Dim subKey As Microsoft.Win32.RegistryKey
                 Dim hasFirstKey As Boolean = False
                 Dim hasSecondKey As Boolean = False
