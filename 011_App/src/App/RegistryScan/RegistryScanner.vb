@@ -262,20 +262,20 @@ Friend Class RegistryScanner
 
         Try
 
-            For Each ig In Microsoft.Win32.Registry.ClassesRoot.GetSubKeyNames()
+            For Each KeyName In Microsoft.Win32.Registry.ClassesRoot.GetSubKeyNames()
                 Try
                     ' Comparison is on the lowercased name, so every excluded name from
                     ' ScanStrings must be lowercase to take effect.
-                    If ig.ToLower() <> ScanStrings.aux() AndAlso ig.ToLower() <> ScanStrings.auy() AndAlso ig.ToLower() <> ScanStrings.auz() AndAlso ig.ToLower() <> ScanStrings.ava() AndAlso ig.ToLower() <> ScanStrings.avb() AndAlso ig.ToLower() <> ScanStrings.avc() AndAlso ig.ToLower() <> ScanStrings.avd() AndAlso ig.ToLower() <> ScanStrings.ave() Then
-                        StatusLabel.Text = ScanStrings.avf & ig
+                    If KeyName.ToLower() <> ScanStrings.aux() AndAlso KeyName.ToLower() <> ScanStrings.auy() AndAlso KeyName.ToLower() <> ScanStrings.auz() AndAlso KeyName.ToLower() <> ScanStrings.ava() AndAlso KeyName.ToLower() <> ScanStrings.avb() AndAlso KeyName.ToLower() <> ScanStrings.avc() AndAlso KeyName.ToLower() <> ScanStrings.avd() AndAlso KeyName.ToLower() <> ScanStrings.ave() Then
+                        StatusLabel.Text = ScanStrings.avf & KeyName
                         StatusLabel.Refresh()
                         UpdateData()
-                        If KeyIsEmpty(Microsoft.Win32.Registry.ClassesRoot, ig) Then
-                            RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avg())
-                        ElseIf ig.StartsWith(ScanStrings.aqu()) Then
+                        If KeyIsEmpty(Microsoft.Win32.Registry.ClassesRoot, KeyName) Then
+                            RaiseVulnerability(ScanStrings.ajl(), KeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avg())
+                        ElseIf KeyName.StartsWith(ScanStrings.aqu()) Then
                             ' CurrentKey is a shared field that CheckKeyValues and CheckClassKey
                             ' reassign, so it must be read here before those calls.
-                            CurrentKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ig)
+                            CurrentKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(KeyName)
 
                             ' A non-empty default value is taken as a ClassesRoot key path, and
                             ' the entry is reported only if that key is missing. An empty one
@@ -283,14 +283,14 @@ Friend Class RegistryScanner
                             If CurrentKey.GetValue(ScanStrings.ajm(), ScanStrings.ajm()) <> ScanStrings.ajm() Then
 
                                 If (Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(CurrentKey.GetValue(ScanStrings.ajm(), ScanStrings.ajm()))) Is Nothing Then
-                                    RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), CurrentKey.GetValue(ScanStrings.ajm(), ScanStrings.ajm()), ScanStrings.aut)
+                                    RaiseVulnerability(ScanStrings.ajl(), KeyName, ScanStrings.ajm(), CurrentKey.GetValue(ScanStrings.ajm(), ScanStrings.ajm()), ScanStrings.aut)
                                 End If
                             Else
                                 Uwo = False
-                                CheckKeyValues(ig)
-                                CheckSubKeyValues(ig)
+                                CheckKeyValues(KeyName)
+                                CheckSubKeyValues(KeyName)
                                 If Not Uwo Then
-                                    RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avh())
+                                    RaiseVulnerability(ScanStrings.ajl(), KeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avh())
                                 End If
 
                             End If
@@ -299,10 +299,10 @@ Friend Class RegistryScanner
                         Else
                             'all the others
                             Uwb = False
-                            CheckClassKey(ig)
-                            CheckClassSubKeys(ig)
+                            CheckClassKey(KeyName)
+                            CheckClassSubKeys(KeyName)
                             If Not Uwb Then
-                                RaiseVulnerability(ScanStrings.ajl(), ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avi())
+                                RaiseVulnerability(ScanStrings.ajl(), KeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avi())
                             End If
                         End If
                     End If
@@ -330,18 +330,18 @@ Friend Class RegistryScanner
         Try
             ' Names come from the auo() key but are addressed as auq() & name, so auq() must name
             ' that same key followed by the separator for these lookups to find them.
-            For Each ig In Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auo()).GetSubKeyNames()
+            For Each KeyName In Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auo()).GetSubKeyNames()
                 Try
-                    StatusLabel.Text = ScanStrings.avk() & ig
+                    StatusLabel.Text = ScanStrings.avk() & KeyName
                     StatusLabel.Refresh()
                     UpdateData()
 
-                    If KeyIsEmpty(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq & ig) Then
-                        RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl)
-                    ElseIf KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig) Then
-                        CheckUserSubKeys(ScanStrings.auq() & ig)
+                    If KeyIsEmpty(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq & KeyName) Then
+                        RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & KeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl)
+                    ElseIf KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & KeyName) Then
+                        CheckUserSubKeys(ScanStrings.auq() & KeyName)
                         If Uwa Then
-                            RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl())
+                            RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq & KeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl())
                         End If
                         ' Reset for the next entry, because CheckUserSubKeys visits nothing while
                         ' Uwa is False.
@@ -370,21 +370,21 @@ Friend Class RegistryScanner
 
         Try
             CurrentKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auo())
-            For Each ig In CurrentKey.GetSubKeyNames()
+            For Each KeyName In CurrentKey.GetSubKeyNames()
                 Dim subKey As Microsoft.Win32.RegistryKey
                 Dim hasFirstKey As Boolean = False
                 Dim hasSecondKey As Boolean = False
-                StatusLabel.Text = ScanStrings.aup() & ig
+                StatusLabel.Text = ScanStrings.aup() & KeyName
                 StatusLabel.Refresh()
                 UpdateData()
                 Try
                     ' hasFirstKey stays False when the subkey is absent or when KeyHasNoValues returns True
                     ' for it. In both cases its values are not read.
-                    subKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auq() & ig & ScanStrings.aur())
+                    subKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auq() & KeyName & ScanStrings.aur())
                     If subKey Is Nothing Then
                         hasFirstKey = False
                     Else
-                        If KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig & ScanStrings.aur()) Then
+                        If KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & KeyName & ScanStrings.aur()) Then
                             hasFirstKey = False
                         Else
                             hasFirstKey = True
@@ -395,9 +395,9 @@ Friend Class RegistryScanner
                                         ' the inner handler skips just that value.
                                         Dim valueData As String = subKey.GetValue(valueName, ScanStrings.ajm())
                                         If valueData = ScanStrings.ajm() Then
-                                            RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.aur(), valueName, ScanStrings.ajm(), ScanStrings.aut)
+                                            RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & KeyName & ScanStrings.aur(), valueName, ScanStrings.ajm(), ScanStrings.aut)
                                         ElseIf (Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(ScanStrings.auu() & valueData)) Is Nothing Then
-                                            RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.aur(), valueName, valueData, ScanStrings.aut)
+                                            RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & KeyName & ScanStrings.aur(), valueName, valueData, ScanStrings.aut)
                                         End If
                                     End If
                                 Catch oException As FatalException
@@ -414,11 +414,11 @@ Friend Class RegistryScanner
                     ErrorLogger.LogScanError(ex)
                 End Try
                 Try
-                    subKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auq() & ig & ScanStrings.auv())
+                    subKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ScanStrings.auq() & KeyName & ScanStrings.auv())
                     If subKey Is Nothing Then
                         hasSecondKey = False
                     Else
-                        If KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & ig & ScanStrings.auv()) Then
+                        If KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & KeyName & ScanStrings.auv()) Then
                             hasSecondKey = False
                         Else
                             hasSecondKey = True
@@ -427,7 +427,7 @@ Friend Class RegistryScanner
                                     ' Here the value name, not its data, is the ClassesRoot path
                                     ' being checked.
                                     If Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(valueName) Is Nothing Then
-                                        RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & ig & ScanStrings.auv(), valueName, ScanStrings.ajm(), ScanStrings.aut)
+                                        RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & KeyName & ScanStrings.auv(), valueName, ScanStrings.ajm(), ScanStrings.aut)
                                     End If
                                 Catch oException As FatalException
                                     Throw
@@ -444,7 +444,7 @@ Friend Class RegistryScanner
                 End Try
                 ' The entry itself is reported only when neither subkey had values to inspect.
                 If Not hasFirstKey AndAlso Not hasSecondKey Then
-                    RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & ig, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.aut)
+                    RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & KeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.aut)
                 End If
             Next
         Catch oException As FatalException
