@@ -38,7 +38,7 @@ Friend Class RegistryScanner
             For Each valueName As String In CurrentKey.GetValueNames()
                 Try
                     If CurrentKey.GetValueKind(valueName) = Microsoft.Win32.RegistryValueKind.String Then
-                        ih = CurrentKey.GetValue(valueName, ScanStrings.ajm())
+                        CurrentValue = CurrentKey.GetValue(valueName, ScanStrings.ajm())
                     End If
                 Catch oException As FatalException
                     Throw
@@ -47,10 +47,10 @@ Friend Class RegistryScanner
                 End Try
                 ' Uwo turns True once any non-empty string value is seen anywhere under the entry;
                 ' ScanClassesRoot clears it first and reports the entry if it stays False.
-                If ih <> ScanStrings.ajm() Then
+                If CurrentValue <> ScanStrings.ajm() Then
                     Uwo = True
-                    If KeyValueFilter.IsInvalidValue(ih) Then
-                        RaiseVulnerability(ScanStrings.ajl(), keyPath, valueName, ih, ScanStrings.awk)
+                    If KeyValueFilter.IsInvalidValue(CurrentValue) Then
+                        RaiseVulnerability(ScanStrings.ajl(), keyPath, valueName, CurrentValue, ScanStrings.awk)
                     End If
                 End If
             Next
@@ -202,7 +202,7 @@ Friend Class RegistryScanner
             For Each valueName As String In CurrentKey.GetValueNames()
                 Try
                     If CurrentKey.GetValueKind(valueName) = Microsoft.Win32.RegistryValueKind.String Then
-                        ih = CurrentKey.GetValue(valueName, ScanStrings.ajm())
+                        CurrentValue = CurrentKey.GetValue(valueName, ScanStrings.ajm())
                     End If
                 Catch oException As FatalException
                     Throw
@@ -211,10 +211,10 @@ Friend Class RegistryScanner
                 End Try
                 ' Same rule for Uwb: one non-empty string value anywhere in the class subtree
                 ' keeps the entry out of the final report in ScanClassesRoot.
-                If ih <> ScanStrings.ajm() Then
+                If CurrentValue <> ScanStrings.ajm() Then
                     Uwb = True
-                    If KeyValueFilter.IsInvalidValue(ih) Then
-                        RaiseVulnerability(ScanStrings.ajl(), keyPath, valueName, ih, ScanStrings.ebj)
+                    If KeyValueFilter.IsInvalidValue(CurrentValue) Then
+                        RaiseVulnerability(ScanStrings.ajl(), keyPath, valueName, CurrentValue, ScanStrings.ebj)
                     End If
                 End If
             Next

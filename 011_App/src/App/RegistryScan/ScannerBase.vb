@@ -22,7 +22,7 @@ Public MustInherit Class ScannerBase
     ' RegistryScanner's working state: the key open, the name and value being looked at, and its
     ' "something found" flags (Uwa starts True: CheckUserSubKeys walks only while it is).
     Protected CurrentKey As RegistryKey
-    Protected KeyName, ih As String
+    Protected KeyName, CurrentValue As String
     Protected Uwo, Uwb As Boolean
     Protected Uwa As Boolean = True
 
