@@ -45,10 +45,10 @@ Friend Class RegistryScanner
                 Catch ex As Exception
                     ErrorLogger.LogScanError(ex)
                 End Try
-                ' Uwo turns True once any non-empty string value is seen anywhere under the entry;
+                ' EntryHasValue turns True once any non-empty string value is seen anywhere under the entry;
                 ' ScanClassesRoot clears it first and reports the entry if it stays False.
                 If CurrentValue <> ScanStrings.ajm() Then
-                    Uwo = True
+                    EntryHasValue = True
                     If KeyValueFilter.IsInvalidValue(CurrentValue) Then
                         RaiseVulnerability(ScanStrings.ajl(), keyPath, valueName, CurrentValue, ScanStrings.awk)
                     End If
@@ -286,10 +286,10 @@ Friend Class RegistryScanner
                                     RaiseVulnerability(ScanStrings.ajl(), KeyName, ScanStrings.ajm(), CurrentKey.GetValue(ScanStrings.ajm(), ScanStrings.ajm()), ScanStrings.aut)
                                 End If
                             Else
-                                Uwo = False
+                                EntryHasValue = False
                                 CheckKeyValues(KeyName)
                                 CheckSubKeyValues(KeyName)
-                                If Not Uwo Then
+                                If Not EntryHasValue Then
                                     RaiseVulnerability(ScanStrings.ajl(), KeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avh())
                                 End If
 
