@@ -209,10 +209,10 @@ Friend Class RegistryScanner
                 Catch ex As Exception
                     ErrorLogger.LogScanError(ex)
                 End Try
-                ' Same rule for Uwb: one non-empty string value anywhere in the class subtree
+                ' Same rule for ClassHasValue: one non-empty string value anywhere in the class subtree
                 ' keeps the entry out of the final report in ScanClassesRoot.
                 If CurrentValue <> ScanStrings.ajm() Then
-                    Uwb = True
+                    ClassHasValue = True
                     If KeyValueFilter.IsInvalidValue(CurrentValue) Then
                         RaiseVulnerability(ScanStrings.ajl(), keyPath, valueName, CurrentValue, ScanStrings.ebj)
                     End If
@@ -298,10 +298,10 @@ Friend Class RegistryScanner
 
                         Else
                             'all the others
-                            Uwb = False
+                            ClassHasValue = False
                             CheckClassKey(KeyName)
                             CheckClassSubKeys(KeyName)
-                            If Not Uwb Then
+                            If Not ClassHasValue Then
                                 RaiseVulnerability(ScanStrings.ajl(), KeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avi())
                             End If
                         End If

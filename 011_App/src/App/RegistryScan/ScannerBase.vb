@@ -23,7 +23,7 @@ Public MustInherit Class ScannerBase
     ' "something found" flags (Uwa starts True: CheckUserSubKeys walks only while it is).
     Protected CurrentKey As RegistryKey
     Protected KeyName, CurrentValue As String
-    Protected EntryHasValue, Uwb As Boolean
+    Protected EntryHasValue, ClassHasValue As Boolean
     Protected Uwa As Boolean = True
 
     Public Sub New()
