@@ -81,8 +81,8 @@ Friend Class RegistryScanner
 
     Private Sub CheckUserKeyEmpty(ByVal keyPath As String)
 
-        ' Uwa is overwritten for every key visited, so it reflects only the last key checked.
-        Uwa = KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, keyPath)
+        ' UserKeyEmpty is overwritten for every key visited, so it reflects only the last key checked.
+        UserKeyEmpty = KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, keyPath)
 
     End Sub
     Private Sub CheckUserSubKeys(ByVal keyPath As String)
@@ -90,9 +90,9 @@ Friend Class RegistryScanner
         Try
             Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(keyPath)
             For Each subKeyName As String In key.GetSubKeyNames()
-                ' The test comes before each visit, so once a deeper call sets Uwa to False, every
+                ' The test comes before each visit, so once a deeper call sets UserKeyEmpty to False, every
                 ' level above leaves its loop at its next child.
-                If Not Uwa Then Exit For
+                If Not UserKeyEmpty Then Exit For
                 CheckUserKeyEmpty(keyPath & ScanStrings.ajd & subKeyName)
                 CheckUserSubKeys(keyPath & ScanStrings.ajd & subKeyName)
                 UpdateData()
@@ -340,12 +340,12 @@ Friend Class RegistryScanner
                         RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq() & KeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl)
                     ElseIf KeyHasNoValues(Microsoft.Win32.Registry.CurrentUser, ScanStrings.auq() & KeyName) Then
                         CheckUserSubKeys(ScanStrings.auq() & KeyName)
-                        If Uwa Then
+                        If UserKeyEmpty Then
                             RaiseVulnerability(ScanStrings.ajn(), ScanStrings.auq & KeyName, ScanStrings.ajm(), ScanStrings.ajm(), ScanStrings.avl())
                         End If
                         ' Reset for the next entry, because CheckUserSubKeys visits nothing while
-                        ' Uwa is False.
-                        Uwa = True
+                        ' UserKeyEmpty is False.
+                        UserKeyEmpty = True
                     End If
                 Catch oException As FatalException
                     Throw

@@ -20,11 +20,11 @@ Public MustInherit Class ScannerBase
     Protected CurrentTask As String
 
     ' RegistryScanner's working state: the key open, the name and value being looked at, and its
-    ' "something found" flags (Uwa starts True: CheckUserSubKeys walks only while it is).
+    ' "something found" flags (UserKeyEmpty starts True: CheckUserSubKeys walks only while it is).
     Protected CurrentKey As RegistryKey
     Protected KeyName, CurrentValue As String
     Protected EntryHasValue, ClassHasValue As Boolean
-    Protected Uwa As Boolean = True
+    Protected UserKeyEmpty As Boolean = True
 
     Public Sub New()
         Size = New Size(600, 300)
