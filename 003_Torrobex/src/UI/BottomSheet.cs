@@ -145,7 +145,7 @@ namespace Torrobex.UI
         {
             this.activity = activity;
             ifUIHelper = new ImageFileUIHelper(this.activity);
-            var txtTitle = FindViewById<TextView>(2131362624);
+            var txtTitle = FindViewById<TextView>(Resource.Id.sheet_title);
             if (string.IsNullOrWhiteSpace(config.Title))
             {
                 txtTitle.Visibility = ViewStates.Gone;

@@ -497,7 +497,7 @@ namespace Torrobex.UI
 			public const int webContainer = 2131366298;
 			public const int webViewMap = 2131366299;
 			public const int edtPost = 2131366300;
-			// The bottom sheet's title, which BottomSheet finds by this number.
+			// The bottom sheet's title.
 			public const int sheet_title = 2131362624;
 		}
 
