@@ -1,5 +1,5 @@
 ''' <summary>
-''' The panels of TweakBuilder (declared in Tweaks.vb) that hold the pages of 011: each docks its
+''' The panels of TweakBuilder (declared in Tweaks.vb) that hold the option pages: each docks its
 ''' pages one under the other and shows them each time the panel is shown.
 ''' </summary>
 Friend Module OptionPages

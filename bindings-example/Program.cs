@@ -18,7 +18,7 @@ using Com.XW.Repo;
 new Application();
 var activity = new Activity();
 
-// 002: a tutorial of three pages from a page provider, moved to its last page.
+// Com.Priletor.Slidingtutorial: a tutorial of three pages from a page provider, moved to its last page.
 var tutorial = new Tutorial();
 tutorial.OnCreate(null);
 tutorial.OnCreateView(LayoutInflater.From(activity), null, null);
@@ -27,19 +27,19 @@ tutorial.ViewPager.SetCurrentItem(2, true);
 var shown = Enumerable.Range(0, tutorial.ViewPager.ChildCount).Select(i => ((TextView)tutorial.ViewPager.GetChildAt(i)).Text);
 Console.WriteLine($"tutorial: pages opened: {string.Join(", ", shown)}");
 
-// 006, 007, 008: an icon of each font, with its name and glyph.
+// Com.Elretia.Typeface (FontAwesome, GoogleMaterial, Ionicons): an icon of each font, with its name and glyph.
 foreach (IIcon icon in new IIcon[] { FontAwesome.Icon.FawUserSecret, FontAwesomeRegular.Icon.FarFile, GoogleMaterial.Icon.GmdEmail, Ionicons.Icon.IonIosEmailOutline })
     Console.WriteLine($"icon: {((Java.Lang.Enum)icon).Name()} is U+{(int)new IconicsDrawable(activity, icon).Character:X4}");
 Console.WriteLine($"icon: FontAwesome.Icon.ValueOf(\"faw_user_secret\") is the same icon: {ReferenceEquals(FontAwesome.Icon.ValueOf("faw_user_secret"), FontAwesome.Icon.FawUserSecret)}");
 
-// 010: a country chosen by its code, then a full number that names another country.
+// Com.Teldaro: a country chosen by its code, then a full number that names another country.
 var picker = new CountryCodePicker(activity);
 picker.SetCountryForNameCode("de");
 Console.WriteLine($"country code picker: de is {picker.SelectedCountryEnglishName} ({picker.SelectedCountryCodeWithPlus})");
 picker.FullNumber = "+44 20 7946 0958";
 Console.WriteLine($"country code picker: +44 20 7946 0958 is {picker.SelectedCountryNameCode}, {picker.FormattedFullNumber}, valid: {picker.IsValidFullNumber}");
 
-// 011: a seek bar of 0 to 60; a progress past its end stays at 60.
+// Com.XW.Repo: a seek bar of 0 to 60; a progress past its end stays at 60.
 var bar = new BubbleSeekBar(activity);
 bar.ConfigBuilder.Min(0).Max(60).Build();
 bar.ProgressChanged += (s, e) => Console.WriteLine($"seek bar: progress changed to {bar.Progress}");
@@ -47,7 +47,7 @@ bar.SetProgress(25);
 bar.SetProgress(75);
 Console.WriteLine($"seek bar: range {bar.Min}..{bar.Max}, progress {bar.Progress}");
 
-// 012: a PDF of two pages (A4 portrait, letter landscape) written here, read back.
+// Com.Bellaren.Pdfium: a PDF of two pages (A4 portrait, letter landscape) written here, read back.
 var pdf = Path.Combine(Path.GetTempPath(), "bindings-example.pdf");
 File.WriteAllBytes(pdf, Pdf("595 842", "792 612"));
 var core = new PdfiumCore(activity);

@@ -1,4 +1,4 @@
-// Stand-in for the Java side of the BubbleSeekBar library (com.xw.repo) that 011's binding names: the bar keeps its range
+// Stand-in for the Java side of the BubbleSeekBar library (com.xw.repo) that its binding names: the bar keeps its range
 // and progress and reports each change to its listener.
 using System;
 using Android.Content;

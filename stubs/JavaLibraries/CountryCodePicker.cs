@@ -1,4 +1,4 @@
-// Stand-in for the Java side of the country code picker (com.teldaro) that binding 010 wraps: the selected country and the
+// Stand-in for the Java side of the country code picker (com.teldaro) that its binding wraps: the selected country and the
 // full number, read with libphonenumber as the Java library does; country names from .NET's region data.
 using System.Globalization;
 using Android.Content;

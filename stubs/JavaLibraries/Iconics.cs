@@ -1,4 +1,4 @@
-// Stand-in for the Iconics core library (com.elretia.iconics) that the icon font bindings 006, 007, 008 plug into, and for
+// Stand-in for the Iconics core library (com.elretia.iconics) that the icon font bindings plug into, and for
 // the Java side of their icon enums.
 using System;
 using System.Collections.Generic;

@@ -1,4 +1,4 @@
-// Stand-in for the Java side of the Pdfium library (com.bellaren.pdfium) that binding 012 wraps: a document is read from the
+// Stand-in for the Java side of the Pdfium library (com.bellaren.pdfium) that its binding wraps: a document is read from the
 // PDF's page tree (page count, each page's MediaBox in points); no renderer, so a rendered page bitmap stays blank.
 using System;
 using System.Collections.Generic;

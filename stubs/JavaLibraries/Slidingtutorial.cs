@@ -1,5 +1,5 @@
-// Stand-in for the Java classes of the Slidingtutorial library (com.priletor.slidingtutorial): the managed types that binding
-// 002 lacks, and the Java side of its TutorialFragment and TutorialOptions, which build the pager, indicator and buttons.
+// Stand-in for the Java classes of the Slidingtutorial library (com.priletor.slidingtutorial): the managed types that its
+// binding lacks, and the Java side of its TutorialFragment and TutorialOptions, which build the pager, indicator and buttons.
 using System;
 using System.Collections.Generic;
 using Android.Content;
