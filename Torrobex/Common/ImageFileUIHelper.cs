@@ -581,22 +581,6 @@ namespace Torrobex.Common
 
 						LogHelper.Debug(nameof(LoadFilePreview), ex.Message, false);
 					}
-
-					if (result == null)
-					{
-						// Width and height 0 are rejected by Bitmap.CreateBitmap, so this fallback
-						// fails and the result stays null.
-						try
-						{
-							result = Bitmap.CreateBitmap(0, 0, Bitmap.Config.Rgb565);
-						}
-						catch (System.Exception ex)
-						{
-							result = null;
-
-							LogHelper.Debug(nameof(LoadFilePreview), ex.Message, false);
-						}
-					}
 				}
 			}
 

@@ -164,7 +164,7 @@ namespace Torrobex.UI
         /// The 500 ms delay lets the last countdown frame show before removal. The item's current
         /// position is looked up after the awaits, since the list may shift in the meantime.
         /// </summary>
-        private async void RemoveExpiredItem(int Position, GalleryItem CurrentItem)
+        private async void RemoveExpiredItem(GalleryItem CurrentItem)
         {
             await Task.Delay(500);
             CommActivity ca = (CommActivity)activity;
@@ -262,7 +262,7 @@ namespace Torrobex.UI
                 // A lifetime of -1000 marks an expired item.
                 if (item.Lifetime == -1000)
                 {   // Expired -> Remove Item
-                    RemoveExpiredItem(position, item);
+                    RemoveExpiredItem(item);
                 }
             }
         }
