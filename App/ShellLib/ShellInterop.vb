@@ -84,13 +84,13 @@ Namespace ShellLib
     <System.Runtime.InteropServices.PreserveSigAttribute()> _
     Function EnumObjects(ByVal hwnd As IntPtr, ByVal grfFlags As Integer, <System.Runtime.InteropServices.OutAttribute()> ByRef ppenumIDList As System.IntPtr) As Integer
     <System.Runtime.InteropServices.PreserveSigAttribute()> _
-    Function BindToObject(ByVal pidl As IntPtr, ByVal pbc As IntPtr, ByVal riid As Guid, <System.Runtime.InteropServices.OutAttribute()> ByRef ppv As IntPtr) As Integer
+    Function BindToObject(ByVal pidl As IntPtr, ByVal pbc As IntPtr, <System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.LPStruct)> ByVal riid As Guid, <System.Runtime.InteropServices.OutAttribute()> ByRef ppv As IntPtr) As Integer
     <System.Runtime.InteropServices.PreserveSigAttribute()> _
-    Function BindToStorage(ByVal pidl As IntPtr, ByVal pbc As IntPtr, ByVal riid As Guid, <System.Runtime.InteropServices.OutAttribute()> ByRef ppv As IntPtr) As Integer
+    Function BindToStorage(ByVal pidl As IntPtr, ByVal pbc As IntPtr, <System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.LPStruct)> ByVal riid As Guid, <System.Runtime.InteropServices.OutAttribute()> ByRef ppv As IntPtr) As Integer
     <System.Runtime.InteropServices.PreserveSigAttribute()> _
     Function CompareIDs(ByVal lParam As Int32, ByVal pidl1 As IntPtr, ByVal pidl2 As IntPtr) As Integer
     <System.Runtime.InteropServices.PreserveSigAttribute()> _
-    Function CreateViewObject(ByVal hwndOwner As IntPtr, ByVal riid As Guid, <System.Runtime.InteropServices.OutAttribute()> ByRef ppv As IntPtr) As Integer
+    Function CreateViewObject(ByVal hwndOwner As IntPtr, <System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.LPStruct)> ByVal riid As Guid, <System.Runtime.InteropServices.OutAttribute()> ByRef ppv As IntPtr) As Integer
     ''' <summary>
     ''' SizeParamIndex:=0 makes cidl the marshalled length of apidl, so cidl must equal the array's
     ''' length.
@@ -98,7 +98,7 @@ Namespace ShellLib
     <System.Runtime.InteropServices.PreserveSigAttribute()> _
     Function GetAttributesOf(ByVal cidl As UInteger, <System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.LPArray, SizeParamIndex:=0)> ByVal apidl As IntPtr(), ByRef rgfInOut As UInteger) As Integer
     <System.Runtime.InteropServices.PreserveSigAttribute()> _
-    Function GetUIObjectOf(ByVal hwndOwner As IntPtr, ByVal cidl As UInteger, ByVal apidl As IntPtr(), ByVal riid As Guid, ByRef rgfReserved As UInteger, <System.Runtime.InteropServices.OutAttribute()> ByRef ppv As IntPtr) As Integer
+    Function GetUIObjectOf(ByVal hwndOwner As IntPtr, ByVal cidl As UInteger, <System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.LPArray, SizeParamIndex:=1)> ByVal apidl As IntPtr(), <System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.LPStruct)> ByVal riid As Guid, ByRef rgfReserved As UInteger, <System.Runtime.InteropServices.OutAttribute()> ByRef ppv As IntPtr) As Integer
     <System.Runtime.InteropServices.PreserveSigAttribute()> _
     Function GetDisplayNameOf(ByVal pidl As IntPtr, ByVal uFlags As UInteger, <System.Runtime.InteropServices.OutAttribute()> ByRef pName As Launchers.ShellApi.STRRET) As Integer
     <System.Runtime.InteropServices.PreserveSigAttribute()> _
