@@ -31,9 +31,9 @@ Friend Class RegistryHijackScanner
             End If
             ' All three lookups must miss for False; a hit under any one prefix is enough.
             If _
-                Registry.ClassesRoot.OpenSubKey(ScanStrings.ClsidPrefix() & commandLine) Is Nothing AndAlso _
-                    Registry.ClassesRoot.OpenSubKey(ScanStrings.AppIdPrefix() & commandLine) Is Nothing AndAlso _
-                    Registry.ClassesRoot.OpenSubKey(ScanStrings.ProgIdPrefix() & commandLine) Is Nothing Then
+                Not KeyExists(ScanStrings.ClsidPrefix() & commandLine) AndAlso _
+                    Not KeyExists(ScanStrings.AppIdPrefix() & commandLine) AndAlso _
+                    Not KeyExists(ScanStrings.ProgIdPrefix() & commandLine) Then
                 Return False
             End If
             ret = True
@@ -45,6 +45,26 @@ Friend Class RegistryHijackScanner
         Return ret
     End Function
 
+    Private Shared Function KeyExists(ByVal keyPath As String) As Boolean
+        Using key As RegistryKey = Registry.ClassesRoot.OpenSubKey(keyPath)
+            Return key IsNot Nothing
+        End Using
+    End Function
+
+    ''' <summary>The key's default value, or DefaultValueName when it has none; a missing key throws.</summary>
+    Private Shared Function ReadDefaultValue(ByVal keyPath As String) As String
+        Using key As RegistryKey = Registry.ClassesRoot.OpenSubKey(keyPath, False)
+            Return CStr(key.GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+        End Using
+    End Function
+
+    ''' <summary>The names of the key's subkeys; a missing key throws.</summary>
+    Private Shared Function ReadSubKeyNames(ByVal keyPath As String) As String()
+        Using key As RegistryKey = Registry.ClassesRoot.OpenSubKey(keyPath, False)
+            Return key.GetSubKeyNames()
+        End Using
+    End Function
+
     ''' <summary>
     ''' Runs three passes in a fixed order: CLSID, then ProgId, then AppId. Each pass has its own
     ''' handler. If a root key cannot be opened, OpenSubKey returns Nothing and GetSubKeyNames
@@ -54,7 +74,7 @@ Friend Class RegistryHijackScanner
         GetStatusLabel().Text = ScanStrings.IndexingText()
         UpdateData()
         Try
-            For Each name As String In Registry.ClassesRoot.OpenSubKey(ScanStrings.ClsidRoot()).GetSubKeyNames()
+            For Each name As String In ReadSubKeyNames(ScanStrings.ClsidRoot())
                 CurrentTask = name
                 GetStatusLabel().Text = ScanStrings.ClsidStatusPrefix() & CurrentTask
                 UpdateData()
@@ -78,7 +98,7 @@ Friend Class RegistryHijackScanner
         End Try
 
         Try
-            For Each name As String In Registry.ClassesRoot.OpenSubKey(ScanStrings.ProgIdRoot()).GetSubKeyNames()
+            For Each name As String In ReadSubKeyNames(ScanStrings.ProgIdRoot())
                 CurrentTask = name
                 GetStatusLabel().Text = ScanStrings.ProgIdStatusPrefix() & CurrentTask
                 UpdateData()
@@ -98,7 +118,7 @@ Friend Class RegistryHijackScanner
         End Try
 
         Try
-            For Each name As String In Registry.ClassesRoot.OpenSubKey(ScanStrings.AppIdRoot()).GetSubKeyNames()
+            For Each name As String In ReadSubKeyNames(ScanStrings.AppIdRoot())
                 CurrentTask = name
                 GetStatusLabel().Text = ScanStrings.AppIdStatusPrefix() & CurrentTask
                 UpdateData()
@@ -139,9 +159,7 @@ Friend Class RegistryHijackScanner
                     ' If the key has vanished since enumeration, OpenSubKey returns Nothing. The
                     ' resulting exception, or a value CStr cannot convert, is logged by this
                     ' branch's handler.
-                    value = CStr(Registry.ClassesRoot. _
-                                       OpenSubKey(keyPath, False). _
-                                       GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value <> ScanStrings.DefaultValueName() Then
                         ' Values shaped like a rundll32 command line go only through
                         ' IsSafeCommandLine. Every other value goes only through KeyValueFilter.
@@ -168,9 +186,7 @@ Friend Class RegistryHijackScanner
 
             If (keyPath.ToLower().EndsWith(ScanStrings.ShellFolderSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                                    OpenSubKey(keyPath, False). _
-                                    GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                             ScanStrings.EmptyShellFolderText(), ScanStrings.FindingGroup())
@@ -183,7 +199,7 @@ Friend Class RegistryHijackScanner
                         ' Any other non-empty value is read as a ClassesRoot key path and is
                         ' reported when that key does not exist.
                         Try
-                            If Registry.ClassesRoot.OpenSubKey(value, False) Is Nothing Then
+                            If Not KeyExists(value) Then
                                 RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), value, _
                                                     ScanStrings.BadShellFolderText(), ScanStrings.FindingGroup())
                             End If
@@ -202,9 +218,7 @@ Friend Class RegistryHijackScanner
 
             If (keyPath.ToLower().EndsWith(ScanStrings.ShellBandSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                                    OpenSubKey(keyPath, False). _
-                                    GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                             ScanStrings.EmptyShellBandText(), ScanStrings.FindingGroup())
@@ -216,7 +230,7 @@ Friend Class RegistryHijackScanner
                         End If
                     Else
                         Try
-                            If Registry.ClassesRoot.OpenSubKey(value, False) Is Nothing Then
+                            If Not KeyExists(value) Then
                                 RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), value, _
                                                     ScanStrings.BadShellBandText(), ScanStrings.FindingGroup())
                             End If
@@ -238,15 +252,13 @@ Friend Class RegistryHijackScanner
             ' IsSafeCommandLine runs only when both the prefix and the suffix match.
             If (keyPath.ToLower().EndsWith(ScanStrings.CommandSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                                    OpenSubKey(keyPath, False). _
-                                    GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                             ScanStrings.EmptyCommandText(), ScanStrings.FindingGroup())
                     ElseIf value.StartsWith(ScanStrings.Rundll32Prefix()) AndAlso value.EndsWith(ScanStrings.Rundll32Suffix()) AndAlso Not IsSafeCommandLine(value) Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), value, _
-                                            ScanStrings.BadShellBandText(), ScanStrings.FindingGroup())
+                                            ScanStrings.BadCommandText(), ScanStrings.FindingGroup())
                     End If
                 Catch fatal As FatalException
                     Throw
@@ -259,9 +271,7 @@ Friend Class RegistryHijackScanner
             ' when KeyValueFilter rejects the value. Rundll32 lines get no separate check here.
             If (keyPath.ToLower().EndsWith(ScanStrings.SymbolicLinkSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                                    OpenSubKey(keyPath, False). _
-                                    GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                             ScanStrings.EmptySymbolicLinkText(), ScanStrings.FindingGroup())
@@ -278,9 +288,7 @@ Friend Class RegistryHijackScanner
 
             If (keyPath.ToLower().EndsWith(ScanStrings.DownloadShellExtSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                                    OpenSubKey(keyPath, False). _
-                                    GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                             ScanStrings.EmptyDownloadShellExtText(), ScanStrings.FindingGroup())
@@ -297,9 +305,7 @@ Friend Class RegistryHijackScanner
 
             If (keyPath.ToLower().EndsWith(ScanStrings.HandlerSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                                    OpenSubKey(keyPath, False). _
-                                    GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                             ScanStrings.EmptyHandlerText(), ScanStrings.FindingGroup())
@@ -318,9 +324,7 @@ Friend Class RegistryHijackScanner
             ' an unlisted rundll32 command line.
             If (keyPath.ToLower().EndsWith(ScanStrings.PersistentHandlerSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                                    OpenSubKey(keyPath, False). _
-                                    GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                             ScanStrings.EmptyPersistentHandlerText(), ScanStrings.FindingGroup())
@@ -339,9 +343,7 @@ Friend Class RegistryHijackScanner
             ' other non-empty values go to KeyValueFilter.
             If (keyPath.ToLower().EndsWith(ScanStrings.LocalServerSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                                    OpenSubKey(keyPath, False). _
-                                    GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                             ScanStrings.EmptyLocalServerText(), ScanStrings.FindingGroup())
@@ -376,7 +378,7 @@ Friend Class RegistryHijackScanner
     Private Sub DoScanClsidRecursive(ByVal name As String, ByVal baseKeyPath As String)
         Dim ex As Exception
         Try
-            For Each subName As String In Registry.ClassesRoot.OpenSubKey(baseKeyPath).GetSubKeyNames()
+            For Each subName As String In ReadSubKeyNames(baseKeyPath)
                 ' Per-child handler, so a failing subtree is logged and its siblings are still
                 ' scanned.
                 Try
@@ -404,9 +406,7 @@ Friend Class RegistryHijackScanner
             Dim value As String
             If (keyPath.ToLower().EndsWith(ScanStrings.CommandSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                                    OpenSubKey(keyPath, False). _
-                                    GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                             ScanStrings.EmptyCommandText(), ScanStrings.FindingGroup())
@@ -415,23 +415,25 @@ Friend Class RegistryHijackScanner
                         ' ProgIdPrefix plus the value. IsSafeCommandLine is not called, so neither
                         ' the trusted command line nor the CLSID and AppId lookups apply.
                         Try
-                            If Registry.ClassesRoot.OpenSubKey(ScanStrings.ProgIdPrefix() & value, False) Is Nothing Then
+                            If Not KeyExists(ScanStrings.ProgIdPrefix() & value) Then
                                 RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), value, _
                                                     ScanStrings.BadCommandText(), ScanStrings.FindingGroup())
                             End If
+                        Catch fatal As FatalException
+                            Throw
                         Catch ex As Exception
                             ErrorLogger.Log(ex)
                         End Try
                     End If
+                Catch fatal As FatalException
+                    Throw
                 Catch ex As Exception
                     ErrorLogger.Log(ex)
                 End Try
             End If
             If (keyPath.ToLower().EndsWith(ScanStrings.DefaultIconSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                            OpenSubKey(keyPath, False). _
-                            GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                 ScanStrings.EmptyDefaultIconText(), ScanStrings.FindingGroup())
@@ -439,6 +441,8 @@ Friend Class RegistryHijackScanner
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), value, _
                                 ScanStrings.BadDefaultIconText(), ScanStrings.FindingGroup())
                     End If
+                Catch fatal As FatalException
+                    Throw
                 Catch ex As Exception
                     ErrorLogger.Log(ex)
                 End Try
@@ -458,7 +462,7 @@ Friend Class RegistryHijackScanner
         Dim ex As Exception
         Try
             Try
-                For Each subName As String In Registry.ClassesRoot.OpenSubKey(baseKeyPath, False).GetSubKeyNames()
+                For Each subName As String In ReadSubKeyNames(baseKeyPath)
                     DoScanAppid(baseKeyPath & ScanStrings.KeyPathSeparator() & subName)
                     DoScanAppIdRecursive(baseKeyPath & ScanStrings.KeyPathSeparator() & subName)
                     UpdateData()
@@ -483,9 +487,7 @@ Friend Class RegistryHijackScanner
             Dim value As String
             If (keyPath.ToLower().EndsWith(ScanStrings.LibraryPathSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                                    OpenSubKey(keyPath, False). _
-                                    GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                             ScanStrings.EmptyLibraryPathText(), ScanStrings.FindingGroup())
@@ -503,15 +505,15 @@ Friend Class RegistryHijackScanner
                                                 ScanStrings.BadLibraryPathText(), ScanStrings.FindingGroup())
                         End If
                     End If
+                Catch fatal As FatalException
+                    Throw
                 Catch ex As Exception
                     ErrorLogger.Log(ex)
                 End Try
             End If
             If (keyPath.ToLower().EndsWith(ScanStrings.FolderSuffix())) Then
                 Try
-                    value = CStr(Registry.ClassesRoot. _
-                                    OpenSubKey(keyPath, False). _
-                                    GetValue(ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName()))
+                    value = ReadDefaultValue(keyPath)
                     If value = ScanStrings.DefaultValueName() Then
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), ScanStrings.DefaultValueName(), _
                                             ScanStrings.EmptyFolderText(), ScanStrings.FindingGroup())
@@ -519,6 +521,8 @@ Friend Class RegistryHijackScanner
                         RaiseVulnerability(ScanStrings.RegistryCategory(), keyPath, ScanStrings.DefaultValueName(), value, _
                                             ScanStrings.BadFolderText(), ScanStrings.FindingGroup())
                     End If
+                Catch fatal As FatalException
+                    Throw
                 Catch ex As Exception
                     ErrorLogger.Log(ex)
                 End Try
@@ -536,7 +540,7 @@ Friend Class RegistryHijackScanner
     ''' </summary>
     Private Sub DoScanProgIdRecursive(ByVal baseKeyPath As String)
         Try
-            For Each progid As String In Registry.ClassesRoot.OpenSubKey(baseKeyPath, False).GetSubKeyNames()
+            For Each progid As String In ReadSubKeyNames(baseKeyPath)
                 DoScanProgId(baseKeyPath & ScanStrings.KeyPathSeparator() & progid)
                 DoScanProgIdRecursive(baseKeyPath & ScanStrings.KeyPathSeparator() & progid)
                 UpdateData()

@@ -106,13 +106,16 @@ Public MustInherit Class ScannerBase
 
     ''' <summary>The key holds no value (a missing key throws).</summary>
     Protected Function KeyHasNoValues(ByVal root As RegistryKey, ByVal keyPath As String) As Boolean
-        Return root.OpenSubKey(keyPath).ValueCount = 0
+        Using key As RegistryKey = root.OpenSubKey(keyPath)
+            Return key.ValueCount = 0
+        End Using
     End Function
 
     ''' <summary>The key holds neither a value nor a subkey (a missing key throws).</summary>
     Protected Function KeyIsEmpty(ByVal root As RegistryKey, ByVal keyPath As String) As Boolean
-        Dim key As RegistryKey = root.OpenSubKey(keyPath)
-        Return key.ValueCount = 0 AndAlso key.SubKeyCount = 0
+        Using key As RegistryKey = root.OpenSubKey(keyPath)
+            Return key.ValueCount = 0 AndAlso key.SubKeyCount = 0
+        End Using
     End Function
 End Class
 
