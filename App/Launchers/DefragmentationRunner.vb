@@ -6,17 +6,17 @@ Namespace Launchers
   ''' base class callbacks as events. Only one list runs at a time.
   ''' </summary>
   Public Class DefragmentationRunner
-    Inherits __n83891d7fe85c33e52c8b4e58.DiskOperationBase
+    Inherits DiskEngine.DiskOperationBase
 
     Public Sub New()
     End Sub
 
 #Region "Properties"
 
-    Public Function GetStatus() As __n83891d7fe85c33e52c8b4e58.OperationStatus
+    Public Function GetStatus() As DiskEngine.OperationStatus
       Return _statusData
     End Function
-    Private _statusData As __n83891d7fe85c33e52c8b4e58.OperationStatus
+    Private _statusData As DiskEngine.OperationStatus
 
     Public Function GetCurrentText() As String
       Return _path
@@ -85,7 +85,7 @@ Namespace Launchers
     ''' <summary>
     ''' Stored before raising, so a handler that calls GetStatus already sees this update.
     ''' </summary>
-    Protected Overrides Sub OnShowStatus(data As __n83891d7fe85c33e52c8b4e58.OperationStatus)
+    Protected Overrides Sub OnShowStatus(data As DiskEngine.OperationStatus)
       _statusData = data
       RaiseEvent StatusChanged(Me, New StatusEventArgs(data))
     End Sub
@@ -103,7 +103,7 @@ Namespace Launchers
     ''' <summary>
     ''' item must not be Nothing. Its path becomes the text GetCurrentText returns.
     ''' </summary>
-    Protected Overrides Sub OnShowDebug(level As Integer, item As __n83891d7fe85c33e52c8b4e58.OperationItem, message As String, list As Object())
+    Protected Overrides Sub OnShowDebug(level As Integer, item As DiskEngine.OperationItem, message As String, list As Object())
       _path = item.GetPath()
 
       RaiseEvent DebugMessage(Me, New DebugEventArgs(level, item, message))
@@ -141,7 +141,7 @@ Namespace Launchers
     ''' Only the first status seen since Start is kept here, and later analyse reports do not
     ''' replace it. OnShowStatus, by contrast, always overwrites it.
     ''' </summary>
-    Protected Overrides Sub OnShowAnalyze(data As __n83891d7fe85c33e52c8b4e58.OperationStatus, item As __n83891d7fe85c33e52c8b4e58.OperationItem)
+    Protected Overrides Sub OnShowAnalyze(data As DiskEngine.OperationStatus, item As DiskEngine.OperationItem)
       If _statusData Is Nothing Then
         _statusData = data
       End If

@@ -272,7 +272,7 @@ Namespace Launchers
                     Process.Start(ResourceStrings.NativeToolLauncher, _arguments)
                 End If
             Catch ex As Exception
-                __n83891d7fe85c33e52c8b4e58.ErrorHandler.ShowException(New Exception([String].Format(ResourceStrings.ExceptionRunBinary, _binary, _arguments, ex)))
+                DiskEngine.ErrorHandler.ShowException(New Exception([String].Format(ResourceStrings.ExceptionRunBinary, _binary, _arguments, ex)))
             End Try
         End Sub
 

@@ -24,14 +24,14 @@ Namespace Launchers
   End Class
 
   Public Class StatusEventArgs : Inherits EventArgs
-    Public Sub New(ByVal status As __n83891d7fe85c33e52c8b4e58.OperationStatus)
+    Public Sub New(ByVal status As DiskEngine.OperationStatus)
       Me.Status = status
     End Sub
-    Public ReadOnly Property Status As __n83891d7fe85c33e52c8b4e58.OperationStatus
+    Public ReadOnly Property Status As DiskEngine.OperationStatus
   End Class
 
   Public Class DebugEventArgs : Inherits EventArgs
-    Public Sub New(ByVal level As Integer, ByVal item As __n83891d7fe85c33e52c8b4e58.OperationItem, ByVal message As String)
+    Public Sub New(ByVal level As Integer, ByVal item As DiskEngine.OperationItem, ByVal message As String)
     End Sub
   End Class
 
@@ -41,7 +41,7 @@ Namespace Launchers
   End Class
 
   Public Class AnalyzeEventArgs : Inherits EventArgs
-    Public Sub New(ByVal status As __n83891d7fe85c33e52c8b4e58.OperationStatus, ByVal item As __n83891d7fe85c33e52c8b4e58.OperationItem)
+    Public Sub New(ByVal status As DiskEngine.OperationStatus, ByVal item As DiskEngine.OperationItem)
     End Sub
   End Class
 

@@ -1,5 +1,5 @@
 ' Stand-in for the native NTFS disk engine (Windows only): it walks the files of the folder it is given, lays their clusters one after another and raises the engine's callbacks; it moves nothing.
-Namespace __n83891d7fe85c33e52c8b4e58
+Namespace DiskEngine
     Public Class ErrorHandler
         Public Shared Sub ShowException(ByVal ex As Exception)
             ErrorLogger.ShowError(ex)
