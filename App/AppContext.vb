@@ -98,10 +98,6 @@ Public Class ErrorLogger
         Log(ex)
     End Sub
 
-    Public Shared Sub d(ByVal ex As Exception)
-        Log(ex)
-    End Sub
-
     Public Shared Sub Log(ByVal ex As Exception)
         WriteLog(ex.ToString())
     End Sub

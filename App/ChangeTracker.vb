@@ -91,7 +91,7 @@ Public Class RegistryTools
         Try
             Key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\" & Application.ProductName)
         Catch ex As Exception
-            ErrorLogger.d(ex)
+            ErrorLogger.Log(ex)
         End Try
     End Sub
 
@@ -132,7 +132,7 @@ Public Class RecentFile
         Try
             requested = GetType(RecentFile).Assembly.GetType(IO.File.ReadAllText(FilePath).Trim())
         Catch ex As IO.IOException
-            ErrorLogger.d(ex)
+            ErrorLogger.Log(ex)
         End Try
         If requested IsNot Nothing Then RaiseEvent StatusChanged(requested, EventArgs.Empty)
     End Sub
@@ -145,7 +145,7 @@ Public Class StartupTasks
             ErrorLogger.WriteLog(String.Format("{0} {1} on {2}", Application.ProductName, Application.ProductVersion, Environment.OSVersion))
             SettingsStore.Save()
         Catch ex As Exception
-            ErrorLogger.d(ex)
+            ErrorLogger.Log(ex)
         End Try
     End Sub
 End Class

@@ -61,7 +61,7 @@ Friend Class CommandPage
         Catch ex As System.Exception
             If ex.Message.Contains("") Then
                 ErrorLogger.ShowError("")
-                ErrorLogger.d(ex)
+                ErrorLogger.Log(ex)
                 Return
             End If
             ErrorLogger.WriteLog(ex)

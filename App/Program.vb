@@ -56,7 +56,7 @@ Friend Module Program
                             Shell("", AppWinStyle.Hide, False, 1000)
                         End If
                     Catch ex As System.Exception
-                        ErrorLogger.d(ex)
+                        ErrorLogger.Log(ex)
                     End Try
                 Catch ex As System.Exception
                     ErrorLogger.ShowError(ex)
