@@ -77,7 +77,7 @@ Partial Class SplashForm
         Me.butclose.Size = New System.Drawing.Size(131, 27)
         Me.butclose.TabIndex = 1
         Me.butclose.Text = "No, thanks!"
-        AddHandler Me.butclose.Click, AddressOf Me.butvisit_Click
+        AddHandler Me.butclose.Click, AddressOf Me.butclose_Click
         '
         'butrate
         '
@@ -91,7 +91,7 @@ Partial Class SplashForm
         Me.butrate.Size = New System.Drawing.Size(131, 27)
         Me.butrate.TabIndex = 2
         Me.butrate.Text = "Rate Now"
-        AddHandler Me.butrate.Click, AddressOf Me.butclose_Click
+        AddHandler Me.butrate.Click, AddressOf Me.butvisit_Click
         '
         'timer
         '

@@ -172,13 +172,16 @@ Public Class CommandTests
         SettingsStore.SetValue("_showExitReminder", Boolean.TrueString)
         Using form As MainForm = NewMainForm()
             Raise(form, "MainForm_Shown", EventArgs.Empty)
-            Dim shown As Boolean
+            ' "No, thanks!" closes it and opens no rating page (whose opening, failing here, is logged).
+            Dim logged As Integer = -1
+            Dim lines As Func(Of Integer) = Function() If(IO.File.Exists(Paths.GetLogPath()), IO.File.ReadAllLines(Paths.GetLogPath()).Length, 0)
             WhenShown(Of SplashForm)(Sub(rate)
-                                         shown = True
-                                         rate.Close()
+                                         Dim before As Integer = lines()
+                                         Find(Of Button)(rate).Single(Function(b) b.Text = "No, thanks!").PerformClick()
+                                         logged = lines() - before
                                      End Sub)
             Raise(form, "form1_FormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
-            Assert.True(shown)
+            Assert.Equal(0, logged)
         End Using
     End Sub
 End Class
