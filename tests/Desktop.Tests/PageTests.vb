@@ -13,6 +13,9 @@ Public Class PageTests
                 If values(row, 1) IsNot Nothing Then key.SetValue(values(row, 1), values(row, 2))
             End Using
         Next
+        Using key As RegistryKey = Registry.ClassesRoot.OpenSubKey("emvscan_file", True)
+            key.SetValue("size", 1)
+        End Using
         Try
             Using form As MainForm = ShowMainForm()
                 Dim scanners = Find(Of ScannerBase)(OpenCommand(Of RegistryOptionTweak)(form))
@@ -22,6 +25,8 @@ Public Class PageTests
                 Dim found = scanners.OfType(Of RegistryScanner)().Single().Findings.Select(Function(f) f(2) & "|" & f(3)).ToList()
                 Assert.Contains("emvscan_empty|", found)
                 Assert.Contains("emvscan_file|path", found)
+                ' A number is no path: it is not reported with the data of the path beside it.
+                Assert.DoesNotContain("emvscan_file|size", found)
                 Assert.Contains("emvscan_dead|", found)
                 Assert.DoesNotContain(found, Function(f) f.StartsWith("emvscan_good") OrElse f.StartsWith("emvscan_link"))
 

@@ -36,6 +36,8 @@ Friend Class RegistryScanner
             ' A missing key makes OpenSubKey return Nothing. The outer handler then logs the
             ' failure and the whole key is skipped.
             For Each valueName As String In CurrentKey.GetValueNames()
+                ' A value that is no string, or can't be read, counts as empty, not as the one before.
+                CurrentValue = ScanStrings.ajm()
                 Try
                     If CurrentKey.GetValueKind(valueName) = Microsoft.Win32.RegistryValueKind.String Then
                         CurrentValue = CurrentKey.GetValue(valueName, ScanStrings.ajm())
@@ -200,6 +202,8 @@ Friend Class RegistryScanner
             End Try
             CurrentKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath)
             For Each valueName As String In CurrentKey.GetValueNames()
+                ' A value that is no string, or can't be read, counts as empty, not as the one before.
+                CurrentValue = ScanStrings.ajm()
                 Try
                     If CurrentKey.GetValueKind(valueName) = Microsoft.Win32.RegistryValueKind.String Then
                         CurrentValue = CurrentKey.GetValue(valueName, ScanStrings.ajm())
