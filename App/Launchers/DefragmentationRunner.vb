@@ -45,8 +45,8 @@ Namespace Launchers
 #Region "Events"
 
     ''' <summary>
-    ''' Raised on the worker thread once the list ends, whether it ran out or was stopped. Handlers
-    ''' that touch controls must marshal to the UI thread.
+    ''' Raised on the worker thread once the list ends, whether it ran out or was stopped, but not
+    ''' for a list that Start replaced. Handlers that touch controls must marshal to the UI thread.
     ''' </summary>
     Private Event Completed As EventHandler
 
@@ -218,18 +218,21 @@ Namespace Launchers
     ''' unused; it only matches the WaitCallback signature.
     ''' </summary>
     Private Sub JobWorker(param As [Object])
-      For Each job As QueuedOperation In _jobList
+      Dim jobs As QueuedOperation() = _jobList
+      For Each job As QueuedOperation In jobs
         RaiseEvent BeforeItem(Me, New ItemEventArgs(job))
         MyBase.RunOperation(job.Target, CInt(job.OperationId), job.Results, job.Data)
 
         RaiseEvent AfterItem(Me, New ItemEventArgs(job))
 
         ' Stop takes effect between jobs: once the current job returns, the remaining ones are
-        ' skipped.
-        If Not _isEngineBusy Then
+        ' skipped, as they are once Start has replaced this list.
+        If Not _isEngineBusy OrElse _jobList IsNot jobs Then
           Exit For
         End If
       Next
+      ' A replaced list leaves the busy flag, the state and Completed to the list that replaced it.
+      If _jobList IsNot jobs Then Return
       ' State is cleared before Completed, so handlers see the runner idle with no status or text.
       _isEngineBusy = False
       _path = Nothing

@@ -70,6 +70,41 @@ Public Class LauncherTests
     End Sub
 
     <Fact>
+    Public Sub DiskStartPressedAgainWhileRunningLeavesTheNewRunRunning()
+        Dim runner As Launchers.DefragmentationRunner = Launchers.DefragmentationRunner.GetInstance()
+        Dim started, finished As Integer
+        Dim firstFinished As New Threading.ManualResetEventSlim(), releaseFirst As New Threading.ManualResetEventSlim(), releaseSecond As New Threading.ManualResetEventSlim()
+        ' The first run is held after its job until Start is pressed again, the second one before its job.
+        Dim before As EventHandler(Of Launchers.ItemEventArgs) = Sub(sender, e)
+                                                                     If Threading.Interlocked.Increment(started) = 2 Then releaseSecond.Wait()
+                                                                 End Sub
+        Dim after As EventHandler(Of Launchers.ItemEventArgs) = Sub(sender, e)
+                                                                    If Threading.Interlocked.Increment(finished) = 1 Then firstFinished.Set() : releaseFirst.Wait()
+                                                                End Sub
+        runner.AddBeforeItem(before)
+        runner.AddAfterItem(after)
+        Try
+            Using form As MainForm = ShowMainForm()
+                Dim disk As DiskOptionTweak = OpenCommand(Of DiskOptionTweak)(form)
+                Find(Of ComboBox)(disk)(0).Text = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+                Find(Of Button)(disk)(0).PerformClick()
+                Assert.True(firstFinished.Wait(20000))
+                Find(Of Button)(disk)(0).PerformClick()
+                WaitFor(Function() started = 2)
+                releaseFirst.Set()
+                Threading.Thread.Sleep(500)
+                Assert.True(runner.IsRunning())
+            End Using
+        Finally
+            releaseFirst.Set()
+            releaseSecond.Set()
+            WaitFor(Function() Not runner.IsRunning())
+            runner.RemoveBeforeItem(before)
+            runner.RemoveAfterItem(after)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SystemCommandHoldsTheOptionChosenUntilReverted()
         Using form As MainForm = NewMainForm()
             Dim box As ComboBox = Find(Of ComboBox)(OpenCommand(Of PerformanceOptionTweak)(form))(0)
