@@ -11,13 +11,14 @@ using UI = Torrobex.UI;
 namespace Torrobex.UI
 {
 	/// <summary>
-	/// Adapter for the invitation list. Every bind clears the checkbox, so a recycled row never
-	/// keeps the checked state of the invite it showed before.
+	/// Adapter for the invitation list. Every bind sets the checkbox from the selected positions, so a
+	/// recycled row shows the checked state of the invite it now shows, not of the one before.
 	/// </summary>
 	class InviteAdapter : RecyclerView.Adapter
 	{
 		private readonly Context context;
 		private readonly ImageFileUIHelper ifUIHelper;
+		private readonly HashSet<int> selected;
 
 		public override int ItemCount { get => Invites.Count;}
 		internal List<InviteProfile> Invites { get; set; }
@@ -27,10 +28,11 @@ namespace Torrobex.UI
 		{
 			ItemClick?.Invoke(this, accountSelected);
 		}
-		internal InviteAdapter(Context Context, List<InviteProfile> Invites)
+		internal InviteAdapter(Context Context, List<InviteProfile> Invites, HashSet<int> Selected)
 		{
 			this.context = Context;
 			this.Invites = Invites;
+			this.selected = Selected;
 			ifUIHelper = new ImageFileUIHelper(context);
 		}
 
@@ -45,7 +47,7 @@ namespace Torrobex.UI
 		public override void OnBindViewHolder(RecyclerView.ViewHolder holder, int position)
 		{
 			InviteViewHolder vh = holder as InviteViewHolder;
-			vh.Select.Checked = false;
+			vh.Select.Checked = selected.Contains(position);
 			vh.Name.Text = Invites[position].Name;
 			// TimeTicks is read as a DateTime tick count and converted to local time for display.
 			// If it is zero, the shown time is the DateTime minimum.

@@ -68,7 +68,7 @@ namespace Torrobex.UI
 
             RecyclerView.LayoutManager layoutManager = new LinearLayoutManager(Activity);
 
-            adapter = new InviteAdapter(Activity, invites);
+            adapter = new InviteAdapter(Activity, invites, selectedItems);
             adapter.ItemClick += OnItemClick;
 
             RecyclerHelper.ConfigureRecycler(recyclerView, layoutManager, adapter, null, false, false);
@@ -97,12 +97,12 @@ namespace Torrobex.UI
             ((Activity as InvitesActivity)).InvitesChanged = true;
             invites = await FriendsDb.GetInvites(user.Id, RefreshType, false);
 
-            // The adapter gets the freshly loaded list before the selection is cleared, so
-            // positions never index into the new list with old selections.
+            // The selection is cleared before the adapter gets the freshly loaded list, so
+            // its rows are never bound with old selections.
+            selectedItems.Clear();
+
             adapter.Invites = invites;
             adapter.NotifyDataSetChanged();
-
-            selectedItems.Clear();
 
             OnRefresh?.Invoke();
         }
