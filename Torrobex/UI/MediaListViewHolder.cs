@@ -5,14 +5,13 @@ using Com.Lilarcor.Cheeseknife;
 namespace Torrobex.UI
 {
     /// <summary>
-    /// Tile holder for a media item. Check is bound by a raw resource id rather than through
-    /// Resource.Id.
+    /// Tile holder for a media item.
     /// </summary>
     class MediaListViewHolder : AndroidX.RecyclerView.Widget.RecyclerView.ViewHolder
     {
         [InjectView ( Resource.Id.play )]
         internal ImageView Play { get; private set; }
-        [InjectView ( 2131362212 )]
+        [InjectView ( Resource.Id.check )]
         internal ImageView Check { get; private set; }
         [InjectView ( Resource.Id.picture )]
         internal ImageView Image { get; private set; }
@@ -29,7 +28,7 @@ namespace Torrobex.UI
 
 
         /// <summary>
-        /// Cheeseknife binds every injected view, including the one with the raw id.
+        /// Cheeseknife binds every injected view.
         /// </summary>
         internal MediaListViewHolder ( View itemView ) : base ( itemView ) { Cheeseknife.Inject ( this, itemView ); }
     }
