@@ -109,8 +109,8 @@ Public Class CachePanel
                 s.AssociatedTask = t
                 reports.Add(s)
                 DownloadsListView.SetControl(s.StartButton, 4, taskcount)
-                taskcount += 1
             End If
+            taskcount += 1
         Next t
 
         AddReportButtons()
