@@ -345,6 +345,8 @@ namespace Torrobex.Communication
                                         await CloseConnection();
                                     }
                                 }
+                                // Timed out or its client freed: the next connection starts the timer again.
+                                timerStarted = false;
                             }, CancellationToken.None, TaskCreationOptions.LongRunning, TaskScheduler.Default).ConfigureAwait(false);
                         }
                     }
