@@ -551,7 +551,7 @@ namespace Torrobex.Shared
                                 {
                                     Id = id,
                                     Icon = place.Icon,
-                                    Country = place.Address?["country"],
+                                    Country = place.Address?.GetValueOrDefault("country"),
                                     Address = GetAddressAddress(place, true),
                                     Name = GetAddressName(place, null, culture),
                                     ShortAddress = GetAddressAddress(place, false),
